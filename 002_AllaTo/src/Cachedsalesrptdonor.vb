@@ -1,0 +1,84 @@
+Option Strict Off
+Option Explicit On
+
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+Imports System.ComponentModel
+
+
+''' <summary>
+''' Lets a report viewer or cache create salesrptdonor reports through ICachedReport.
+''' </summary>
+<Global.System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class Cachedsalesrptdonor
+    Inherits Component
+    Implements ICachedReport
+
+#Region "Constructor"
+
+    Public Sub New()
+    End Sub
+#End Region
+
+#Region "Properties"
+
+    ''' <summary>
+    ''' This is always True. The setter throws away any value.
+    ''' </summary>
+    Public Overridable Property IsCacheable() As Boolean Implements ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' This is always False, regardless of what is assigned.
+    ''' </summary>
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' This is fixed to CachedReportConstants.DEFAULT_TIMEOUT. Setting it has no effect.
+    ''' </summary>
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements ICachedReport.CacheTimeOut
+        Get
+            Return CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal Value As TimeSpan)
+        End Set
+    End Property
+#End Region
+
+#Region "Methods"
+
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim rptDoc As salesrptdonor
+
+        rptDoc = New salesrptdonor()
+
+        ' The report inherits this wrapper's Site and so shares its container. The report's
+        ' Site is Nothing if the wrapper is unsited.
+        rptDoc.Site = Me.Site
+
+        Return rptDoc
+    End Function
+
+    ''' <summary>
+    ''' This never reads request and always returns Nothing.
+    ''' </summary>
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        Dim key As String = Nothing
+
+        Return key
+    End Function
+#End Region
+
+End Class

@@ -1,0 +1,86 @@
+Option Strict Off
+Option Explicit On
+
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+Imports System.ComponentModel
+
+
+''' <summary>
+''' Lets a report viewer or cache build salesrptsalestax reports through ICachedReport.
+''' </summary>
+<Global.System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class Cachedsalesrptsalestax
+    Inherits Component
+    Implements ICachedReport
+
+#Region "Constructor"
+
+    Public Sub New()
+    End Sub
+#End Region
+
+#Region "Properties"
+
+    ''' <summary>
+    ''' This is always True. Values passed to the setter are discarded.
+    ''' </summary>
+    Public Overridable Property IsCacheable() As Boolean Implements ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' This is always False. Assignments are ignored.
+    ''' </summary>
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' This always returns CachedReportConstants.DEFAULT_TIMEOUT, whatever is set.
+    ''' </summary>
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements ICachedReport.CacheTimeOut
+        Get
+            Return CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal Value As TimeSpan)
+        End Set
+    End Property
+#End Region
+
+#Region "Methods"
+
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim rptDoc As salesrptsalestax
+
+        rptDoc = New salesrptsalestax()
+
+
+        ' The wrapper's Site goes to the report so both share one container. The report's Site
+        ' is Nothing when the wrapper has none.
+        rptDoc.Site = Me.Site
+
+        Return rptDoc
+    End Function
+
+    ''' <summary>
+    ''' request is never read. The result is always Nothing, so no request-specific key is
+    ''' given.
+    ''' </summary>
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        Dim key As String = Nothing
+
+        Return key
+    End Function
+#End Region
+
+End Class

@@ -1,0 +1,74 @@
+Partial Friend Class InvProposalOrderFrm
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+
+    Public WithEvents ManfNumOpt As System.Windows.Forms.RadioButton
+    Public WithEvents CustomerNameOpt As System.Windows.Forms.RadioButton
+    Public WithEvents SalesPersonOpt As System.Windows.Forms.RadioButton
+    Public WithEvents PartNameOpt As System.Windows.Forms.RadioButton
+    Public WithEvents StockNumOpt As System.Windows.Forms.RadioButton
+    Public WithEvents CustomerNumOpt As System.Windows.Forms.RadioButton
+    Public WithEvents SalesOrderOpt As System.Windows.Forms.RadioButton
+    Public WithEvents SearchByFrame As System.Windows.Forms.GroupBox
+    Public WithEvents EnterTxt As System.Windows.Forms.TextBox
+    Public WithEvents SalesOrderLst As System.Windows.Forms.ListBox
+    Public WithEvents SearchLst As System.Windows.Forms.ListBox
+    Public WithEvents ShippingCostTxt As System.Windows.Forms.TextBox
+    Public WithEvents TotalPriceTxt As System.Windows.Forms.TextBox
+    Public WithEvents UnitPriceTxt As System.Windows.Forms.TextBox
+    Public WithEvents QtyTxt As System.Windows.Forms.TextBox
+    Public WithEvents StockNumLst As System.Windows.Forms.ListBox
+    Public WithEvents ServiceCmb As System.Windows.Forms.ComboBox
+    Public WithEvents DateTxt As System.Windows.Forms.TextBox
+    Public WithEvents CustomerOrderTxt As System.Windows.Forms.TextBox
+    Public WithEvents SalesOrderTxt As System.Windows.Forms.TextBox
+    Public WithEvents CustomerNameCmb As System.Windows.Forms.ComboBox
+    Public WithEvents AccountNumLbl1 As System.Windows.Forms.Label
+    Public WithEvents AccountNumLbl As System.Windows.Forms.Label
+    Public WithEvents Label36 As System.Windows.Forms.Label
+    Public WithEvents TotalSalesTaxLbl As System.Windows.Forms.Label
+    Public WithEvents SalesTaxLbl As System.Windows.Forms.Label
+    Public WithEvents TaxableLbl As System.Windows.Forms.Label
+    Public WithEvents TemplateNum As System.Windows.Forms.Label
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Public WithEvents TextLbl1 As System.Windows.Forms.Label
+    Public WithEvents ShipToLbl As System.Windows.Forms.Label
+    Public WithEvents ShippingCompanyLbl As System.Windows.Forms.Label
+    Public WithEvents TotalSalesCostLbl As System.Windows.Forms.Label
+    Public WithEvents Label23 As System.Windows.Forms.Label
+    Public WithEvents Label16 As System.Windows.Forms.Label
+    Public WithEvents NameLbl As System.Windows.Forms.Label
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Public WithEvents Picture1 As System.Windows.Forms.PictureBox
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents CommentsRTxt As System.Windows.Forms.RichTextBox
+    Friend WithEvents ShipToRTxt As System.Windows.Forms.RichTextBox
+    Public WithEvents ExpDateLbl As System.Windows.Forms.Label
+    Public WithEvents DeleteSalesOrderCmd As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Public WithEvents PrintSOCmd As System.Windows.Forms.Button
+    Public WithEvents BatchCodeTxt As System.Windows.Forms.TextBox
+    Public WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents PartRevCmb As System.Windows.Forms.ComboBox
+    Public WithEvents Label24 As System.Windows.Forms.Label
+    Public WithEvents RevNumTxt As System.Windows.Forms.TextBox
+    Public WithEvents ItemNumTxt As System.Windows.Forms.TextBox
+    Public WithEvents ItemNumLbl As System.Windows.Forms.Label
+    Friend WithEvents IncludeBarcodePicturesChk As System.Windows.Forms.CheckBox
+    Public WithEvents StockNumTxt As System.Windows.Forms.TextBox
+#End Region
+End Class

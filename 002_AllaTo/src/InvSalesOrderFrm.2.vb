@@ -1,0 +1,3 @@
+Partial Class InvSalesOrderFrm
+	Inherits System.Windows.Forms.Form
+End Class

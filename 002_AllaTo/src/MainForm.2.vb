@@ -1,0 +1,5 @@
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+
+End Class

@@ -1,0 +1,49 @@
+Partial Friend Class PackingListFrm
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents FullSheetOpt As System.Windows.Forms.RadioButton
+    Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+    Public WithEvents PrintBarcodeCmd As System.Windows.Forms.Button
+    Public WithEvents CreateNewCmd As System.Windows.Forms.Button
+    Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Public WithEvents SearchLst As System.Windows.Forms.ListBox
+    Public WithEvents EnterTxt As System.Windows.Forms.TextBox
+    Public WithEvents Picture1 As System.Windows.Forms.PictureBox
+    Public WithEvents BoxNumLbl As System.Windows.Forms.Label
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents SalesOrderNumLbl As System.Windows.Forms.Label
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Public WithEvents NoPackingListFoundLbl As System.Windows.Forms.Label
+    Public WithEvents NameLbl As System.Windows.Forms.Label
+    Friend WithEvents AddNewItemTypeCmd As System.Windows.Forms.Button
+    Friend WithEvents AddNewPackagingTypeCmd As System.Windows.Forms.Button
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents PrintInvoiceCmd As System.Windows.Forms.Button
+    Public WithEvents BatchCodeLbl As System.Windows.Forms.Label
+    Public WithEvents Label19 As System.Windows.Forms.Label
+    Public WithEvents RevNumLbl As System.Windows.Forms.Label
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Public WithEvents SalesOrderItemNumLbl As System.Windows.Forms.Label
+    Public WithEvents Label22 As System.Windows.Forms.Label
+    Public WithEvents DateCreatedLbl As System.Windows.Forms.Label
+    Public WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents DisplayAndSelectPartNumCmd As System.Windows.Forms.Button
+    Public WithEvents ManfPartNumLbl As System.Windows.Forms.Label
+    Friend WithEvents PrintHardwareReleaseFormCmd As System.Windows.Forms.Button
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents ShipToRTxt As System.Windows.Forms.RichTextBox
+    Public WithEvents ShipToLbl As System.Windows.Forms.Label
+    Public WithEvents DeletePackingListCmd As System.Windows.Forms.Button
+    Friend WithEvents RequisitionCmd As System.Windows.Forms.Button
+    Public WithEvents WarehouseCmb As System.Windows.Forms.ComboBox
+    Public WithEvents WarehouseLbl As System.Windows.Forms.Label
+    Public WithEvents SerialNumberLst As System.Windows.Forms.ListBox
+    Public WithEvents Label18 As System.Windows.Forms.Label
+    Public WithEvents Label24 As System.Windows.Forms.Label
+    Public WithEvents QtyIssuedLbl As System.Windows.Forms.Label
+    Public WithEvents Label27 As System.Windows.Forms.Label
+    Public WithEvents QtyPackingListIssuedLbl As System.Windows.Forms.Label
+    Public WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents IssueFrame As System.Windows.Forms.GroupBox
+End Class
