@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports System.IO
 Imports AMS.Profile
-Imports DotNetVersionCheck.VIC
+Imports DotNetVersionCheck.PRIDANIA
 Public Class MainFrm
 
 	Public Sub New()

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Drawing.Image
 Imports System.Drawing.Imaging
 
-Namespace VIC
+Namespace PRIDANIA
 
 Public Class ViewImage
     Sub New()
