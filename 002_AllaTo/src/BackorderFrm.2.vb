@@ -167,7 +167,7 @@ Partial Friend Class BackorderFrm
     ''' Runs on every cell move and repeats the detail refresh from DisplayGrid for the newly
     ''' selected row. It uses its own ViewImage instance.
     ''' </summary>
-    Private Sub DBGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DBGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DBGrid1.CurrentCellChanged
         Dim BO As New VIC.BackOrderInfo
         Dim Customer As New VIC.CustomerInfo
         Dim EmpInfo As New VIC.EmployeeInfo
@@ -267,7 +267,7 @@ Partial Friend Class BackorderFrm
 
     End Sub
 
-    Private Sub ManfNumOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ManfNumOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ManfNumOpt.CheckedChanged
         ' Skips the reset while the form is still being built, when option buttons get their
         ' initial Checked values.
         If BackorderFrm.DefInstance.IsInitializing Then Exit Sub
@@ -294,7 +294,7 @@ Partial Friend Class BackorderFrm
         End If
     End Sub
 
-    Private Sub StockNumOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub StockNumOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles StockNumOpt.CheckedChanged
         If BackorderFrm.DefInstance.IsInitializing Then Exit Sub
         If CBool(sender.Checked) Then
             If GlobalS.NeedToClearFlag Then
@@ -312,7 +312,7 @@ Partial Friend Class BackorderFrm
         End If
     End Sub
 
-    Private Sub PartNameOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PartNameOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PartNameOpt.CheckedChanged
         If BackorderFrm.DefInstance.IsInitializing Then Exit Sub
         If CBool(sender.Checked) Then
             If GlobalS.NeedToClearFlag Then
@@ -333,7 +333,7 @@ Partial Friend Class BackorderFrm
         End If
     End Sub
 
-    Private Sub ManfNameOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ManfNameOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ManfNameOpt.CheckedChanged
         If BackorderFrm.DefInstance.IsInitializing Then Exit Sub
         If CBool(sender.Checked) Then
             If GlobalS.NeedToClearFlag Then
@@ -351,7 +351,7 @@ Partial Friend Class BackorderFrm
         End If
     End Sub
 
-    Private Sub CategoryOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CategoryOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CategoryOpt.CheckedChanged
         'Category Identifier
         If BackorderFrm.DefInstance.IsInitializing Then Exit Sub
         If CBool(sender.Checked) Then
@@ -370,7 +370,7 @@ Partial Friend Class BackorderFrm
         End If
     End Sub
 
-    Private Sub UsageLocationOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UsageLocationOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UsageLocationOpt.CheckedChanged
         'Usage Location Identifier
         If BackorderFrm.DefInstance.IsInitializing Then Exit Sub
         If CBool(sender.Checked) Then
@@ -389,7 +389,7 @@ Partial Friend Class BackorderFrm
         End If
     End Sub
 
-    Private Sub SupplierNumOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SupplierNumOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SupplierNumOpt.CheckedChanged
         If BackorderFrm.DefInstance.IsInitializing Then Exit Sub
         If CBool(sender.Checked) Then
             If GlobalS.NeedToClearFlag Then
@@ -407,7 +407,7 @@ Partial Friend Class BackorderFrm
         End If
     End Sub
 
-    Private Sub SupplierNameOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SupplierNameOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SupplierNameOpt.CheckedChanged
         If BackorderFrm.DefInstance.IsInitializing Then Exit Sub
         If CBool(sender.Checked) Then
             If GlobalS.NeedToClearFlag Then
@@ -425,7 +425,7 @@ Partial Friend Class BackorderFrm
         End If
     End Sub
 
-    Private Sub BinLocationOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BinLocationOpt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BinLocationOpt.CheckedChanged
         'Location Identifier
         If BackorderFrm.DefInstance.IsInitializing Then Exit Sub
         If CBool(sender.Checked) Then
@@ -444,7 +444,7 @@ Partial Friend Class BackorderFrm
         End If
     End Sub
 
-    Private Sub WarehouseCmb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub WarehouseCmb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles WarehouseCmb.SelectedIndexChanged
 
         ' Lets code change the warehouse selection without triggering an inventory reload.
         If GlobalS.DoNotExecFlag Then Exit Sub
@@ -462,11 +462,11 @@ Partial Friend Class BackorderFrm
         Call DisplayMultiWarehouseInfoOnly(DS)
     End Sub
 
-    Private Sub BackorderFrm_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
+    Private Sub BackorderFrm_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested
         GlobalS.gotoweb("http://www.helpdesk.example/HtmlHelpFiles/Adding-Inventory-Stockroom-Backorders.htm")
     End Sub
 
-    Private Sub DBGrid1_Navigate(ByVal sender As Object, ByVal ne As System.Windows.Forms.NavigateEventArgs)
+    Private Sub DBGrid1_Navigate(ByVal sender As Object, ByVal ne As System.Windows.Forms.NavigateEventArgs) Handles DBGrid1.Navigate
 
     End Sub
 End Class

@@ -36,7 +36,7 @@ Partial Friend Class BackorderFrm
     Public WithEvents CustomerNameLbl1 As System.Windows.Forms.Label
     Public WithEvents CustomerNameLbl As System.Windows.Forms.Label
 
-	Private Sub SearchLst_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub SearchLst_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SearchLst.DoubleClick
 		
         Dim Inventory As New VIC.InventoryInfo
 		Dim SSQL, PictureFilename As String
@@ -233,7 +233,7 @@ Partial Friend Class BackorderFrm
         End If
         Cursor = Cursors.Default
     End Sub
-    Private Sub SearchLst1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub SearchLst1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SearchLst1.SelectedIndexChanged
 
         ' Events raised while the form is still being built are ignored.
         If DefInstance.IsInitializing Then Exit Sub
@@ -274,7 +274,7 @@ Partial Friend Class BackorderFrm
             End If
         End If
     End Sub
-	Private Sub SearchLst1_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub SearchLst1_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SearchLst1.DoubleClick
 		
 		Dim Inventory As New VIC.InventoryInfo
 
@@ -287,7 +287,7 @@ Partial Friend Class BackorderFrm
 		End If
         Cursor = Cursors.Default
 	End Sub
-    Private Sub UserNameCmb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub UserNameCmb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles UserNameCmb.SelectedIndexChanged
         ' Events raised while the form is still being built are ignored.
         If DefInstance.IsInitializing Then Exit Sub
 

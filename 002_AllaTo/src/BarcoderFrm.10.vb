@@ -13,9 +13,6 @@ Partial Friend Class BarcoderFrm
 #End Region
 
     Public delegate Sub ProcessSocketCommandHandler(ByVal command As NotifyCommand, ByVal data As Object)
-    Public Delegate Sub SetTextCallback(ByVal text As String)
-    Public Delegate Sub SetTextCallback1(ByVal Visible As Boolean)
-    Public Delegate Sub SetTextCallback2(ByVal ForeColor As System.Drawing.Color)
     ''' <summary>
     ''' Matches GetSerialQty so it can be run through Me.Invoke and its Short result returned.
     ''' </summary>

@@ -55,7 +55,7 @@ Partial Friend Class BarcoderFrm
         ' Start of code to process Serial Number
         '*****************************************************
 
-        If Len(BarTx) > 0 AndAlso (SerialNumOKFlag And GlobalS.RequisitionFlag And Strings.Left(BarTx, 3) <> "NA" And Strings.Left(BarTx, 3) <> "AC" And Strings.Left(BarTx, 7) <> "REQSTK" And Strings.Left(BarTx, 10) <> "UPDATEINV" And Strings.Left(BarTx, 9) <> "PLACEODR" And Strings.Left(BarTx, 11) <> "CHKONORDER") Then
+        If Len(BarTx) > 0 AndAlso (SerialNumOKFlag And GlobalS.RequisitionFlag And Strings.Left(BarTx, 2) <> "NA" And Strings.Left(BarTx, 2) <> "AC" And Strings.Left(BarTx, 6) <> "REQSTK" And Strings.Left(BarTx, 9) <> "UPDATEINV" And Strings.Left(BarTx, 8) <> "PLACEODR" And Strings.Left(BarTx, 10) <> "CHKONORDER") Then
 
 
             ' Keeps as many leading characters as the trimmed length. With no leading spaces this

@@ -7,7 +7,7 @@ Imports QBFC6Lib
 Imports System.ComponentModel
 Imports System.Threading
 Imports VID = AllaTo.PRIDANIA.ViewImage
-Imports VIN = AllaTo.PRIDANIA.CIni
+Imports VIN = AllaTo.IniUtils.CIni
 Partial Friend Class BarcoderFrm
     Inherits System.Windows.Forms.Form
 

@@ -6,9 +6,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Partial Friend Class CheckStockFrm
     Inherits System.Windows.Forms.Form
-#Region "Windows Form Designer generated code "
-    Public Shared Property DefInstance As CheckStockFrm
-#End Region
         ''' <summary>
         ''' Toggles the item between view and edit mode. The button caption is the only record of
         ''' the mode, so the English and Spanish captions are both tested. Edit unlocks the fields
@@ -377,6 +374,22 @@ Partial Friend Class CheckStockFrm
                 ' numeric defaults and final serial checkbox state. Category and subcategory are
                 ' passed from the combos, not the display boxes.
                 MyInv.EditInventoryItem(Me.InternalInHouseStockNumTxt.Text, Me.MaxTxt.Text, Me.ReOrderQtyTxt.Text, Me.WarehouseCmb.Text, Me.BinLocationTxt.Text, Me.CategoryCmb.Text, Me.SerializedChk, Me.SubCategoryCmb.Text, CSng(Me.SellPriceTxt.Text), CSng(Me.Price1Txt.Text), CSng(Me.Price2Txt.Text), CSng(Me.Price3Txt.Text), CSng(Me.Price4Txt.Text), CSng(Me.Price5Txt.Text), CSng(Me.Price6Txt.Text), Me.CustomTxt1.Text, Me.CustomTxt2.Text, Me.CustomTxt3.Text, Me.CustomTxt4.Text, Me.CustomTxt5.Text, Me.CycleCountCodeTxt.Text) 'Updates inventory table'
+                ' Back to view mode: the fields lock again and the search is usable.
+                If GlobalS.LanguageFlag = 1 Then Me.EditQtyCmd.Text = "Editar" Else Me.EditQtyCmd.Text = "Edit"
+                Me.SearchLst.Enabled = True
+                Me.EnterTxt.Enabled = True
+                Me.SearchByFrame.Enabled = True
+                Me.RefineCmd.Enabled = True
+                Me.AddCategoryCmd.Visible = False
+                Me.CategoryCmb.Visible = False
+                Me.InHouseCategoryTxt.Visible = True
+                Me.SubCategoryCmb.Visible = False
+                Me.SubCategoryTxt.Visible = True
+                Me.ReOrderQtyTxt.ReadOnly = True
+                Me.BinLocationTxt.ReadOnly = True
+                Me.MaxTxt.ReadOnly = True
+                Me.CycleCountCodeTxt.ReadOnly = True
+                Me.SerializedChk.Enabled = False
 
             End If '}
         End Sub

@@ -3,6 +3,8 @@ Partial Class ConfigFrm
     Public Sub New()
         MyBase.New()
         m_IsInitializing = True
+        DefInstance = Me
+        IsInitializing = True
         If m_vb6FormDefInstance Is Nothing Then
             If m_InitializingDefInstance Then
                 m_vb6FormDefInstance = Me

@@ -492,7 +492,7 @@ STARTSHOWLOGIN:
     End Sub
 
 
-    Private Sub BillingAddressRTxt_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BillingAddressRTxt_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BillingAddressRTxt.Leave
         If Len(Trim(ShippingAddressRTxt.Text)) = 0 Then
             ShippingAddressRTxt.Text = BillingAddressRTxt.Text
             ShippingAddressRTxt.Focus()

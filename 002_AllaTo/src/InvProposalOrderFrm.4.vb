@@ -351,8 +351,6 @@ Partial Friend Class InvProposalOrderFrm
         If DefInstance.IsInitializing Then Return
         Dim MyProposalInfo As New VIC.ProposalInfo
         Dim I As Integer
-        ' The part-name lookup reads a table named "Sales", not "Proposal". The table name follows
-        ' the query kind passed to GetProposalInfo.
         If PartNameOpt.Checked = False Then
             SODs = MyProposalInfo.GetProposalInfo(SalesOrderLst.Text, "SoNum1", "")
             ' DoNotExecFlag is raised while StockNumLst is refilled, so handlers that check it
@@ -375,12 +373,12 @@ Partial Friend Class InvProposalOrderFrm
             SODs = MyProposalInfo.GetProposalInfo(SearchLst.Text, "Part Description2", SalesOrderLst.Text)
             GlobalS.DoNotExecFlag = True
             StockNumLst.Items.Clear()
-            For I = 1 To SODs.Tables("Sales").Rows.Count
-                StockNumLst.Items.Add(SODs.Tables("Sales").Rows(I - 1).Item("StockNum"))
+            For I = 1 To SODs.Tables("Proposal").Rows.Count
+                StockNumLst.Items.Add(SODs.Tables("Proposal").Rows(I - 1).Item("StockNum"))
             Next
             StockNumLst.SelectedIndex = 0
             GlobalS.DoNotExecFlag = False
-            GlobalS.PictureFilename = SODs.Tables("Sales").Rows(0).Item("StockNum")
+            GlobalS.PictureFilename = SODs.Tables("Proposal").Rows(0).Item("StockNum")
             Image.FindImage(Picture1, GlobalS.PictureFilename)
             Call DisplayProposal(0)
             Call SetupTextBoxColors()

@@ -188,21 +188,21 @@ Partial Friend Class InvProposalOrderFrm
             SOs = POInfo.GetProposalInfo(SearchLst.Text, "SalesPerson", "")
             GlobalS.DoNotExecFlag = True
             SalesOrderLst.Items.Clear()
-            For i = 1 To SOs.Tables("Sales").Rows.Count
-                If SalesOrderLst.FindString(SOs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
-                    SalesOrderLst.Items.Add(SOs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum"))
+            For i = 1 To SOs.Tables("Proposal").Rows.Count
+                If SalesOrderLst.FindString(SOs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                    SalesOrderLst.Items.Add(SOs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
             SalesOrderLst.SelectedIndex = 0
             SODs = POInfo.GetProposalInfo(SalesOrderLst.Text, "SoNum1", "")
             GlobalS.DoNotExecFlag = True
             StockNumLst.Items.Clear()
-            For i = 1 To SODs.Tables("Sales").Rows.Count
-                StockNumLst.Items.Add(SODs.Tables("Sales").Rows(i - 1).Item("StockNum"))
+            For i = 1 To SODs.Tables("Proposal").Rows.Count
+                StockNumLst.Items.Add(SODs.Tables("Proposal").Rows(i - 1).Item("StockNum"))
             Next
             StockNumLst.SelectedIndex = 0
             GlobalS.DoNotExecFlag = False
-            GlobalS.PictureFilename = SODs.Tables("Sales").Rows(0).Item("StockNum")
+            GlobalS.PictureFilename = SODs.Tables("Proposal").Rows(0).Item("StockNum")
             Image.FindImage(Picture1, GlobalS.PictureFilename)
             DisplayProposal(0)
             SetupTextBoxColors()
@@ -403,7 +403,7 @@ Partial Friend Class InvProposalOrderFrm
 
     End Sub
 	
-	Private Sub WarehouseCmb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub WarehouseCmb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles WarehouseCmb.SelectedIndexChanged
 		Dim InvInfo As VIC.InventoryInfo
 		Dim INVSs As DataSet
 
@@ -418,9 +418,9 @@ Partial Friend Class InvProposalOrderFrm
             If GlobalS.MultiWarehouseFlag = 1 Then
                 ' With multiple warehouses, the column name is the warehouse name plus
                 ' "QtyInStock". For example, a warehouse "Main" reads column "MainQtyInStock".
-                QtyInStkLbl.Text = Format(INVSs.Tables("Inventory").Rows(0).Item(WarehouseCmb.Text & "QtyInStock").Value, "###,###,###0")
+                QtyInStkLbl.Text = Format(INVSs.Tables("Inventory").Rows(0).Item(WarehouseCmb.Text & "QtyInStock"), "###,###,###0")
             Else
-                QtyInStkLbl.Text = Format(INVSs.Tables("Inventory").Rows(0).Item("QtyInStock").Value, "###,###,###0")
+                QtyInStkLbl.Text = Format(INVSs.Tables("Inventory").Rows(0).Item("QtyInStock"), "###,###,###0")
             End If
             ' A negative stock count is shown in red (OLE colour &HFF) and any other count in
             ' black.

@@ -4,8 +4,6 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class InvPurchaseFrm
 	Inherits System.Windows.Forms.Form
 
-	Public Shared DefInstance As InvPurchaseFrm
-	Public IsInitializing As Boolean
 
     Private Sub SupplierNameCmb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SupplierNameCmb.SelectedIndexChanged
         Dim SupplierNameDs As DataSet
@@ -166,7 +164,7 @@ Partial Friend Class InvPurchaseFrm
             End If
         End If
     End Sub
-    Private Sub SupplierNameOpt_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SupplierNameOpt.CheckedChanged
+    Private Sub SupplierNameOpt_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SupplierNameOpt.CheckedChanged, PoNumOpt.CheckedChanged, StockNumOpt.CheckedChanged, ManfNumOpt.CheckedChanged, ManfNameOpt.CheckedChanged, PartNameOpt.CheckedChanged, BuyerOpt.CheckedChanged, SupplierPartNumOpt.CheckedChanged
         If DefInstance.IsInitializing Then Exit Sub
 
         ' CheckedChanged fires for the option being unchecked as well, so only the option that

@@ -305,7 +305,7 @@ Done:
         If DonationModeFlag = 1 Then
             If LanguageFlag = 0 Then
                 AddNewCustomerCmd.Text = "Add New Agency"
-                Me.Text = "Agency Scan Menu"
+                Me.Text = "Agency Order Scan Menu"
                 Label1.Text = "Agency Name"
                 Label21.Text = "Agency Internal Stock #"
                 Label2.Text = "Agency Order #"

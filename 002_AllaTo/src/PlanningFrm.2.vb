@@ -617,7 +617,7 @@ Partial Friend Class PlanningFrm
 
                             ' Only plans due before the prior plan date count. A plan due two days
                             ' earlier gives -2, and its AssyQty times QtyRequired is added.
-                            If DateDiff(DateInterval.Day, VB.Trim(PriorPlanDate.Value), DueDate) < 0 Then
+                            If DateDiff(DateInterval.Day, CDate(VB.Trim(PriorPlanDate.Value)), DueDate) < 0 Then
 
                                 TotalQtyAlloctd = TotalQtyAlloctd + (ShortPartsDs.Tables("PlanParts").Rows(Index - 1).Item("AssyQty") * ShortPartsDs.Tables("PlanParts").Rows(Index - 1).Item("QtyRequired"))
 

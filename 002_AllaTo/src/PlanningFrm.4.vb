@@ -12,7 +12,7 @@ Partial Friend Class PlanningFrm
 #Region "MyBlock"
 #Region "Routines"
 #Region "Print Shortage Report"
-	Private Sub PrintShortageCmd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrintShortageCmd.Click
+	Private Sub PrintShortageCmd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrintShortageCmd.Click, PrintCmd.Click
 		Dim PlanInfo As New VIC.PlanInfo
 		Dim PurchaseInfo As New VIC.PurchaseInfo
 		Dim PlanShortageFormDs As DataSet

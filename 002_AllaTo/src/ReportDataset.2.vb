@@ -782,8 +782,6 @@ Partial Public Class ReportDataset
                 Try 
                     ' Reading this property when the column holds DBNull throws
                     ' StrongTypingException, so callers should test the column for null first.
-                    ' This row type offers no IsTotalPridaniaReceivedNull helper, so that test has
-                    ' to go through the base DataRow.IsNull.
                     Return CType(Me(Me.tableQBPurchaseReceiveDateFind.TotalPridaniaReceivedColumn),Long)
                 Catch e As Global.System.InvalidCastException
                     ' The message is split across two lines with & only for length; the two pieces

@@ -58,7 +58,7 @@ Partial Public Class ReportDataset
         Inherits Global.System.Data.DataTable
         Implements Global.System.Collections.IEnumerable
         
-        Private columnTotalVicReceived As Global.System.Data.DataColumn
+        Private columnTotalPridaniaReceived As Global.System.Data.DataColumn
         
         Private columnTotalQBReceived As Global.System.Data.DataColumn
         
@@ -66,9 +66,9 @@ Partial Public Class ReportDataset
         
         Private columnDateToRecv As Global.System.Data.DataColumn
         
-        Private columnVicLineItemClosed As Global.System.Data.DataColumn
+        Private columnPridaniaLineItemClosed As Global.System.Data.DataColumn
         
-        Private columnVicPurchaseQty As Global.System.Data.DataColumn
+        Private columnPridaniaPurchaseQty As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New()
@@ -103,9 +103,9 @@ Partial Public Class ReportDataset
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property TotalVicReceivedColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property TotalPridaniaReceivedColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnTotalVicReceived
+                Return Me.columnTotalPridaniaReceived
             End Get
         End Property
         
@@ -131,16 +131,16 @@ Partial Public Class ReportDataset
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property VicLineItemClosedColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property PridaniaLineItemClosedColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnVicLineItemClosed
+                Return Me.columnPridaniaLineItemClosed
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property VicPurchaseQtyColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property PridaniaPurchaseQtyColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnVicPurchaseQty
+                Return Me.columnPridaniaPurchaseQty
             End Get
         End Property
         
@@ -173,9 +173,9 @@ Partial Public Class ReportDataset
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Overloads Function AddQBPurchaseReceiveDateFindRow(ByVal TotalVicReceived As Long, ByVal TotalQBReceived As Long, ByVal TxnLineID As String, ByVal DateToRecv As Date, ByVal VicLineItemClosed As Boolean, ByVal VicPurchaseQty As Integer) As QBPurchaseReceiveDateFindRow
+        Public Overloads Function AddQBPurchaseReceiveDateFindRow(ByVal TotalPridaniaReceived As Long, ByVal TotalQBReceived As Long, ByVal TxnLineID As String, ByVal DateToRecv As Date, ByVal PridaniaLineItemClosed As Boolean, ByVal PridaniaPurchaseQty As Integer) As QBPurchaseReceiveDateFindRow
             Dim rowQBPurchaseReceiveDateFindRow As QBPurchaseReceiveDateFindRow = CType(Me.NewRow,QBPurchaseReceiveDateFindRow)
-            Dim columnValuesArray() As Object = New Object() {TotalVicReceived, TotalQBReceived, TxnLineID, DateToRecv, VicLineItemClosed, VicPurchaseQty}
+            Dim columnValuesArray() As Object = New Object() {TotalPridaniaReceived, TotalQBReceived, TxnLineID, DateToRecv, PridaniaLineItemClosed, PridaniaPurchaseQty}
             rowQBPurchaseReceiveDateFindRow.ItemArray = columnValuesArray
             Me.Rows.Add(rowQBPurchaseReceiveDateFindRow)
             Return rowQBPurchaseReceiveDateFindRow
@@ -200,28 +200,28 @@ Partial Public Class ReportDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Friend Sub InitVars()
-            Me.columnTotalVicReceived = MyBase.Columns("TotalVicReceived")
+            Me.columnTotalPridaniaReceived = MyBase.Columns("TotalPridaniaReceived")
             Me.columnTotalQBReceived = MyBase.Columns("TotalQBReceived")
             Me.columnTxnLineID = MyBase.Columns("TxnLineID")
             Me.columnDateToRecv = MyBase.Columns("DateToRecv")
-            Me.columnVicLineItemClosed = MyBase.Columns("VicLineItemClosed")
-            Me.columnVicPurchaseQty = MyBase.Columns("VicPurchaseQty")
+            Me.columnPridaniaLineItemClosed = MyBase.Columns("PridaniaLineItemClosed")
+            Me.columnPridaniaPurchaseQty = MyBase.Columns("PridaniaPurchaseQty")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitClass()
-            Me.columnTotalVicReceived = New Global.System.Data.DataColumn("TotalVicReceived", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnTotalVicReceived)
+            Me.columnTotalPridaniaReceived = New Global.System.Data.DataColumn("TotalPridaniaReceived", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalPridaniaReceived)
             Me.columnTotalQBReceived = New Global.System.Data.DataColumn("TotalQBReceived", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTotalQBReceived)
             Me.columnTxnLineID = New Global.System.Data.DataColumn("TxnLineID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTxnLineID)
             Me.columnDateToRecv = New Global.System.Data.DataColumn("DateToRecv", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateToRecv)
-            Me.columnVicLineItemClosed = New Global.System.Data.DataColumn("VicLineItemClosed", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnVicLineItemClosed)
-            Me.columnVicPurchaseQty = New Global.System.Data.DataColumn("VicPurchaseQty", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnVicPurchaseQty)
+            Me.columnPridaniaLineItemClosed = New Global.System.Data.DataColumn("PridaniaLineItemClosed", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPridaniaLineItemClosed)
+            Me.columnPridaniaPurchaseQty = New Global.System.Data.DataColumn("PridaniaPurchaseQty", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPridaniaPurchaseQty)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

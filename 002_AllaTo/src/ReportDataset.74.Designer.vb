@@ -50,43 +50,43 @@ Partial Public Class ReportDataset
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Property VicLineItemClosed() As Boolean
+        Public Property PridaniaLineItemClosed() As Boolean
             Get
                 Try 
-                    Return CType(Me(Me.tableQBPurchaseReceiveDateFind.VicLineItemClosedColumn),Boolean)
+                    Return CType(Me(Me.tableQBPurchaseReceiveDateFind.PridaniaLineItemClosedColumn),Boolean)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'VicLineItemClosed' in table 'QBPurchaseReceiveDateFind' is DB"& _ 
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PridaniaLineItemClosed' in table 'QBPurchaseReceiveDateFind' is DB"& _ 
                             "Null.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableQBPurchaseReceiveDateFind.VicLineItemClosedColumn) = value
+                Me(Me.tableQBPurchaseReceiveDateFind.PridaniaLineItemClosedColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Property VicPurchaseQty() As Integer
+        Public Property PridaniaPurchaseQty() As Integer
             Get
                 Try 
-                    Return CType(Me(Me.tableQBPurchaseReceiveDateFind.VicPurchaseQtyColumn),Integer)
+                    Return CType(Me(Me.tableQBPurchaseReceiveDateFind.PridaniaPurchaseQtyColumn),Integer)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'VicPurchaseQty' in table 'QBPurchaseReceiveDateFind' is DBNul"& _ 
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PridaniaPurchaseQty' in table 'QBPurchaseReceiveDateFind' is DBNul"& _ 
                             "l.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableQBPurchaseReceiveDateFind.VicPurchaseQtyColumn) = value
+                Me(Me.tableQBPurchaseReceiveDateFind.PridaniaPurchaseQtyColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Function IsTotalVicReceivedNull() As Boolean
-            Return Me.IsNull(Me.tableQBPurchaseReceiveDateFind.TotalVicReceivedColumn)
+        Public Function IsTotalPridaniaReceivedNull() As Boolean
+            Return Me.IsNull(Me.tableQBPurchaseReceiveDateFind.TotalPridaniaReceivedColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub SetTotalVicReceivedNull()
-            Me(Me.tableQBPurchaseReceiveDateFind.TotalVicReceivedColumn) = Global.System.Convert.DBNull
+        Public Sub SetTotalPridaniaReceivedNull()
+            Me(Me.tableQBPurchaseReceiveDateFind.TotalPridaniaReceivedColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -120,23 +120,23 @@ Partial Public Class ReportDataset
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Function IsVicLineItemClosedNull() As Boolean
-            Return Me.IsNull(Me.tableQBPurchaseReceiveDateFind.VicLineItemClosedColumn)
+        Public Function IsPridaniaLineItemClosedNull() As Boolean
+            Return Me.IsNull(Me.tableQBPurchaseReceiveDateFind.PridaniaLineItemClosedColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub SetVicLineItemClosedNull()
-            Me(Me.tableQBPurchaseReceiveDateFind.VicLineItemClosedColumn) = Global.System.Convert.DBNull
+        Public Sub SetPridaniaLineItemClosedNull()
+            Me(Me.tableQBPurchaseReceiveDateFind.PridaniaLineItemClosedColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Function IsVicPurchaseQtyNull() As Boolean
-            Return Me.IsNull(Me.tableQBPurchaseReceiveDateFind.VicPurchaseQtyColumn)
+        Public Function IsPridaniaPurchaseQtyNull() As Boolean
+            Return Me.IsNull(Me.tableQBPurchaseReceiveDateFind.PridaniaPurchaseQtyColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub SetVicPurchaseQtyNull()
-            Me(Me.tableQBPurchaseReceiveDateFind.VicPurchaseQtyColumn) = Global.System.Convert.DBNull
+        Public Sub SetPridaniaPurchaseQtyNull()
+            Me(Me.tableQBPurchaseReceiveDateFind.PridaniaPurchaseQtyColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     

@@ -215,7 +215,7 @@ Partial Friend Class UsageReportFrm
 			' Without a warehouse, Load exits before the dates and IsInitializing are set.
 			If WarehouseNumDS.Tables("WarehouseNames").Rows.Count = 0 Then
 				ans = MsgBox("Must Add a Warehouse First" & Chr(13) & "Select Inventory then Add Warehouse", MsgBoxStyle.Critical, "No Warehouse Found")
-				PrintInventory.DefInstance.Close()
+				Me.Close()
 				Exit Sub
 			End If
 			DoNotExecFlag = True

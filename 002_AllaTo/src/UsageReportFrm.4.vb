@@ -174,7 +174,7 @@ Partial Friend Class UsageReportFrm
         End If
     End Sub
 
-    Private Sub BinLocationOpt_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BinLocationOpt_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BinLocationOpt.CheckedChanged
         If DefInstance.IsInitializing Then Exit Sub
         If eventSender.Checked Then
             If NeedToClearFlag = True Then

@@ -117,7 +117,7 @@ Public Class ViewPricesFrm
             InvSalesOrderForm.UnitPriceTxt.Text = Format(CSng(SellPriceTxt.Text) - CSng(PercentDiscountTxt.Text) * 0.01 * CSng(SellPriceTxt.Text), "###,###,###,###,##0.00")
             If Len(Trim(InvSalesOrderForm.CommentsRTxt.Text)) = 0 Then
                 InvSalesOrderForm.CommentsRTxt.Text = "Retail Price = " & Format(CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & "  -  " & Me.PercentDiscountTxt.Text & "% = " & Format(CSng(SellPriceTxt.Text) - CSng(PercentDiscountTxt.Text) * 0.01 * CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & " Sales Price"
-            ElseIf Left(InvSalesOrderForm.CommentsRTxt.Text, 14) = "Retail Price =" Then
+            ElseIf Strings.Left(InvSalesOrderForm.CommentsRTxt.Text, 14) = "Retail Price =" Then
                 ' A comment that already starts with "Retail Price =" (14 characters) is replaced,
                 ' so repeated clicks leave one discount note instead of a stack.
                 InvSalesOrderForm.CommentsRTxt.Text = "Retail Price = " & Format(CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & "  -  " & Me.PercentDiscountTxt.Text & "% = " & Format(CSng(SellPriceTxt.Text) - CSng(PercentDiscountTxt.Text) * 0.01 * CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & " Sales Price"
@@ -133,7 +133,7 @@ Public Class ViewPricesFrm
             InvProposalOrderForm.UnitPriceTxt.Text = Format(CSng(SellPriceTxt.Text) - CSng(PercentDiscountTxt.Text) * 0.01 * CSng(SellPriceTxt.Text), "###,###,###,###,##0.00")
             If Len(Trim(InvProposalOrderForm.CommentsRTxt.Text)) = 0 Then
                 InvProposalOrderForm.CommentsRTxt.Text = "Retail Price = " & Format(CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & "  -  " & Me.PercentDiscountTxt.Text & "% = " & Format(CSng(SellPriceTxt.Text) - CSng(PercentDiscountTxt.Text) * 0.01 * CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & " Sales Price"
-            ElseIf Left(InvProposalOrderForm.CommentsRTxt.Text, 14) = "Retail Price =" Then
+            ElseIf Strings.Left(InvProposalOrderForm.CommentsRTxt.Text, 14) = "Retail Price =" Then
                 InvProposalOrderForm.CommentsRTxt.Text = "Retail Price = " & Format(CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & "  -  " & Me.PercentDiscountTxt.Text & "% = " & Format(CSng(SellPriceTxt.Text) - CSng(PercentDiscountTxt.Text) * 0.01 * CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & " Sales Price"
             Else
                 InvProposalOrderForm.CommentsRTxt.Text = InvProposalOrderForm.CommentsRTxt.Text & vbCrLf & "Retail Price = " & Format(CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & "  -  " & Me.PercentDiscountTxt.Text & "% = " & Format(CSng(SellPriceTxt.Text) - CSng(PercentDiscountTxt.Text) * 0.01 * CSng(SellPriceTxt.Text), "$###,###,###,###,##0.00") & " Sales Price"

@@ -75,4 +75,34 @@ Partial Class WorkOrderFrm
     Public WithEvents CostCodeCmb As System.Windows.Forms.ComboBox
     Friend WithEvents SerialNumLst As System.Windows.Forms.ListBox
     Friend WithEvents SerialNumQtylst As System.Windows.Forms.ListBox
+    Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents ContinueReturn As System.Windows.Forms.Button
+    Public WithEvents SerialNumberFrame As System.Windows.Forms.GroupBox
+    Public WithEvents NumberNeededLbl As System.Windows.Forms.Label
+    Public WithEvents Image1 As System.Windows.Forms.PictureBox
+    Public WithEvents AssemblyLbl As System.Windows.Forms.Label
+    Public WithEvents Label18 As System.Windows.Forms.Label
+    Public WithEvents StockNumLbl1 As System.Windows.Forms.Label
+    Public WithEvents Image2 As System.Windows.Forms.PictureBox
+    Public WithEvents Lbl1 As System.Windows.Forms.Label
+    Public WithEvents ContinueCmd As System.Windows.Forms.Button
+    Public WithEvents SerialNumberLst As System.Windows.Forms.CheckedListBox
+    Public WithEvents SubLevelQtyLst As System.Windows.Forms.ListBox
+    Public WithEvents SubLevelLst As System.Windows.Forms.ListBox
+    Public WithEvents WOSearchLst As System.Windows.Forms.ListBox
+    Public WithEvents WOSearchLst1 As System.Windows.Forms.ListBox
+    Public WithEvents ItemModifyFrame As System.Windows.Forms.GroupBox
+    Public WithEvents RemoveItemCmd As System.Windows.Forms.Button
+    Public WithEvents EditItemCmd As System.Windows.Forms.Button
+    Public WithEvents AddItemCmd As System.Windows.Forms.Button
+    Public WithEvents Frame3 As System.Windows.Forms.GroupBox
+    Public WithEvents WODateClosedTxt As System.Windows.Forms.TextBox
+    Public WithEvents WODateCreatedTxt As System.Windows.Forms.TextBox
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents WOCurrentStatusLbl As System.Windows.Forms.Label
+    Public WithEvents PartNumOpt As System.Windows.Forms.RadioButton
+    Public WithEvents WONameOpt As System.Windows.Forms.RadioButton
+    Public WithEvents WorkStationOpt As System.Windows.Forms.RadioButton
 End Class

@@ -8,7 +8,7 @@ Imports CrystalDecisions.Shared
 Partial Public Class WorkOrderTravelerFrm
     Inherits System.Windows.Forms.Form
 
-    Public Sub Print8130()
+    Public Sub Print8130() Handles Print8130Cmd.Click
         Dim GetNewInfo As New VIC.WorkOrderTravelerInfo
         Dim ThereIsADir As Boolean
         Dim tempDS As DataSet

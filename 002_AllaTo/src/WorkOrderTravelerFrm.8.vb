@@ -128,4 +128,75 @@ Partial Public Class WorkOrderTravelerFrm
 
     End Sub
 
+    Private Sub CloseTravelerCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseTravelerCmd.Click
+        Dim MyTraveler As New VIC.WorkOrderTravelerInfo
+        Dim response As MsgBoxResult
+        Dim ReturnToService As String = ""
+        Dim OkPrompt As String = ""
+        Dim NotOkPrompt As String = ""
+
+        If Len(Trim(TravelerNumLbl.Text)) = 0 Then Exit Sub
+        If TravelerInfoFrame.Visible = False Then Exit Sub
+
+        ' The same button closes an open traveler and re-opens a closed one.
+        If WOClosedlbl.Text = "YES" Then
+            response = MsgBox("This Traveler is Closed, Re-Open it ?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Confirm Re-Open")
+            If response = MsgBoxResult.No Then Exit Sub
+            MyTraveler.ReOpenWorkOrderTraveler(TravelerNumLbl.Text, LoginUserNameDrop1.Text, "", "")
+        Else
+            response = MsgBox("Are you Sure you Want to Close This Traveler", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Confirm Close")
+            If response = MsgBoxResult.No Then Exit Sub
+            If PromptReturnToServiceFlag = 1 Then
+                Dim connect As New VIC.ConnectionStrings
+                connect.ReadReturnToServicePrompts(OkPrompt, NotOkPrompt)
+                response = MsgBox(OkPrompt, MsgBoxStyle.YesNo, "Return To Service")
+                If response = MsgBoxResult.Yes Then
+                    ReturnToService = OkPrompt
+                Else
+                    ReturnToService = NotOkPrompt
+                End If
+            End If
+            MyTraveler.CloseWorkOrderTraveler(TravelerNumLbl.Text, LoginUserNameDrop1.Text, "", "", ReturnToService)
+        End If
+        GetandDisplayTraveler(TravelerNumLbl.Text)
+    End Sub
+
+    Private Sub CreateEdit8130Cmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateEdit8130Cmd.Click
+        If Len(Trim(TravelerNumLbl.Text)) = 0 Then Exit Sub
+        If TravelerInfoFrame.Visible = False Then Exit Sub
+        If DBGrid1.CurrentRowIndex = -1 Then Exit Sub
+
+        ' GetNewFAA8130Frm reads the traveler, the item and its quantity from these globals; the
+        ' traveler number is also its tracking and work order number.
+        GlobalBuildOrderNum = TravelerNumLbl.Text
+        GlobalStockNum = TravelerItemsDS.Tables("WorkOrderTravelerItems").Rows(DBGrid1.CurrentRowIndex).Item("AssemblyNum")
+        GlobalTotalQtyNeedToReceive = TravelerItemsDS.Tables("WorkOrderTravelerItems").Rows(DBGrid1.CurrentRowIndex).Item("ItemQty")
+        GlobalPurchaseReportCostCode = TravelerNumLbl.Text
+
+        Me.Cursor = Cursors.WaitCursor
+        Dim FAA8130Form As New GetNewFAA8130Frm
+        FAA8130Form.ShowDialog()
+        FAA8130Form = Nothing
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub PrintRequisitionInfoCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintRequisitionInfoCmd.Click
+        Dim GetRequisitionInfo As New VIC.RequisitionInfo
+        Dim tempRequisitionDS As DataSet
+        Dim PrintForm As Form
+        Dim Msg1 As MsgBoxResult
+
+        If Len(Trim(TravelerNumLbl.Text)) = 0 Then Exit Sub
+        If TravelerInfoFrame.Visible = False Then Exit Sub
+
+        ' Parts are requisitioned with the traveler number as the account number.
+        tempRequisitionDS = GetRequisitionInfo.GetInfo("Account Number", TravelerNumLbl.Text, "Manf Part #", "", "")
+        If tempRequisitionDS.Tables("RequisitionInfo").Rows.Count = 0 Then Msg1 = MsgBox("No Requisitions Found For Traveler # " & TravelerNumLbl.Text, MsgBoxStyle.Information, "Nothing To Print") : Exit Sub
+
+        PrintReportName = "requisitionRpt1.rpt"
+        PrintDt = tempRequisitionDS.Tables("RequisitionInfo")
+        PrintForm = New PrintPortrait
+        PrintForm.Show()
+    End Sub
+
 End Class

@@ -69,40 +69,40 @@ Namespace PRIDANIA
             GlobalS.WorkOrderPromptforAccountNumberFlag = ConfigFile.GetValue("Config", "WorkOrderPromptforAccountNumberFlag", "0")
             GlobalS.AssyTemplatePromptForCostCodeFlag = ConfigFile.GetValue("Config", "AssyTemplatePromptForCostCodeFlag ", "0")
             GlobalS.AssyTemplatePromptforAccountNumberFlag = ConfigFile.GetValue("Config", "AssyTemplatePromptforAccountNumberFlag ", "0")
-            GlobalS.OperationStartStopEnable = ConfigFile.GetValue("Config", "OperationStartStopEnable ", "0")
-            GlobalS.FAA8130FormFlag = ConfigFile.GetValue("Config", "FAA8130FormFlag ", "0")
-            GlobalS.TravelerLeadDaysFlag = ConfigFile.GetValue("Config", "TravelerLeadDaysFlag ", "0")
-            GlobalS.TravelerCreateSalesOrderFlag = ConfigFile.GetValue("Config", "TravelerCreateSalesOrderFlag ", "0")
-            GlobalS.ReceivingAndInspectionLogFlag = ConfigFile.GetValue("Config", "ReceivingAndInspectionLogFlag ", "0")
-            GlobalS.UsePercentagePrice1 = ConfigFile.GetValue("Config", "UsePercentagePrice1 ", "0")
-            GlobalS.UsePercentagePrice2 = ConfigFile.GetValue("Config", "UsePercentagePrice2 ", "0")
-            GlobalS.UsePercentagePrice3 = ConfigFile.GetValue("Config", "UsePercentagePrice3 ", "0")
-            GlobalS.UsePercentagePrice4 = ConfigFile.GetValue("Config", "UsePercentagePrice4 ", "0")
-            GlobalS.UsePercentagePrice5 = ConfigFile.GetValue("Config", "UsePercentagePrice5 ", "0")
-            GlobalS.UsePercentagePrice6 = ConfigFile.GetValue("Config", "UsePercentagePrice6 ", "0")
+            GlobalS.OperationStartStopEnable = ConfigFile.GetValue("Config", "OperationStartStopEnable", "0")
+            GlobalS.FAA8130FormFlag = ConfigFile.GetValue("Config", "FAA8130FormFlag", "0")
+            GlobalS.TravelerLeadDaysFlag = ConfigFile.GetValue("Config", "TravelerLeadDaysFlag", "0")
+            GlobalS.TravelerCreateSalesOrderFlag = ConfigFile.GetValue("Config", "TravelerCreateSalesOrderFlag", "0")
+            GlobalS.ReceivingAndInspectionLogFlag = ConfigFile.GetValue("Config", "ReceivingAndInspectionLogFlag", "0")
+            GlobalS.UsePercentagePrice1 = ConfigFile.GetValue("Config", "UsePercentagePrice1", "0")
+            GlobalS.UsePercentagePrice2 = ConfigFile.GetValue("Config", "UsePercentagePrice2", "0")
+            GlobalS.UsePercentagePrice3 = ConfigFile.GetValue("Config", "UsePercentagePrice3", "0")
+            GlobalS.UsePercentagePrice4 = ConfigFile.GetValue("Config", "UsePercentagePrice4", "0")
+            GlobalS.UsePercentagePrice5 = ConfigFile.GetValue("Config", "UsePercentagePrice5", "0")
+            GlobalS.UsePercentagePrice6 = ConfigFile.GetValue("Config", "UsePercentagePrice6", "0")
             ' The file keeps whole percentages and GlobalS keeps fractions. A stored "15" becomes
             ' 0.15 here. A missing key gives "0", which becomes 0.
-            GlobalS.PrecentagePrice1 = ConfigFile.GetValue("Config", "PrecentagePrice1 ", "0") * 0.01
-            GlobalS.PrecentagePrice2 = ConfigFile.GetValue("Config", "PrecentagePrice2 ", "0") * 0.01
-            GlobalS.PrecentagePrice3 = ConfigFile.GetValue("Config", "PrecentagePrice3 ", "0") * 0.01
-            GlobalS.PrecentagePrice4 = ConfigFile.GetValue("Config", "PrecentagePrice4 ", "0") * 0.01
-            GlobalS.PrecentagePrice5 = ConfigFile.GetValue("Config", "PrecentagePrice5 ", "0") * 0.01
-            GlobalS.PrecentagePrice6 = ConfigFile.GetValue("Config", "PrecentagePrice6 ", "0") * 0.01
-            GlobalS.UsePurchaseTextField1 = ConfigFile.GetValue("Config", "UsePurchaseTextField1Title ", "0")
-            GlobalS.UsePurchaseTextField2 = ConfigFile.GetValue("Config", "UsePurchaseTextField2Title ", "0")
-            GlobalS.UsePurchaseTextField3 = ConfigFile.GetValue("Config", "UsePurchaseTextField3Title ", "0")
-            GlobalS.UsePurchaseTextField4 = ConfigFile.GetValue("Config", "UsePurchaseTextField4Title ", "0")
-            GlobalS.UsePurchaseLineItemTextField1 = ConfigFile.GetValue("Config", "UsePurchaseLineItemTextField1Title ", "0")
-            GlobalS.UsePurchaseLineItemTextField2 = ConfigFile.GetValue("Config", "UsePurchaseLineItemTextField2Title ", "0")
-            GlobalS.UsePurchaseLineItemTextField3 = ConfigFile.GetValue("Config", "UsePurchaseLineItemTextField3Title ", "0")
-            GlobalS.UsePurchaseLineItemTextField4 = ConfigFile.GetValue("Config", "UsePurchaseLineItemTextField4Title ", "0")
+            GlobalS.PrecentagePrice1 = ConfigFile.GetValue("Config", "PrecentagePrice1", "0") * 0.01
+            GlobalS.PrecentagePrice2 = ConfigFile.GetValue("Config", "PrecentagePrice2", "0") * 0.01
+            GlobalS.PrecentagePrice3 = ConfigFile.GetValue("Config", "PrecentagePrice3", "0") * 0.01
+            GlobalS.PrecentagePrice4 = ConfigFile.GetValue("Config", "PrecentagePrice4", "0") * 0.01
+            GlobalS.PrecentagePrice5 = ConfigFile.GetValue("Config", "PrecentagePrice5", "0") * 0.01
+            GlobalS.PrecentagePrice6 = ConfigFile.GetValue("Config", "PrecentagePrice6", "0") * 0.01
+            GlobalS.UsePurchaseTextField1 = ConfigFile.GetValue("Config", "UsePurchaseTextField1Title", "0")
+            GlobalS.UsePurchaseTextField2 = ConfigFile.GetValue("Config", "UsePurchaseTextField2Title", "0")
+            GlobalS.UsePurchaseTextField3 = ConfigFile.GetValue("Config", "UsePurchaseTextField3Title", "0")
+            GlobalS.UsePurchaseTextField4 = ConfigFile.GetValue("Config", "UsePurchaseTextField4Title", "0")
+            GlobalS.UsePurchaseLineItemTextField1 = ConfigFile.GetValue("Config", "UsePurchaseLineItemTextField1Title", "0")
+            GlobalS.UsePurchaseLineItemTextField2 = ConfigFile.GetValue("Config", "UsePurchaseLineItemTextField2Title", "0")
+            GlobalS.UsePurchaseLineItemTextField3 = ConfigFile.GetValue("Config", "UsePurchaseLineItemTextField3Title", "0")
+            GlobalS.UsePurchaseLineItemTextField4 = ConfigFile.GetValue("Config", "UsePurchaseLineItemTextField4Title", "0")
             GlobalS.SalesReportsCreatePurchaseFlag = ConfigFile.GetValue("Config", "SalesReportsCreatePurchaseFlag", "0")
             ' This flag defaults to on ("1"), unlike the other flags in this section.
             GlobalS.POCostCd_CustomerOrderNumFlag = ConfigFile.GetValue("Config", "POCostCd_CustomerOrderNumFlag", "1")
 
-            GlobalS.AutoRMAFlag = ConfigFile.GetValue("Config", "AutoRMAFlag ", "0")
-            GlobalS.RMAScreenFlag = ConfigFile.GetValue("Config", "RMAScreenFlag ", "0")
-            GlobalS.PromptforRMAPrefixFlag = ConfigFile.GetValue("Config", "PromptforRMAPrefixFlag ", "0")
+            GlobalS.AutoRMAFlag = ConfigFile.GetValue("Config", "AutoRMAFlag", "0")
+            GlobalS.RMAScreenFlag = ConfigFile.GetValue("Config", "RMAScreenFlag", "0")
+            GlobalS.PromptforRMAPrefixFlag = ConfigFile.GetValue("Config", "PromptforRMAPrefixFlag", "0")
             GlobalS.PromptForPOPrefixFlag = ConfigFile.GetValue("Config", "PromptForPOPrefixFlag", "0")
             GlobalS.CloseWorkorderWithoutTransferFlag = ConfigFile.GetValue("Config", "CloseWorkorderWithoutTransferFlag", "0")
             GlobalS.WorkOrderTravelerFlag = ConfigFile.GetValue("Config", "WorkOrderTravelerFlag", "0")
@@ -123,7 +123,7 @@ Namespace PRIDANIA
             GlobalS.QuickBooksFlag = ConfigFile.GetValue("QuickBooks", "QuickBooksFlag", "0")
             GlobalS.NegativeInvFlag = ConfigFile.GetValue("NegativeInventory", "NegativeInvFlag", "0")
             GlobalS.ProgramType = ConfigFile.GetValue("ProgramType", "ProgramType", "Inventory/Sales/MRP")
-            GlobalS.ItemMasterFlag = ConfigFile.GetValue("ProgramType", "ItemMasterFlag ", "0")
+            GlobalS.ItemMasterFlag = ConfigFile.GetValue("ProgramType", "ItemMasterFlag", "0")
             GlobalS.IncludePOShippingInfo = ConfigFile.GetValue("ProgramType", "IncludePOShippingInfo", "0")
             GlobalS.AutoPoNum = ConfigFile.GetValue("ProgramType", "AutoPoNum", "0")
             GlobalS.AutoSoNum = ConfigFile.GetValue("ProgramType", "AutoSoNum", "0")
@@ -143,6 +143,7 @@ Namespace PRIDANIA
             ' These shipping flags are stored as the text "True" or "False", not as 0 or 1.
             GlobalS.DefaultWePayShipping = ConfigFile.GetValue("CartDefaultShipping", "DefaultWePayShipping", "False")
             GlobalS.DefaultShippingCost = ConfigFile.GetValue("CartDefaultShipping", "DefaultShippingCost", "0")
+            GlobalS.DefaulfShipOnDifferentAccount = ConfigFile.GetValue("CartDefaultShipping", "DefaulfShipOnDifferentAccount", "False")
             GlobalS.DefaultTrackingNum = ConfigFile.GetValue("CartDefaultShipping", "DefaultTrackingNum", "")
             GlobalS.DefaultCheckNum = ConfigFile.GetValue("CartDefaultShipping", "DefaultCheckNum", "")
             GlobalS.DefaultShippingAccountNum = ConfigFile.GetValue("CartDefaultShipping", "DefaultShippingAccountNum", "")
@@ -170,11 +171,11 @@ Namespace PRIDANIA
             GlobalS.GlobalUseTextField3 = ConfigFile.GetValue("CustomFields", "TxtField3Use", "0")
             GlobalS.GlobalUseTextField4 = ConfigFile.GetValue("CustomFields", "TxtField4Use", "0")
             GlobalS.GlobalUseTextField5 = ConfigFile.GetValue("CustomFields", "TxtField5Use", "0")
-            GlobalS.GlobalSearchableTextField1 = ConfigFile.GetValue("CustomFields", "SearchableTextField1 ", "0")
-            GlobalS.GlobalSearchableTextField2 = ConfigFile.GetValue("CustomFields", "SearchableTextField2 ", "0")
-            GlobalS.GlobalSearchableTextField3 = ConfigFile.GetValue("CustomFields", "SearchableTextField3 ", "0")
-            GlobalS.GlobalSearchableTextField4 = ConfigFile.GetValue("CustomFields", "SearchableTextField4 ", "0")
-            GlobalS.GlobalSearchableTextField5 = ConfigFile.GetValue("CustomFields", "SearchableTextField5 ", "0")
+            GlobalS.GlobalSearchableTextField1 = ConfigFile.GetValue("CustomFields", "SearchableTextField1", "0")
+            GlobalS.GlobalSearchableTextField2 = ConfigFile.GetValue("CustomFields", "SearchableTextField2", "0")
+            GlobalS.GlobalSearchableTextField3 = ConfigFile.GetValue("CustomFields", "SearchableTextField3", "0")
+            GlobalS.GlobalSearchableTextField4 = ConfigFile.GetValue("CustomFields", "SearchableTextField4", "0")
+            GlobalS.GlobalSearchableTextField5 = ConfigFile.GetValue("CustomFields", "SearchableTextField5", "0")
 
             'get any custom Purchase fied titles they have set up
             GlobalS.GlobalPurchaseTextField1Title = ConfigFile.GetValue("CustomFields", "PurchaseTextField1Title", "")

@@ -6,7 +6,6 @@ Imports System.Data
 Imports System.Data.OleDb
 Imports System.Math
 Imports System.Convert
-Imports System.String
 Imports AllaTo.PRIDANIA
 
 Namespace PRIDANIA

@@ -446,7 +446,7 @@ Partial Public Class QuickBooksInfo
         Dim strSR As New StringReader(msgSetResponse.ToXMLString)
         Dim myDataSet As New DataSet
         myDataSet.ReadXml(strSR, XmlReadMode.Auto)
-        SetPridaniaTxId_EditSequence_s(myDataSet, PurchaseDs.Tables("Purchase").Rows(0)("PoNum"))
+        SetVicTxId_EditSequence_s(myDataSet, PurchaseDs.Tables("Purchase").Rows(0)("PoNum"))
         Return True
     End Function
 

@@ -126,7 +126,7 @@ Partial Public Class QuickBooksInfo
         dsPridaniaReturn.ReadXml(swXML)
         ' After a successful modify, QuickBooks returns a new EditSequence. It is stored with the
         ' TxnID so the next modify of this purchase order is accepted.
-        SetPridaniaTxId_EditSequence_s(dsPridaniaReturn, PurchaseDs.Tables("Purchase").Rows(0)("PoNum")) 'This function updates the TxnId and the Sequence Number from Quick Books to the Pridania Database
+        SetVicTxId_EditSequence_s(dsPridaniaReturn, PurchaseDs.Tables("Purchase").Rows(0)("PoNum")) 'This function updates the TxnId and the Sequence Number from Quick Books to the Pridania Database
         AddPurchaseLineItem = True
     End Function
 

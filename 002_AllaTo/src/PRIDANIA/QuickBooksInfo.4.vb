@@ -19,8 +19,8 @@ Partial Public Class QuickBooksInfo
         ' These local lines supply the TxnLineIDs listed in the modify request. Rows without an ID
         ' are skipped.
         Ds2 = QbPoClass.GetPurchaseInfo(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"), "PONumAutoNum", "")
-        Dim VicTxId As String = QbPoClass.GetVicTxnID(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"))
-        VicEditSequence = QbPoClass.GetVicEditSequence(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"))
+        Dim VicTxId As String = QbPoClass.GetPridaniaTxnID(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"))
+        VicEditSequence = QbPoClass.GetPridaniaEditSequence(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"))
 
         Try
             ' Clears requests left in the shared message set by an earlier call, so only this
@@ -105,8 +105,8 @@ Partial Public Class QuickBooksInfo
         Dim inputChars() As Char = Nothing
         Dim PoNumLen As Integer
         Ds2 = QbPoClass.GetPurchaseInfo(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"), "PONumAutoNum", "")
-        Dim VicTxId As String = QbPoClass.GetVicTxnID(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"))
-        VicEditSequence = QbPoClass.GetVicEditSequence(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"))
+        Dim VicTxId As String = QbPoClass.GetPridaniaTxnID(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"))
+        VicEditSequence = QbPoClass.GetPridaniaEditSequence(PurchaseDs.Tables("Purchase").Rows(0).Item("PoNum"))
         cnPri.ReadQbConfigConfig(QbCompanyName, QbCompanyAddr, QbCompanyCity, QbCompanyState, QbCompanyZip, QbDbName, QbPassword, QbUserName, ItemNumOnPo, ThirdParty, ItemSearchString, ItemListString, LogoPath, LogoName, CompanyTaxSet, ReportTaxSet, MultiUnitName, MultiUnitCount)
 
         ' Reads the order as it stands on the accounting side, so each line's closed flag there

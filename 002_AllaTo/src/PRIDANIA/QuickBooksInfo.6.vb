@@ -225,7 +225,7 @@ Partial Public Class QuickBooksInfo
         ' returned transaction ids can be stored against the sales order number.
         ldsSales.ReadXml(sr, XmlReadMode.Auto)
         'update quicbooks secific fields in sales record
-        SetPridaniaTxId_EditSequence_Sales(ldsSales, SalesDs.Tables("Sales").Rows(0)("SalesOrderNum"))
+        SetVicTxId_EditSequence_Sales(ldsSales, SalesDs.Tables("Sales").Rows(0)("SalesOrderNum"))
 
         Return True
 

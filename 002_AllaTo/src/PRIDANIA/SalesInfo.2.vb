@@ -17,7 +17,7 @@ Namespace PRIDANIA
             Dim MyOleDbCommandBuilder As OleDbCommandBuilder
             Dim iCount As Integer
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("Sales", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
 
@@ -76,7 +76,7 @@ Namespace PRIDANIA
             Dim MyOleDbCommandBuilder As OleDbCommandBuilder
             Dim iCount As Integer
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("Sales", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             MyOleDbCommand.CommandText = "SELECT " & _
@@ -124,7 +124,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim Num As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("Sales", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             Num = Chr(39) & Replace(StockNum, "'", "''") & Chr(39)
@@ -163,7 +163,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("Sales", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
 
@@ -200,7 +200,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim Num As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("Sales", MyOleDbConnection)
             Num = Chr(39) & Replace(OldName, "'", "''") & Chr(39)
             MyOleDbCommand.Connection = MyOleDbConnection
@@ -237,7 +237,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim Num As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("Sales", MyOleDbConnection)
             Num = Chr(39) & Replace(OldNum, "'", "''") & Chr(39)
             MyOleDbCommand.Connection = MyOleDbConnection
@@ -288,7 +288,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim Num As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("Sales", MyOleDbConnection)
             Num = Chr(39) & Replace(StockNum, "'", "''") & Chr(39)
             MyOleDbCommand.Connection = MyOleDbConnection
@@ -343,7 +343,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(Num, "'", "''") & Chr(39)
@@ -375,7 +375,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(Num, "'", "''") & Chr(39)
@@ -404,7 +404,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(Num, "'", "''") & Chr(39)
@@ -437,7 +437,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(Num, "'", "''") & Chr(39)
@@ -468,7 +468,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(SalesOrderNum, "'", "''") & Chr(39)
@@ -499,7 +499,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(SalesOrderNum, "'", "''") & Chr(39)
@@ -529,7 +529,7 @@ Namespace PRIDANIA
 
             PaidInFullFlag = True
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strInvoiceNum = Chr(39) & Replace(InvoiceNum, "'", "''") & Chr(39)
@@ -571,7 +571,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(SalesOrderNum, "'", "''") & Chr(39)
@@ -599,7 +599,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(SalesOrderNum, "'", "''") & Chr(39)
@@ -635,7 +635,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("SalesLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(Num, "'", "''") & Chr(39)
@@ -701,7 +701,7 @@ Namespace PRIDANIA
             Dim iCount As Integer
             Dim strNum As String
 
-            MyOleDbConnection = New OleDbConnection(Global.AllaTo.PRIDANIA.GlobalS.ConnectionString1)
+            MyOleDbConnection = New OleDbConnection(Global.AllaTo.GlobalS.ConnectionString1)
             MyOleDbCommand = New OleDbCommand("PoLastItemNum", MyOleDbConnection)
             MyOleDbCommand.Connection = MyOleDbConnection
             strNum = Chr(39) & Replace(Num, "'", "''") & Chr(39)

@@ -8,7 +8,6 @@ Imports System.Drawing.Printing
 Imports System.Data.OleDb
 Imports System.Math
 Imports System.Convert
-Imports System.String
 
 Namespace PRIDANIA
 Partial Public Class UpgradeAccessTableFields

@@ -113,8 +113,8 @@ Partial Public Class UpgradeAccessTableFields
             End Try
 
             ' A newly created table already has every column, so no field checks or null fixing
-            ' are done, and InventoryTracking is not checked on this path.
-            Return SearchString & " Table = Created"
+            ' are done. InventoryTracking is checked and reported after it.
+            Return SearchString & " Table = Created" & vbCr & CheckPendingOrdersInventoryTracking()
         End If
 
         '                   Table Exists
@@ -206,9 +206,8 @@ Partial Public Class UpgradeAccessTableFields
         If Msg = SearchString & " Table" Then
             Msg = SearchString & " Table = NO Changes"
         End If
-        ' The InventoryTracking result is discarded, and that table is only checked when
-        ' ShoppingCartOrders already existed and could be opened.
-        CheckPendingOrdersInventoryTracking()
+        ' InventoryTracking is checked next and its result reported on its own line.
+        Msg = Msg & vbCr & CheckPendingOrdersInventoryTracking()
         Return Msg
 
     End Function

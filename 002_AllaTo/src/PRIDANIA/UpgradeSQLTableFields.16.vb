@@ -243,7 +243,7 @@ PROC_EXIT:
         arrDatabaseSchema(12) = " NumAssyReturnedToStock int NOT NULL CONSTRAINT NumAssyReturnedToStock DEFAULT (0)"
         arrDatabaseSchema(13) = " ItemLaborHrs float NOT NULL CONSTRAINT ItemLaborHrs DEFAULT (0)"
         arrDatabaseSchema(14) = " ItemUnitCost float NOT NULL CONSTRAINT ItemUnitCost DEFAULT (0)"
-        arrDatabaseSchema(18) = " ItemsIndex int NOT NULL CONSTRAINT ItemsIndex DEFAULT (0)"
+        arrDatabaseSchema(19) = " ItemsIndex int NOT NULL CONSTRAINT ItemsIndex DEFAULT (0)"
 
         Dim lngCounter As Integer
 

@@ -11,7 +11,7 @@ Partial Public Class UpgradeSQLTableFields
     ''' report with one line per change, or the schema text when GlobalS.GetDatabaseSchema is set.
     ''' </summary>
     Public Function CheckVoiceTable() As String
-        Dim ConnectionStrings As New AllaTo.ConnectionStrings
+        Dim ConnectionStrings As New AllaTo.PRIDANIA.ConnectionStrings
         Dim SQLConnectionStrings(10) As String
         Dim FieldAdded As Boolean
         ' This array replaces the one sized above, and only entry 1 is used as the connection
@@ -75,14 +75,14 @@ Partial Public Class UpgradeSQLTableFields
         ' These entries give each default a constraint named after its column. The indexes count
         ' pieces of the split text, so adding, removing or moving a column in the CREATE text
         ' shifts which piece each line overwrites.
-        Words(10) = " NamePromptVoiceNum int NOT NULL CONSTRAINT NamePromptVoiceNum DEFAULT (0)"
-        Words(11) = " AccountNumPromptVoiceNum int NOT NULL CONSTRAINT AccountNumPromptVoiceNum DEFAULT (0)"
-        Words(12) = " StockNumPromptVoiceNum int NOT NULL CONSTRAINT StockNumPromptVoiceNum DEFAULT (0)"
-        Words(13) = " QtyPromptVoiceNum int NOT NULL CONSTRAINT QtyPromptVoiceNum DEFAULT (0)"
-        Words(14) = " RequisitionPromptVoiceNum int NOT NULL CONSTRAINT RequisitionPromptVoiceNum DEFAULT (0)"
-        Words(15) = " CheckIfOnOrderPromptVoiceNum int NOT NULL CONSTRAINT CheckIfOnOrderPromptVoiceNum DEFAULT (0)"
-        Words(16) = " PlaceOnOrderPromptVoiceNum int NOT NULL CONSTRAINT PlaceOnOrderPromptVoiceNum DEFAULT (0)"
-        Words(17) = " UpdateInventoryPromptVoiceNum int NOT NULL CONSTRAINT UpdateInventoryPromptVoiceNum DEFAULT (0)"
+        Words(11) = " NamePromptVoiceNum int NOT NULL CONSTRAINT NamePromptVoiceNum DEFAULT (0)"
+        Words(12) = " AccountNumPromptVoiceNum int NOT NULL CONSTRAINT AccountNumPromptVoiceNum DEFAULT (0)"
+        Words(13) = " StockNumPromptVoiceNum int NOT NULL CONSTRAINT StockNumPromptVoiceNum DEFAULT (0)"
+        Words(14) = " QtyPromptVoiceNum int NOT NULL CONSTRAINT QtyPromptVoiceNum DEFAULT (0)"
+        Words(15) = " RequisitionPromptVoiceNum int NOT NULL CONSTRAINT RequisitionPromptVoiceNum DEFAULT (0)"
+        Words(16) = " CheckIfOnOrderPromptVoiceNum int NOT NULL CONSTRAINT CheckIfOnOrderPromptVoiceNum DEFAULT (0)"
+        Words(17) = " PlaceOnOrderPromptVoiceNum int NOT NULL CONSTRAINT PlaceOnOrderPromptVoiceNum DEFAULT (0)"
+        Words(18) = " UpdateInventoryPromptVoiceNum int NOT NULL CONSTRAINT UpdateInventoryPromptVoiceNum DEFAULT (0)"
 
         ' Schema mode returns before any connection is made, so nothing in the database is read or
         ' changed.
@@ -184,7 +184,7 @@ Partial Public Class UpgradeSQLTableFields
     ''' Same steps as CheckVoiceTable, for WarehouseNames.
     ''' </summary>
     Public Function CheckWarehouseNamesTable() As String
-        Dim ConnectionStrings As New AllaTo.ConnectionStrings
+        Dim ConnectionStrings As New AllaTo.PRIDANIA.ConnectionStrings
         Dim SQLConnectionStrings(10) As String
         Dim FieldAdded As Boolean
         SQLConnectionStrings = ConnectionStrings.ReadSQLDBOwnerConnectionStrings()
@@ -307,7 +307,7 @@ Partial Public Class UpgradeSQLTableFields
     ''' Same steps as CheckVoiceTable, for CostCodes.
     ''' </summary>
     Public Function CheckCostCodeTable() As String
-        Dim ConnectionStrings As New AllaTo.ConnectionStrings
+        Dim ConnectionStrings As New AllaTo.PRIDANIA.ConnectionStrings
         Dim SQLConnectionStrings(10) As String
         Dim FieldAdded As Boolean
         SQLConnectionStrings = ConnectionStrings.ReadSQLDBOwnerConnectionStrings()
@@ -428,7 +428,7 @@ Partial Public Class UpgradeSQLTableFields
     ''' Same steps as CheckVoiceTable, for Operations.
     ''' </summary>
     Public Function CheckOperationsTable() As String
-        Dim ConnectionStrings As New AllaTo.ConnectionStrings
+        Dim ConnectionStrings As New AllaTo.PRIDANIA.ConnectionStrings
         Dim SQLConnectionStrings(10) As String
         Dim FieldAdded As Boolean
         SQLConnectionStrings = ConnectionStrings.ReadSQLDBOwnerConnectionStrings()
@@ -548,7 +548,7 @@ Partial Public Class UpgradeSQLTableFields
     ''' Same steps as CheckVoiceTable, for WOTravelerItemInfoBox.
     ''' </summary>
     Public Function CheckWorkOrderTravelerItemInformationBoxTable() As String
-        Dim ConnectionStrings As New AllaTo.ConnectionStrings
+        Dim ConnectionStrings As New AllaTo.PRIDANIA.ConnectionStrings
         Dim SQLConnectionStrings(10) As String
         Dim FieldAdded As Boolean
         SQLConnectionStrings = ConnectionStrings.ReadSQLDBOwnerConnectionStrings()

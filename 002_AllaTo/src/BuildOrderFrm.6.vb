@@ -1,0 +1,117 @@
+Option Strict Off
+Imports AllaTo.PRIDANIA
+Imports VB = Microsoft.VisualBasic
+
+Partial Public Class BuildOrderFrm
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Lists the build orders that the last search put in SearchBODS by number or by name, and
+    ''' shows the first one.
+    ''' </summary>
+    Private Sub DisplayBuildOrderInfo()
+        DoNotExecFlag = True
+        BOSearchLst.DataSource = Nothing
+        BOSearchLst.Items.Clear()
+        If SearchBODS.Tables("BuildOrder").Rows.Count = 0 Then
+            DoNotExecFlag = False
+            NameLbl.Text = ""
+            BuildOrderStatusFrame.Visible = False
+            Exit Sub
+        End If
+        If BONameOpt.Checked Then
+            BOSearchLst.DisplayMember = "BuildOrderName"
+        Else
+            BOSearchLst.DisplayMember = "BuildOrderNum"
+        End If
+        BOSearchLst.DataSource = SearchBODS.Tables("BuildOrder")
+        BOSearchLst.Visible = True
+        DoNotExecFlag = False
+        DisplayBuildOrderInfo_1()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the header of the build order in row 0 of SearchBODS.
+    ''' </summary>
+    Private Sub DisplayBuildOrderInfo_1()
+        If SearchBODS.Tables("BuildOrder").Rows.Count = 0 Then Exit Sub
+        With SearchBODS.Tables("BuildOrder").Rows(0)
+            If BONameOpt.Checked Then
+                NameLbl.Text = Convert.ToString(.Item("BuildOrderNum"))
+            Else
+                NameLbl.Text = Convert.ToString(.Item("BuildOrderName"))
+            End If
+            NameLbl.Visible = True
+            If CheckNull(.Item("BuildDateCreated")) = False Then
+                BuildDateCreatedLbl.Text = VB.Format(.Item("BuildDateCreated"), ComputerDateFormat)
+            Else
+                BuildDateCreatedLbl.Text = ""
+            End If
+            If CheckNull(.Item("BuildStart_DueDate")) = False Then
+                Start_DueDateTxt.Text = VB.Format(.Item("BuildStart_DueDate"), ComputerDateFormat)
+            Else
+                Start_DueDateTxt.Text = ""
+            End If
+            CheckQtyInStockChk.Checked = CBool(.Item("SubtractQtyInStock"))
+            IncludeSubAssembliesChk.Checked = CBool(.Item("IncludeSubAssemblies"))
+            UseLeadTimeOpt.Checked = CBool(.Item("UseLeadTime"))
+            UseOffsetDaysOpt.Checked = CBool(.Item("UseOffsetDays"))
+            BOCommentTxt.Text = Convert.ToString(.Item("BuildComment"))
+            DropShipAddressTxt.Text = Convert.ToString(.Item("DropShipAddress"))
+            WarehouseCmb.Text = Convert.ToString(.Item("BuildOrderWarehouseNum"))
+            PoPrefixTxt.Text = Convert.ToString(.Item("POPreFix"))
+            If CBool(.Item("POsCreated")) Then
+                PurchaseOrderCreatedLbl.Text = "Yes"
+            Else
+                PurchaseOrderCreatedLbl.Text = "No"
+            End If
+            If CBool(.Item("BOClosed")) Then
+                StatusLbl.Text = "Closed"
+            Else
+                StatusLbl.Text = "Open"
+            End If
+        End With
+        BuildOrderStatusFrame.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Binds the items of the opened build order (CurrentBuildOrderItemsDS) to the item grid.
+    ''' </summary>
+    Private Sub DisplayBOItemDataGrid()
+        BOItemDataGrid.DataSource = Nothing
+        If CurrentBuildOrderItemsDS.Tables("BuildOrderItems").Rows.Count = 0 Then
+            BOItemDataGrid.Visible = False
+            ItemModifyFrame.Visible = True
+            Exit Sub
+        End If
+        With BOItemDataGrid
+            .DataSource = CurrentBuildOrderItemsDS.Tables("BuildOrderItems")
+            .Expand(-1)
+            .NavigateTo(0, "BuildOrderItems")
+            .Visible = True
+        End With
+        ItemModifyFrame.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Shows the purchase orders made from the build order (PurchaseDs), one grid row per PO
+    ''' number with the PO number first, as LoadPrintPo reads it, and their total cost.
+    ''' </summary>
+    Private Sub DisplayPurchaseInfo()
+        Dim PoTable As DataTable = PurchaseDs.Tables(0)
+        Dim Total As Single
+        Dim Row As DataRow
+
+        For Each Row In PoTable.Rows
+            If CheckNull(Row.Item("TotalCost")) = False Then Total = Total + Row.Item("TotalCost")
+        Next
+        With DBGrid1
+            .DataSource = PoTable.DefaultView.ToTable(True, "PONum", "SupplierName")
+            .Visible = True
+        End With
+        DBGrid2.DataSource = PoTable
+        TotalPOCost.Text = VB.Format(Total, "###,###,##0.00")
+        PurchaseOrderFrame.Visible = True
+        PurchaseDetailsFrame.Visible = PoTable.Rows.Count > 0
+    End Sub
+End Class

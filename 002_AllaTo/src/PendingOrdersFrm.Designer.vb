@@ -1,0 +1,184 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class PendingOrdersFrm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.PendingOpt = New System.Windows.Forms.RadioButton
+        Me.NotPendingOpt = New System.Windows.Forms.RadioButton
+        Me.NoDateRangeOpt = New System.Windows.Forms.RadioButton
+        Me.WithInDateRangeOpt = New System.Windows.Forms.RadioButton
+        Me.StartDateTxt = New System.Windows.Forms.DateTimePicker
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.EndDateTxt = New System.Windows.Forms.DateTimePicker
+        Me.SearchCmd = New System.Windows.Forms.Button
+        Me.DBGrid1 = New System.Windows.Forms.DataGrid
+        Me.MarkPendingCmd = New System.Windows.Forms.Button
+        Me.DelCmd = New System.Windows.Forms.Button
+        Me.CloseCmd = New System.Windows.Forms.Button
+        CType(Me.DBGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PendingOpt
+        '
+        Me.PendingOpt.Checked = True
+        Me.PendingOpt.Location = New System.Drawing.Point(12, 12)
+        Me.PendingOpt.Name = "PendingOpt"
+        Me.PendingOpt.Size = New System.Drawing.Size(120, 21)
+        Me.PendingOpt.TabIndex = 0
+        Me.PendingOpt.Text = "Pending"
+        '
+        'NotPendingOpt
+        '
+        Me.NotPendingOpt.Location = New System.Drawing.Point(135, 12)
+        Me.NotPendingOpt.Name = "NotPendingOpt"
+        Me.NotPendingOpt.Size = New System.Drawing.Size(120, 21)
+        Me.NotPendingOpt.TabIndex = 1
+        Me.NotPendingOpt.Text = "Not Pending"
+        '
+        'NoDateRangeOpt
+        '
+        Me.NoDateRangeOpt.Checked = True
+        Me.NoDateRangeOpt.Location = New System.Drawing.Point(12, 44)
+        Me.NoDateRangeOpt.Name = "NoDateRangeOpt"
+        Me.NoDateRangeOpt.Size = New System.Drawing.Size(90, 21)
+        Me.NoDateRangeOpt.TabIndex = 2
+        Me.NoDateRangeOpt.Text = "All Dates"
+        '
+        'WithInDateRangeOpt
+        '
+        Me.WithInDateRangeOpt.Location = New System.Drawing.Point(105, 44)
+        Me.WithInDateRangeOpt.Name = "WithInDateRangeOpt"
+        Me.WithInDateRangeOpt.Size = New System.Drawing.Size(75, 21)
+        Me.WithInDateRangeOpt.TabIndex = 3
+        Me.WithInDateRangeOpt.Text = "From"
+        '
+        'StartDateTxt
+        '
+        Me.StartDateTxt.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.StartDateTxt.Location = New System.Drawing.Point(180, 44)
+        Me.StartDateTxt.Name = "StartDateTxt"
+        Me.StartDateTxt.Size = New System.Drawing.Size(100, 20)
+        Me.StartDateTxt.TabIndex = 4
+        '
+        'Label9
+        '
+        Me.Label9.Location = New System.Drawing.Point(288, 47)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(25, 16)
+        Me.Label9.TabIndex = 5
+        Me.Label9.Text = "To"
+        '
+        'EndDateTxt
+        '
+        Me.EndDateTxt.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.EndDateTxt.Location = New System.Drawing.Point(313, 44)
+        Me.EndDateTxt.Name = "EndDateTxt"
+        Me.EndDateTxt.Size = New System.Drawing.Size(100, 20)
+        Me.EndDateTxt.TabIndex = 6
+        '
+        'SearchCmd
+        '
+        Me.SearchCmd.Location = New System.Drawing.Point(430, 41)
+        Me.SearchCmd.Name = "SearchCmd"
+        Me.SearchCmd.Size = New System.Drawing.Size(100, 26)
+        Me.SearchCmd.TabIndex = 7
+        Me.SearchCmd.Text = "Search"
+        Me.SearchCmd.UseVisualStyleBackColor = True
+        '
+        'DBGrid1
+        '
+        Me.DBGrid1.AlternatingBackColor = System.Drawing.Color.PowderBlue
+        Me.DBGrid1.DataMember = ""
+        Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
+        Me.DBGrid1.ReadOnly = True
+        Me.DBGrid1.Location = New System.Drawing.Point(12, 75)
+        Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.Size = New System.Drawing.Size(736, 345)
+        Me.DBGrid1.TabIndex = 8
+        '
+        'MarkPendingCmd
+        '
+        Me.MarkPendingCmd.Location = New System.Drawing.Point(12, 430)
+        Me.MarkPendingCmd.Name = "MarkPendingCmd"
+        Me.MarkPendingCmd.Size = New System.Drawing.Size(140, 30)
+        Me.MarkPendingCmd.TabIndex = 9
+        Me.MarkPendingCmd.Text = "Mark as Pending"
+        Me.MarkPendingCmd.UseVisualStyleBackColor = True
+        '
+        'DelCmd
+        '
+        Me.DelCmd.Location = New System.Drawing.Point(162, 430)
+        Me.DelCmd.Name = "DelCmd"
+        Me.DelCmd.Size = New System.Drawing.Size(140, 30)
+        Me.DelCmd.TabIndex = 10
+        Me.DelCmd.Text = "Delete Order"
+        Me.DelCmd.UseVisualStyleBackColor = True
+        '
+        'CloseCmd
+        '
+        Me.CloseCmd.Location = New System.Drawing.Point(648, 430)
+        Me.CloseCmd.Name = "CloseCmd"
+        Me.CloseCmd.Size = New System.Drawing.Size(100, 30)
+        Me.CloseCmd.TabIndex = 11
+        Me.CloseCmd.Text = "Close"
+        Me.CloseCmd.UseVisualStyleBackColor = True
+        '
+        'PendingOrdersFrm
+        '
+        Me.CancelButton = Me.CloseCmd
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(760, 470)
+        Me.Controls.Add(Me.CloseCmd)
+        Me.Controls.Add(Me.DelCmd)
+        Me.Controls.Add(Me.MarkPendingCmd)
+        Me.Controls.Add(Me.DBGrid1)
+        Me.Controls.Add(Me.SearchCmd)
+        Me.Controls.Add(Me.EndDateTxt)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.StartDateTxt)
+        Me.Controls.Add(Me.WithInDateRangeOpt)
+        Me.Controls.Add(Me.NoDateRangeOpt)
+        Me.Controls.Add(Me.NotPendingOpt)
+        Me.Controls.Add(Me.PendingOpt)
+        Me.MinimizeBox = False
+        Me.Name = "PendingOrdersFrm"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Pending Orders"
+        CType(Me.DBGrid1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents PendingOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents NotPendingOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents NoDateRangeOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents WithInDateRangeOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents StartDateTxt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents EndDateTxt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents SearchCmd As System.Windows.Forms.Button
+    Friend WithEvents DBGrid1 As System.Windows.Forms.DataGrid
+    Friend WithEvents MarkPendingCmd As System.Windows.Forms.Button
+    Friend WithEvents DelCmd As System.Windows.Forms.Button
+    Friend WithEvents CloseCmd As System.Windows.Forms.Button
+End Class

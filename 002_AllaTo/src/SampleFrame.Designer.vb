@@ -1,0 +1,68 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SampleFrame
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.DisplayRTxt = New System.Windows.Forms.RichTextBox
+        Me.CloseCmd = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'DisplayRTxt
+        '
+        Me.DisplayRTxt.ReadOnly = True
+        Me.DisplayRTxt.Location = New System.Drawing.Point(12, 12)
+        Me.DisplayRTxt.Name = "DisplayRTxt"
+        Me.DisplayRTxt.Size = New System.Drawing.Size(496, 280)
+        Me.DisplayRTxt.TabIndex = 0
+        Me.DisplayRTxt.Text = ""
+        '
+        'CloseCmd
+        '
+        Me.CloseCmd.Location = New System.Drawing.Point(408, 300)
+        Me.CloseCmd.Name = "CloseCmd"
+        Me.CloseCmd.Size = New System.Drawing.Size(100, 30)
+        Me.CloseCmd.TabIndex = 1
+        Me.CloseCmd.Text = "Close"
+        Me.CloseCmd.UseVisualStyleBackColor = True
+        '
+        'SampleFrame
+        '
+        Me.AcceptButton = Me.CloseCmd
+        Me.CancelButton = Me.CloseCmd
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(520, 340)
+        Me.Controls.Add(Me.CloseCmd)
+        Me.Controls.Add(Me.DisplayRTxt)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "SampleFrame"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Information"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents DisplayRTxt As System.Windows.Forms.RichTextBox
+    Friend WithEvents CloseCmd As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,122 @@
+Option Strict Off
+Option Explicit On
+''' <summary>
+''' Keeps the list of Units. Add and Edit are two-step buttons: the first click opens the
+''' text box and the second ("Done") checks and saves the entry.
+''' </summary>
+Public Class UnitFrm
+    Dim ItemDs As DataSet
+    Dim OldItem As String
+
+    Private Sub UnitFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        SetRights()
+        FillList()
+    End Sub
+
+    Private Sub UnitFrm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
+
+    Private Sub SetRights()
+        If UCase(GlobalPassword) <> SP Then
+            AddCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("EmployeeAdd")
+            EditCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("EmployeeEdit")
+            DelCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("EmployeeDelete")
+        Else
+            AddCmd.Enabled = True
+            EditCmd.Enabled = True
+            DelCmd.Enabled = True
+        End If
+    End Sub
+
+    Private Sub FillList()
+        Dim Info As New VIC.UnitsInfo
+        ItemDs = Info.GetAllInfo
+        ItemLst.Items.Clear()
+        For Each Row As DataRow In ItemDs.Tables("Units").Rows
+            ItemLst.Items.Add(Row("Unit") & "")
+        Next
+        ItemTxt.Text = ""
+    End Sub
+
+    Private Sub ItemLst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemLst.SelectedIndexChanged
+        If ItemTxt.ReadOnly = True Then ItemTxt.Text = ItemLst.Text
+    End Sub
+
+    ' True when the entry is blank or names another Unit than OldName.
+    Private Function BadEntry(ByVal OldName As String) As Boolean
+        Dim Info As New VIC.UnitsInfo
+        ItemTxt.Text = Trim(ItemTxt.Text)
+        If Len(ItemTxt.Text) = 0 Then
+            ItemTxt.Focus()
+            Return True
+        End If
+        If Info.GetSingleUnitsInfo(ItemTxt.Text).Tables("Units").Rows.Count > 0 And UCase(OldName) <> UCase(ItemTxt.Text) Then
+            MsgBox("Duplicate Unit please Change", MsgBoxStyle.Critical, ItemTxt.Text)
+            ItemTxt.Focus()
+            Return True
+        End If
+        Return False
+    End Function
+
+    Private Sub AddCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddCmd.Click
+        Dim Info As New VIC.UnitsInfo
+        If AddCmd.Text = "Add" Then
+            AddCmd.Text = "Done"
+            EditCmd.Enabled = False
+            DelCmd.Enabled = False
+            ItemLst.Enabled = False
+            ItemTxt.ReadOnly = False
+            ItemTxt.Text = ""
+            ItemTxt.Focus()
+        Else
+            If BadEntry("") Then Exit Sub
+            Info.AddNewUnits(ItemTxt.Text)
+            AddCmd.Text = "Add"
+            ItemTxt.ReadOnly = True
+            ItemLst.Enabled = True
+            SetRights()
+            FillList()
+        End If
+    End Sub
+
+    Private Sub EditCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditCmd.Click
+        Dim Info As New VIC.UnitsInfo
+        Dim Inventory As New VIC.InventoryInfo
+        Dim Assembly As New VIC.AssemblyInfo
+        If EditCmd.Text = "Edit" Then
+            If ItemLst.SelectedIndex = -1 Then Exit Sub
+            OldItem = ItemLst.Text
+            EditCmd.Text = "Done"
+            AddCmd.Enabled = False
+            DelCmd.Enabled = False
+            ItemLst.Enabled = False
+            ItemTxt.ReadOnly = False
+            ItemTxt.Text = OldItem
+            ItemTxt.Focus()
+        Else
+            If BadEntry(OldItem) Then Exit Sub
+            Info.EditUnits(ItemDs.Tables("Units").Rows(ItemLst.SelectedIndex)("AutoNumber"), ItemTxt.Text)
+            ' Parts and assembly lines that use the old unit take the new one.
+            Inventory.UpdateAllInventoryUnitInfo(OldItem, ItemTxt.Text)
+            Assembly.ChangeAssemblyMasterUnits(OldItem, ItemTxt.Text)
+            EditCmd.Text = "Edit"
+            ItemTxt.ReadOnly = True
+            ItemLst.Enabled = True
+            SetRights()
+            FillList()
+        End If
+    End Sub
+
+    Private Sub DelCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelCmd.Click
+        Dim Info As New VIC.UnitsInfo
+        If ItemLst.SelectedIndex = -1 Then Exit Sub
+        If MsgBox("Delete " & ItemLst.Text & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Delete Unit") <> MsgBoxResult.Yes Then Exit Sub
+        Info.DeleteUnits(ItemDs.Tables("Units").Rows(ItemLst.SelectedIndex)("AutoNumber"))
+        FillList()
+    End Sub
+
+    Private Sub CloseCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseCmd.Click
+        Me.Close()
+    End Sub
+End Class
