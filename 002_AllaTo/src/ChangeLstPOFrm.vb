@@ -81,7 +81,7 @@ Friend Class ChangeLstPOFrm
 			End If
 		End If
 		
-		UpdateResult = LastNumInfoObject.UpdateLastPONum(CInt(PoNumTxt.Text))
+		LastNumInfoObject.UpdateLastPONum(CInt(PoNumTxt.Text))
 		
 	End Sub
 	Private Sub ChangeLstPOFrm_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed

@@ -3,7 +3,7 @@ Partial Public Class NewRMAFrm
 
 
     Private ItemsDT As DataTable
-    Private GridTableStyle1 As System.Windows.Forms.DataGridTableStyle
+    Private GridTableStyle1 As New System.Windows.Forms.DataGridTableStyle
 
     ''' <summary>
     ''' Link settings for the four user fields: "No Link", a fixed source name, or one of the custom
@@ -153,7 +153,7 @@ Partial Public Class NewRMAFrm
         NeedToClearFlag = True
         SelectedFrame.Visible = True
     End Sub
-    Private Sub SearchLst1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SearchLst1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchLst1.DoubleClick
         'NOTE: Added Assembly Rev Capability (so the part can be viewed for this screen, but not added.)
         Dim Inventory As New VIC.InventoryInfo
 
@@ -170,7 +170,7 @@ Partial Public Class NewRMAFrm
         End If
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
-    Private Sub SearchLst1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SearchLst1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchLst1.SelectedIndexChanged
         If DoNotExecFlag Then Exit Sub
         ' Once a part has been displayed, the form is cleared and the result list is shown again
         ' before the new selection is displayed.
@@ -294,7 +294,7 @@ Partial Public Class NewRMAFrm
 
         End Try
     End Sub
-    Private Sub AddItemCmd_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AddItemCmd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddItemCmd.Click
 
 
         If SelectedFrame.Visible = False Then Exit Sub
@@ -535,7 +535,7 @@ Partial Public Class NewRMAFrm
         End If
     End Sub
 
-    Private Sub DBGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DBGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DBGrid1.CurrentCellChanged
         ' A value of -1 means the grid has no current row, so there is no cell to read.
         If DBGrid1.CurrentRowIndex = -1 Then Exit Sub
 

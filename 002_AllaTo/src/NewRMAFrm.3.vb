@@ -5,7 +5,7 @@ Partial Public Class NewRMAFrm
 
 #End Region
 
-    Private Sub EditItemCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditItemCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditItemCmd.Click
         ' Purpose: Changes the quantity and comment of an item on the RMA being created.
         '
         ' Modifications: 2009-02-04 - Created
@@ -76,7 +76,7 @@ Partial Public Class NewRMAFrm
         End If
     End Sub
 
-    Private Sub RemoveItemCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RemoveItemCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveItemCmd.Click
         ' Purpose: Removes an Item from the RMA being created.
         '
         ' Modifications: 2009-02-04 - Created

@@ -23,12 +23,12 @@ Partial Public Class NewRMAFrm
 
 	'object that will bring up the picture of the part
 
-    Private Image1 As VIC.ViewImage
+    Private Image1 As New VIC.ViewImage
 
 	Public WithEvents PoNumLst As System.Windows.Forms.ListBox
 	Public WithEvents NameLbl As System.Windows.Forms.Label
 
-	Private Sub EnterTxt_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub EnterTxt_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles EnterTxt.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		Dim Lkup As Integer
 		Dim InvtInfo As VIC.InventoryInfo
@@ -303,7 +303,7 @@ Partial Public Class NewRMAFrm
 		End If
 
 	End Sub
-	Private Sub SearchLst_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub SearchLst_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SearchLst.DoubleClick
 		Dim InvtInfo As VIC.InventoryInfo
 		Dim SQLStr As String
 		Dim StockNum As String
@@ -484,7 +484,7 @@ Partial Public Class NewRMAFrm
 		Cursor = System.Windows.Forms.Cursors.Default
 	End Sub
     'handles the selected index change
-	Private Sub SearchLst_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub SearchLst_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SearchLst.SelectedIndexChanged
 		Dim StockNum As String
 		If GlobalS.DoNotExecFlag = True Then Exit Sub
 		If GlobalS.NeedToClearFlag = True Then
