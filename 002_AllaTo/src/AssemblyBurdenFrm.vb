@@ -228,7 +228,7 @@ Partial Friend Class AssemblyBurdenFrm
         If AssemblyBurdenDT.Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = AssemblyBurdenDT
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "AssemblyBurden")
                 .Visible = True
             End With
@@ -250,7 +250,7 @@ Partial Friend Class AssemblyBurdenFrm
         If AssemblyBurdenDT.Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = AssemblyBurdenDT
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "AssemblyBurden")
                 .Visible = True
             End With

@@ -36,7 +36,7 @@ Partial Friend Class BackorderFrm
             '*****SET UP GRID PROPERTIES *****
             With DBGrid1
                 .DataSource = BackOrderDS.Tables("BackOrder")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "BackOrder")
                 .Visible = True
             End With

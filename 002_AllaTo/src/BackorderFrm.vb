@@ -478,7 +478,7 @@ Partial Friend Class BackorderFrm
             With DBGrid1
                 .DataSource = BackOrderDS.Tables("BackOrder")
                 ' -1 expands every row.
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "BackOrder")
                 .Visible = True
             End With

@@ -327,9 +327,17 @@ Partial Public Class BuildOrderFrm
     End Sub
 
     Private Sub BOSearchLst1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles BOSearchLst1.DoubleClick
+        If BOSearchLst1.SelectedIndex = -1 Then Exit Sub
+        OpenBuildOrder()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the build order that the last selection loaded into SearchBODS: its items and,
+    ''' once they exist, its purchase orders.
+    ''' </summary>
+    Private Sub OpenBuildOrder()
         Dim BuildOrder As New BuildOrderInfo
         Dim PurchaseInfo As New PurchaseInfo
-        If BOSearchLst1.SelectedIndex = -1 Then Exit Sub
         ' Row 0 of the BuildOrder table holds the order loaded by the last selection change, not a
         ' row picked by SelectedIndex.
         GlobalBuildOrderNum = SearchBODS.Tables("BuildOrder").Rows(0).Item("BuildOrderNum")

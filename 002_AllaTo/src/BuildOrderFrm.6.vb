@@ -60,10 +60,11 @@ Partial Public Class BuildOrderFrm
             DropShipAddressTxt.Text = Convert.ToString(.Item("DropShipAddress"))
             WarehouseCmb.Text = Convert.ToString(.Item("BuildOrderWarehouseNum"))
             PoPrefixTxt.Text = Convert.ToString(.Item("POPreFix"))
+            ' EditCmd_Click reads this caption back ("YES" or "Sí").
             If CBool(.Item("POsCreated")) Then
-                PurchaseOrderCreatedLbl.Text = "Yes"
+                If LanguageFlag = 1 Then PurchaseOrderCreatedLbl.Text = "Sí" Else PurchaseOrderCreatedLbl.Text = "YES"
             Else
-                PurchaseOrderCreatedLbl.Text = "No"
+                PurchaseOrderCreatedLbl.Text = "NO"
             End If
             If CBool(.Item("BOClosed")) Then
                 StatusLbl.Text = "Closed"
@@ -86,7 +87,7 @@ Partial Public Class BuildOrderFrm
         End If
         With BOItemDataGrid
             .DataSource = CurrentBuildOrderItemsDS.Tables("BuildOrderItems")
-            .Expand(-1)
+            ExpandAllRows(BOItemDataGrid)
             .NavigateTo(0, "BuildOrderItems")
             .Visible = True
         End With
@@ -99,11 +100,13 @@ Partial Public Class BuildOrderFrm
     ''' </summary>
     Private Sub DisplayPurchaseInfo()
         Dim PoTable As DataTable = PurchaseDs.Tables(0)
+        Dim PurchaseTotals As New PurchaseInfo
         Dim Total As Single
         Dim Row As DataRow
 
+        ' PurchaseDs holds one row per P.O., so each total is read from the P.O. itself.
         For Each Row In PoTable.Rows
-            If CheckNull(Row.Item("TotalCost")) = False Then Total = Total + Row.Item("TotalCost")
+            Total = Total + PurchaseTotals.GetPoTotalCost(Convert.ToString(Row.Item("PONum")))
         Next
         With DBGrid1
             .DataSource = PoTable.DefaultView.ToTable(True, "PONum", "SupplierName")

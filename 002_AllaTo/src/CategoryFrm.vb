@@ -441,7 +441,7 @@ Friend Class CategoryFrm
         ' With no rows the grid is bound but not expanded or positioned.
         If CategoryDS.Tables("Category").Rows.Count > 0 Then
             With DBGrid1
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "Category")
             End With
 
@@ -506,7 +506,7 @@ Friend Class CategoryFrm
         If CategoryDS.Tables("Category").Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = CategoryDS.Tables("Category")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "Category")
             End With
         End If
@@ -531,7 +531,7 @@ Friend Class CategoryFrm
         End If
         If SubCategoryDS.Tables("SubCategory").Rows.Count > 0 Then
             With DBGrid2
-                .Expand(-1)
+                ExpandAllRows(DBGrid2)
                 .NavigateTo(0, "SubCategory")
             End With
             If DBGrid1.Item(DBGrid1.CurrentRowIndex, 0) <> "AssemblyBOM" Then

@@ -54,6 +54,10 @@ Partial Friend Class ConfigFrm
         AutoPoNumChk.CheckState = AutoPoNum
         IncludePOShippingInfoChk.CheckState = IncludePOShippingInfo
         ItemMasterChk.CheckState = ItemMasterFlag
+        AutoAsemblyNum.CheckState = AutoAssyNum
+        AutoWONumChk.CheckState = AutoWorkOrderNum
+        SmartCmbSearchChk.Checked = SmartCMBFlag
+        EnableMMAChk.CheckState = EnableMMAFlag
         CloseWorkorderWithoutTransferChk.CheckState = CloseWorkorderWithoutTransferFlag
         PromptForPOPrefixChk.CheckState = PromptForPOPrefixFlag
         WorkOrderTravelerChk.CheckState = WorkOrderTravelerFlag
@@ -324,6 +328,10 @@ Partial Friend Class ConfigFrm
         AutoPoNum = AutoPoNumChk.CheckState
         IncludePOShippingInfo = IncludePOShippingInfoChk.CheckState
         ItemMasterFlag = ItemMasterChk.CheckState
+        AutoAssyNum = AutoAsemblyNum.CheckState
+        AutoWorkOrderNum = AutoWONumChk.CheckState
+        SmartCMBFlag = SmartCmbSearchChk.Checked
+        EnableMMAFlag = EnableMMAChk.CheckState
         CloseWorkorderWithoutTransferFlag = CloseWorkorderWithoutTransferChk.CheckState
         PromptForPOPrefixFlag = PromptForPOPrefixChk.CheckState
         WorkOrderTravelerFlag = WorkOrderTravelerChk.CheckState

@@ -133,7 +133,7 @@ Partial Public Class DisplayAllWarehousesFrm
         DBGrid1.DataSource = InventoryTable
         With DBGrid1
             ' An index of -1 expands every row.
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             ' NavigateTo runs only when the table has rows.
             If InventoryTable.Rows.Count > 0 Then
                 .NavigateTo(0, "Inventory")

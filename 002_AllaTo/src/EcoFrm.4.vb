@@ -16,7 +16,7 @@ Partial Friend Class EcoFrm
         If ECOChangeItemsDS.Tables("ECOChangeItems").Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = ECOChangeItemsDS.Tables("ECOChangeItems")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "ECOChangeItems")
                 .Visible = True
                 .Enabled = True
@@ -76,7 +76,7 @@ Partial Friend Class EcoFrm
             ' keep whatever they held before.
             With DBGrid1
                 .DataSource = ECOChangeItemsDS.Tables("ECOChangeItems")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .Visible = True
                 .Enabled = True
             End With

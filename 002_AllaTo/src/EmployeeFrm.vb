@@ -767,7 +767,7 @@ Friend Class EmployeeFrm
             ' until DisplayGrid runs after an add.
             If (EmployeeDS.Tables("Employee").Rows.Count > 0) Then
                 .DataSource = EmployeeDS.Tables("Employee")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 ' This moves to the first row so CurrentRowIndex points at a real record for Edit
                 ' and Delete.
                 .NavigateTo(0, "Employee")
@@ -786,7 +786,7 @@ Friend Class EmployeeFrm
         With DBGrid1
             .DataSource = EmployeeDS.Tables("Employee")
             If EmployeeDS.Tables("Employee").Rows.Count > 0 Then
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "Employee")
             End If
         End With

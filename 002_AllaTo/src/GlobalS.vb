@@ -230,11 +230,6 @@ Public GlobalAssemblyStockNum As String
 Public GlobalAssemblyName As String
 Public GlobalWorkOrderWarehouse As String
 Public OEMRemoveFlag As Boolean
-Private Declare Function GetShortPathName Lib "kernel32" _
-  Alias "GetShortPathNameA" ( _
-  ByVal lpszLongPath As String, _
-  ByVal lpszShortPath As String, _
-  ByVal cchBuffer As Integer) As Integer
 
 Public GlobalAssySerialized As Boolean
 Public GlobalRevLevel As String
@@ -262,25 +257,14 @@ End Sub
 '*************************************************************
 'functions for public functions
 '*************************************************************
-    Declare Function GetTickCount Lib "kernel32" () As Integer
 
-Declare Function SetDefaultPrinter Lib "winspool.drv" Alias _
-  "SetDefaultPrinterA" (ByVal pszPrinter As String) As Boolean
-'Declare functions to see if a window is open
-    Private Declare Function FindWindow Lib "user32.dll" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+'The Windows API functions stand in stubs/Win32 (Win32Api).
     Public Const CB_ERR = -1
     Public Const CB_FINDSTRING = &H14C
     Public Const CB_SHOWDROPDOWN = &H14F
     Public Const GW_CHILD = 5
     Public Const GW_HWNDNEXT = 2
     Public Const WM_CLOSE = &H10
-    ''' <summary>
-    ''' size is in and out: on entry it is the capacity of pszBuffer, and on return it is the length
-    ''' the printer name needs.
-    ''' </summary>
-    Public Declare Function GetDefaultPrinter Lib "winspool.drv" _
-    Alias "GetDefaultPrinterA" (ByVal pszBuffer As System.Text.StringBuilder, _
-     ByRef size As Integer) As Boolean
 
 
     ''' <summary>
@@ -910,6 +894,16 @@ Declare Function SetDefaultPrinter Lib "winspool.drv" Alias _
     ''' FindWindow matches the exact title of a top-level window. The class name is passed as null,
     ''' so any window class matches.
     ''' </summary>
+    ''' <summary>
+    ''' Expands every row of Grid, as Grid.Expand(-1) does; Mono's DataGrid takes only a row index.
+    ''' </summary>
+    Sub ExpandAllRows(ByVal Grid As DataGrid)
+        If Grid.DataSource Is Nothing Then Exit Sub
+        For Row As Integer = 0 To Grid.BindingContext(Grid.DataSource, Grid.DataMember).Count - 1
+            Grid.Expand(Row)
+        Next
+    End Sub
+
     Function FindIfWindowOpen(ByVal Name As String) As Boolean
         Dim hwnd As Integer
         hwnd = FindWindow(vbNullString, Name)

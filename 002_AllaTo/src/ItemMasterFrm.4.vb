@@ -316,7 +316,7 @@ Partial Friend Class ItemMasterFrm
 			.DataSource = InventoryDs.Tables("Inventory")
 			
 			' Expand all collapsed relationship levels.
-			.Expand( - 1)
+			ExpandAllRows(DBGrid1)
 			
 			' Set the CurrentRowIndex property to the first row.
 			If InventoryDs.Tables("Inventory").Rows.Count > 0 Then .NavigateTo(0, "Inventory")
@@ -654,7 +654,7 @@ Partial Friend Class ItemMasterFrm
             .DataSource = InventoryDs.Tables("Inventory")
 
             ' Expand all collapsed relationship levels.
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
 
             ' Set the CurrentRowIndex property to the first row.
             If InventoryDs.Tables("Inventory").Rows.Count > 0 Then .NavigateTo(0, "Inventory")

@@ -327,7 +327,7 @@ Friend Class ItemTypeFrm
             If ItemTypeDs.Tables("PackingListItemType").Rows.Count > 0 Then
 
                 .DataSource = ItemTypeDs.Tables("PackingListItemType")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
 
                 .NavigateTo(0, "PackingListItemType")
 
@@ -384,7 +384,7 @@ Friend Class ItemTypeFrm
         With DBGrid1
             If ItemTypeDs.Tables("PackingListItemType").Rows.Count > 0 Then
                 .DataSource = ItemTypeDs.Tables("PackingListItemType")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "PackingListItemType")
             End If
         End With

@@ -212,7 +212,7 @@ EventExitSub:
             With WarehouseGrid
                 .DataSource = PrintDt
 
-                .Expand(-1)
+                ExpandAllRows(WarehouseGrid)
                 .NavigateTo(0, "MultiReceive")
                 .Visible = True
             End With

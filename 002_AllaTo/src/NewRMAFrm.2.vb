@@ -506,7 +506,7 @@ Partial Public Class NewRMAFrm
                 .DataSource = ItemsDT
                 ' Expand(-1) expands every row. NavigateTo then uses the same name the table style
                 ' maps to.
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "WorkOrderTravelerItems")
 
                 ' Column 0 holds the stock number and serves as the picture file name. Column 3

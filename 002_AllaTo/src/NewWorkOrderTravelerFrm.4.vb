@@ -433,7 +433,7 @@ Partial Public Class NewWorkOrderTravelerFrm
         If ItemsDT.Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = ItemsDT
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "WorkOrderTravelerItems")
 
                 ' The current row's stock number picks the picture, and its hidden comment fills

@@ -202,7 +202,7 @@ Public Class OperationTemplateFrm
         If OperationsDs.Tables("Operations").Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = OperationsDs.Tables("Operations")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "Operations")
             End With
         End If
@@ -272,7 +272,7 @@ Public Class OperationTemplateFrm
             .DataSource = OperationTemplateDT
 
             If OperationTemplateDT.Rows.Count > 0 Then
-                .Expand(-1)
+                ExpandAllRows(CurrentTemplateDataGrid)
                 .NavigateTo(0, "OperationTemplate")
             End If
 
@@ -284,7 +284,7 @@ Public Class OperationTemplateFrm
             .DataSource = OperationTemplateDT
 
             If OperationTemplateDT.Rows.Count > 0 Then
-                .Expand(-1)
+                ExpandAllRows(CurrentTemplateDataGrid)
                 .NavigateTo(0, "OperationTemplate")
             End If
         End With

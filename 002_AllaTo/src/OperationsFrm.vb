@@ -149,7 +149,7 @@ Friend Class OperationsFrm
 			If OperationsDs.Tables("Operations").Rows.Count > 0 Then
 				' Expand(-1) expands every row, and NavigateTo then opens the "Operations" rows of
 				' row 0. This runs only when rows exist.
-				.Expand(-1)
+				ExpandAllRows(DBGrid1)
 				.NavigateTo(0, "Operations")
 			End If
 		End With
@@ -195,7 +195,7 @@ Friend Class OperationsFrm
 		If OperationsDs.Tables("Operations").Rows.Count > 0 Then
 			With DBGrid1
 				.DataSource = OperationsDs.Tables("Operations")
-				.Expand(-1)
+				ExpandAllRows(DBGrid1)
 				.NavigateTo(0, "Operations")
 			End With
 		End If

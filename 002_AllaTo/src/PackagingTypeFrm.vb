@@ -259,7 +259,7 @@ Friend Partial Class PackagingTypeFrm
                 .DataSource = PackagingTypeDs.Tables("PackingListPackagingType")
                 ' Expand(-1) opens every row, and NavigateTo then shows the table's rows starting
                 ' at row 0.
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "PackingListPackagingType")
             End If
         End With
@@ -302,7 +302,7 @@ Friend Partial Class PackagingTypeFrm
         With DBGrid1
             If PackagingTypeDs.Tables("PackingListPackagingType").Rows.Count > 0 Then
                 .DataSource = PackagingTypeDs.Tables("PackingListPackagingType")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "PackingListPackagingType")
             End If
         End With

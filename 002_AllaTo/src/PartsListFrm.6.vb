@@ -48,13 +48,13 @@ Partial Friend Class PartsListFrm
 		Cursor = System.Windows.Forms.Cursors.WaitCursor
 		If AssyNumOpt.Checked Then
 			If KeyAscii = 13 Then
-				SearchStr = "'" & Replace(EnterAsyTxt.Text, "'", "''") & "%' ORDER BY AssemblyNumber;"
+				SearchStr = "'" & Replace(EnterAsyTxt.Text, "'", "''") & "%'"
 			Else
-				SearchStr = "'" & Replace(EnterAsyTxt.Text, "'", "''") & Chr(KeyAscii) & "%' ORDER BY AssemblyNumber;"
+				SearchStr = "'" & Replace(EnterAsyTxt.Text, "'", "''") & Chr(KeyAscii) & "%'"
 			End If
 			SearchAssyDS = AsyInfo.SearchAssembly(SearchStr, "AssyNum")
 		Else
-			SearchStr = "'%" & Replace(EnterAsyTxt.Text, "'", "''") & "%' ORDER BY AssemblyName;"
+			SearchStr = "'%" & Replace(EnterAsyTxt.Text, "'", "''") & "%'"
 			SearchAssyDS = AsyInfo.SearchAssembly(SearchStr, "AssyName")
 		End If
 		GlobalS.DoNotExecFlag = True
@@ -63,7 +63,7 @@ Partial Friend Class PartsListFrm
 		If SearchAssyDS.Tables("AssemblyName").Rows.Count = 0 Then
 			GlobalS.DoNotExecFlag = False
 			NameLbl.Text = ""
-			Picture1.Visible = False
+			AsyPicture.Visible = False
 			Cursor = System.Windows.Forms.Cursors.Default
 			Exit Sub
 		End If
@@ -85,7 +85,7 @@ Partial Friend Class PartsListFrm
 			If Len(Trim(EnterAsyTxt.Text)) = 0 Then
 				NameLbl.Text = ""
 				SearchAsyLst.Visible = False
-				Picture1.Visible = False
+				AsyPicture.Visible = False
 			End If
 		End If
 	End Sub
@@ -104,7 +104,7 @@ Partial Friend Class PartsListFrm
 			End If
 			GlobalS.PictureFilename = Trim(Convert.ToString(.Item("AssemblyNumber")))
 		End With
-		Image.FindImage(Picture1, GlobalS.PictureFilename)
+		Image.FindImage(AsyPicture, GlobalS.PictureFilename)
 	End Sub
 
 	''' <summary>

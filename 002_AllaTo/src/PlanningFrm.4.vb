@@ -511,7 +511,7 @@ Partial Friend Class PlanningFrm
 			With DBGrid1
 				.DataSource = PlanDs.Tables("Plan")
 				' Expand(-1) expands all rows before the grid moves to the first "Plan" row.
-				.Expand(- 1)
+				ExpandAllRows(DBGrid1)
 				.NavigateTo(0, "Plan")
 				.Visible = True
 			End With
@@ -529,7 +529,7 @@ Partial Friend Class PlanningFrm
 			' Bind to a data source
 			With DBGrid1
 				.DataSource = PlanDs.Tables("Plan")
-				.Expand(- 1)
+				ExpandAllRows(DBGrid1)
 				.NavigateTo(0, "Plan")
 				.Visible = True
 			End With

@@ -53,7 +53,7 @@ Partial Class PurchaseReportFrm
         With DBGrid1
             .DataSource = PurchaseDs.Tables("Purchase")
             ' An index of -1 expands every row.
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             Try
                 ' An error from navigating is ignored, so the summary below still loads.
                 .NavigateTo(0, "Purchase")
@@ -185,7 +185,7 @@ Partial Class PurchaseReportFrm
         End Try
         With DBGrid1
             .DataSource = PurchaseDs.Tables("Purchase")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             Try
                 .NavigateTo(0, "Purchase")
             Catch ex As Exception
@@ -302,7 +302,7 @@ Partial Class PurchaseReportFrm
         End Try
         With DBGrid1
             .DataSource = PurchaseDs.Tables("Purchase")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             Try
                 .NavigateTo(0, "Purchase")
             Catch ex As Exception
@@ -419,7 +419,7 @@ Partial Class PurchaseReportFrm
         End Try
         With DBGrid1
             .DataSource = PurchaseDs.Tables("Purchase")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             Try
                 .NavigateTo(0, "Purchase")
             Catch ex As Exception

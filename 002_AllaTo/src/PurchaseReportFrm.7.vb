@@ -106,7 +106,7 @@ Partial Friend Class PurchaseReportFrm
 
         With DBGrid2
             .DataSource = PurchaseDetailDs.Tables("Purchase")
-            .Expand(-1)
+            ExpandAllRows(DBGrid2)
             Try
                 .NavigateTo(0, "Purchase")
             Catch ERR As Exception

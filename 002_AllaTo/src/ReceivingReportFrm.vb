@@ -320,7 +320,7 @@ Friend Class ReceivingReportFrm
 
         With DBGrid1
             .DataSource = PurchaseDs.Tables("Purchase")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             Try
                 ' Fails quietly when there is nothing to navigate to, such as an empty result.
                 .NavigateTo(0, "Purchase")

@@ -95,7 +95,7 @@ Friend Class ReorderListOfPartsFrm
             With DBGrid1
                 .DataSource = GlobalS.CreatePurchaseReorderPurchaseOrderDT
                 ' Passing -1 expands every row.
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "Inventory")
                 .Visible = True
             End With
@@ -110,7 +110,7 @@ Friend Class ReorderListOfPartsFrm
 
             With DBGrid1
                 .DataSource = GlobalS.CreatePurchaseReorderPurchaseOrderDT
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "Inventory")
                 .Visible = True
             End With

@@ -41,7 +41,7 @@ Partial Class SalesReportFrm
 
         With DBGrid1
             .DataSource = SalesDs.Tables("Sales")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             Try
                 ' This throws when the table has no rows or no relation named "Sales". The error
                 ' is swallowed so the summary below still runs.
@@ -169,7 +169,7 @@ Partial Class SalesReportFrm
 
         With DBGrid1
             .DataSource = SalesDs.Tables("Sales")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             Try
                 .NavigateTo(0, "Sales")
             Catch ex As Exception
@@ -276,7 +276,7 @@ Partial Class SalesReportFrm
 
         With DBGrid1
             .DataSource = SalesDs.Tables("Sales")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             Try
                 .NavigateTo(0, "Sales")
             Catch ex As Exception
@@ -383,7 +383,7 @@ Partial Class SalesReportFrm
 
         With DBGrid1
             .DataSource = SalesDs.Tables("Sales")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             Try
                 .NavigateTo(0, "Sales")
             Catch ex As Exception

@@ -243,7 +243,7 @@ Partial Friend Class SalesReportFrm
             .DataSource = SalesDetailDs.Tables("Sales")
             ' An argument of -1 expands every row. NavigateTo then drops into the "Sales" child
             ' table when one exists, and its failure is ignored.
-            .Expand(-1)
+            ExpandAllRows(DBGrid2)
             Try
                 .NavigateTo(0, "Sales")
             Catch ERR As Exception

@@ -64,7 +64,7 @@ Public Class SerialNumberConditionFrm
         If SerialNumberConditionDs.Tables("SerialNumberCondition").Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = SerialNumberConditionDs.Tables("SerialNumberCondition")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "SerialNumberCondition")
             End With
         End If
@@ -138,7 +138,7 @@ Public Class SerialNumberConditionFrm
         With DBGrid1
             .DataSource = SerialNumberConditionDs.Tables("SerialNumberCondition")
             If SerialNumberConditionDs.Tables("SerialNumberCondition").Rows.Count > 0 Then
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "SerialNumberCondition")
             End If
         End With

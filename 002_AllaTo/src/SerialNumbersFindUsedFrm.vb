@@ -222,7 +222,7 @@ NoWork:
             ' The layout from SetupDbGrid1 applies only if UsageDT's table name is PartUsageInfo.
             ' Navigation is skipped when there are no rows.
             If UsageDT.Rows.Count > 0 Then
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "PartUsageInfo")
             End If
             .Visible = True

@@ -653,7 +653,7 @@ Friend Class SignOffEcoFrm
         ' Set data source and toggle visibility.
         With DBGrid1
             .DataSource = ECOChangeItemsDS.Tables("ECOChangeItems")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             ' Only an order with change items gets a first row selected.
             If ECOChangeItemsDS.Tables("ECOChangeItems").Rows.Count > 0 Then .NavigateTo(0, "ECOChangeItems")
             .Visible = True

@@ -1184,7 +1184,7 @@ NoCheck:
             With DBGrid1
 
                 .DataSource = ListOfPartsDT
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "ListOfParts")
                 .Visible = True
 
@@ -1198,7 +1198,7 @@ NoCheck:
             With DBGrid1
 
                 .DataSource = ListOfPartsDT
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "ListOfParts")
                 .Visible = True
 

@@ -411,7 +411,7 @@ Partial Friend Class UsageReportFrm
         If UsageDT.Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = UsageDT
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "PartUsageInfo")
                 .Visible = True
             End With
@@ -531,7 +531,7 @@ Partial Friend Class UsageReportFrm
             ' replaced by an empty grid.
             .DataSource = UsageDT
             If UsageDT.Rows.Count > 0 Then
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "PartUsageInfo")
                 Call DisplaySerialNumbers()
             End If

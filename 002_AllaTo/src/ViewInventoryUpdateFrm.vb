@@ -573,7 +573,7 @@ Partial Friend Class ViewInventoryUpdateFrm
         If InventoryUpdateDS.Tables("InvUpdate").Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = InventoryUpdateDS.Tables("InvUpdate")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "InvUpdate")
                 .Visible = True
             End With
@@ -585,7 +585,7 @@ Partial Friend Class ViewInventoryUpdateFrm
         If InventoryUpdateDS.Tables("InvUpdate").Rows.Count > 0 Then
             With DBGrid1
                 .DataSource = InventoryUpdateDS.Tables("InvUpdate")
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "InvUpdate")
                 .Visible = True
             End With

@@ -325,7 +325,7 @@ Public Class ViewWipShortageFrm
             .DataSource = WorkOrderShortPartsDs.Tables("WorkOrderShortParts")
             ' Expand(-1) expands every row. NavigateTo and CurrentRowIndex are only safe when at
             ' least one row exists.
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             If WorkOrderShortPartsDs.Tables("WorkOrderShortParts").Rows.Count > 0 Then
                 .NavigateTo(0, "WorkOrderShortParts")
                 DBGrid1.CurrentRowIndex = 0
@@ -356,7 +356,7 @@ Public Class ViewWipShortageFrm
 
         With DBGrid1
             .DataSource = WorkOrderShortPartsDs.Tables("WorkOrderShortParts")
-            .Expand(-1)
+            ExpandAllRows(DBGrid1)
             If WorkOrderShortPartsDs.Tables("WorkOrderShortParts").Rows.Count > 0 Then
                 .NavigateTo(0, "WorkOrderShortParts")
                 DBGrid1.CurrentRowIndex = 0

@@ -123,7 +123,7 @@ Public Class WorkOrderTemplateDisplayFrm
         With CurrentTemplateDataGrid
             .DataSource = WorkOrderTemplateDT
             If WorkOrderTemplateDT.Rows.Count > 0 Then
-                .Expand(-1)
+                ExpandAllRows(CurrentTemplateDataGrid)
                 .NavigateTo(0, "WorkOrderTemplate")
                 If GlobalS.CheckNull(CurrentTemplateDataGrid.Item(CurrentTemplateDataGrid.CurrentRowIndex, 0)) = False Then
                     ' Column 0 is the assembly number, used as the picture file name.
@@ -140,7 +140,7 @@ Public Class WorkOrderTemplateDisplayFrm
         With CurrentTemplateDataGrid
             .DataSource = WorkOrderTemplateDT
             If WorkOrderTemplateDT.Rows.Count > 0 Then
-                .Expand(-1)
+                ExpandAllRows(CurrentTemplateDataGrid)
                 .NavigateTo(0, "WorkOrderTemplate")
                 If GlobalS.CheckNull(CurrentTemplateDataGrid.Item(CurrentTemplateDataGrid.CurrentRowIndex, 0)) = False Then
                     GlobalS.PictureFilename = CurrentTemplateDataGrid.Item(CurrentTemplateDataGrid.CurrentRowIndex, 0)

@@ -534,7 +534,7 @@ Partial Public Class WorkOrderTravelerFrm
                 .DataSource = TravelerItemsDS.Tables("WorkOrderTravelerItems")
                 ' Expand(-1) expands every row, and NavigateTo moves the grid to row 0 of the
                 ' bound table.
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "WorkOrderTravelerItems")
                 If CheckNull(TravelerItemsDS.Tables("WorkOrderTravelerItems").Rows(0).Item("AssemblyNum")) = False Then
                     ' The stock number is passed as the picture name to look up.
@@ -566,7 +566,7 @@ Partial Public Class WorkOrderTravelerFrm
         If TravelerOperationsDS.Tables("WorkOrderTravelerItems").Rows.Count > 0 Then
             With DBGrid2
                 .DataSource = TravelerOperationsDS.Tables("WorkOrderTravelerItems").DefaultView
-                .Expand(-1)
+                ExpandAllRows(DBGrid2)
                 .NavigateTo(0, "WorkOrderTravelerItems")
                 .Visible = True
             End With
@@ -577,7 +577,7 @@ Partial Public Class WorkOrderTravelerFrm
         If TravelerStartStopDT.Rows.Count > 0 Then
             With DBGrid3
                 .DataSource = TravelerStartStopDT
-                .Expand(-1)
+                ExpandAllRows(DBGrid3)
                 .NavigateTo(0, "WorkOrderTravelerItems")
                 .Visible = True
             End With
@@ -588,7 +588,7 @@ Partial Public Class WorkOrderTravelerFrm
         If TravelerSignOffDS.Tables("WorkOrderTravelerItems").Rows.Count > 0 Then
             With DBGrid4
                 .DataSource = TravelerSignOffDS.Tables("WorkOrderTravelerItems").DefaultView
-                .Expand(-1)
+                ExpandAllRows(DBGrid4)
                 .NavigateTo(0, "WorkOrderTravelerItems")
                 .Visible = True
             End With

@@ -19,7 +19,7 @@ Partial Public Class WorkOrderTravelerFrm
 
                 ' -1 expands every row, and the grid then moves into the child relation of the
                 ' first row.
-                .Expand(-1)
+                ExpandAllRows(DBGrid5)
                 .NavigateTo(0, "WorkOrderTravelerItems")
                 .Visible = True
             End With

@@ -490,7 +490,7 @@ Public Class WorkOrderTravelerListViewFrm
 
       With DBGrid1
          .DataSource = TravelerDT
-         .Expand(-1)
+         ExpandAllRows(DBGrid1)
          .NavigateTo(0, "WorkOrderTravelerItems")
       End With
 

@@ -149,7 +149,7 @@ Public Class WorkOrderTravelerReqFrm
         With DBGrid1
             .DataSource = WOReqDt
             If WOReqDt.Rows.Count > 0 Then
-                .Expand(-1)
+                ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "WorkOrderTravelerItems")
                 ' PartInfoLbl is not cleared first, so an empty table or a null Reason leaves the
                 ' old text.

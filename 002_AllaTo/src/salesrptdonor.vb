@@ -15,7 +15,7 @@ Public Class salesrptdonor
     ''' </summary>
     Public Overrides Property ResourceName() As String
         Get
-            Return "salesrptdonor.rpt"
+            Return "salesrptDonor.rpt"
         End Get
         Set(ByVal value As String)
             ' Do nothing

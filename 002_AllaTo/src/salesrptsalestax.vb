@@ -15,7 +15,7 @@ Public Class salesrptsalestax
     ''' </summary>
     Public Overrides Property ResourceName() As String
         Get
-            Return "salesrptsalestax.rpt"
+            Return "salesrptSalesTax.rpt"
         End Get
         Set(ByVal value As String)
             ' Do nothing

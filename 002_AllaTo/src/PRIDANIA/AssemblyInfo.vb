@@ -669,6 +669,8 @@ NextNum:
 
         Private Shared Function LikePatternFromLiteral(ByVal Literal As String) As String
             Dim Text As String = If(Literal, "").Trim()
+            ' Callers written for SQL text pass a trailing " ORDER BY ...;"; the LIKE value is what precedes it.
+            If Text.ToUpper().Contains(" ORDER BY") Then Text = Text.Substring(0, Text.ToUpper().IndexOf(" ORDER BY")).Trim()
             If Text.Length >= 2 Then
                 Dim Quote As Char = Text(0)
                 If (Quote = "'"c OrElse Quote = """"c) AndAlso Text(Text.Length - 1) = Quote Then

@@ -230,6 +230,8 @@ Partial Public Class InventoryInfo
     Private Shared Function LikePatternFromLiteral(ByVal KeySearch As String) As String
         If KeySearch Is Nothing Then Return ""
         Dim Value As String = KeySearch.Trim()
+        ' Callers written for SQL text pass a trailing " ORDER BY ...;"; the LIKE value is what precedes it.
+        If Value.ToUpper().Contains(" ORDER BY") Then Value = Value.Substring(0, Value.ToUpper().IndexOf(" ORDER BY")).Trim()
         ' Two quote characters alone unwrap to an empty string, and a single quote character is
         ' returned unchanged.
         If Value.Length >= 2 Then

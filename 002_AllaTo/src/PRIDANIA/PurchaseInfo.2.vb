@@ -294,6 +294,8 @@ Partial Public Class PurchaseInfo
     Private Shared Function LiteralValue(ByVal text As String) As String
         If text Is Nothing Then Return ""
         Dim s As String = text.Trim()
+        ' Callers written for SQL text pass a trailing " ORDER BY ...;"; the LIKE value is what precedes it.
+        If s.ToUpper().Contains(" ORDER BY") Then s = s.Substring(0, s.ToUpper().IndexOf(" ORDER BY")).Trim()
         If s.Length >= 2 AndAlso s.StartsWith("'") AndAlso s.EndsWith("'") Then
             Return s.Substring(1, s.Length - 2).Replace("''", "'")
         End If

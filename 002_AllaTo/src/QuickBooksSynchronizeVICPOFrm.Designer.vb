@@ -1,0 +1,131 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class QuickBooksSynchronizeVICPOFrm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.InfoLbl = New System.Windows.Forms.Label
+        Me.OrderLst = New System.Windows.Forms.ListBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.StatusLst = New System.Windows.Forms.ListBox
+        Me.ReceiveChk = New System.Windows.Forms.CheckBox
+        Me.CloseLinesChk = New System.Windows.Forms.CheckBox
+        Me.SynchronizeCmd = New System.Windows.Forms.Button
+        Me.CloseCmd = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'InfoLbl
+        '
+        Me.InfoLbl.Location = New System.Drawing.Point(12, 12)
+        Me.InfoLbl.Name = "InfoLbl"
+        Me.InfoLbl.Size = New System.Drawing.Size(496, 32)
+        Me.InfoLbl.TabIndex = 0
+        Me.InfoLbl.Text = ""
+        '
+        'OrderLst
+        '
+        Me.OrderLst.Location = New System.Drawing.Point(12, 48)
+        Me.OrderLst.Name = "OrderLst"
+        Me.OrderLst.Size = New System.Drawing.Size(496, 150)
+        Me.OrderLst.TabIndex = 1
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(12, 206)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(496, 16)
+        Me.Label1.TabIndex = 2
+        Me.Label1.Text = "Results"
+        '
+        'StatusLst
+        '
+        Me.StatusLst.Location = New System.Drawing.Point(12, 226)
+        Me.StatusLst.Name = "StatusLst"
+        Me.StatusLst.Size = New System.Drawing.Size(496, 90)
+        Me.StatusLst.TabIndex = 3
+        '
+        'ReceiveChk
+        '
+        Me.ReceiveChk.Location = New System.Drawing.Point(12, 324)
+        Me.ReceiveChk.Name = "ReceiveChk"
+        Me.ReceiveChk.Size = New System.Drawing.Size(300, 21)
+        Me.ReceiveChk.TabIndex = 4
+        Me.ReceiveChk.Text = "Take Received Qty from Quick Books"
+        '
+        'CloseLinesChk
+        '
+        Me.CloseLinesChk.Location = New System.Drawing.Point(12, 348)
+        Me.CloseLinesChk.Name = "CloseLinesChk"
+        Me.CloseLinesChk.Size = New System.Drawing.Size(300, 21)
+        Me.CloseLinesChk.TabIndex = 5
+        Me.CloseLinesChk.Text = "Close Line Items"
+        '
+        'SynchronizeCmd
+        '
+        Me.SynchronizeCmd.Location = New System.Drawing.Point(298, 360)
+        Me.SynchronizeCmd.Name = "SynchronizeCmd"
+        Me.SynchronizeCmd.Size = New System.Drawing.Size(100, 30)
+        Me.SynchronizeCmd.TabIndex = 6
+        Me.SynchronizeCmd.Text = "Synchronize"
+        Me.SynchronizeCmd.UseVisualStyleBackColor = True
+        '
+        'CloseCmd
+        '
+        Me.CloseCmd.Location = New System.Drawing.Point(408, 360)
+        Me.CloseCmd.Name = "CloseCmd"
+        Me.CloseCmd.Size = New System.Drawing.Size(100, 30)
+        Me.CloseCmd.TabIndex = 7
+        Me.CloseCmd.Text = "Close"
+        Me.CloseCmd.UseVisualStyleBackColor = True
+        '
+        'QuickBooksSynchronizeVICPOFrm
+        '
+        Me.CancelButton = Me.CloseCmd
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(520, 400)
+        Me.Controls.Add(Me.CloseCmd)
+        Me.Controls.Add(Me.SynchronizeCmd)
+        Me.Controls.Add(Me.CloseLinesChk)
+        Me.Controls.Add(Me.ReceiveChk)
+        Me.Controls.Add(Me.StatusLst)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.OrderLst)
+        Me.Controls.Add(Me.InfoLbl)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "QuickBooksSynchronizeVICPOFrm"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Synchronize P.O. to Quick Books P.O."
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents InfoLbl As System.Windows.Forms.Label
+    Friend WithEvents OrderLst As System.Windows.Forms.ListBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents StatusLst As System.Windows.Forms.ListBox
+    Friend WithEvents ReceiveChk As System.Windows.Forms.CheckBox
+    Friend WithEvents CloseLinesChk As System.Windows.Forms.CheckBox
+    Friend WithEvents SynchronizeCmd As System.Windows.Forms.Button
+    Friend WithEvents CloseCmd As System.Windows.Forms.Button
+End Class
