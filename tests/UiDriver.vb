@@ -4,6 +4,8 @@
 ''' </summary>
 Public Class UiDriver
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>The button each message box is answered with, from its text.</summary>
+    Public Reply As Func(Of String, DialogResult) = Function(text) DialogResult.OK
     Private ReadOnly busy As New HashSet(Of Form)
 
     ''' <summary>Text of a message box form, else Nothing.</summary>
@@ -35,7 +37,7 @@ Public Class UiDriver
                     If text IsNot Nothing Then
                         Messages.Add(text)
                         busy.Add(f)
-                        f.DialogResult = DialogResult.OK
+                        f.DialogResult = Reply(text)
                         f.Close()
                     ElseIf answer IsNot Nothing Then
                         busy.Add(f)

@@ -787,7 +787,7 @@ Friend Class AddToStockroomOrdersFrm
         If GlobalS.NeedToClearFlag = True Then ClearForm()
         NameLbl.Visible = False
         ' Leaves before any row is indexed when the result is empty or nothing is selected.
-        If SearchDs.Tables("Inventory").Rows.Count = 0 Then Exit Sub
+        If SearchDs.Tables(0).Rows.Count = 0 Then Exit Sub
         If SearchLst.SelectedIndex = -1 Then Exit Sub
 
         If ManfNumOpt.Checked = True Then

@@ -128,6 +128,7 @@ Partial Friend Class InvProposalOrderFrm
             DateTxt.Text = Format(VB.DateAndTime.Today, GlobalS.ComputerDateFormat)
             ' Line items of a new proposal are numbered from 1.
             GlobalS.SalesOrderLineItemCntr = 1
+            If GlobalS.SalesOrderAutoItemNum = 0 Then ItemNumTxt.Text = Format(GlobalS.SalesOrderLineItemCntr, "#######")
             SetupTextBoxColors()
 
             CustomerNameCmb.Focus()

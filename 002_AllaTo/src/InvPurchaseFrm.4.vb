@@ -459,8 +459,8 @@ On Error GoTo DateErrorHandler
         On Error GoTo 0
         ' This counts whole days from the purchase date to the ship date. A ship date one day
         ' before the purchase date gives -1 and is rejected. A same-day ship date gives 0 and
-        ' passes.
-        If DateDiff(DateInterval.Day, PoDateTxt.Value, CDate(DateShipTxt.Text)) < 0 Then
+        ' passes. An empty ship date has no date to compare.
+        If Len(Trim(DateShipTxt.Text)) <> 0 AndAlso DateDiff(DateInterval.Day, PoDateTxt.Value, SavedObjDateTxt) < 0 Then
             If LanguageFlag = 0 Then
                 Response1 = MsgBox("Can NOT Ship Before Purchase Date", MsgBoxStyle.Critical, "Ship Date Error")
             End If

@@ -340,8 +340,8 @@ Partial Friend Class ItemMasterFrm
     End Sub
 
     Public Sub DisplayInventoryInfo()
-        ' if user clicks on unpopulated data grid the just exit
-        If Me.DBGrid1.CurrentRowIndex() = -1 Then
+        ' if user clicks on unpopulated data grid the just exit (Mono's grid gives row 0 for an empty table)
+        If Me.DBGrid1.CurrentRowIndex() = -1 OrElse InventoryDs.Tables("Inventory").Rows.Count = 0 Then
             Exit Sub
         End If
 

@@ -516,6 +516,7 @@ Partial Friend Class ItemMasterFrm
         Me.DBGrid1.Size = New System.Drawing.Size(560, 200)
         Me.DBGrid1.TabIndex = 53
         Me.DBGrid1.DataMember = ""
+        Me.DBGrid1.AllowNavigation = False
         '
         'Label7
         '

@@ -253,6 +253,7 @@ Partial Class NewRMAFrm
         Me.DBGrid1.Size = New System.Drawing.Size(630, 170)
         Me.DBGrid1.Name = "DBGrid1"
         Me.DBGrid1.DataMember = ""
+        Me.DBGrid1.AllowNavigation = False ' Mono: NavigateTo on a missing relation otherwise leaves the grid without a current row
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.TabPage2.Controls.Add(Me.DBGrid1)
         Me.EnterTxt.Location = New System.Drawing.Point(8, 20)

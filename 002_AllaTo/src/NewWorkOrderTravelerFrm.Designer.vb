@@ -423,6 +423,7 @@ Partial Class NewWorkOrderTravelerFrm
         Me.DBGrid1.Location = New System.Drawing.Point(8, 20)
         Me.DBGrid1.Size = New System.Drawing.Size(610, 140)
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.GroupBox1.Controls.Add(Me.DBGrid1)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Text = "Traveler"

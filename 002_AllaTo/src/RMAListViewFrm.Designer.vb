@@ -25,6 +25,7 @@ Partial Class RMAListViewFrm
         Me.Label1 = New System.Windows.Forms.Label
         Me.DBGrid1 = New System.Windows.Forms.DataGrid
         Me.CloseCmd = New System.Windows.Forms.Button
+        Me.NewRMACmd = New System.Windows.Forms.Button
         CType(Me.DBGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -56,12 +57,22 @@ Partial Class RMAListViewFrm
         Me.CloseCmd.Text = "Close"
         Me.CloseCmd.UseVisualStyleBackColor = True
         '
+        'NewRMACmd
+        '
+        Me.NewRMACmd.Location = New System.Drawing.Point(538, 430)
+        Me.NewRMACmd.Name = "NewRMACmd"
+        Me.NewRMACmd.Size = New System.Drawing.Size(100, 30)
+        Me.NewRMACmd.TabIndex = 0
+        Me.NewRMACmd.Text = "New RMA"
+        Me.NewRMACmd.UseVisualStyleBackColor = True
+        '
         'RMAListViewFrm
         '
         Me.CancelButton = Me.CloseCmd
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(760, 470)
+        Me.Controls.Add(Me.NewRMACmd)
         Me.Controls.Add(Me.CloseCmd)
         Me.Controls.Add(Me.DBGrid1)
         Me.Controls.Add(Me.Label1)
@@ -77,4 +88,5 @@ Partial Class RMAListViewFrm
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents DBGrid1 As System.Windows.Forms.DataGrid
     Friend WithEvents CloseCmd As System.Windows.Forms.Button
+    Friend WithEvents NewRMACmd As System.Windows.Forms.Button
 End Class

@@ -12,6 +12,12 @@ Public Class RMAListViewFrm
         Me.Dispose()
     End Sub
 
+    Private Sub NewRMACmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewRMACmd.Click
+        Dim NewRMA As New NewRMAFrm
+        NewRMA.ShowDialog()
+        If CancelFlag = False Then DBGrid1.DataSource = New VIC.RMAInfo().GetAllRMAInfo.Tables(0)
+    End Sub
+
     Private Sub CloseCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseCmd.Click
         Me.Close()
     End Sub

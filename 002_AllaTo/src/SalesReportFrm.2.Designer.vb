@@ -534,6 +534,7 @@ Partial Friend Class SalesReportFrm
         Me.DBGrid1.AccessibleName = Nothing
         Me.DBGrid1.AllowSorting = False
         Me.DBGrid1.AlternatingBackColor = System.Drawing.Color.PowderBlue
+        Me.DBGrid1.AllowNavigation = False ' Mono: NavigateTo on a missing relation otherwise leaves the grid without a current row
         resources.ApplyResources(Me.DBGrid1, "DBGrid1")
         Me.DBGrid1.BackgroundImage = Nothing
         Me.DBGrid1.CaptionFont = Nothing
@@ -754,6 +755,7 @@ Partial Friend Class SalesReportFrm
         Me.DBGrid2.AccessibleName = Nothing
         Me.DBGrid2.AllowSorting = False
         Me.DBGrid2.AlternatingBackColor = System.Drawing.Color.PowderBlue
+        Me.DBGrid2.AllowNavigation = False ' Mono: NavigateTo on a missing relation otherwise leaves the grid without a current row
         resources.ApplyResources(Me.DBGrid2, "DBGrid2")
         Me.DBGrid2.BackgroundImage = Nothing
         Me.DBGrid2.CaptionFont = Nothing

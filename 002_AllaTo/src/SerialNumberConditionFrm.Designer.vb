@@ -52,6 +52,7 @@ Partial Class SerialNumberConditionFrm
         Me.DBGrid1.AllowSorting = False
         Me.DBGrid1.AlternatingBackColor = System.Drawing.Color.PowderBlue
         Me.DBGrid1.DataMember = ""
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid1.Location = New System.Drawing.Point(15, 25)
         Me.DBGrid1.Name = "DBGrid1"

@@ -438,6 +438,7 @@ Partial Friend Class UsageReportFrm
         Me.DBGrid1.Size = New System.Drawing.Size(560, 200)
         Me.DBGrid1.TabIndex = 41
         Me.DBGrid1.DataMember = ""
+        Me.DBGrid1.AllowNavigation = False
         '
         'EndDateTxt
         '

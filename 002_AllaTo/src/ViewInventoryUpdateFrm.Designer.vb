@@ -541,6 +541,7 @@
         Me.DBGrid1.AllowSorting = False
         Me.DBGrid1.AlternatingBackColor = System.Drawing.Color.PowderBlue
         Me.DBGrid1.DataMember = ""
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid1.Location = New System.Drawing.Point(5, 5)
         Me.DBGrid1.Name = "DBGrid1"

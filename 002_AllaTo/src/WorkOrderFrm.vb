@@ -577,14 +577,17 @@ Partial Class WorkOrderFrm
 
 	Private Sub CreateNewCmd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CreateNewCmd.Click
 		Dim WorkOrder As New WorkOrderInfo
+		Dim NewWorkOrderNum As String
 
 		CancelFlag = False
 		NewWorkOrderFrm.DefInstance.ShowDialog()
 		If CancelFlag = True Then Exit Sub
 
 		WorkOrder.CreateWorkOrder(GlobalWorkOrderNum, GlobalWorkOrderName, GlobalWorkOrderComments, GlobalWorkOrderWarehouse, GlobalWorkOrderCostCode, MMAAccountNum, GlobalBOStartDate)
+		NewWorkOrderNum = GlobalWorkOrderNum
+		' ClearScreen empties GlobalWorkOrderNum.
 		ClearScreen()
-		DisplayWorkOrder(GlobalWorkOrderNum)
+		DisplayWorkOrder(NewWorkOrderNum)
 		' A new work order goes straight into edit mode so its assemblies can be added.
 		EditCmd_Click(EditCmd, New System.EventArgs())
 	End Sub

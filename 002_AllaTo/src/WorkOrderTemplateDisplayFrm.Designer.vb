@@ -48,6 +48,7 @@ Partial Class WorkOrderTemplateDisplayFrm
         Me.CurrentTemplateDataGrid.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.CurrentTemplateDataGrid.Location = New System.Drawing.Point(15, 5)
         Me.CurrentTemplateDataGrid.Name = "CurrentTemplateDataGrid"
+        Me.CurrentTemplateDataGrid.AllowNavigation = False
         Me.CurrentTemplateDataGrid.Size = New System.Drawing.Size(765, 270)
         Me.CurrentTemplateDataGrid.TabIndex = 104
         Me.CurrentTemplateDataGrid.Visible = False

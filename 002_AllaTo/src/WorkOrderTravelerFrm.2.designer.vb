@@ -176,6 +176,7 @@ Partial Class WorkOrderTravelerFrm
 		Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
 		Me.DBGrid1.Location = New System.Drawing.Point(5, 15)
 		Me.DBGrid1.Name = "DBGrid1"
+		Me.DBGrid1.AllowNavigation = False
 		Me.DBGrid1.ReadOnly = True
 		Me.DBGrid1.Size = New System.Drawing.Size(650, 65)
 		Me.DBGrid1.TabIndex = 86
@@ -966,6 +967,7 @@ Partial Class WorkOrderTravelerFrm
 		Me.DBGrid3.HeaderForeColor = System.Drawing.SystemColors.ControlText
 		Me.DBGrid3.Location = New System.Drawing.Point(375, 20)
 		Me.DBGrid3.Name = "DBGrid3"
+		Me.DBGrid3.AllowNavigation = False
 		Me.DBGrid3.ReadOnly = True
 		Me.DBGrid3.Size = New System.Drawing.Size(420, 115)
 		Me.DBGrid3.TabIndex = 114
@@ -1025,6 +1027,7 @@ Partial Class WorkOrderTravelerFrm
 		Me.DBGrid2.HeaderForeColor = System.Drawing.SystemColors.ControlText
 		Me.DBGrid2.Location = New System.Drawing.Point(10, 20)
 		Me.DBGrid2.Name = "DBGrid2"
+		Me.DBGrid2.AllowNavigation = False
 		Me.DBGrid2.ReadOnly = True
 		Me.DBGrid2.Size = New System.Drawing.Size(290, 85)
 		Me.DBGrid2.TabIndex = 87
@@ -1051,6 +1054,7 @@ Partial Class WorkOrderTravelerFrm
 		Me.DBGrid5.HeaderForeColor = System.Drawing.SystemColors.ControlText
 		Me.DBGrid5.Location = New System.Drawing.Point(375, 20)
 		Me.DBGrid5.Name = "DBGrid5"
+		Me.DBGrid5.AllowNavigation = False
 		Me.DBGrid5.ReadOnly = True
 		Me.DBGrid5.Size = New System.Drawing.Size(420, 115)
 		Me.DBGrid5.TabIndex = 114
@@ -1111,6 +1115,7 @@ Partial Class WorkOrderTravelerFrm
 		Me.DBGrid4.HeaderForeColor = System.Drawing.SystemColors.ControlText
 		Me.DBGrid4.Location = New System.Drawing.Point(10, 20)
 		Me.DBGrid4.Name = "DBGrid4"
+		Me.DBGrid4.AllowNavigation = False
 		Me.DBGrid4.ReadOnly = True
 		Me.DBGrid4.Size = New System.Drawing.Size(290, 115)
 		Me.DBGrid4.TabIndex = 87

@@ -118,6 +118,7 @@ Partial Class WorkOrderTravelerListViewFrm
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid1.Location = New System.Drawing.Point(5, 5)
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.Size = New System.Drawing.Size(985, 335)
         Me.DBGrid1.TabIndex = 87
         '

@@ -35,7 +35,7 @@ Public Class AssemblyCostInfo
         ReDim AssyParentArray(1)
 
         'This load purchase cost and inventory issued dataset from sql to use encached data to improve performance
-        'Note if the purchase cost or inventory issued information is changed it will update from sql server so this in memory data will be OK
+        'Note the purchase cost data is loaded again after each level's costs are stored, so the levels above price it at its new cost
         PurchaseInfo.GetALLPurchaseCostInfo()
         PurchaseInfo.GetAllInventoryNumIssuedInfo()
 
@@ -49,6 +49,7 @@ Public Class AssemblyCostInfo
         ' parts cost without labour. For example, with parts 120.00, 3.5 hours and a rate of 40,
         ' the stored value is 120 + 3.5 * 40 = 260.
         Call BurdeningCost.UpdateAssyPOBurden(AssyNum, AssyCostNum + (LaborHrs * BurdenCostNum), AssyCostNum)
+        PurchaseInfo.GetALLPurchaseCostInfo()
 
         'below to find all items that have used this cost.  First find what assembies purchased part is used in
         'then what assemblies these assys are used in and change cost in all assys.
@@ -82,6 +83,7 @@ Public Class AssemblyCostInfo
                     ' above.
                     Call BurdeningCost.UpdateAssyPOBurden(AssyArray(N), RunningCost + AssyLaborHrs * BurdenCostNum, RunningCost)
                 Next N
+                PurchaseInfo.GetALLPurchaseCostInfo()
                 If WhereUsedCount > 0 Then
                     ' ReDim without Preserve discards the previous level's parents; index 0 stays
                     ' unused.

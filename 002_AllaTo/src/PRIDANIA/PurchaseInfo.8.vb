@@ -340,17 +340,17 @@ Partial Public Class PurchaseInfo
                 objDataSet.Tables("Purchase").Rows(0).Item("QtyRecv1") = Val(QtyToRecv)
                 objDataSet.Tables("Purchase").Rows(0).Item("DateRecv1") = DateReceived
                 QtyRecv1 = Val(QtyToRecv)
-                DateRecv1 = Format(DateReceived, GlobalS.ComputerDateFormat)
+                DateRecv1 = Format(CDate(DateReceived), GlobalS.ComputerDateFormat)
             Case 2
                 objDataSet.Tables("Purchase").Rows(0).Item("QtyRecv2") = Val(QtyToRecv)
                 objDataSet.Tables("Purchase").Rows(0).Item("DateRecv2") = DateReceived
                 QtyRecv2 = Val(QtyToRecv)
-                DateRecv2 = Format(DateReceived, GlobalS.ComputerDateFormat)
+                DateRecv2 = Format(CDate(DateReceived), GlobalS.ComputerDateFormat)
             Case 3
                 objDataSet.Tables("Purchase").Rows(0).Item("QtyRecv3") = Val(QtyToRecv)
                 objDataSet.Tables("Purchase").Rows(0).Item("DateRecv3") = DateReceived
                 QtyRecv3 = Val(QtyToRecv)
-                DateRecv3 = Format(DateReceived, GlobalS.ComputerDateFormat)
+                DateRecv3 = Format(CDate(DateReceived), GlobalS.ComputerDateFormat)
             ' Slots 1 and 2 are merged into slot 1, slot 3 moves to slot 2, and the new receipt
             ' goes into slot 3, so the total received is kept. Example: 5, 3, 2 plus a receipt of
             ' 4 becomes 8, 2, 4, a total of 14.
@@ -370,21 +370,21 @@ Partial Public Class PurchaseInfo
                 QtyRecv2 = QtyReceived3
                 ' DateRecv1 keeps its first receipt date, while the merged quantity in slot 1 now
                 ' also holds the second receipt.
-                DateRecv2 = Format(Date3, GlobalS.ComputerDateFormat)
+                DateRecv2 = Format(CDate(Date3), GlobalS.ComputerDateFormat)
 
                 objDataSet.Tables("Purchase").Rows(0).Item("QtyRecv3") = Val(QtyToRecv)
                 objDataSet.Tables("Purchase").Rows(0).Item("DateRecv3") = DateReceived
                 QtyRecv3 = Val(QtyToRecv)
-                DateRecv3 = Format(DateReceived, GlobalS.ComputerDateFormat)
+                DateRecv3 = Format(CDate(DateReceived), GlobalS.ComputerDateFormat)
         End Select
 
         'If user has not pretyped a qty received memo put qty received memo
         If Not (GlobalS.CheckNull(objDataSet.Tables("Purchase").Rows(0).Item("DateRecvMemo"))) Then
             ' Each receipt is appended after a carriage return, for example "1,234 Received "
             ' followed by the formatted date.
-            objDataSet.Tables("Purchase").Rows(0).Item("DateRecvMemo") = objDataSet.Tables("Purchase").Rows(0).Item("DateRecvMemo") + Chr(13) + Format(QtyToRecv, "###,###,###,##0") + " Received " + Format(DateReceived, GlobalS.ComputerDateFormat)
+            objDataSet.Tables("Purchase").Rows(0).Item("DateRecvMemo") = objDataSet.Tables("Purchase").Rows(0).Item("DateRecvMemo") + Chr(13) + Format(QtyToRecv, "###,###,###,##0") + " Received " + Format(CDate(DateReceived), GlobalS.ComputerDateFormat)
         Else
-            objDataSet.Tables("Purchase").Rows(0).Item("DateRecvMemo") = Format(QtyToRecv, "###,###,###,##0") + " Received " + Format(DateReceived, GlobalS.ComputerDateFormat)
+            objDataSet.Tables("Purchase").Rows(0).Item("DateRecvMemo") = Format(QtyToRecv, "###,###,###,##0") + " Received " + Format(CDate(DateReceived), GlobalS.ComputerDateFormat)
         End If
 
         ' OnTime and ReceivedComplete are written only when supplier tracking is on; otherwise
