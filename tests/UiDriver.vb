@@ -32,7 +32,7 @@ Public Class UiDriver
                     Return
                 End If
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If busy.Contains(f) OrElse Not f.Visible Then Continue For
+                    If busy.Contains(f) OrElse Not f.Visible OrElse Not f.IsHandleCreated Then Continue For
                     Dim text = MessageText(f)
                     If text IsNot Nothing Then
                         Messages.Add(text)
@@ -49,6 +49,10 @@ Public Class UiDriver
         Application.Run(main)
         timer.Stop()
         timer.Dispose()
+        ' A window left open by a failed step would stand in the way of the next run.
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Close()
+        Next
         Assert.True((DateTime.Now - started).TotalSeconds <= timeoutSeconds, "the form did not close in time")
     End Sub
 End Class

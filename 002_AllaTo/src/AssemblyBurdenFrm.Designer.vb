@@ -85,6 +85,7 @@ Partial Class AssemblyBurdenFrm
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         resources.ApplyResources(Me.DBGrid1, "DBGrid1")
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.ReadOnly = True
         '
         'ProgressBar1

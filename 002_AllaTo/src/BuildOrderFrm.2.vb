@@ -384,7 +384,10 @@ Partial Public Class BuildOrderFrm
             SearchBODS.Tables("BuildOrder").Rows(0).Item("POPreFix"), 0, "")
             DisplayPurchaseInfo()
         Else
-            PurchaseOrderFrame.Visible = False
+            ' No P.O.s yet: the frame stays shown, empty, for its prefix and Create button.
+            PurchaseDs = Nothing
+            DBGrid1.DataSource = Nothing
+            PurchaseOrderFrame.Visible = True
             PurchaseDetailsFrame.Visible = False
         End If
         ' Marks this order as opened, so the next selection in BOSearchLst1 hides its details.

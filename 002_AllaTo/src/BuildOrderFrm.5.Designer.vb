@@ -522,6 +522,7 @@ Partial Class BuildOrderFrm
         Me.BOItemDataGrid.Location = New System.Drawing.Point(8, 1096)
         Me.BOItemDataGrid.Size = New System.Drawing.Size(460, 150)
         Me.BOItemDataGrid.Name = "BOItemDataGrid"
+        Me.BOItemDataGrid.AllowNavigation = False
         Me.Controls.Add(Me.BOItemDataGrid)
         Me.WarehouseCmb.Location = New System.Drawing.Point(474, 1096)
         Me.WarehouseCmb.Size = New System.Drawing.Size(150, 21)

@@ -81,7 +81,8 @@ Partial Public Class BuildOrderFrm
     Private Sub DisplayBOItemDataGrid()
         BOItemDataGrid.DataSource = Nothing
         If CurrentBuildOrderItemsDS.Tables("BuildOrderItems").Rows.Count = 0 Then
-            BOItemDataGrid.Visible = False
+            ' An open order without items still shows its (empty) grid: Delete and Print look for it.
+            BOItemDataGrid.Visible = True
             ItemModifyFrame.Visible = True
             Exit Sub
         End If

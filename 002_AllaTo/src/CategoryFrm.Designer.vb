@@ -107,6 +107,7 @@ Partial Class CategoryFrm
         Me.DBGrid1.AccessibleDescription = Nothing
         Me.DBGrid1.AccessibleName = Nothing
         Me.DBGrid1.AllowSorting = False
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.AlternatingBackColor = System.Drawing.Color.PowderBlue
         resources.ApplyResources(Me.DBGrid1, "DBGrid1")
         Me.DBGrid1.BackgroundImage = Nothing
@@ -122,6 +123,7 @@ Partial Class CategoryFrm
         Me.DBGrid2.AccessibleDescription = Nothing
         Me.DBGrid2.AccessibleName = Nothing
         Me.DBGrid2.AllowSorting = False
+        Me.DBGrid2.AllowNavigation = False
         Me.DBGrid2.AlternatingBackColor = System.Drawing.Color.PowderBlue
         resources.ApplyResources(Me.DBGrid2, "DBGrid2")
         Me.DBGrid2.BackgroundImage = Nothing

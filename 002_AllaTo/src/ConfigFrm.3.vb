@@ -55,8 +55,9 @@ Partial Friend Class ConfigFrm
         ' other value runs neither block, and the handler only hides ProgressBar1.
         If SystemDatabaseType = "Access" Then
 
-            ' Set before the first check, so it is already True while the checks run.
-            GetDatabaseSchema = True
+            ' Set before the first check: True lists the schema (Display Schema), False creates what is
+            ' missing (Check For Tables And Fields, which runs this same handler).
+            GetDatabaseSchema = (sender Is DisplaySchemaCmd)
 
             ProgressBar1.Visible = True
             ' Maximum must equal the number of checks, 86 here, because Value is set to each slot
@@ -337,7 +338,7 @@ Partial Friend Class ConfigFrm
         ' made in both branches.
         If SystemDatabaseType = "SQL" Then
 
-            GetDatabaseSchema = True
+            GetDatabaseSchema = (sender Is DisplaySchemaCmd)
 
             ProgressBar1.Visible = True
             ProgressBar1.Maximum = 86

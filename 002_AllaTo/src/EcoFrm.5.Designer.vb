@@ -378,6 +378,7 @@ Partial Class EcoFrm
         Me.DBGrid1.Location = New System.Drawing.Point(8, 74)
         Me.DBGrid1.Size = New System.Drawing.Size(460, 150)
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.EcoItemsFrame.Controls.Add(Me.DBGrid1)
         Me.EcoItemsFrame.Location = New System.Drawing.Point(498, 1053)
         Me.EcoItemsFrame.Size = New System.Drawing.Size(482, 232)

@@ -193,6 +193,7 @@ Partial Class EmployeeFrm
         Me.DBGrid1.AccessibleDescription = Nothing
         Me.DBGrid1.AccessibleName = Nothing
         Me.DBGrid1.AllowSorting = False
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.AlternatingBackColor = System.Drawing.Color.PowderBlue
         resources.ApplyResources(Me.DBGrid1, "DBGrid1")
         Me.DBGrid1.BackgroundImage = Nothing

@@ -19,21 +19,21 @@ Public Class GrossProfitFrm
         Me.Dispose()
     End Sub
 
-    ' 0 for all dates, 3 for the From - To range (the date codes of the report queries).
-    Private Function DateRangeOpt() As Integer
-        If WithInDateRangeOpt.Checked Then Return 3
-        Return 0
-    End Function
-
     Private Sub SearchCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchCmd.Click
         Dim Sales As New VIC.SalesInfo
         Dim SalesDs As DataSet
         Dim TotalSales, TotalProfit As Single
+        ' Every sales order line, of all dates or of the From - To days.
+        Dim FromDate As Date = #1/1/1900#
+        Dim ToDate As Date = Today.AddYears(100)
+        If WithInDateRangeOpt.Checked Then
+            FromDate = StartDateTxt.Value.Date
+            ToDate = EndDateTxt.Value.Date.AddDays(1).AddSeconds(-1)
+        End If
         Me.Cursor = Cursors.WaitCursor
-        ' Option 3 is every sales order line.
-        SalesDs = Sales.GetSalesReportInfo(3, DateRangeOpt, StartDateTxt.Value.Date, EndDateTxt.Value.Date, "", "", "", "", 0, CurrentUserWarehouse)
+        SalesDs = Sales.GetSalesDateRangeInfo("", "DateRange", CStr(FromDate), CStr(ToDate))
         For Each Row As DataRow In SalesDs.Tables(0).Rows
-            If Not CheckNull(Row("SalesPrice")) Then TotalSales += Row("SalesPrice")
+            If Not CheckNull(Row("TotalPrice")) Then TotalSales += Row("TotalPrice")
             If Not CheckNull(Row("GrossItemProfit")) Then TotalProfit += Row("GrossItemProfit")
         Next
         DBGrid1.DataSource = SalesDs.Tables(0)

@@ -193,7 +193,9 @@ Partial Friend Class InvQuotationFrm
             PoAry(12) = Row("UnitCost") & ""
             PoAry(13) = Row("ShippingCost") & ""
             PoAry(14) = Row("Comment") & ""
-            PoAry(15) = Row("TotalCost") & ""
+            ' The quote keeps no total (its box is hidden), so the line total is worked out as the purchase
+            ' screen works it out: quantity times unit cost.
+            PoAry(15) = Format(Val(Row("Qty") & "") * Val(Row("UnitCost") & ""), "##########0.00")
             PoAry(16) = Row("VendorInternalPartNum") & ""
             If Row("Taxable") = True Then PoAry(17) = "1" Else PoAry(17) = "0"
             If Row("SingleLotBid") = True Then PoAry(18) = "1" Else PoAry(18) = "0"

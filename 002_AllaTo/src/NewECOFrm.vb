@@ -269,8 +269,8 @@ Friend Class NewECOFrm
 	                GlobalS.GlobalLaborHrs = Format(SearchAssyDS.Tables("AssemblyName").Rows(0).Item("LaborHrs"), "############0.000")
 	                GlobalS.GlobalOffsetDays = SearchAssyDS.Tables("AssemblyName").Rows(0).Item("OffsetDays")
 	                GlobalS.GlobalDropShip = SearchAssyDS.Tables("AssemblyName").Rows(0).Item("DropShip")
-	                If CheckNull(SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("AssemblyType")) = False Then
-	                    GlobalS.GlobalAssyType = SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("AssemblyType")
+	                If CheckNull(SearchAssyDS.Tables("AssemblyName").Rows(0).Item("AssemblyType")) = False Then
+	                    GlobalS.GlobalAssyType = SearchAssyDS.Tables("AssemblyName").Rows(0).Item("AssemblyType")
 	                End If
 
 	            End If
@@ -282,8 +282,8 @@ Friend Class NewECOFrm
 	                GlobalS.GlobalLaborHrs = Format(SearchAssyDS.Tables("AssemblyName").Rows(0).Item("LaborHrs"), "############0.000")
 	                GlobalS.GlobalOffsetDays = SearchAssyDS.Tables("AssemblyName").Rows(0).Item("OffsetDays")
 	                GlobalS.GlobalDropShip = SearchAssyDS.Tables("AssemblyName").Rows(0).Item("DropShip")
-	                If CheckNull(SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("AssemblyType")) = False Then
-	                    GlobalS.GlobalAssyType = SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("AssemblyType")
+	                If CheckNull(SearchAssyDS.Tables("AssemblyName").Rows(0).Item("AssemblyType")) = False Then
+	                    GlobalS.GlobalAssyType = SearchAssyDS.Tables("AssemblyName").Rows(0).Item("AssemblyType")
 	                End If
 
 	            End If

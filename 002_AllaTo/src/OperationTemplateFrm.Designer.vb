@@ -80,6 +80,7 @@ Partial Class OperationTemplateFrm
         Me.DBGrid1.ImeMode = CType(resources.GetObject("DBGrid1.ImeMode"), System.Windows.Forms.ImeMode)
         Me.DBGrid1.Location = CType(resources.GetObject("DBGrid1.Location"), System.Drawing.Point)
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.RightToLeft = CType(resources.GetObject("DBGrid1.RightToLeft"), System.Windows.Forms.RightToLeft)
         Me.DBGrid1.Size = CType(resources.GetObject("DBGrid1.Size"), System.Drawing.Size)
         Me.DBGrid1.TabIndex = CType(resources.GetObject("DBGrid1.TabIndex"), Integer)
@@ -104,6 +105,7 @@ Partial Class OperationTemplateFrm
         Me.CurrentTemplateDataGrid.ImeMode = CType(resources.GetObject("CurrentTemplateDataGrid.ImeMode"), System.Windows.Forms.ImeMode)
         Me.CurrentTemplateDataGrid.Location = CType(resources.GetObject("CurrentTemplateDataGrid.Location"), System.Drawing.Point)
         Me.CurrentTemplateDataGrid.Name = "CurrentTemplateDataGrid"
+        Me.CurrentTemplateDataGrid.AllowNavigation = False
         Me.CurrentTemplateDataGrid.RightToLeft = CType(resources.GetObject("CurrentTemplateDataGrid.RightToLeft"), System.Windows.Forms.RightToLeft)
         Me.CurrentTemplateDataGrid.Size = CType(resources.GetObject("CurrentTemplateDataGrid.Size"), System.Drawing.Size)
         Me.CurrentTemplateDataGrid.TabIndex = CType(resources.GetObject("CurrentTemplateDataGrid.TabIndex"), Integer)

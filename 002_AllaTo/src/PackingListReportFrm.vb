@@ -21,7 +21,7 @@ Public Class PackingListReportFrm
     Private Sub SearchCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchCmd.Click
         Dim PackingList As New VIC.PackingListInfo
         Dim Opt As Integer = 3
-        If NumOpt.Checked Then Opt = 1
+        If NumOpt.Checked Then Opt = 4
         If CustomerOpt.Checked Then Opt = 2
         Me.Cursor = Cursors.WaitCursor
         DBGrid1.DataSource = PackingList.GetPackingListReportInfo(Opt, DateRangeOpt, StartDateTxt.Value.Date, EndDateTxt.Value.Date, "", _

@@ -320,6 +320,7 @@ exit_addpartcmd:
             AssyTree.Visible = False
             PartsOptFrame.Visible = True
             PLEditFrame.Visible = True
+            RenumberAllCmd.Visible = True
             SearchLst.Visible = True
             EnterTxt.Visible = True
             PrintMultiLvlCmd.Enabled = False
@@ -381,6 +382,7 @@ exit_addpartcmd:
             AssyTree.Visible = True
             PartsOptFrame.Visible = False
             PLEditFrame.Visible = False
+            RenumberAllCmd.Visible = False
             SearchLst.Visible = False
             SearchLst1.Visible = False
             RefineCmd.Visible = False

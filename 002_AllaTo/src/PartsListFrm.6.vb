@@ -25,6 +25,8 @@ Partial Friend Class PartsListFrm
 	End Sub
 
 	Private Sub PartsListFrm_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
+		' A closed form is no longer the default instance (as PlanningFrm does), so the next one starts clean.
+		If m_vb6FormDefInstance Is Me Then m_vb6FormDefInstance = Nothing
 		Dispose()
 	End Sub
 
@@ -125,7 +127,6 @@ Partial Friend Class PartsListFrm
 		End With
 		AssyKeySearch = GlobalS.GlobalAssemblyStockNum
 		Me.Text = "Assembly # " & GlobalS.GlobalAssemblyStockNum & " : " & GlobalS.GlobalAssemblyName
-		SearchAsyLst.Visible = False
 		DispPartsList(GlobalS.GlobalAssemblyStockNum)
 		FillAssemblyTree(GlobalS.GlobalAssemblyStockNum)
 	End Sub

@@ -349,6 +349,7 @@ Partial Friend Class PartsListFrm
 			AssyTree.Visible = False
 			PartsOptFrame.Visible = True
 			PLEditFrame.Visible = True
+			RenumberAllCmd.Visible = True
 			EnterTxt.Visible = True
 			AssyRevLevelTxt.ReadOnly = False
 			AssyHrsTxt.ReadOnly = False
@@ -415,6 +416,7 @@ Partial Friend Class PartsListFrm
 		AssyTree.Visible = True
 		PartsOptFrame.Visible = False
 		PLEditFrame.Visible = False
+		RenumberAllCmd.Visible = False
 		SearchLst.Visible = False
 		SearchLst1.Visible = False
 		RefineCmd.Visible = False

@@ -1049,6 +1049,7 @@ Partial Friend Class PlanningFrm
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid1.Location = New System.Drawing.Point(5, 320)
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.ReadOnly = True
         Me.DBGrid1.Size = New System.Drawing.Size(755, 89)
         Me.DBGrid1.TabIndex = 71

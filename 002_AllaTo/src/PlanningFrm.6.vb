@@ -20,8 +20,8 @@ Partial Friend Class PlanningFrm
 		WipFrame.Visible = False
 		LeadTimeTxt.Visible = LeadTimeOpt.Checked
 		ProgressBar1.Visible = False
-		SetupGrid()
 		PlanDs = Plan.GetAllPlanInfo
+		SetupGrid()
 		DisplayGrid()
 		If PlanDs.Tables("Plan").Rows.Count > 0 Then
 			DBGrid1_CurrentCellChanged(DBGrid1, New System.EventArgs())

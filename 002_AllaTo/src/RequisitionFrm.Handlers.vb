@@ -171,6 +171,11 @@ Partial Friend Class RequisitionFrm
         SerialNumberLst.Items.Clear()
         StartSerialNumberCmb.Items.Clear()
         EndSerialNumberCmb.Items.Clear()
+        ' Shown again below only for a serialized part.
+        SerialNumberLst.Visible = False
+        SerialNumberLbl.Visible = False
+        SerialNumberInfoLbl.Visible = False
+        MultiSelectFrame.Visible = False
         If GlobalS.SerializedInvFlag <> 1 Then Exit Sub
         Ds = InvObj.GetStockNumInfo(StockNum)
         If Ds.Tables("Inventory").Rows.Count = 0 Then Exit Sub

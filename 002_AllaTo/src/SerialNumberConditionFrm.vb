@@ -59,11 +59,11 @@ Public Class SerialNumberConditionFrm
             .Add(AutoNum1TextColumn)
         End With
         DBGrid1.TableStyles.Add(ts)
-        ' The grid is bound only when rows exist. An empty list stays unbound until DisplayGrid
-        ' runs after an add.
+        ' The grid is bound even to an empty list, as DisplayGrid binds it (under Mono an unbound
+        ' grid throws when the focus leaves it).
+        DBGrid1.DataSource = SerialNumberConditionDs.Tables("SerialNumberCondition")
         If SerialNumberConditionDs.Tables("SerialNumberCondition").Rows.Count > 0 Then
             With DBGrid1
-                .DataSource = SerialNumberConditionDs.Tables("SerialNumberCondition")
                 ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "SerialNumberCondition")
             End With

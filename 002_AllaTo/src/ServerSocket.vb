@@ -39,7 +39,9 @@ Public Class ServerSocket
     Private Sub Listen(ByVal state As Object)
         Dim he As IPHostEntry = Dns.GetHostEntry(Dns.GetHostName)
         Dim hostAddress As IPAddress = he.AddressList(0)
-        Dim endPoint As New IPEndPoint(hostAddress, _port)
+        ' The scanner reaches this machine at any of its IPv4 addresses (the first one of the host
+        ' name may be IPv6, which this IPv4 socket can't bind); the status shows the host's address.
+        Dim endPoint As New IPEndPoint(IPAddress.Any, _port)
         Try
             _listen = New Socket(AddressFamily.InterNetwork, _
                 SocketType.Stream, ProtocolType.Tcp)
@@ -47,7 +49,7 @@ Public Class ServerSocket
             _listen.Bind(endPoint)
             _listen.Listen(0)
 
-            RaiseNotifyEvent(NotifyCommand.Listen, endPoint.Address.ToString)
+            RaiseNotifyEvent(NotifyCommand.Listen, hostAddress.ToString)
 
             _socket = _listen.Accept
             _listen.Close()

@@ -1066,6 +1066,7 @@ Partial Class SignOffEcoFrm
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid1.Location = New System.Drawing.Point(10, 190)
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.ReadOnly = True
         Me.DBGrid1.Size = New System.Drawing.Size(655, 410)
         Me.DBGrid1.TabIndex = 75

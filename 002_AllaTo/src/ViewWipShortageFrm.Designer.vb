@@ -46,6 +46,7 @@ Partial Class ViewWipShortageFrm
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid1.Location = New System.Drawing.Point(5, 15)
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.ReadOnly = True
         Me.DBGrid1.Size = New System.Drawing.Size(890, 375)
         Me.DBGrid1.TabIndex = 43

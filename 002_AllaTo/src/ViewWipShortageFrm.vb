@@ -323,6 +323,7 @@ Public Class ViewWipShortageFrm
 
         With DBGrid1
             .DataSource = WorkOrderShortPartsDs.Tables("WorkOrderShortParts")
+            .Visible = True
             ' Expand(-1) expands every row. NavigateTo and CurrentRowIndex are only safe when at
             ' least one row exists.
             ExpandAllRows(DBGrid1)
@@ -330,7 +331,6 @@ Public Class ViewWipShortageFrm
                 .NavigateTo(0, "WorkOrderShortParts")
                 DBGrid1.CurrentRowIndex = 0
             End If
-            .Visible = True
         End With
 
     End Sub
@@ -356,12 +356,12 @@ Public Class ViewWipShortageFrm
 
         With DBGrid1
             .DataSource = WorkOrderShortPartsDs.Tables("WorkOrderShortParts")
+            .Visible = True
             ExpandAllRows(DBGrid1)
             If WorkOrderShortPartsDs.Tables("WorkOrderShortParts").Rows.Count > 0 Then
                 .NavigateTo(0, "WorkOrderShortParts")
                 DBGrid1.CurrentRowIndex = 0
             End If
-            .Visible = True
         End With
 
     End Sub

@@ -702,7 +702,7 @@ Namespace PRIDANIA
             FoundFile = System.IO.File.Exists(GlobalS.SystemBaseDir & "Server_AllaTo.Config")
             If Not FoundFile Then
                 'look to see if the old wholesale.ini exists
-                GetOldIniInformationAndSaveToConfigFile()
+                If System.IO.File.Exists(GlobalS.WindowsSystemDir & "WholeSale.ini") Then GetOldIniInformationAndSaveToConfigFile()
 
                 ' This is set after the migration, so field checks run on the first start that
                 ' creates the server file.

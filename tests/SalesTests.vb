@@ -1,0 +1,424 @@
+Imports AllaTo
+Imports AllaTo.PRIDANIA
+
+''' <summary>Sales jobs (orders, proposals, reports, packing lists, RMAs), each through the program's own screens.</summary>
+<Collection("ui")>
+Public Class SalesTests
+    Implements IClassFixture(Of AllaToDb)
+
+    Private ReadOnly db As AllaToDb
+    Private ReadOnly Msgs As New List(Of String)
+    Private ReadOnly Opened As New List(Of String)
+    ''' <summary>Message box texts (prefix) to answer No; others get Yes or OK.</summary>
+    Private ReadOnly SayNo As New List(Of String)
+
+    Public Sub New(ByVal db As AllaToDb)
+        Me.db = db
+        db.Use()
+        GlobalS.SystemReportDir = ReportDir()
+        ' Each test starts from empty sales tables (the database is shared by the class).
+        Exec("DELETE FROM Sales", "DELETE FROM SalesLastItemNum", "DELETE FROM Proposal", "DELETE FROM ProposalLastItemNum", "DELETE FROM Purchase",
+             "DELETE FROM Inventory", "DELETE FROM Customer", "DELETE FROM Employee", "DELETE FROM SerialNumbers", "DELETE FROM LastSales", "DELETE FROM LastPo")
+        For Each t In {"WorkOrder", "WorkOrderItems", "RMA", "AssemblyName", "AssemblyMaster"}
+            ExecAsm("DELETE FROM " & t)
+        Next
+    End Sub
+
+    ''' <summary>002_AllaTo/Reports/ beside this file's tests folder.</summary>
+    Private Shared Function ReportDir(<Runtime.CompilerServices.CallerFilePath> Optional ByVal here As String = "") As String
+        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
+    End Function
+
+    ''' <summary>Runs SQL on Wholesale.mdb.</summary>
+    Private Sub Exec(ByVal ParamArray sql As String())
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Wholesale.mdb")
+            c.Open()
+            For Each s In sql
+                Using cmd = c.CreateCommand()
+                    cmd.CommandText = s
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    Private Function Query(ByVal sql As String) As DataTable
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Wholesale.mdb")
+            c.Open()
+            Dim t As New DataTable
+            Using a As New Mono.Data.Sqlite.SqliteDataAdapter(sql, c)
+                a.Fill(t)
+            End Using
+            Return t
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Shows form as the menu does and plays steps once it is up. Message boxes are answered Yes (or OK, or No
+    ''' for texts in SayNo); other windows go to dialog, which plays them (or they are noted and closed).
+    ''' </summary>
+    Private Sub Play(ByVal form As Form, ByVal steps As Action, Optional ByVal dialog As Func(Of Form, Boolean) = Nothing)
+        Dim err As Exception = Nothing
+        Dim seen As New HashSet(Of Form)
+        Dim started = DateTime.Now
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                If (DateTime.Now - started).TotalSeconds > 90 Then
+                    timer.Stop()
+                    If err Is Nothing Then err = New TimeoutException("the screen did not close in time")
+                    For Each x As Form In Application.OpenForms.Cast(Of Form).ToList() : x.Close() : Next
+                    Return
+                End If
+                For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If Not x.Visible OrElse seen.Contains(x) Then Continue For
+                    seen.Add(x)
+                    Dim d = x
+                    If x Is form Then
+                        AllaToDb.Later(x, Sub()
+                                              Try
+                                                  steps()
+                                              Catch ex As Exception
+                                                  If err Is Nothing Then err = ex
+                                              End Try
+                                              If Not form.IsDisposed Then form.Close()
+                                          End Sub)
+                        Continue For
+                    End If
+                    Dim t = UiDriver.MessageText(x)
+                    If t IsNot Nothing Then
+                        Msgs.Add(t)
+                        Dim want = If(SayNo.Any(Function(s) t.StartsWith(s)), "No", "Yes")
+                        Dim b = x.Controls.OfType(Of Button).FirstOrDefault(Function(c) c.Text.Replace("&", "") = want)
+                        If b IsNot Nothing Then b.PerformClick() Else x.Close()
+                    Else
+                        Opened.Add(x.GetType().Name)
+                        AllaToDb.Later(x, Sub()
+                                              Try
+                                                  If dialog Is Nothing OrElse Not dialog(d) Then d.Close()
+                                              Catch ex As Exception
+                                                  If err Is Nothing Then err = ex
+                                                  d.Close()
+                                              End Try
+                                          End Sub)
+                    End If
+                Next
+            End Sub
+        Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) If err Is Nothing Then err = e.Exception
+        AddHandler Application.ThreadException, h
+        timer.Start()
+        Application.Run(form)
+        timer.Dispose()
+        RemoveHandler Application.ThreadException, h
+        If err IsNot Nothing Then Throw New Exception(form.GetType().Name & ": " & err.Message, err)
+    End Sub
+
+    ''' <summary>Moves the focus into c and out again, so its Leave handler runs as when the user tabs on.</summary>
+    Private Shared Sub Leave(ByVal c As Control)
+        c.Focus()
+        c.FindForm().SelectNextControl(c, True, True, True, True)
+    End Sub
+
+    ''' <summary>Answers the part search (GetNewStockNumFrm) with a stock number, as typed by the user.</summary>
+    Private Shared Function PickPart(ByVal f As Form, ByVal stock As String, ByVal manf As String, ByVal desc As String) As Boolean
+        Dim g = TryCast(f, GetNewStockNumFrm)
+        If g Is Nothing Then Return False
+        g.StockNumTxt.Text = stock
+        g.ManfPartNumTxt.Text = manf
+        g.PartDescriptionLbl.Text = desc
+        g.SubmitAndCloseCmd.PerformClick()
+        Return True
+    End Function
+
+    Private Sub AddPart(ByVal stock As String, ByVal manf As String, ByVal desc As String, ByVal qty As Integer, ByVal cost As Double)
+        Exec(String.Format("INSERT INTO Inventory (StockNum, ManfName, PartDescription, ManfPartNum, QtyInStock, BinLocation, NeedToReorder, Serialized, NonInventory) VALUES ('{0}', 'Acme', '{2}', '{1}', {3}, 'A1', 0, 0, 0)", stock, manf, desc, qty))
+        Exec(String.Format("INSERT INTO Purchase (PONum, SupplierName, PoDate, SingleLotBid, StockNum, ManfName, PartDescription, ManfPartNum, Buyer, Qty, UnitCost, TotalCost, DateShip, ShippingCost, LineItemClosed, POCanceled, DropShipItem, ShipOnOurAccount, WePayShipping, GPShippingPaid, OnTime, ReceivedComplete, Taxable) " &
+             "VALUES ('P-{0}', 'Widget Co', '2024-03-04 00:00:00', 0, '{0}', 'Acme', '{2}', '{1}', 'Ann', 40, {3}, {4}, '2024-03-11 00:00:00', 0, 1, 0, 0, 0, 0, 0, 0, 1, 0)", stock, manf, desc, cost, cost * 40))
+    End Sub
+
+    Private Sub AddCustomer(ByVal name As String)
+        Exec("INSERT INTO Customer (CustomerName, ShippingAddressMemo, BillingAddressMemo, SalesTaxPercent, WebGenerated) VALUES ('" & name & "', '1 Main St', '1 Main St', 8, 0)")
+    End Sub
+
+    Private Function Qty(ByVal stock As String) As Integer
+        Return CInt(Query("SELECT QtyInStock FROM Inventory WHERE StockNum = '" & stock & "'").Rows(0)(0))
+    End Function
+
+    ''' <summary>Types a new order with the given lines on f (S-... stock numbers picked in the part search).</summary>
+    Private Sub NewOrder(ByVal f As InvSalesOrderFrm, ByVal so As String, ByVal lines As (Stock As String, Qty As String, Price As String)())
+        f.NewCmd.PerformClick()
+        If f.SalesOrderTxt.Text = "" Then f.SalesOrderTxt.Text = so
+        f.CustomerNameCmb.SelectedItem = "Bolt Corp"
+        f.CustomerOrderTxt.Text = "C-" & so
+        f.SalesPersonCmb.SelectedItem = "Ann"
+        f.DateDueTxt.Text = Format(Today.AddDays(7), GlobalS.ComputerDateFormat)
+        f.TermsCmb.Text = "Net 30"
+        f.ShipViaCmb.Text = "UPS"
+        f.FobPointCmb.Text = "Origin"
+        f.ShippingCostTxt.Text = "5.00"
+        For i = 0 To lines.Length - 1
+            If i > 0 Then f.AddCmd.PerformClick()
+            pick = lines(i).Stock
+            f.SearchAndSelectPartNumsCmd.PerformClick()
+            f.QtyTxt.Text = lines(i).Qty
+            f.UnitPriceTxt.Text = lines(i).Price
+            Leave(f.UnitPriceTxt)
+            If i = 0 Then f.NewCmd.PerformClick() Else f.AddCmd.PerformClick()
+        Next
+    End Sub
+
+    Private pick As String
+
+    ''' <summary>Plays the dialogs the sales screens open: part search, password, serial numbers, viewers.</summary>
+    Private Function Dialogs(ByVal d As Form) As Boolean
+        If PickPart(d, pick, "M" & pick, "Part " & pick) Then Return True
+        If TypeOf d Is SystemPasswordFrm Then Return AllaToDb.Answer(d, False)
+        Dim sn = TryCast(d, SerialNumberSalesFrm)
+        If sn IsNot Nothing Then
+            For i = 0 To GlobalS.GlobalTotalQtyToRecieve - 1 : sn.SerialNumberLst.SetSelected(i, True) : Next
+            sn.CloseCmd.PerformClick()
+            Return True
+        End If
+        If TypeOf d Is PrintPortrait OrElse TypeOf d Is PrintLandscape OrElse TypeOf d Is PrintPortrait1 Then
+            Printed.Add(GlobalS.PrintReportName)
+            For Each g In Grids(d)
+                For Each r As DataGridViewRow In g.Rows
+                    Printed.Add(String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value))))
+                Next
+            Next
+        End If
+        Return False
+    End Function
+
+    Private ReadOnly Printed As New List(Of String)
+
+    Private Shared Function Grids(ByVal c As Control) As List(Of DataGridView)
+        Dim all As New List(Of DataGridView)
+        For Each child As Control In c.Controls
+            If TypeOf child Is DataGridView Then all.Add(CType(child, DataGridView)) Else all.AddRange(Grids(child))
+        Next
+        Return all
+    End Function
+
+    Private Sub ExecAsm(ByVal sql As String)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Assembly.mdb")
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = sql
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Raises a control's protected On... event method, as the user's key or mouse does.</summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Cells of the rows that PRIDANIA's table holds, joined by "|".</summary>
+    Private Function Rows(ByVal sql As String) As List(Of String)
+        Return Query(sql).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToList()
+    End Function
+
+    Private Sub Setup()
+        AddCustomer("Bolt Corp")
+        Call New EmployeeInfo().AddEmployee("Ann", "ANN", "")
+        SayNo.Add("Enter Another Line Item")
+    End Sub
+
+    ''' <summary>A new order: lines from stock, a line edited and deleted; totals, profit and stock follow (stock taken by the order).</summary>
+    <Fact>
+    Public Sub SalesOrderLinesAddEditDeleteKeepTotalsAndStock()
+        Setup()
+        AddPart("S-100", "MS-100", "Part S-100", 20, 2.5)
+        AddPart("S-200", "MS-200", "Part S-200", 10, 4)
+        GlobalS.SalesOrderDecreaseInvQty = 1
+        Dim shown As New List(Of String)
+        Dim f As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = f
+        Play(f, Sub()
+                    NewOrder(f, "SO-1", {("S-100", "3", "10.00"), ("S-200", "2", "7.50")})
+                    shown.Add(f.StockNumLst.Items.Count & " " & f.TotalSalesCostLbl.Text & " " & f.TotalGrossProfitlbl.Text)
+                    f.StockNumLst.SelectedIndex = 1
+                    f.EditCmd.PerformClick()
+                    f.QtyTxt.Text = "4"
+                    Leave(f.QtyTxt)
+                    f.EditCmd.PerformClick()
+                    shown.Add(f.TotalSalesCostLbl.Text & " " & f.TotalGrossProfitlbl.Text & " " & Qty("S-200"))
+                    f.StockNumLst.SelectedIndex = 0
+                    f.DelCmd.PerformClick()
+                    shown.Add(f.StockNumLst.Items.Count & " " & f.TotalSalesCostLbl.Text)
+                End Sub, AddressOf Dialogs)
+        ' 3 x 10 + 2 x 7.50 + 5 shipping; profit 30 - 7.50 + 15 - 8.
+        Assert.Equal({"2 50.00 29.50", "65.00 36.50 6", "1 35.00"}, shown)
+        Assert.Equal(20, Qty("S-100"))
+        Assert.Equal({"SO-1|S-200|4|7.5|30"}, Rows("SELECT SalesOrderNum, StockNum, Qty, UnitPrice, TotalPrice FROM Sales"))
+    End Sub
+
+    ''' <summary>Stock left in place by the order: Process Shipment takes it and the serial numbers; invoice, print, delete.</summary>
+    <Fact>
+    Public Sub SalesOrderShipsWithSerialsInvoicesPrintsAndDeletes()
+        Setup()
+        AddPart("S-300", "MS-300", "Part S-300", 5, 3)
+        AddPart("S-400", "MS-400", "Part S-400", 8, 1)
+        Exec("UPDATE Inventory SET Serialized = 1 WHERE StockNum = 'S-300'")
+        For Each n In {"SN1", "SN2", "SN3"}
+            Exec("INSERT INTO SerialNumbers (StockNum, ManfPartNum, SerialNumber, LotNumber, PoNum, Issued) VALUES ('S-300', 'MS-300', '" & n & "', 'L1', 'P-S-300', 0)")
+        Next
+        GlobalS.SalesOrderDecreaseInvQty = 0
+        Dim shown As New List(Of String)
+        Dim f As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = f
+        Play(f, Sub()
+                    NewOrder(f, "SO-2", {("S-300", "2", "20.00"), ("S-400", "3", "4.00")})
+                    shown.Add(f.TotalSalesCostLbl.Text & " " & Qty("S-300") & " " & Qty("S-400"))
+                    f.ProcessShipmentCmd.PerformClick()
+                    shown.Add(Qty("S-300") & " " & Qty("S-400"))
+                    shown.AddRange(Rows("SELECT StockNum, QtyIssued, SerialNumber FROM Sales"))
+                    f.AddEditInvoiceNumCmd.PerformClick()
+                    f.InvoiceNumTxt.Text = "INV-9"
+                    f.AddEditInvoiceNumCmd.PerformClick()
+                    shown.AddRange(Rows("SELECT InvoiceNum FROM SalesLastItemNum"))
+                    f.PrintSOCmd.PerformClick()
+                    f.DeleteSalesOrderCmd.PerformClick()
+                End Sub, AddressOf Dialogs)
+        Assert.Equal({"57.00 5 8", "3 5", "S-300|2|SN1:SN2:", "S-400|3|", "INV-9"}, shown)
+        Assert.Equal("salesrptSalesTax.rpt", Printed(0))
+        Assert.Contains(Printed, Function(r) r.Contains("|S-300|Part S-300|MS-300|") AndAlso r.Contains("|2|20|40|5|57|"))
+        Assert.Empty(Rows("SELECT * FROM Sales"))
+        Assert.Equal({"SN1|False", "SN2|False", "SN3|False"}, Rows("SELECT SerialNumber, Issued FROM SerialNumbers"))
+    End Sub
+
+    ''' <summary>A proposal is entered, printed and turned into a sales order with the same lines; the order takes the stock.</summary>
+    <Fact>
+    Public Sub ProposalPrintsAndBecomesSalesOrder()
+        Setup()
+        AddPart("S-500", "MS-500", "Part S-500", 9, 2)
+        AddPart("S-600", "MS-600", "Part S-600", 4, 5)
+        GlobalS.SalesOrderDecreaseInvQty = 1
+        GlobalS.AutoSoNum = 1
+        Dim shown As New List(Of String)
+        Dim f As New InvProposalOrderFrm
+        GlobalS.InvProposalOrderForm = f
+        Play(f, Sub()
+                    f.NewCmd.PerformClick()
+                    f.SalesOrderTxt.Text = "PR-1"
+                    f.CustomerNameCmb.SelectedItem = "Bolt Corp"
+                    f.CustomerOrderTxt.Text = "C-PR"
+                    f.SalesPersonCmb.SelectedItem = "Ann"
+                    f.DateDueTxt.Text = Format(Today.AddDays(7), GlobalS.ComputerDateFormat)
+                    f.TermsCmb.Text = "Net 30"
+                    f.ShipViaCmb.Text = "UPS"
+                    f.FobPointCmb.Text = "Origin"
+                    f.ShippingCostTxt.Text = "6.00"
+                    For Each l In {("S-500", "4", "3.00"), ("S-600", "2", "9.00")}
+                        If l.Item1 = "S-600" Then f.AddCmd.PerformClick()
+                        pick = l.Item1
+                        f.SearchAndSelectPartNumsCmd.PerformClick()
+                        f.QtyTxt.Text = l.Item2
+                        f.UnitPriceTxt.Text = l.Item3
+                        Leave(f.UnitPriceTxt)
+                        If l.Item1 = "S-500" Then f.NewCmd.PerformClick() Else f.AddCmd.PerformClick()
+                    Next
+                    shown.Add(f.StockNumLst.Items.Count & " " & f.TotalSalesCostLbl.Text & " " & Qty("S-500") & " " & Qty("S-600"))
+                    f.PrintSOCmd.PerformClick()
+                    f.CreateSalesOrderCmd.PerformClick()
+                    shown.Add(f.SalesOrderNumberLbl.Text & " " & Qty("S-500") & " " & Qty("S-600"))
+                End Sub, AddressOf Dialogs)
+        Assert.Equal({"2 36.00 9 4", "0 5 2"}, shown)
+        Assert.Equal("ProposalrptSalesTax.rpt", Printed(0))
+        Assert.Equal({"PR-1|S-500|4|3|12|4", "PR-1|S-600|2|9|18|8"}, Rows("SELECT SalesOrderNum, StockNum, Qty, UnitPrice, TotalPrice, GrossItemProfit FROM Proposal"))
+        Assert.Equal({"0|Bolt Corp|S-500|4|3|12|4", "0|Bolt Corp|S-600|2|9|18|8"}, Rows("SELECT SalesOrderNum, CustomerName, StockNum, Qty, UnitPrice, TotalPrice, GrossItemProfit FROM Sales"))
+        Assert.Equal({"0|36|12"}, Rows("SELECT SalesOrderNum, SalesOrderTotalCost, TotalGrossProfit FROM SalesLastItemNum"))
+    End Sub
+
+    ''' <summary>Sales report by date range: gross profit shown, invoice # added, purchase and work orders created from it.</summary>
+    <Fact>
+    Public Sub SalesReportByDateShowsProfitInvoiceAndCreatesOrders()
+        Setup()
+        AddPart("S-700", "MS-700", "Part S-700", 1, 2)
+        AddPart("A-100", "MA-100", "Part A-100", 0, 10)
+        ExecAsm("INSERT INTO AssemblyName (AssemblyNumber, AssemblyName, LastItemNum, LaborHrs, RevNum, AssemblyType, Released, OffsetDays, DropShip, OpenForEdit) VALUES ('A-100', 'Part A-100', 1, 0, 'A', 'Inventory', 0, 0, 0, 0)")
+        ExecAsm("INSERT INTO AssemblyMaster (ParentAssemblyNumber, ChildPartNum, Units, Quantity, PartIsAnAssembly, ItemNumber) VALUES ('A-100', 'S-700', 'EA', 2, 0, 1)")
+        GlobalS.SalesOrderDecreaseInvQty = 0
+        GlobalS.SalesReportsCreatePurchaseFlag = 1
+        GlobalS.NegativeInvFlag = 1
+        Dim f As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = f
+        Play(f, Sub() NewOrder(f, "SO-7", {("S-700", "5", "6.00"), ("A-100", "2", "30.00")}), AddressOf Dialogs)
+        Dim shown As New List(Of String)
+        Dim r As New SalesReportFrm
+        Play(r, Sub()
+                    r.SelectCriteria.PerformClick()
+                    shown.Add(r.CriteriaLbl.Text)
+                    shown.Add(CType(r.DBGrid1.DataSource, DataTable).Rows.Count & " " & r.TotalGrossProfitTxt.Text & " " & r.TotalPOCost.Text)
+                    r.AddEditInvoiceNumCmd.PerformClick()
+                    r.InvoiceNumTxt.Text = "INV-77"
+                    r.PaidInFullChk.Checked = True
+                    r.AddEditInvoiceNumCmd.PerformClick()
+                    r.CreatePurchaseOrdersCmd.PerformClick()
+                    r.CreateWorkOrdersCmd.PerformClick()
+                End Sub,
+             Function(d)
+                 Dim c = TryCast(d, SalesReportCriteria)
+                 If c Is Nothing Then Return Dialogs(d)
+                 c.Opt3.Checked = True
+                 c.WithInDateRange.Checked = True
+                 c.StartDateTxt.Value = Today.AddDays(-1)
+                 c.EndDateTxt.Value = Today.AddDays(1)
+                 c.SelectCmd.PerformClick()
+                 Return True
+             End Function)
+        Assert.Equal("All Sales Order(s) And Sales Order Date Between " & Format(Today.AddDays(-1), GlobalS.ComputerDateFormat) & " - " & Format(Today.AddDays(1), GlobalS.ComputerDateFormat), shown(0))
+        ' Profit 5 x (6 - 2) + 2 x (30 - 10); total 30 + 60 + 5 shipping.
+        Assert.Equal("1 60.00 95.00", shown(1))
+        Assert.Equal({"SO-7|INV-77|True"}, Rows("SELECT SalesOrderNum, InvoiceNum, PaidInFull FROM SalesLastItemNum"))
+        ' The purchased part is ordered again from its last supplier; the assembly gets a work order.
+        Assert.Equal({"0|Widget Co|S-700|5"}, Rows("SELECT PONum, SupplierName, StockNum, Qty FROM Purchase WHERE PONum NOT LIKE 'P-%'"))
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Assembly.mdb")
+            c.Open()
+            Dim t As New DataTable
+            Call New Mono.Data.Sqlite.SqliteDataAdapter("SELECT w.WorkOrderNum, w.WorkOrderName, i.AssemblyNum, i.ItemQty FROM WorkOrder w JOIN WorkOrderItems i ON i.WorkOrderNum = w.WorkOrderNum", c).Fill(t)
+            Assert.Equal({"C-SO-7-2|Bolt Corp|A-100|2"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
+        End Using
+    End Sub
+
+    ''' <summary>The RMA list's New RMA button opens NewRMAFrm; an RMA with a part from stock is written and listed.</summary>
+    <Fact>
+    Public Sub RmaListOpensNewRmaWithItems()
+        AddCustomer("Bolt Corp")
+        AddPart("S-800", "MS-800", "Part S-800", 3, 2)
+        Dim listed As Integer = -1
+        Dim l As New RMAListViewFrm
+        Play(l, Sub()
+                    l.NewRMACmd.PerformClick()
+                    listed = CType(l.DBGrid1.DataSource, DataTable).Rows.Count
+                End Sub,
+             Function(d)
+                 Dim n = TryCast(d, NewRMAFrm)
+                 If n Is Nothing Then Return Dialogs(d)
+                 n.RMANumTxt.Text = "RMA-1"
+                 n.CustomerNameCmb.Text = "Bolt Corp"
+                 n.CustomerOrderNumTxt.Text = "C-SO-8"
+                 n.TabControl1.SelectedIndex = 1
+                 n.StockNumOpt.Checked = True
+                 n.EnterTxt.Text = "S-8"
+                 Raise(n.EnterTxt, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                 n.SearchLst.SelectedIndex = 0
+                 Raise(n.SearchLst, "OnDoubleClick", EventArgs.Empty)
+                 n.AddItemCmd.PerformClick()
+                 n.ItemQtyTxt.Text = "2"
+                 n.AddItemCmd.PerformClick()
+                 n.CreateCmd.PerformClick()
+                 Return True
+             End Function)
+        Assert.Equal(1, listed)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Assembly.mdb")
+            c.Open()
+            Dim t As New DataTable
+            Call New Mono.Data.Sqlite.SqliteDataAdapter("SELECT RMANum, CustomerName, CustomerOrderNum, AssemblyNum, ItemQty FROM RMA", c).Fill(t)
+            Assert.Equal({"RMA-1|Bolt Corp|C-SO-8|S-800|2"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
+        End Using
+        Assert.Empty(Msgs)
+    End Sub
+End Class
