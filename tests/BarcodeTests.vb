@@ -1,0 +1,543 @@
+Imports AllaTo
+Imports AllaTo.PRIDANIA
+Imports System.Runtime.InteropServices
+
+''' <summary>Barcode jobs (issue 8), each from MainForm's menu through the program's own screens.</summary>
+<Collection("ui")>
+Public Class BarcodeTests
+    Implements IClassFixture(Of AllaToDb)
+    Implements IDisposable
+
+    Private ReadOnly db As AllaToDb
+    ''' <summary>What the user types into the program's InputBoxes, in turn.</summary>
+    Private ReadOnly inputs As New Queue(Of String)
+    Private ReadOnly asked As New List(Of String)
+    Private ReadOnly faults As New List(Of String)
+    Private ReadOnly onFault As Threading.ThreadExceptionEventHandler = Sub(s, e) faults.Add(e.Exception.ToString())
+
+    Public Sub New(ByVal db As AllaToDb)
+        Me.db = db
+        db.Use()
+        AddHandler Application.ThreadException, onFault
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Application.ThreadException, onFault
+    End Sub
+
+    ''' <summary>Runs a step on the screen after the current tick, recording what it throws.</summary>
+    Private Sub Later(ByVal f As Form, ByVal [step] As Action)
+        AllaToDb.Later(f, Sub()
+                              Try
+                                  [step]()
+                              Catch ex As Exception
+                                  faults.Add(ex.ToString())
+                                  If Not f.IsDisposed Then f.Close()
+                              End Try
+                          End Sub)
+    End Sub
+
+    ''' <summary>Types text into a box as the keyboard (or a keyboard wedge scanner) does: KeyPress, then the character.</summary>
+    Friend Shared Sub Type(ByVal box As Control, ByVal text As String)
+        Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        For Each ch In text
+            Dim e As New KeyPressEventArgs(ch)
+            onKeyPress.Invoke(box, {e})
+            If Not e.Handled AndAlso ch >= " "c AndAlso Not box.IsDisposed Then box.Text &= ch
+        Next
+    End Sub
+
+    ''' <summary>Raises a control's event as the user does (DoubleClick ...).</summary>
+    Friend Shared Sub Raise(ByVal c As Control, ByVal onEvent As String)
+        GetType(Control).GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs a screen as the screens that use it open it (New, ShowDialog); step plays the user, then it closes.</summary>
+    Private Function RunForm(ByVal form As Form, ByVal [step] As Action(Of Form)) As List(Of String)
+        Dim ui As New UiDriver
+        ui.Run(form, Function(f)
+                         If f IsNot form Then Return AnswerInput(f)
+                         Later(f, Sub()
+                                      [step](f)
+                                      If Not f.IsDisposed Then f.Close()
+                                  End Sub)
+                         Return True
+                     End Function, 60)
+        Assert.Equal("", String.Join(vbLf, faults))
+        Return ui.Messages
+    End Function
+
+    ''' <summary>An InputBox (a text box and OK): answered with the next of inputs.</summary>
+    Private Function AnswerInput(ByVal f As Form) As Boolean
+        Dim boxes = MainTextBoxes(f)
+        If boxes.Count <> 1 OrElse f.AcceptButton Is Nothing OrElse inputs.Count = 0 Then Return False
+        asked.Add(f.Text)
+        Dim answer = inputs.Dequeue()
+        AllaToDb.Later(f, Sub()
+                              boxes(0).Text = answer
+                              CType(f.AcceptButton, Button).PerformClick()
+                          End Sub)
+        Return True
+    End Function
+
+    Private Shared Function MainTextBoxes(ByVal c As Control) As List(Of TextBox)
+        Dim all As New List(Of TextBox)
+        For Each child As Control In c.Controls
+            If TypeOf child Is TextBox Then all.Add(CType(child, TextBox)) Else all.AddRange(MainTextBoxes(child))
+        Next
+        Return all
+    End Function
+
+    ''' <summary>Calls a screen's own private method (how the screens that use a list load it).</summary>
+    Private Shared Function Items(ByVal form As Form, ByVal load As String, ByVal combo As String) As String()
+        form.GetType().GetMethod(load, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(form, Nothing)
+        Dim c = CType(form.GetType().GetProperty(combo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(form), ComboBox)
+        Return c.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Starts MainForm, clicks the menu item, and hands each screen it opens to drive (which returns True once it has
+    ''' dealt with it); MainForm closes when the screens are gone. Returns the message boxes shown.
+    ''' </summary>
+    Private Function Through(ByVal item As String, ByVal drive As Func(Of Form, Boolean)) As List(Of String)
+        Dim clicked = False
+        Dim ui As New UiDriver
+        ui.Run(New MainForm, Function(f)
+                                 If TypeOf f Is MainForm Then
+                                     If Not clicked AndAlso Application.OpenForms.Count = 1 Then
+                                         clicked = True
+                                         AllaToDb.Later(f, Sub()
+                                                              Try
+                                                                  CType(f.GetType().GetProperty(item, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f), MenuItem).PerformClick()
+                                                              Catch ex As Exception
+                                                                  faults.Add(ex.ToString())
+                                                              End Try
+                                                          End Sub)
+                                     ElseIf clicked AndAlso Application.OpenForms.Count = 1 Then
+                                         f.Close()
+                                         Return True
+                                     End If
+                                     Return False
+                                 End If
+                                 If AnswerInput(f) Then Return True
+                                 Return drive(f)
+                             End Function, 60)
+        Assert.Equal("", String.Join(vbLf, faults))
+        Return ui.Messages
+    End Function
+
+    Private Shared Function Employees() As String
+        Dim rows = New EmployeeInfo().GetInfo().Tables("Employee").Rows.Cast(Of DataRow)()
+        Return String.Join(";", rows.Where(Function(r) r("Name") = "Mary Smith").Select(Function(r) r("Name") & "|" & r("BarcodeName") & "|" & Convert.ToString(r("EmailAddress"))))
+    End Function
+
+    <Fact>
+    Public Sub EmployeeIsAddedEditedAndDeleted()
+        Dim seen As New List(Of String)
+        Dim msgs = Through("EmployeeViewEditMnu", Function(f)
+                                                      Dim e = TryCast(f, EmployeeFrm)
+                                                      If e Is Nothing Then Return False
+                                                      Later(f, Sub()
+                                                                            e.AddCmd.PerformClick()
+                                                                            e.EmployeeNameTxt.Text = "Mary Smith"
+                                                                            e.BarCodeNameTxt.Text = "MARY1"
+                                                                            e.EMailAddressTxt.Text = "mary@example.com"
+                                                                            e.AddCmd.PerformClick()
+                                                                            seen.Add(Employees())
+                                                                            Dim rows = CType(e.DBGrid1.DataSource, DataTable).Rows
+                                                                            e.DBGrid1.CurrentRowIndex = rows.IndexOf(rows.Cast(Of DataRow).First(Function(r) r("Name") = "Mary Smith"))
+                                                                            e.EditCmd.PerformClick()
+                                                                            e.EMailAddressTxt.Text = "ms@example.org"
+                                                                            e.EditCmd.PerformClick()
+                                                                            seen.Add(Employees())
+                                                                            rows = CType(e.DBGrid1.DataSource, DataTable).Rows
+                                                                            e.DBGrid1.CurrentRowIndex = rows.IndexOf(rows.Cast(Of DataRow).First(Function(r) r("Name") = "Mary Smith"))
+                                                                            e.DelCmd.PerformClick()
+                                                                            seen.Add(Employees())
+                                                                            e.Close()
+                                                                        End Sub)
+                                                      Return True
+                                                  End Function)
+        Assert.Equal({"Mary Smith|MARY1|mary@example.com", "Mary Smith|MARY1|ms@example.org", ""}, seen)
+        Assert.Equal({"OK To Delete this Employee"}, msgs)
+    End Sub
+
+    <Fact>
+    Public Sub CustomerIsAddedFoundEditedAndDeleted()
+        Dim seen As New List(Of String)
+        Dim msgs = Through("ScanCustomerMnu", Function(f)
+                                                  Dim c = TryCast(f, CustomerFrm)
+                                                  If c Is Nothing Then Return False
+                                                  Later(f, Sub()
+                                                               c.AddCmd.PerformClick()
+                                                               c.CustomerNametxt.Text = "Acme Tools"
+                                                               c.PhoneTxt.Text = "5551234"
+                                                               c.AddCmd.PerformClick()
+                                                               ' Find it: type the start of the name, pick it from the list.
+                                                               Type(c.EnterTxt, "acm")
+                                                               seen.Add(String.Join(",", c.SearchLst.Items.Cast(Of Object).Select(Function(o) c.SearchLst.GetItemText(o))))
+                                                               c.SearchLst.SelectedIndex = 0
+                                                               Raise(c.SearchLst, "OnDoubleClick")
+                                                               seen.Add(c.CustomerNametxt.Text & "|" & c.PhoneTxt.Text)
+                                                               c.EditCmd.PerformClick()
+                                                               c.PhoneTxt.Text = "5559876"
+                                                               c.EditCmd.PerformClick()
+                                                               seen.Add(String.Join(";", New CustomerInfo().GetSearchInfo("ACM").Tables("Customer").Rows.Cast(Of DataRow).Select(Function(r) r("CustomerName") & "|" & r("Phone"))))
+                                                               c.DelCmd.PerformClick()
+                                                               seen.Add(New CustomerInfo().GetSearchInfo("ACM").Tables("Customer").Rows.Count)
+                                                               c.Close()
+                                                           End Sub)
+                                                  Return True
+                                              End Function)
+        Assert.Equal({"Acme Tools", "Acme Tools|5551234", "Acme Tools|5559876", "0"}, seen)
+        Assert.Equal({"Are You Sure"}, msgs)
+    End Sub
+
+    <Fact>
+    Public Sub CategoryIsAddedOfferedAndDeleted()
+        Dim offered As String() = Nothing
+        Dim msgs = Through("CategoryMnu", Function(f)
+                                              Dim c = TryCast(f, CategoryFrm)
+                                              If c Is Nothing Then Return False
+                                              Later(f, Sub()
+                                                           c.AddCmd.PerformClick()
+                                                           c.CategoryNameTxt.Text = "Fasteners"
+                                                           c.AddCmd.PerformClick()
+                                                           offered = Items(New CheckStockFrm, "FillCategoryCmb", "CategoryCmb")
+                                                           Dim rows = CType(c.DBGrid1.DataSource, DataTable).Rows
+                                                           c.DBGrid1.CurrentRowIndex = rows.IndexOf(rows.Cast(Of DataRow).First(Function(r) r("CategoryName") = "Fasteners"))
+                                                           c.DelCmd.PerformClick()
+                                                           c.Close()
+                                                       End Sub)
+                                              Return True
+                                          End Function)
+        Assert.Contains("Fasteners", offered)
+        Assert.Equal({"OK To Delete this Category Name"}, msgs)
+        Assert.DoesNotContain(Items(New CheckStockFrm, "FillCategoryCmb", "CategoryCmb"), Function(x) x = "Fasteners")
+    End Sub
+
+    <Fact>
+    Public Sub ItemAndPackagingTypesAreAddedOfferedToPackingListsAndDeleted()
+        RunForm(New ItemTypeFrm, Sub(f)
+                                     Dim t = CType(f, ItemTypeFrm)
+                                     t.AddCmd.PerformClick()
+                                     t.ItemTypeTxt.Text = "Crate"
+                                     t.AddCmd.PerformClick()
+                                 End Sub)
+        RunForm(New PackagingTypeFrm, Sub(f)
+                                          Dim t = CType(f, PackagingTypeFrm)
+                                          t.AddCmd.PerformClick()
+                                          t.PackagingTypeTxt.Text = "Pallet"
+                                          t.AddCmd.PerformClick()
+                                      End Sub)
+        Assert.Contains("Crate", Items(New PackingListFrm, "LoadItemType", "ItemTypeCmb"))
+        Assert.Contains("Pallet", Items(New PackingListFrm, "LoadPackingType", "PackagingTypeCmb"))
+        Dim msgs = RunForm(New ItemTypeFrm, Sub(f) CType(f, ItemTypeFrm).DelCmd.PerformClick())
+        msgs.AddRange(RunForm(New PackagingTypeFrm, Sub(f) CType(f, PackagingTypeFrm).DelCmd.PerformClick()))
+        Assert.Equal({"OK To Delete this Item Type", "OK To Delete this Packaging Type"}, msgs)
+        Assert.Empty(Items(New PackingListFrm, "LoadItemType", "ItemTypeCmb"))
+        Assert.Empty(Items(New PackingListFrm, "LoadPackingType", "PackagingTypeCmb"))
+    End Sub
+
+    ''' <summary>Sets a prompt set up in BarcoderConfigFrm (Utilities, Change Barcode Prompts) and makes it current.</summary>
+    Private Sub SetPrompts(ByVal name As String, ByVal ParamArray prompts As String())
+        inputs.Enqueue(name)
+        Dim msgs = Through("ChangeBarcodePromptMnu", Function(f)
+                                                         Dim c = TryCast(f, BarcoderConfigFrm)
+                                                         If c Is Nothing Then Return False
+                                                         Later(f, Sub()
+                                                                      c.AddCmd.PerformClick()
+                                                                      Dim boxes = {c.NamePromptTxt, c.AccountNumPromptTxt, c.StockNumPromptTxt, c.QtyPromptTxt, c.RequisitionPromptTxt, c.CheckIfOnOrderPromptTxt, c.PlaceOnOrderPromptTxt, c.UpdateInventoryPromptTxt}
+                                                                      For i = 0 To boxes.Length - 1
+                                                                          boxes(i).Text = prompts(i)
+                                                                      Next
+                                                                      For Each n In {c.NamePromptVoiceNumTxt, c.AccountNumPromptVoiceNumTxt, c.StockNumPromptVoiceNumTxt, c.QtyPromptVoiceNumTxt, c.RequisitionPromptVoiceNumTxt, c.CheckIfOnOrderPromptVoiceNumTxt, c.PlaceOnOrderPromptVoiceNumTxt, c.UpdateInventoryPromptVoiceNumTxt}
+                                                                          n.Text = "1"
+                                                                      Next
+                                                                      c.AddCmd.PerformClick()
+                                                                      c.VoiceLst.SelectedItem = name
+                                                                      c.SetCmd.PerformClick()
+                                                                      c.Close()
+                                                                  End Sub)
+                                                         Return True
+                                                     End Function)
+        Assert.Empty(msgs)
+    End Sub
+
+    Private Sub Exec(ByVal file As String, ByVal ParamArray sql As String())
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
+            c.Open()
+            For Each q In sql
+                Using cmd = c.CreateCommand()
+                    cmd.CommandText = q
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    Private Sub StockAndPeople()
+        Call New EmployeeInfo().DeleteEmployee("Bob Jones")
+        Call New EmployeeInfo().AddEmployee("Bob Jones", "BOB", "")
+        Exec("WholesaleRequisitions.mdb", "DELETE FROM RequisitionInfo")
+        Call New AccountInfo().AddAccount("100", "Machine Shop")
+        Exec("Wholesale.mdb", "DELETE FROM Inventory WHERE StockNum = 'R-100'",
+             "INSERT INTO Inventory (StockNum, ManfName, PartDescription, ManfPartNum, QtyInStock, BinLocation, NeedToReorder, Serialized, NonInventory) VALUES ('R-100', 'Acme', 'Resistor 10k', 'RC10K', 7, 'A1', 0, 0, 0)")
+    End Sub
+
+    Private Shared Function Requisitions() As String
+        Dim t As New DataTable
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "WholesaleRequisitions.mdb")
+            Call New Mono.Data.Sqlite.SqliteDataAdapter("SELECT StockNum, AccountNumber, UserName, QtyReq FROM RequisitionInfo", c).Fill(t)
+        End Using
+        Return String.Join(";", t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+    End Function
+
+    <Fact>
+    Public Sub KeyboardWedgeScansTakePartsOutOfStockAgainstAnAccount()
+        StockAndPeople()
+        SetPrompts("Shop Floor", "Scan Badge", "Scan Account", "Scan Part", "How Many", "Take Out", "On Order?", "Order It", "Count It")
+        GlobalS.BarcoderType = "KBD Wedge"
+        Call New ConnectionStrings().SaveSetup()
+        inputs.Enqueue("3")
+        Dim shown As New List(Of String)
+        Dim msgs = Through("StkRoomReqMnu", Function(f)
+                                                Dim b = TryCast(f, BarcoderFrm)
+                                                If b Is Nothing Then Return False
+                                                Later(f, Sub()
+                                                             shown.Add(b.Infotxt.Text)
+                                                             For Each scan In {"*NABOB", "*AC100", "r-100"}
+                                                                 Type(b.EnterTxt, scan & vbCr)
+                                                                 shown.Add(b.Infotxt.Text)
+                                                             Next
+                                                             shown.Add(b.UserNameLbl.Text & "|" & b.AccountNameLbl.Text & "|" & b.StockNumLbl.Text & "|" & b.QtyEnteredLbl.Text & "|" & b.QtyInstkLbl.Text)
+                                                             b.Close()
+                                                         End Sub)
+                                                Return True
+                                            End Function)
+        Assert.Empty(msgs)
+        Assert.Equal({"Scan Badge", "Scan Account", "Scan Part", "Scan Part", "Bob Jones|Machine Shop|R-100|3|4"}, shown)
+        Assert.Equal({"Information Needed", "QUANTITY REQUIRED"}, asked)
+        Assert.Equal(4, New InventoryInfo().GetQtyInStock("R-100", ""))
+        Assert.Equal("R-100|100|Bob Jones|3", Requisitions())
+    End Sub
+
+    ''' <summary>
+    ''' A wireless scanner on the TCP port: acknowledges each message the program sends (ending in &lt;data_end&gt;) with one byte,
+    ''' and sends each scan once the program has answered the previous one with a message that contains the awaited text.
+    ''' </summary>
+    Private Shared Function Scanner(ByVal port As Integer, ByVal heard As List(Of String), ByVal steps As String()()) As Threading.Thread
+        Dim t As New Threading.Thread(
+            Sub()
+              Try
+                Dim client As Net.Sockets.TcpClient = Nothing
+                For i = 1 To 50
+                    Try
+                        client = New Net.Sockets.TcpClient("127.0.0.1", port)
+                        Exit For
+                    Catch ex As Net.Sockets.SocketException
+                        Threading.Thread.Sleep(100)
+                    End Try
+                Next
+                If client Is Nothing Then
+                    heard.Add("no connection on port " & port)
+                    Return
+                End If
+                Using client
+                    Dim stream = client.GetStream()
+                    stream.ReadTimeout = 20000
+                    Dim pending As New List(Of Byte)
+                    Dim buf(4095) As Byte
+                    Dim marker = Text.Encoding.ASCII.GetBytes("<data_end>")
+                    For Each [step] In steps
+                        ' Read until a message holding the awaited text has come, then send the scan.
+                        Dim got = False
+                        ' Once it has come, the rest of the program's burst is read too (it sends nothing for 500 ms).
+                        While Not got OrElse Quiet(client) = False
+                            Dim n = stream.Read(buf, 0, buf.Length)
+                            If n = 0 Then Return
+                            pending.AddRange(buf.Take(n))
+                            Dim at = IndexOf(pending, marker)
+                            While at >= 0
+                                Dim msg = Text.Encoding.ASCII.GetString(pending.Take(at).ToArray())
+                                pending.RemoveRange(0, at + marker.Length)
+                                SyncLock heard
+                                    If Not msg.StartsWith(Text.Encoding.ASCII.GetString({&HFF, &HD8})) Then heard.Add(If(msg.Length > 80, msg.Substring(0, 80), msg))
+                                End SyncLock
+                                stream.WriteByte(1)
+                                If msg.Contains([step](0)) Then got = True
+                                at = IndexOf(pending, marker)
+                            End While
+                        End While
+                        If [step].Length > 1 Then
+                            Dim scan = Text.Encoding.ASCII.GetBytes([step](1) & "<data_end>")
+                            stream.Write(scan, 0, scan.Length)
+                        End If
+                    Next
+                End Using
+              Catch ex As Exception
+                SyncLock heard
+                    heard.Add(ex.ToString())
+                End SyncLock
+              End Try
+            End Sub)
+        t.IsBackground = True
+        Return t
+    End Function
+
+    Private Shared Function Quiet(ByVal client As Net.Sockets.TcpClient) As Boolean
+        For i = 1 To 5
+            If client.Available > 0 Then Return False
+            Threading.Thread.Sleep(100)
+        Next
+        Return True
+    End Function
+
+    Private Shared Function IndexOf(ByVal data As List(Of Byte), ByVal marker As Byte()) As Integer
+        For i = 0 To data.Count - marker.Length
+            Dim j = 0
+            While j < marker.Length AndAlso data(i + j) = marker(j)
+                j += 1
+            End While
+            If j = marker.Length Then Return i
+        Next
+        Return -1
+    End Function
+
+    <Fact>
+    Public Sub WirelessScannerOnTheTcpPortTakesPartsOutOfStock()
+        StockAndPeople()
+        SetPrompts("Wifi Set", "Badge?", "Account?", "Part?", "Qty?", "Requisition", "On Order?", "Order", "Count")
+        ' The workstation's settings: a WIFI scanner on TCP port 10251.
+        GlobalS.BarcoderType = "WIFI"
+        GlobalS.TcpipPortNum = "10251"
+        Call New ConnectionStrings().SaveSetup()
+        Directory.CreateDirectory(db.DbDir & "Images")
+        Using bmp As New Drawing.Bitmap(32, 24)
+            bmp.Save(db.DbDir & "Images/SCRATCH1.JPG", Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim heard As New List(Of String)
+        Dim device As Threading.Thread = Nothing
+        Dim status As String = Nothing
+        Dim msgs = Through("StkRoomReqMnu", Function(f)
+                                                Dim b = TryCast(f, BarcoderFrm)
+                                                If b Is Nothing Then Return False
+                                                If device Is Nothing Then
+                                                    device = Scanner(GlobalS.TcpipPortNum, heard, {({"Badge?", "NABOB"}), ({"Account?", "AC100"}), ({"Part?", "R-100"}), ({"Qty?", "3"}), ({"Last # R-100"})})
+                                                    device.Start()
+                                                    Return False
+                                                End If
+                                                If device.IsAlive Then Return False
+                                                status = b.UserNameLbl.Text & "|" & b.AccountNameLbl.Text & "|" & b.StockNumLbl.Text & "|" & b.QtyEnteredLbl.Text
+                                                Later(f, Sub() b.Close())
+                                                Return True
+                                            End Function)
+        Assert.Empty(msgs)
+        Assert.Equal(10251, GlobalS.TcpipPortNum)
+        Assert.Equal("Bob Jones|Machine Shop|R-100|3", status)
+        Assert.Equal("Pmt~Requisition~ ~Badge?~ ~ ~ ~ ~ ~", heard(0))
+        Assert.Contains(heard, Function(m) m.StartsWith("Pmt~Requisition~Stock # R-100~Qty?~ ~Stk Qty= 7 Bin Loc A1~RC10K~Resistor 10k~"))
+        Assert.Contains(heard, Function(m) m.StartsWith("Pmt~Requisition~Last # R-100~Part?~ ~Stk Qty= 4 Bin Loc A1~"))
+        Assert.Equal(4, New InventoryInfo().GetQtyInStock("R-100", ""))
+        Assert.Equal("R-100|100|Bob Jones|3", Requisitions())
+    End Sub
+
+    <DllImport("libc")> Private Shared Function posix_openpt(ByVal flags As Integer) As Integer
+    End Function
+    <DllImport("libc")> Private Shared Function grantpt(ByVal fd As Integer) As Integer
+    End Function
+    <DllImport("libc")> Private Shared Function unlockpt(ByVal fd As Integer) As Integer
+    End Function
+    <DllImport("libc")> Private Shared Function ptsname(ByVal fd As Integer) As IntPtr
+    End Function
+    <DllImport("libc", SetLastError:=True)> Private Shared Function read(ByVal fd As Integer, ByVal buf As Byte(), ByVal count As IntPtr) As IntPtr
+    End Function
+    <DllImport("libc")> Private Shared Function close(ByVal fd As Integer) As Integer
+    End Function
+
+    <StructLayout(LayoutKind.Sequential)>
+    Private Structure PollFd
+        Public Fd As Integer
+        Public Events As Short
+        Public REvents As Short
+    End Structure
+    <DllImport("libc")> Private Shared Function poll(ByRef fds As PollFd, ByVal nfds As UInteger, ByVal timeout As Integer) As Integer
+    End Function
+
+    ''' <summary>
+    ''' A pseudo-terminal standing for the Zebra printer on serial port n (ALLATO_COMMn): collects what the program sends
+    ''' until disposed (the reader stops before the descriptor is closed, so it never reads a file that reuses the number).
+    ''' </summary>
+    Private Class Printer
+        Implements IDisposable
+        Private ReadOnly fd As Integer
+        Private ReadOnly reader As Threading.Thread
+        Private stopping As Boolean
+        Public ReadOnly Received As New Text.StringBuilder
+
+        Public Sub New(ByVal n As Integer)
+            fd = posix_openpt(&H102)
+            grantpt(fd)
+            unlockpt(fd)
+            Environment.SetEnvironmentVariable("ALLATO_COMM" & n, Marshal.PtrToStringAnsi(ptsname(fd)))
+            reader = New Threading.Thread(Sub()
+                                              Dim buf(1023) As Byte
+                                              While Not stopping
+                                                  Dim p As New PollFd With {.Fd = fd, .Events = 1}
+                                                  If poll(p, 1, 100) <= 0 OrElse (p.REvents And 1) = 0 Then Continue While
+                                                  Dim got = read(fd, buf, New IntPtr(buf.Length)).ToInt32()
+                                                  If got <= 0 Then Continue While
+                                                  SyncLock Received
+                                                      Received.Append(Text.Encoding.ASCII.GetString(buf, 0, got))
+                                                  End SyncLock
+                                              End While
+                                          End Sub)
+            reader.IsBackground = True
+            reader.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Threading.Thread.Sleep(300)
+            stopping = True
+            reader.Join()
+            close(fd)
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub EmployeeLabelGoesToTheZebraPrinterOnTheSerialPort()
+        Call New EmployeeInfo().DeleteEmployee("Bob Jones")
+        Call New EmployeeInfo().AddEmployee("Bob Jones", "BOB", "")
+        GlobalS.LabelPrinterType = "Zebra Barcode"
+        GlobalS.BarcodeLabelSize = "Size1"
+        GlobalS.ZebraCommPort = "2"
+        Call New ConnectionStrings().SaveSetup()
+        Dim zebra As New Printer(2)
+        Using zebra
+            Dim msgs = Through("EmployeeBarcode_Labelright_ZebraMnu", Function(f)
+                                                                        Dim b = TryCast(f, EmployeeBarcode)
+                                                                        If b Is Nothing Then Return False
+                                                                        Later(f, Sub()
+                                                                                     b.List1.ClearSelected()
+                                                                                     b.List1.SetSelected(b.List1.Items.IndexOf("Bob Jones"), True)
+                                                                                     b.PrintItCmd.PerformClick()
+                                                                                     b.Close()
+                                                                                 End Sub)
+                                                                        Return True
+                                                                    End Function)
+            Assert.Empty(msgs)
+        End Using
+        Dim label = zebra.Received.ToString()
+        Assert.StartsWith("^XA" & vbCr & "^PR3" & vbCr, label)
+        Assert.Contains("^BY2,3.0^FO147,80^BCN,80,N,Y,N^FR^FD>:NABOB^FS" & vbCr & "^FO164,178 ^A0N,48,33^CI13^FR^FDBob Jones^FS" & vbCr & "^PQ1,0,0,N" & vbCr & "^XZ", label)
+    End Sub
+
+    <Theory>
+    <InlineData("NABOB<data_end>", True)>
+    <InlineData("NABOB<data_end", False)>
+    <InlineData("<data_end>NABOB", False)>
+    <InlineData("", False)>
+    Public Sub AScannerMessageIsCompleteOnlyWithItsEndMarker(ByVal received As String, ByVal complete As Boolean)
+        Assert.Equal(complete, Network.CheckForTerminator(Text.Encoding.ASCII.GetBytes(received)))
+    End Sub
+End Class
