@@ -283,8 +283,10 @@ Public Class AssemblyTests
                 AddPart(p, "C-2", "1")
                 p.CreateNewCmd.PerformClick()
                 prints.Add(Print(p.PrintMultiLvlCmd, "ParentAssemblyNumber", "ChildPartNum", "Quantity", "Level"))
+                p.IncludePicturesChk.Checked = True
+                prints.Add(Print(p.PrintMultiLvlCmd, "ChildPartNum", "Level"))
             End Sub, NewAssembly("SUB1/Sub board", "TOP/Top board"))
-        Assert.Equal({"PrntMulti.rpt:TOP/SUB1/3/1,TOP/C-2/1/1,  SUB1/R-1/2/2"}, prints)
+        Assert.Equal({"PrntMulti.rpt:TOP/SUB1/3/1,TOP/C-2/1/1,  SUB1/R-1/2/2", "PrntMultiPicture.rpt:SUB1/1,C-2/1,R-1/2"}, prints)
         Assert.Equal("SUB1//,TOP/SUB1/", Rows("Assembly.mdb", "SELECT L0, L1, L2 FROM LevelMaster ORDER BY L0"))
     End Sub
 
@@ -313,6 +315,7 @@ Public Class AssemblyTests
                 shown.Add(Rows("Wholesale.mdb", "SELECT PONum, SupplierName, StockNum, Qty, UnitCost FROM Purchase WHERE PONum <> 'P0' ORDER BY StockNum"))
                 b.CheckAllPurchaseOrdersCmd.PerformClick()
                 prints.Add(Print(b.PrintPoCmd, "PONum", "StockNum", "Qty"))
+                prints.Add(Print(b.PrintCmd, "POsCreated", "PONum", "StockNum", "Qty"))
                 b.EmailPurchaseOrderCmd.PerformClick()
                 b.DeletePurchaseOrdersCmd.PerformClick()
                 shown.Add(Rows("Wholesale.mdb", "SELECT COUNT(*) FROM Purchase WHERE PONum <> 'P0'"))
@@ -326,7 +329,7 @@ Public Class AssemblyTests
                                                  End Sub), InputAnswer(Nothing, offered))
         Assert.Equal({"Build Order # BO1 : First|ASSY1/2|C-2/1/2,R-1/2/2", "ASSY1/3|C-2/1/3,R-1/2/3",
                       "BO1-1/Parts Co/C-2/3/0.25,BO1-1/Parts Co/R-1/6/0.5", "0", "Build Order|0||"}, shown)
-        Assert.Equal({"purchrptsalestax.rpt:BO1-1/C-2/3,BO1-1/R-1/6"}, prints)
+        Assert.Equal({"purchrptsalestax.rpt:BO1-1/C-2/3,BO1-1/R-1/6", "BuildOrderRpt.rpt:YES/BO1-1/C-2/3,YES/BO1-1/R-1/6"}, prints)
         Assert.Equal({"sales@parts.example"}, offered)
         Assert.Equal({"Create the Purchase Orders for Build Order BO1 ?", "1 Purchase Order(s) Created", "0 Build Order(s) Closed",
                       "OK to Delete ALL the Purchase Orders of Build Order BO1 ?", "OK to Remove ASSY1 from the Build Order",
@@ -376,6 +379,7 @@ Public Class AssemblyTests
         Call New ConnectionStrings().SaveConfig()
         Dim shown As New List(Of String)
         Dim prints As New List(Of String)
+        Dim searched = False
         Dim ui = OnMenu(Of EcoFrm)(Function(m) m.EcoViewEnterMnu,
             Sub(e)
                 e.CreateNewEcoCmd.PerformClick()
@@ -388,6 +392,9 @@ Public Class AssemblyTests
                 e.PartListLst.SelectedIndex = 1
                 e.DeleteBomItemCmd.PerformClick()
                 e.AddBomItemCmd.PerformClick()
+                shown.Add(e.AddBomItemCmd.Text)
+                e.AddBomItemCmd.PerformClick()
+                shown.Add(e.AddBomItemCmd.Text & "|" & e.BomEditDataFrame.Text & "/" & e.BomChangeNameLbl.Text & "/" & e.InventoryUnitsLbl.Text)
                 e.BomChangeQtyTxt.Text = "2"
                 e.BomChangeItemNumTxt.Text = "3"
                 e.AddBomItemCmd.PerformClick()
@@ -406,6 +413,12 @@ Public Class AssemblyTests
                                               n.CreateCmd.PerformClick()
                                           End Sub),
             Answer(Of StockNumSearchFrm)(Sub(n)
+                                             ' The first search is cancelled, the second picks U-3.
+                                             If Not searched Then
+                                                 searched = True
+                                                 n.CancelCmd.PerformClick()
+                                                 Return
+                                             End If
                                              n.StockNumOpt.Checked = True
                                              n.SearchTxt.Text = "U-3"
                                              n.SearchCmd.PerformClick()
@@ -417,13 +430,42 @@ Public Class AssemblyTests
                                          n.ProcessCmd.PerformClick()
                                          n.Close()
                                      End Sub))
-        Assert.Equal({"E.C.O. # ECO1 : Assembly # ASSY1 : Board|1 R-1 Resistor,2 C-2 Capacitor",
+        Assert.Equal({"E.C.O. # ECO1 : Assembly # ASSY1 : Board|1 R-1 Resistor,2 C-2 Capacitor", "Add B.O.M. Item", "Done|U-3/Chip/EA",
                       "ECO1/R-1/Edit/3,ECO1/C-2/Delete/1,ECO1/U-3/Add/2"}, shown)
         Assert.Equal({"ecoprint.rpt:ECO1/B/R-1/Edit,ECO1/B/C-2/Delete,ECO1/B/U-3/Add"}, prints)
         Assert.Equal({"OK to List C-2 in the E.C.O. to Delete from the B.O.M.", "Ok to Apply Changes to the Released B.O.M", "Are you Sure"}, ui.Messages)
         Assert.Equal("R-1/3/1,C-2/1/0,U-3/2/1", Rows("Assembly.mdb", "SELECT ChildPartNum, Quantity, OutDate IS NULL FROM AssemblyMaster WHERE ParentAssemblyNumber = 'ASSY1'"))
         GlobalS.EcoControlFlag = 0
         Call New ConnectionStrings().SaveConfig()
+    End Sub
+
+    <Fact>
+    Public Sub EcoReportShowsTheEcosFound()
+        AddBoard()
+        Exec("Assembly.mdb", "DELETE FROM ECOControl", "DELETE FROM ECOChangeItems")
+        Dim eco As New ECOInfo
+        eco.CreateNewECOControlItem("ECO1", "ASSY1", "A", "B", "ann", 2, 1, "In House", 0, False)
+        eco.AddECOChangeItems("ECO1", 3, "U-3", "Add", "", 2, "EA", "Chip", "ASSY1", 1, "In House", 0, False, "", "")
+        eco.AddECOChangeItems("ECO1", 4, "U-4", "Add", "", 1, "EA", "Chip 2", "ASSY1", 1, "In House", 0, False, "", "")
+        eco.CreateNewECOControlItem("ECO2", "ASSY1", "B", "C", "ann", 3, 1, "In House", 0, False)
+        eco.CloseECO("ECO2", Format(Now, "MM/dd/yyyy"), "ann")
+        Dim prints As New List(Of String)
+        OnMenu(Of EcoReportFrm)(Function(m) m.EcoReportMnu,
+            Sub(r)
+                r.SearchTxt.Text = "ECO1"
+                prints.Add(Print(r.ViewCmd, "EcoNum", "AssemblyName", "EcoClosedTxt", "C_StockNum", "C_Function") & "|" & r.InfoLbl2.Text)
+                r.ReportOpt4.Checked = True
+                r.SearchTxt.Text = "U-"
+                prints.Add(Print(r.ViewCmd, "EcoNum", "C_StockNum") & "|" & r.InfoLbl2.Text)
+                r.ReportOpt6.Checked = True
+                prints.Add(Print(r.ViewCmd, "EcoNum", "C_StockNum"))
+                r.ReportOpt8.Checked = True
+                prints.Add(Print(r.ViewCmd, "EcoNum", "EcoClosedTxt", "ProjectMgr"))
+            End Sub)
+        ' The stock # search finds ECO1 twice (U-3, U-4): it is reported once, with all its changes.
+        Assert.Equal({"ecoprint.rpt:ECO1/Board/Open/U-3/Add,ECO1/Board/Open/U-4/Add|1 E.C.O.(s) Found",
+                      "ecoprint.rpt:ECO1/U-3,ECO1/U-4|1 E.C.O.(s) Found", "ecoprint.rpt:ECO1/U-3,ECO1/U-4,ECO2/",
+                      "ecoprint.rpt:ECO2/Closed/ann"}, prints)
     End Sub
 
     <Fact>

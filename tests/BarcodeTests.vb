@@ -408,9 +408,13 @@ Public Class BarcodeTests
     Public Sub WirelessScannerOnTheTcpPortTakesPartsOutOfStock()
         StockAndPeople()
         SetPrompts("Wifi Set", "Badge?", "Account?", "Part?", "Qty?", "Requisition", "On Order?", "Order", "Count")
-        ' The workstation's settings: a WIFI scanner on TCP port 10251.
+        ' The workstation's settings: a WIFI scanner on a free TCP port (other runs on this machine may hold a fixed one).
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
         GlobalS.BarcoderType = "WIFI"
-        GlobalS.TcpipPortNum = "10251"
+        GlobalS.TcpipPortNum = port
         Call New ConnectionStrings().SaveSetup()
         Directory.CreateDirectory(db.DbDir & "Images")
         Using bmp As New Drawing.Bitmap(32, 24)
@@ -433,7 +437,7 @@ Public Class BarcodeTests
                                                 Return True
                                             End Function)
         Assert.Empty(msgs)
-        Assert.Equal(10251, GlobalS.TcpipPortNum)
+        Assert.Equal(port, GlobalS.TcpipPortNum)
         Assert.Equal("Bob Jones|Machine Shop|R-100|3", status)
         Assert.Equal("Pmt~Requisition~ ~Badge?~ ~ ~ ~ ~ ~", heard(0))
         Assert.Contains(heard, Function(m) m.StartsWith("Pmt~Requisition~Stock # R-100~Qty?~ ~Stk Qty= 7 Bin Loc A1~RC10K~Resistor 10k~"))
@@ -451,6 +455,8 @@ Public Class BarcodeTests
     <DllImport("libc")> Private Shared Function ptsname(ByVal fd As Integer) As IntPtr
     End Function
     <DllImport("libc", SetLastError:=True)> Private Shared Function read(ByVal fd As Integer, ByVal buf As Byte(), ByVal count As IntPtr) As IntPtr
+    End Function
+    <DllImport("libc")> Private Shared Function write(ByVal fd As Integer, ByVal buf As Byte(), ByVal count As IntPtr) As IntPtr
     End Function
     <DllImport("libc")> Private Shared Function close(ByVal fd As Integer) As Integer
     End Function
@@ -496,6 +502,12 @@ Public Class BarcodeTests
             reader.Start()
         End Sub
 
+        ''' <summary>Sends to the program what the device on the port sends.</summary>
+        Public Sub Send(ByVal scans As String)
+            Dim data = Text.Encoding.ASCII.GetBytes(scans)
+            write(fd, data, New IntPtr(data.Length))
+        End Sub
+
         Public Sub Dispose() Implements IDisposable.Dispose
             Threading.Thread.Sleep(300)
             stopping = True
@@ -539,5 +551,292 @@ Public Class BarcodeTests
     <InlineData("", False)>
     Public Sub AScannerMessageIsCompleteOnlyWithItsEndMarker(ByVal received As String, ByVal complete As Boolean)
         Assert.Equal(complete, Network.CheckForTerminator(Text.Encoding.ASCII.GetBytes(received)))
+    End Sub
+    <Fact>
+    Public Sub AccountLabelGoesToTheZebraPrinterOnTheSerialPort()
+        StockAndPeople()
+        GlobalS.LabelPrinterType = "Zebra Barcode"
+        GlobalS.BarcodeLabelSize = "Size1"
+        GlobalS.ZebraCommPort = "2"
+        Call New ConnectionStrings().SaveSetup()
+        Dim zebra As New Printer(2)
+        Using zebra
+            Dim msgs = Through("AccountLabelsLabelRIGHT", Function(f)
+                                                              Dim b = TryCast(f, AccountBarcode)
+                                                              If b Is Nothing Then Return False
+                                                              Later(f, Sub()
+                                                                           b.List1.ClearSelected()
+                                                                           b.List1.SetSelected(b.List1.Items.IndexOf("Machine Shop"), True)
+                                                                           b.PrintItCmd.PerformClick()
+                                                                           b.Close()
+                                                                       End Sub)
+                                                              Return True
+                                                          End Function)
+            Assert.Empty(msgs)
+        End Using
+        Dim label = zebra.Received.ToString()
+        Assert.StartsWith("^XA" & vbCr & "^PR3" & vbCr, label)
+        Assert.Contains("^BY2,3.0^FO147,80^BCN,80,N,Y,N^FR^FD>:AC100^FS" & vbCr & "^FO164,178 ^A0N,48,33^CI13^FR^FDMachine Shop^FS" & vbCr & "^PQ1,0,0,N" & vbCr & "^XZ", label)
+    End Sub
+
+    ''' <summary>Prints function labels (Utilities, Print Function Barcodes) to the Zebra printer; returns what it received.</summary>
+    Private Function ZebraFunctionLabels(ByVal ParamArray entries As String()) As String
+        GlobalS.LabelPrinterType = "Zebra Barcode"
+        GlobalS.BarcodeLabelSize = "Size1"
+        GlobalS.ZebraCommPort = "2"
+        Call New ConnectionStrings().SaveSetup()
+        Dim zebra As New Printer(2)
+        Using zebra
+            Dim msgs = Through("PrintFunctionBarcodes_LabelRight_Zebra", Function(f)
+                                                                             Dim b = TryCast(f, PrintFunctionBarcodes)
+                                                                             If b Is Nothing Then Return False
+                                                                             Later(f, Sub()
+                                                                                          b.List1.ClearSelected()
+                                                                                          For Each e In entries
+                                                                                              b.List1.SetSelected(b.List1.Items.IndexOf(e), True)
+                                                                                          Next
+                                                                                          b.PrintItCmd.PerformClick()
+                                                                                          b.Close()
+                                                                                      End Sub)
+                                                                             Return True
+                                                                         End Function)
+            Assert.Empty(msgs)
+        End Using
+        Return zebra.Received.ToString()
+    End Function
+
+    <Fact>
+    Public Sub FunctionLabelsGoToTheZebraPrinterOnTheSerialPort()
+        Dim labels = ZebraFunctionLabels("Requisition Stock", "Place on Order").Split({"^FX End of job"}, StringSplitOptions.None)
+        Assert.Equal(3, labels.Length)
+        Assert.Contains("^FO150,52^A0N,37,33^CI13^FR^FDRequisition Stock^FS" & vbCr & "^BY2,3.0^FO71,108^B3N,N,100,N,Y^FR^FDREQSTK^FS" & vbCr & "^PQ1,0,0,N" & vbCr & "^XZ", labels(0))
+        Assert.Contains("^FDPlace on Order^FS" & vbCr & "^BY2,3.0^FO71,108^B3N,N,100,N,Y^FR^FDPLACEODR^FS", labels(1))
+    End Sub
+
+    <Fact>
+    Public Sub InDonationModeTheZebraFunctionLabelsCarryTheirBarcodes()
+        Dim was = GlobalS.DonationModeFlag
+        GlobalS.DonationModeFlag = 1
+        Call New ConnectionStrings().SaveConfig()
+        Dim label As String
+        Try
+            label = ZebraFunctionLabels("Check if Donation Offer/ On order")
+        Finally
+            GlobalS.DonationModeFlag = was
+            Call New ConnectionStrings().SaveConfig()
+        End Try
+        Assert.Contains("^FDCheck if on Order^FS" & vbCr & "^BY2,3.0^FO71,108^B3N,N,100,N,Y^FR^FDCHKONORDER^FS", label)
+    End Sub
+
+    ''' <summary>002_AllaTo/Reports/ beside this file's tests folder.</summary>
+    Private Shared Function ReportDir(<Runtime.CompilerServices.CallerFilePath> Optional ByVal here As String = "") As String
+        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
+    End Function
+
+    ''' <summary>
+    ''' Labels through the report: opens the label screen from the menu, selects the entries, presses Print and then the
+    ''' report window's Print button. Returns what the report stand-in printed (its file under ALLATO_PRINTDIR).
+    ''' </summary>
+    Private Function PrintLabelsThroughReport(ByVal item As String, ByVal ParamArray entries As String()) As String
+        Dim printDir = db.Root & "/print" & Guid.NewGuid().ToString("N")
+        Environment.SetEnvironmentVariable("ALLATO_PRINTDIR", printDir)
+        GlobalS.SystemReportDir = ReportDir()
+        ' The installation's folder for the barcode pictures.
+        Directory.CreateDirectory(GlobalS.SystemBarcodeImageDir)
+        GlobalS.LabelPrinterType = "Standard Printer"
+        Call New ConnectionStrings().SaveSetup()
+        Dim msgs = Through(item, Function(f)
+                                     If TypeOf f Is PrintPortrait Then
+                                         Later(f, Sub()
+                                                      CType(f.Controls.Find("PrintButton", True).Single(), Button).PerformClick()
+                                                      f.Close()
+                                                  End Sub)
+                                         Return True
+                                     End If
+                                     Dim list = f.Controls.Find("List1", True)
+                                     If list.Length = 0 Then Return False
+                                     Later(f, Sub()
+                                                  Dim l = CType(list(0), ListBox)
+                                                  l.ClearSelected()
+                                                  For Each e In entries
+                                                      l.SetSelected(l.Items.IndexOf(e), True)
+                                                  Next
+                                                  CType(f.Controls.Find("PrintItCmd", True).Single(), Button).PerformClick()
+                                                  f.Close()
+                                              End Sub)
+                                     Return True
+                                 End Function)
+        Assert.Empty(msgs)
+        Return File.ReadAllText(Directory.GetFiles(printDir).Single())
+    End Function
+
+    <Fact>
+    Public Sub EmployeeLabelIsPrintedThroughTheReport()
+        StockAndPeople()
+        Dim printed = PrintLabelsThroughReport("EmployeeBarcodeCrystalReports", "Bob Jones")
+        Assert.StartsWith("Report: EmployeeBarcodebadge.rpt", printed)
+        Assert.Contains("(1 rows)", printed)
+        Assert.Contains("Bob Jones" & vbTab & "BOB", printed)
+        Assert.True(File.Exists(GlobalS.SystemBarcodeImageDir & "BarcodeBOB.jpg"))
+    End Sub
+
+    <Fact>
+    Public Sub AccountLabelIsPrintedThroughTheReport()
+        StockAndPeople()
+        Dim printed = PrintLabelsThroughReport("AccountLabelsCrystal", "Machine Shop")
+        Assert.StartsWith("Report: AccountBarcodeLabel.rpt", printed)
+        Assert.Contains("(1 rows)", printed)
+        Assert.Contains("Machine Shop" & vbTab & "100", printed)
+        Assert.True(File.Exists(GlobalS.SystemBarcodeImageDir & "Account100.jpg"))
+    End Sub
+
+    <Fact>
+    Public Sub FunctionLabelsArePrintedThroughTheReport()
+        Dim printed = PrintLabelsThroughReport("PrintFunctionBarcodesCrystal", "Update Inventory", "Check if on Order")
+        Assert.StartsWith("Report: FunctionBarcode.rpt", printed)
+        Assert.Contains("(2 rows)", printed)
+        Assert.Contains("Update Inventory" & vbTab, printed)
+        Assert.Contains("Check if on Order" & vbTab, printed)
+        Assert.True(File.Exists(GlobalS.SystemBarcodeImageDir & "FunctionBarcodeCHKONORDER.jpg"))
+    End Sub
+
+    <Fact>
+    Public Sub APartsPictureIsResizedAndStoredInTheImageFolder()
+        StockAndPeople()
+        Dim camera = db.Root & "/camera.jpg"
+        Using bmp As New Drawing.Bitmap(800, 600)
+            bmp.Save(camera, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim stored = GlobalS.SystemImageDir & "R-100" & GlobalS.PictureType
+        File.Delete(stored)
+        Dim chosen As String = Nothing
+        Dim msgs = Through("ResizeAndUploadImageMnu", Function(f)
+                                                          Dim r = TryCast(f, ResizeAndUploadPictureFrm)
+                                                          If r Is Nothing Then Return False
+                                                          Later(f, Sub()
+                                                                       r.StockNumOpt.Checked = True
+                                                                       Type(r.EnterTxt, "R-100" & vbCr)
+                                                                       r.SearchLst.SelectedIndex = 0
+                                                                       Raise(r.SearchLst, "OnDoubleClick")
+                                                                       chosen = r.SelectedStockNum.Text
+                                                                       r.ResizeChk.Checked = True
+                                                                       r.Resize320x240Opt.Checked = True
+                                                                       ChooseFile(r, r.OpenFileDialog1, camera)
+                                                                       r.UploadCmd.PerformClick()
+                                                                       r.Close()
+                                                                   End Sub)
+                                                          Return True
+                                                      End Function)
+        Assert.Empty(msgs)
+        Assert.Equal("R-100", chosen)
+        Using stored320 = Drawing.Image.FromFile(stored)
+            Assert.Equal(New Drawing.Size(320, 240), stored320.Size)
+        End Using
+    End Sub
+
+    ''' <summary>Answers the file dialog the screen opens next (its window is not among Application.OpenForms) with a path.</summary>
+    Private Shared Sub ChooseFile(ByVal owner As Form, ByVal dialog As FileDialog, ByVal fileName As String)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim answer As New Timer With {.Interval = 300}
+        AddHandler answer.Tick,
+            Sub()
+                If owner.IsDisposed Then answer.Stop()
+                Dim form = CType(GetType(FileDialog).GetField("form", flags).GetValue(dialog), Form)
+                If form Is Nothing OrElse Not form.Visible Then Return
+                CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), Control).Text = fileName
+                CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                answer.Stop()
+            End Sub
+        answer.Start()
+    End Sub
+
+    <Fact>
+    Public Sub AScanAskingForMoreThanIsInStockWarnsAndIssuesWhatIsThere()
+        StockAndPeople()
+        GlobalS.BarcoderType = "KBD Wedge"
+        Call New ConnectionStrings().SaveSetup()
+        inputs.Enqueue("9")
+        Dim warned As String = Nothing
+        Dim msgs = Through("StkRoomReqMnu", Function(f)
+                                                Dim w = TryCast(f, InsufficientStockQtyFrm)
+                                                If w IsNot Nothing Then
+                                                    warned = w.StockNumLbl.Text & "|" & w.ManfPartNumLbl.Text & "|" & w.QtyRequestedLbl.Text & "|" & w.QtyInStockLbl.Text
+                                                    Later(f, Sub()
+                                                                 w.DoNotShowChk.Checked = True
+                                                                 w.OKCmd.PerformClick()
+                                                             End Sub)
+                                                    Return True
+                                                End If
+                                                Dim b = TryCast(f, BarcoderFrm)
+                                                If b Is Nothing Then Return False
+                                                Later(f, Sub()
+                                                             For Each scan In {"*NABOB", "*AC100", "R-100"}
+                                                                 Type(b.EnterTxt, scan & vbCr)
+                                                             Next
+                                                             b.Close()
+                                                         End Sub)
+                                                Return True
+                                            End Function)
+        Assert.Empty(msgs)
+        Assert.Equal("R-100|RC10K|9|7", warned)
+        Assert.Equal(0, New InventoryInfo().GetQtyInStock("R-100", ""))
+        Assert.Equal("R-100|100|Bob Jones|7", Requisitions())
+        ' Not shown again on this workstation.
+        Assert.False(New ConnectionStrings().GetInsufficientStockQtyShowFlag())
+    End Sub
+
+    <Fact>
+    Public Sub ThePromptSetChosenIsShownByTheScanScreenAfterTheProgramStartsAgain()
+        StockAndPeople()
+        SetPrompts("Night Shift", "Badge Please", "Acct Please", "Part Please", "Count?", "Take", "Ordered?", "Order", "Recount")
+        GlobalS.BarcoderType = "KBD Wedge"
+        Call New ConnectionStrings().SaveSetup()
+        ' The next start: no prompts in memory, the workstation's setup read again.
+        GlobalS.BarcoderPrompt = Nothing
+        Call New ConnectionStrings().ReadSetup()
+        Dim shown As New List(Of String)
+        Dim msgs = Through("StkRoomReqMnu", Function(f)
+                                                Dim b = TryCast(f, BarcoderFrm)
+                                                If b Is Nothing Then Return False
+                                                Later(f, Sub()
+                                                             shown.Add(b.Infotxt.Text)
+                                                             Type(b.EnterTxt, "*NABOB" & vbCr)
+                                                             shown.Add(b.Infotxt.Text)
+                                                             b.Close()
+                                                         End Sub)
+                                                Return True
+                                            End Function)
+        Assert.Empty(msgs)
+        Assert.Equal({"Badge Please", "Acct Please"}, shown)
+    End Sub
+
+    <Fact>
+    Public Sub ScansStoredInTheSymbolP360AreDownloadedFromItsSerialPort()
+        GlobalS.BarcoderType = "Symbol P360"
+        GlobalS.SerialPortNum = "4"
+        Call New ConnectionStrings().SaveSetup()
+        Dim listed As String = Nothing
+        Dim sent = False
+        Dim scanner As New Printer(4)
+        Using scanner
+            Dim msgs = Through("UploadRemoteDataMnu", Function(f)
+                                                          Dim d = TryCast(f, DownLoadBarcoderP360Frm)
+                                                          If d Is Nothing Then Return False
+                                                          If Not sent Then
+                                                              sent = True
+                                                              Later(f, Sub()
+                                                                           d.DownloadCmd.PerformClick()
+                                                                           scanner.Send("*NABOB" & vbCr & vbLf & "*AC100" & vbCr & vbLf & "R-100" & vbCr & vbLf & "3" & vbCr & vbLf)
+                                                                       End Sub)
+                                                              Return False
+                                                          End If
+                                                          If d.ScanLst.Items.Count < 4 Then Return False
+                                                          listed = String.Join(",", d.ScanLst.Items.Cast(Of Object)) & "|" & d.InfoLbl.Text
+                                                          Later(f, Sub() d.CloseCmd.PerformClick())
+                                                          Return True
+                                                      End Function)
+            Assert.Empty(msgs)
+        End Using
+        Assert.Equal("NABOB,AC100,R-100,3|4 Scan(s) Received", listed)
     End Sub
 End Class

@@ -52,10 +52,15 @@ Public MustInherit Class InventoryScreens
 
     ''' <summary>Answers an input box with 2 (a quantity asked for).</summary>
     Protected Shared Function AnswerInput(ByVal x As Form) As Boolean
+        Return AnswerInput(x, "2")
+    End Function
+
+    ''' <summary>Answers an input box with text.</summary>
+    Protected Shared Function AnswerInput(ByVal x As Form, ByVal text As String) As Boolean
         Dim t = AllControls(x).OfType(Of TextBox).FirstOrDefault()
         Dim ok = AllControls(x).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.OK OrElse b.Text.Replace("&", "") = "OK")
         If t Is Nothing OrElse ok Is Nothing Then Return False
-        t.Text = "2"
+        t.Text = text
         ok.PerformClick()
         Return True
     End Function
@@ -187,16 +192,80 @@ Public Class InventoryTests
     End Sub
 
 
-    <Fact(Skip:="AddDrawingFrm throws IndexOutOfRange for a part with no drawings yet (open gap)")>
-    Public Sub StockScreenOpensThePartsDrawings()
+    <Fact>
+    Public Sub StockScreenOpensThePartsDrawingsAndOneIsAdded()
         Dim s1 = AddPart("DR" & Tag, "Plate " & Tag, 1)
+        Dim file = Path.Combine(Path.GetTempPath(), "DWG" & Tag & ".pdf")
+        IO.File.WriteAllText(file, "%PDF")
         Dim f As New CheckStockFrm
+        Dim shown As New List(Of String)
         Drive(f, Sub()
                      Search(f, "StockNumOpt", s1)
                      f.AddDrawingCmd.PerformClick()
-                 End Sub)
-        Assert.Equal({"AddDrawingFrm"}, Opened)
+                 End Sub,
+              Function(x)
+                  Dim d = TryCast(x, AddDrawingFrm)
+                  If d Is Nothing Then Return ChooseFile(x, Application.OpenForms.OfType(Of AddDrawingFrm).First().OpenFileDialog1, file) OrElse AnswerInput(x, "Plate drawing " & Tag) ' the drawing's title asked for
+                  AllaToDb.Later(d, Sub()
+                                        d.AddCmd.PerformClick()
+                                        For Each r As DataRow In CType(d.DBGrid1.DataSource, DataTable).Rows
+                                            shown.Add(r("DrawingNumber") & "|" & r("Title") & "|" & r("FileType"))
+                                        Next
+                                        d.Close()
+                                    End Sub)
+                  Return True
+              End Function)
+        Assert.Equal("AddDrawingFrm", Opened(0))
         Assert.Equal(s1, GlobalS.GlobalStockNumber)
+        Assert.Equal({"DWG" & Tag & "|Plate drawing " & Tag & "|.pdf"}, shown)
+        Assert.Equal(file, CStr(New DrawingInfo().GetInfo(s1).Tables(0).Rows(0)("DrawingPath")))
+    End Sub
+
+    ''' <summary>Answers x with path when it is the window of the file dialog.</summary>
+    Protected Shared Function ChooseFile(ByVal x As Form, ByVal dialog As FileDialog, ByVal path As String) As Boolean
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        If x IsNot GetType(FileDialog).GetField("form", flags).GetValue(dialog) Then Return False
+        CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), Control).Text = path
+        CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub PartMarkedSerializedGetsItsSerialNumbersTypedInAndShown()
+        Dim s1 = AddPart("SQ" & Tag, "Probe " & Tag, 2)
+        GlobalS.SerializedInvFlag = 1
+        Try
+            Dim viewed As New List(Of String)
+            Dim c As New CheckStockFrm
+            Drive(c, Sub()
+                         Search(c, "StockNumOpt", s1)
+                         c.EditQtyCmd.PerformClick()
+                         c.SerializedChk.Checked = True
+                         c.EditQtyCmd.PerformClick() ' Done: a blank serial number for each of the 2 in stock
+                         c.SerialNumbersCmd.PerformClick()
+                     End Sub,
+                  Function(x)
+                      Dim s = TryCast(x, SerialNumbersFrm)
+                      If s Is Nothing Then Return False
+                      AllaToDb.Later(s, Sub()
+                                            Dim v = CType(s.SerialGrid.DataSource, DataView)
+                                            If s.SaveAndClose.Visible Then
+                                                For i = 0 To v.Count - 1
+                                                    s.SerialGrid(i, v.Table.Columns("SerialNumber").Ordinal) = "Q" & i & Tag
+                                                Next
+                                                s.SaveAndClose.PerformClick()
+                                            Else
+                                                viewed.AddRange(v.Cast(Of DataRowView).Select(Function(r) CStr(r("SerialNumber"))))
+                                                s.CloseCmd.PerformClick()
+                                            End If
+                                        End Sub)
+                      Return True
+                  End Function)
+            Assert.Equal({"Q0" & Tag, "Q1" & Tag}, New SerialNumberInfo().GetActiveSerialNumbers(s1).Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("SerialNumber"))))
+            Assert.Equal({"Q0" & Tag, "Q1" & Tag}, viewed)
+        Finally
+            GlobalS.SerializedInvFlag = 0
+        End Try
     End Sub
 
     <Fact>
@@ -452,7 +521,7 @@ Public Class WarehouseTransferTests
         MyBase.New(db)
     End Sub
 
-    <Fact(Skip:="MultiWarehouseFrm does not add a new warehouse's columns (DatabaseFieldInfo.AddWarehouse*Fields has no caller; open gap)")>
+    <Fact>
     Public Sub WarehouseTransferMovesStockBetweenWarehouses()
         Dim userWarehouse = GlobalS.CurrentUserWarehouse
         GlobalS.MultiWarehouseFlag = 1
@@ -489,5 +558,40 @@ Public Class WarehouseTransferTests
             GlobalS.MultiWarehouseFlag = 0
             GlobalS.CurrentUserWarehouse = userWarehouse
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub SingleWarehouseStockIsMovedIntoANewWarehouseFromTheUtilitiesMenu()
+        Dim s1 = AddPart("TS" & Tag, "Pump " & Tag, 7)
+        Dim w As New MultiWarehouseFrm
+        Drive(w, Sub()
+                     w.AddCmd.PerformClick()
+                     w.NumTxt.Text = "3" & Tag
+                     w.NameTxt.Text = "Store 3"
+                     w.AddCmd.PerformClick()
+                 End Sub)
+        Assert.Equal(0, CInt(Part(s1)("3" & Tag & "QtyInStock"))) ' the new warehouse's columns, filled for each part
+        Dim m As New MainForm
+        Dim said = Drive(m, Sub() m.TransferSingle_MultiInventoryMnu.PerformClick(),
+                         Function(x)
+                             Dim t = TryCast(x, TransferSingleMultiFrm)
+                             If t Is Nothing Then Return False
+                             AllaToDb.Later(t, Sub()
+                                                   t.WarehouseCmb.Text = "3" & Tag
+                                                   t.SingleToMultiCmd.PerformClick()
+                                                   t.Close()
+                                               End Sub)
+                             Return True
+                         End Function)
+        Assert.Contains("Transfer Complete", said)
+        Assert.Equal(7, CInt(Part(s1)("3" & Tag & "QtyInStock")))
+        ' A warehouse deleted takes its columns along.
+        Dim d As New MultiWarehouseFrm
+        Dim asked = Drive(d, Sub()
+                                 d.ItemLst.SelectedIndex = d.ItemLst.FindString("3" & Tag & "  -  ")
+                                 d.DelCmd.PerformClick()
+                             End Sub)
+        Assert.Equal({"Delete 3" & Tag & "  -  Store 3 ?"}, asked)
+        Assert.False(Part(s1).Table.Columns.Contains("3" & Tag & "QtyInStock"))
     End Sub
 End Class

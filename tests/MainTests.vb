@@ -28,6 +28,35 @@ Public Class MainTests
         Return ui
     End Function
 
+    ''' <summary>
+    ''' Runs Configuration; step plays the user on it. The system password asked for is answered with password,
+    ''' the screens it then opens go to answer (True once dealt with); message boxes are answered Yes.
+    ''' </summary>
+    Friend Shared Function OnConfig(ByVal password As String, ByVal [step] As Action(Of ConfigFrm), ByVal answer As Func(Of Form, Boolean)) As UiDriver
+        Dim ui As New UiDriver With {.Reply = Function(text) DialogResult.Yes}
+        Dim config As New ConfigFrm
+        ui.Run(config, Function(f)
+                           If f Is config Then
+                               AllaToDb.Later(f, Sub()
+                                                     [step](config)
+                                                     If Not config.IsDisposed Then config.Close()
+                                                 End Sub)
+                           ElseIf TypeOf f Is SystemPasswordFrm Then
+                               CType(f, SystemPasswordFrm).PasswordTxt.Text = password
+                               CType(f, SystemPasswordFrm).OKCmd.PerformClick()
+                           Else
+                               Return answer(f)
+                           End If
+                           Return True
+                       End Function)
+        Return ui
+    End Function
+
+    ''' <summary>Double-clicks Configuration's import box, as the user opens the import tools.</summary>
+    Friend Shared Sub DoubleClickImportBox(ByVal c As ConfigFrm)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c.GroupBox2, {EventArgs.Empty})
+    End Sub
+
     Friend Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
@@ -51,6 +80,161 @@ Public Class MainTests
         Assert.Equal(Environment.UserName & "|" & db.DbDir, shown)
         Assert.Empty(ui.Messages)
         Assert.Equal(0, New LastNumInfo().GetLastPONum())
+    End Sub
+
+    <Fact>
+    Public Sub EveryMenuItemOpensItsScreen()
+        ' Exit closes the program; no file gives the next two items a Click handler.
+        Dim skip = {"ExitMnu", "VendorReportMnu", "ImportPendingOrdersMnu"}
+        Dim items = GetType(MainForm).GetProperties(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Where(Function(x) x.PropertyType Is GetType(MenuItem) AndAlso Not skip.Contains(x.Name)).ToList()
+        Dim opened As New Dictionary(Of String, String)
+        Dim faults As New List(Of String)
+        Dim handled As New HashSet(Of Form)
+        Dim current As String = Nothing
+        Dim onFault As Threading.ThreadExceptionEventHandler = Sub(s, e) faults.Add(current & ": " & e.Exception.ToString())
+        Dim ui As New UiDriver With {.Reply = Function(text) DialogResult.No}
+        Dim started = False
+        Dim barcoder = GlobalS.BarcoderType
+        AddHandler Application.ThreadException, onFault
+        Try
+            ui.Run(New MainForm, Function(f)
+                                     If TypeOf f Is MainForm Then
+                                         If started Then Return False
+                                         started = True
+                                         AllaToDb.Later(f, Sub()
+                                                               For Each p In items
+                                                                   Dim item = CType(p.GetValue(f), MenuItem)
+                                                                   If item.MenuItems.Count > 0 Then Continue For
+                                                                   ' Upload Remote Data opens its screen for this barcoder only.
+                                                                   GlobalS.BarcoderType = If(p.Name = "UploadRemoteDataMnu", "Symbol P360", barcoder)
+                                                                   current = p.Name
+                                                                   opened(current) = ""
+                                                                   Try
+                                                                       item.PerformClick()
+                                                                   Catch ex As Exception
+                                                                       faults.Add(current & ": " & ex.ToString())
+                                                                   End Try
+                                                                   ' Screens shown without waiting.
+                                                                   For Each o In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot f).ToList()
+                                                                       opened(current) &= o.GetType().Name & " "
+                                                                       o.Close()
+                                                                       If Not o.IsDisposed Then o.Dispose()
+                                                                   Next
+                                                                   ' Under Mono a dialog that failed to show leaves the next one unable to end.
+                                                                   If faults.Count > 0 Then Exit For
+                                                               Next
+                                                               f.Close()
+                                                           End Sub)
+                                         Return True
+                                     End If
+                                     ' Dialogs: the one on top first (a screen that opens another as it shows waits for it).
+                                     If Application.OpenForms.Cast(Of Form).Last(Function(o) o.Visible AndAlso Not o.IsDisposed AndAlso Not handled.Contains(o)) IsNot f Then Return False
+                                     handled.Add(f)
+                                     opened(current) &= f.GetType().Name & " "
+                                     If TypeOf f Is SystemPasswordFrm Then
+                                         CType(f, SystemPasswordFrm).PasswordTxt.Text = GlobalS.SP
+                                         CType(f, SystemPasswordFrm).OKCmd.PerformClick()
+                                     Else
+                                         AllaToDb.Later(f, Sub() f.Close())
+                                     End If
+                                     Return True
+                                 End Function, 60)
+        Finally
+            RemoveHandler Application.ThreadException, onFault
+            GlobalS.BarcoderType = barcoder
+        End Try
+        Assert.True(faults.Count = 0, String.Join(Environment.NewLine, faults))
+        Dim nothingOpened = opened.Where(Function(kv) kv.Value = "").Select(Function(kv) kv.Key)
+        Assert.True(Not nothingOpened.Any(), "nothing opened: " & String.Join(", ", nothingOpened))
+        Assert.Contains("ChangePasswordFrm", opened("PasswordMnu"))
+    End Sub
+
+    <Fact>
+    Public Sub QuickBooksSettingsAreSavedAndReadBack()
+        ' The company file's accounts, in the stand-in's store of QuickBooks records.
+        Dim store = CType(GetType(Interop.QBFC6.QBSessionManager).GetField("Store", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Xml.XmlDocument)
+        For Each a In {"Cost of Goods Sold|CostOfGoodsSold", "Sales|Income", "Inventory Asset|OtherCurrentAsset"}
+            Dim ret = store.CreateElement("AccountRet")
+            ret.AppendChild(store.CreateElement("Name")).InnerText = a.Split("|"c)(0)
+            ret.AppendChild(store.CreateElement("AccountType")).InnerText = a.Split("|"c)(1)
+            store.DocumentElement.AppendChild(ret)
+        Next
+        RunForm(New QuickBooksConfigFrm, Sub(f)
+                                             Dim q = CType(f, QuickBooksConfigFrm)
+                                             q.ReadQBAccountNumsCmd.PerformClick()
+                                             q.CogsAccountCmb.SelectedItem = "Cost of Goods Sold"
+                                             q.IncomeAccountCmb.SelectedItem = "Sales"
+                                             q.AssetAccountCmb.SelectedItem = "Inventory Asset"
+                                             q.InventoryAccountCmb.SelectedItem = "Inventory Asset"
+                                             q.ItemNum_ManfPartNumOpt.Checked = True
+                                             q.QuickBooksEnterpriseOpt.Checked = True
+                                             q.VICSales_QBSalesOrderOpt.Checked = True
+                                             q.PoPrefixExcludeTxt.Text = "X-"
+                                             q.ReadQBAccountNumsCmd.PerformClick()
+                                         End Sub)
+        Dim shown As String = Nothing
+        RunForm(New QuickBooksConfigFrm, Sub(f)
+                                             Dim q = CType(f, QuickBooksConfigFrm)
+                                             shown = String.Join("|", q.CogsAccountNameLbl.Text, q.PurchaseCOGSAccountTypeLbl.Text, q.IncomeAccountNameLbl.Text,
+                                                                 q.InventoryAccountNameLbl.Text, q.ItemNum_ManfPartNumOpt.Checked, q.VICSales_QBSalesOrderOpt.Checked, q.PoPrefixExcludeTxt.Text)
+                                         End Sub)
+        Assert.Equal("Cost of Goods Sold|CostOfGoodsSold|Sales|Inventory Asset|True|True|X-", shown)
+    End Sub
+
+    <Fact>
+    Public Sub ImportFromConfigurationAddsTheSuppliers()
+        Dim import = GlobalS.SystemBaseDir & "Import/"
+        Directory.CreateDirectory(import)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & import & "Import2.mdb")
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = "CREATE TABLE Sheet1 (AutoNumber INTEGER PRIMARY KEY, Name TEXT, Address TEXT, City TEXT, State TEXT, ZipCode TEXT, Phone TEXT, Fax TEXT, Email TEXT);" &
+                    "INSERT INTO Sheet1 (Name, Address, City, State, ZipCode, Phone, Fax, Email) VALUES ('NORTH, VALVE CO', '1 Main St', 'DENVER', 'CO', '80201', '3035550100', NULL, 'sales@north.test')"
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Dim ui = OnConfig("import", AddressOf DoubleClickImportBox,
+                          Function(f)
+                              If TypeOf f IsNot ImportFrm Then Return False
+                              AllaToDb.Later(f, Sub()
+                                                    CType(f, ImportFrm).ImportSupplierCmd.PerformClick()
+                                                    f.Close()
+                                                End Sub)
+                              Return True
+                          End Function)
+        Assert.Equal({"Import Suppliers ?", "Import Complete"}, ui.Messages)
+        Assert.True(New VendorInfo().CheckForDupSupplierName("North Valve Co"))
+    End Sub
+
+    <Fact>
+    Public Sub FAA8130DefaultsAreSavedFromConfigurationAndReadBack()
+        Dim ui = OnConfig(GlobalS.SP, Sub(c)
+                                          c.EnableFAA8130Chk.Checked = True
+                                          AllaToDb.Press(c.EditFAA8130DefaultsCmd)
+                                      End Sub,
+                          Function(f)
+                              Dim d = TryCast(f, FAA8130DefaultsFrm)
+                              If d Is Nothing Then Return False
+                              AllaToDb.Later(f, Sub()
+                                                    d.Field1Txt.Text = "FAA Repair Station"
+                                                    d.TrackingNumChk.Checked = True
+                                                    d.Field9Txt.Text = "Overhauled"
+                                                    d.Field21Txt.Text = "Returned to service"
+                                                    d.SaveCmd.PerformClick()
+                                                End Sub)
+                              Return True
+                          End Function)
+        Assert.Empty(ui.Messages)
+        Dim field1 As String = Nothing, field9 As String = Nothing, field21 As String = Nothing, tracking As Boolean
+        cs.ReadWorkOrderTravelerFAA8130Defaults(field1, tracking, field9, field21)
+        Assert.Equal("FAA Repair Station|True|Overhauled|Returned to service", String.Join("|", field1, tracking, field9, field21))
+    End Sub
+
+    <Fact>
+    Public Sub SqlImportIsOnlyForTheSqlVersion()
+        Dim ui = OnConfig("sql", AddressOf DoubleClickImportBox, Function(f) False)
+        Assert.Equal({"This is only Available for the SQL Server Version"}, ui.Messages)
     End Sub
 
     <Fact>
@@ -234,6 +418,59 @@ Public Class MainConfigTests
         Assert.True(wrong.Count = 0, String.Join(",", wrong))
     End Sub
 
+    ''' <summary>Shows the warehouse list as Check Stock's "View All Warehouses" does (a dialog); step reads it.</summary>
+    Private Shared Function ShowWarehouseList(ByVal [step] As Action(Of DisplayAllWarehousesFrm)) As UiDriver
+        Dim ui As New UiDriver
+        Dim host As New Form
+        ui.Run(host, Function(f)
+                         If f Is host Then
+                             AllaToDb.Later(f, Sub()
+                                                   Call New DisplayAllWarehousesFrm().ShowDialog()
+                                                   host.Close()
+                                               End Sub)
+                             Return True
+                         End If
+                         Dim d = TryCast(f, DisplayAllWarehousesFrm)
+                         If d Is Nothing Then Return False
+                         AllaToDb.Later(f, Sub()
+                                               If [step] IsNot Nothing Then [step](d)
+                                               If Not d.IsDisposed Then d.Close()
+                                           End Sub)
+                         Return True
+                     End Function)
+        Return ui
+    End Function
+
+    <Fact>
+    Public Sub WarehouseListAsksForAWarehouseThenShowsEachOne()
+        GlobalS.GlobalStockNum = "WL-1"
+        Dim ui = ShowWarehouseList(Nothing)
+        Assert.Equal({"Must Add a Warehouse First" & vbCr & "Select Inventory then Add Warehouse"}, ui.Messages)
+        ' Inventory, Add Warehouse; then a part with stock there.
+        MainTests.RunForm(New MultiWarehouseFrm, Sub(f)
+                                                     Dim w = CType(f, MultiWarehouseFrm)
+                                                     w.AddCmd.PerformClick()
+                                                     w.NumTxt.Text = "7"
+                                                     w.NameTxt.Text = "Dock"
+                                                     w.AddCmd.PerformClick()
+                                                 End Sub)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Wholesale.mdb")
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = "INSERT INTO Inventory (StockNum, [7QtyInStock], [7BinLocation]) VALUES ('WL-1', 5, 'B7')"
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Dim shown As New List(Of String)
+        ui = ShowWarehouseList(Sub(d)
+                                   For Each r As DataRow In CType(d.DBGrid1.DataSource, DataTable).Rows
+                                       shown.Add(r("WarehouseNum") & ":" & r("QtyInStock") & ":" & r("BinLocation"))
+                                   Next
+                               End Sub)
+        Assert.Empty(ui.Messages)
+        Assert.Equal({"7:5:B7"}, shown)
+    End Sub
+
 End Class
 
 ''' <summary>SQL Server chosen in Configuration on a fresh folder.</summary>
@@ -259,5 +496,43 @@ Public Class MainSqlTests
         Call New LastNumInfo().UpdateLastPONum(31)
         Assert.Equal(31, New LastNumInfo().GetLastPONum())
         Assert.True(File.Exists(db.Root & "/sql/wholesale_sql.db"))
+    End Sub
+End Class
+
+''' <summary>SQL Server chosen on a fresh folder of its own; the import replaces its data.</summary>
+<Collection("ui")>
+Public Class MainSqlImportTests
+    Implements IClassFixture(Of AllaToSqlDb)
+
+    Public Sub New(ByVal db As AllaToSqlDb)
+        db.Use()
+    End Sub
+
+    <Fact>
+    Public Sub SqlImportCopiesTheAccessDataIntoTheSqlDatabases()
+        ' The Access tables, saved as XML files in the database folder's Import folder.
+        Directory.CreateDirectory(GlobalS.SystemBaseDir & "Import")
+        File.WriteAllText(GlobalS.SystemBaseDir & "Import/WarehouseNames.xml",
+                          "<NewDataSet><WarehouseNames><WareHouseNum>7</WareHouseNum><WareHouseName>Dock</WareHouseName></WarehouseNames></NewDataSet>")
+        Call New LastNumInfo().UpdateLastPONum(31)
+        Dim shown As String = Nothing
+        Dim ui = MainTests.OnConfig("sql", AddressOf MainTests.DoubleClickImportBox,
+                                    Function(f)
+                                        Dim q = TryCast(f, SQLImportFrm)
+                                        If q Is Nothing Then Return False
+                                        AllaToDb.Later(f, Sub()
+                                                              q.ImportDataCmd.PerformClick()
+                                                              q.ImportWholesaleXMLCmd.PerformClick()
+                                                              shown = q.TableNamelbl.Text
+                                                              f.Close()
+                                                          End Sub)
+                                        Return True
+                                    End Function)
+        Assert.Equal({"Are you Sure you want to Enable Import Functions", "Caution This will OVERWRITE All Data"}, ui.Messages)
+        Assert.Equal("ALL DONE", shown)
+        Dim names = New WareHouseInfo().LoadWarehouseDataset().Tables("WarehouseNames").Rows.Cast(Of DataRow)
+        Assert.Equal({"7|Dock"}, names.Select(Function(r) r("WareHouseNum") & "|" & r("WareHouseName")))
+        ' Tables that have no file are left empty.
+        Assert.Equal(0, New LastNumInfo().GetLastPONum())
     End Sub
 End Class

@@ -113,6 +113,89 @@ Public Class SalesTests
         If err IsNot Nothing Then Throw New Exception(form.GetType().Name & ": " & err.Message, err)
     End Sub
 
+    ''' <summary>
+    ''' Starts MainForm, clicks its menu item and plays steps on the screen of type T once it shows (other windows go
+    ''' to dialog, else to Dialogs); the screen and MainForm are closed after.
+    ''' </summary>
+    Private Sub OnMenu(Of T As Form)(ByVal menu As Func(Of MainForm, MenuItem), ByVal steps As Action(Of T), Optional ByVal dialog As Func(Of Form, Boolean) = Nothing)
+        Dim main As New MainForm
+        Dim err As Exception = Nothing
+        Dim shown = False
+        Play(main, Sub()
+                       menu(main).PerformClick()
+                       ' A screen shown without ShowDialog: wait for it to close.
+                       While Application.OpenForms.OfType(Of T).Any()
+                           Application.DoEvents()
+                           Threading.Thread.Sleep(10)
+                       End While
+                   End Sub,
+             Function(d)
+                 If TypeOf d Is T AndAlso Not shown Then
+                     shown = True
+                     ' MainForm's start read the report folder from the setup again.
+                     GlobalS.SystemReportDir = ReportDir()
+                     OnTop(d, Sub()
+                                  Try
+                                      steps(CType(d, T))
+                                  Catch ex As Exception
+                                      err = ex
+                                  End Try
+                                  If Not d.IsDisposed Then d.Close()
+                              End Sub)
+                     Return True
+                 End If
+                 Return If(dialog Is Nothing, Dialogs(d), dialog(d))
+             End Function)
+        If err IsNot Nothing Then Throw New Exception(GetType(T).Name & ": " & err.Message, err)
+        Assert.True(shown, GetType(T).Name & " did not show")
+    End Sub
+
+    ''' <summary>Runs step once f is the topmost form (a dialog that f opens itself is played first).</summary>
+    Private Shared Sub OnTop(ByVal f As Form, ByVal [step] As Action)
+        If Application.OpenForms.Cast(Of Form).Last() Is f Then
+            [step]()
+            Return
+        End If
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               t.Dispose()
+                               OnTop(f, [step])
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Lets the screens and the dialog player run until cond holds (at most 10 s).</summary>
+    Private Shared Sub WaitFor(ByVal cond As Func(Of Boolean))
+        Dim started = DateTime.Now
+        While Not cond() AndAlso (DateTime.Now - started).TotalSeconds < 10
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    ''' <summary>Answers VB's InputBox with text.</summary>
+    Private Shared Function InputAnswer(ByVal d As Form, ByVal text As String) As Boolean
+        If d.GetType() IsNot GetType(Form) OrElse Not d.Controls.OfType(Of TextBox).Any() Then Return False
+        d.Controls.OfType(Of TextBox).First().Text = text
+        CType(d.AcceptButton, Button).PerformClick()
+        Return True
+    End Function
+
+    ''' <summary>Pages that a print document's PrintPage handler draws (on a bitmap: the machine has no printer).</summary>
+    Private Shared Function Pages(ByVal doc As Drawing.Printing.PrintDocument) As Integer
+        Dim n = 0
+        Using b As New Drawing.Bitmap(850, 1100), g = Drawing.Graphics.FromImage(b)
+            Dim more = True
+            While more AndAlso n < 50
+                Dim e As New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(50, 50, 750, 1000), New Drawing.Rectangle(0, 0, 850, 1100), Nothing)
+                GetType(Drawing.Printing.PrintDocument).GetMethod("OnPrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(doc, {e})
+                more = e.HasMorePages
+                n += 1
+            End While
+        End Using
+        Return n
+    End Function
+
     ''' <summary>Moves the focus into c and out again, so its Leave handler runs as when the user tabs on.</summary>
     Private Shared Sub Leave(ByVal c As Control)
         c.Focus()
@@ -289,7 +372,7 @@ Public Class SalesTests
         Assert.Equal({"SN1|False", "SN2|False", "SN3|False"}, Rows("SELECT SerialNumber, Issued FROM SerialNumbers"))
     End Sub
 
-    ''' <summary>A proposal is entered, printed and turned into a sales order with the same lines; the order takes the stock.</summary>
+    ''' <summary>A proposal is entered (comments through the popup), printed and turned into a sales order with the same lines; the order takes the stock.</summary>
     <Fact>
     Public Sub ProposalPrintsAndBecomesSalesOrder()
         Setup()
@@ -311,6 +394,7 @@ Public Class SalesTests
                     f.ShipViaCmb.Text = "UPS"
                     f.FobPointCmb.Text = "Origin"
                     f.ShippingCostTxt.Text = "6.00"
+                    f.CommentPopupCmd.PerformClick()
                     For Each l In {("S-500", "4", "3.00"), ("S-600", "2", "9.00")}
                         If l.Item1 = "S-600" Then f.AddCmd.PerformClick()
                         pick = l.Item1
@@ -324,10 +408,19 @@ Public Class SalesTests
                     f.PrintSOCmd.PerformClick()
                     f.CreateSalesOrderCmd.PerformClick()
                     shown.Add(f.SalesOrderNumberLbl.Text & " " & Qty("S-500") & " " & Qty("S-600"))
-                End Sub, AddressOf Dialogs)
-        Assert.Equal({"2 36.00 9 4", "0 5 2"}, shown)
+                End Sub,
+             Function(d)
+                 Dim c = TryCast(d, CommentPopupFrm)
+                 If c Is Nothing Then Return Dialogs(d)
+                 shown.Add(c.Text)
+                 c.CommentsRTxt.Text = "Call first"
+                 c.OKCmd.PerformClick()
+                 Return True
+             End Function)
+        Assert.Equal({"Proposal Comments", "2 36.00 9 4", "0 5 2"}, shown)
         Assert.Equal("ProposalrptSalesTax.rpt", Printed(0))
         Assert.Equal({"PR-1|S-500|4|3|12|4", "PR-1|S-600|2|9|18|8"}, Rows("SELECT SalesOrderNum, StockNum, Qty, UnitPrice, TotalPrice, GrossItemProfit FROM Proposal"))
+        Assert.Equal({"Call first"}, Rows("SELECT Comment FROM Proposal WHERE StockNum = 'S-500'"))
         Assert.Equal({"0|Bolt Corp|S-500|4|3|12|4", "0|Bolt Corp|S-600|2|9|18|8"}, Rows("SELECT SalesOrderNum, CustomerName, StockNum, Qty, UnitPrice, TotalPrice, GrossItemProfit FROM Sales"))
         Assert.Equal({"0|36|12"}, Rows("SELECT SalesOrderNum, SalesOrderTotalCost, TotalGrossProfit FROM SalesLastItemNum"))
     End Sub
@@ -420,5 +513,331 @@ Public Class SalesTests
             Assert.Equal({"RMA-1|Bolt Corp|C-SO-8|S-800|2"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
         End Using
         Assert.Empty(Msgs)
+    End Sub
+    ''' <summary>
+    ''' Packing list from the menu: made for an order (two boxes, one item each), a box added with an item, the item and
+    ''' the box removed; printed as packing list and invoice, barcode labels (one per box) and hardware release form; deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub PackingListIsPackedPrintedAndDeleted()
+        Setup()
+        AddPart("S-910", "MS-910", "Part S-910", 20, 2)
+        AddPart("S-920", "MS-920", "Part S-920", 20, 3)
+        Exec("DELETE FROM PackingList", "DELETE FROM PackingListPackagingType", "DELETE FROM PackingListItemType",
+             "INSERT INTO PackingListPackagingType (PackagingType) VALUES ('Carton')", "INSERT INTO PackingListItemType (ItemType) VALUES ('Part')")
+        GlobalS.SalesOrderDecreaseInvQty = 0
+        Dim so As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = so
+        Play(so, Sub() NewOrder(so, "SO-P", {("S-910", "3", "5.00"), ("S-920", "2", "6.00")}), AddressOf Dialogs)
+        Dim line = 0
+        Dim shown As New List(Of String)
+        Dim pages As New List(Of Integer)
+        OnMenu(Of PackingListFrm)(
+            Function(m) m.PackingListMnu,
+            Sub(p)
+                If GlobalS.SmartCMBFlag Then
+                    p.EnterTxt.Text = "SO-"
+                    Raise(p.EnterTxt, "OnKeyPress", New KeyPressEventArgs("P"c))
+                Else
+                    p.EnterTxt.Text = "SO-P"
+                    Raise(p.EnterTxt, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                End If
+                p.SearchLst.SelectedIndex = 0
+                p.CreateNewCmd.PerformClick()
+                Dim pack = Sub(box As Integer, item As Integer, pkgs As String, per As String)
+                               p.BoxNumberLst.SelectedIndex = box - 1
+                               p.BoxWeightTxt.Text = "4.5"
+                               p.AddItemCmd.PerformClick()
+                               line = item
+                               p.DisplayAndSelectPartNumCmd.PerformClick()
+                               p.PackagingTypeCmb.SelectedIndex = 0
+                               p.ItemTypeCmb.SelectedIndex = 0
+                               p.QtyOfPkgTxt.Text = pkgs
+                               p.QtyEachPkgTxt.Text = per
+                               Leave(p.QtyEachPkgTxt)
+                               p.AddItemCmd.PerformClick()
+                           End Sub
+                pack(1, 0, "1", "3")
+                pack(2, 1, "2", "1")
+                p.CreateNewCmd.PerformClick()
+                shown.AddRange(Rows("SELECT BoxNum, ItemNum, StockNum, TotalNumPiecesInBox, TotalNumOfBoxes FROM PackingList ORDER BY BoxNum"))
+                p.AddBoxCmd.PerformClick()
+                p.BoxWeightTxt.Text = "1"
+                p.AddBoxCmd.PerformClick()
+                p.AddItemCmd.PerformClick()
+                line = 1
+                p.DisplayAndSelectPartNumCmd.PerformClick()
+                p.PackagingTypeCmb.SelectedIndex = 0
+                p.ItemTypeCmb.SelectedIndex = 0
+                p.QtyOfPkgTxt.Text = "1"
+                p.QtyEachPkgTxt.Text = "1"
+                Leave(p.QtyEachPkgTxt)
+                p.AddItemCmd.PerformClick()
+                shown.Add(p.TotalNumOfBoxesLbl.Text & " " & Rows("SELECT COUNT(*), MAX(TotalNumOfBoxes) FROM PackingList")(0))
+                p.RemoveItemCmd.PerformClick()
+                p.RemoveBoxCmd.PerformClick()
+                shown.Add(p.TotalNumOfBoxesLbl.Text & " " & p.BoxNumberLst.Items.Count & " " & Rows("SELECT COUNT(*), MAX(TotalNumOfBoxes) FROM PackingList")(0))
+                p.PrintCmd.PerformClick()
+                WaitFor(Function() Printed.Count > 0)
+                p.PrintInvoiceCmd.PerformClick()
+                WaitFor(Function() Printed.Contains("packinglistrpt.rpt"))
+                p.FullSheetOpt.Checked = True
+                p.PrintBarcodeCmd.PerformClick()
+                p.PrintHardwareReleaseFormCmd.PerformClick()
+                p.DeletePackingListCmd.PerformClick()
+            End Sub,
+            Function(d)
+                Dim s = TryCast(d, PackingListStockSelectFrm)
+                If s IsNot Nothing Then
+                    s.SearchList.SelectedIndex = line
+                    Raise(s.SearchList, "OnDoubleClick", EventArgs.Empty)
+                    s.SubmitAndCloseCmd.PerformClick()
+                    Return True
+                End If
+                If InputAnswer(d, "2") Then Return True
+                If d.GetType().Name = "DialogForm" Then
+                    ' The print dialog (no printer here): its pages are drawn on a bitmap, then it is cancelled.
+                    Dim dlg = CType(d.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), PrintDialog)
+                    pages.Add(Me.Pages(dlg.Document))
+                    Return False
+                End If
+                Return Dialogs(d)
+            End Function)
+        Assert.Equal({"1|1|S-910|3|2", "2|1|S-920|2|2", "3 3|3", "2 2 2|2"}, shown)
+        Assert.Equal({"PrntPl.rpt", "packinglistrpt.rpt"}, Printed.Where(Function(r) r.EndsWith(".rpt")))
+        Assert.Contains(Printed, Function(r) r.Contains("|2|1|") AndAlso r.Contains("S-920") AndAlso r.Contains("Part S-920"))
+        ' Two box labels on full sheets: two pages; the release form fits one page.
+        Assert.Equal({2, 1}, pages)
+        Assert.True(File.Exists(GlobalS.SystemBarcodeImageDir & "CONC-SO-P.jpg"))
+        Assert.Empty(Rows("SELECT * FROM PackingList"))
+    End Sub
+    ''' <summary>A sales order template is made from the menu, then applied to a new order: its lines, prices and totals.</summary>
+    <Fact>
+    Public Sub SalesOrderTemplateIsMadeAndApplied()
+        Setup()
+        AddPart("S-930", "MS-930", "Part S-930", 20, 2)
+        AddPart("S-940", "MS-940", "Part S-940", 20, 3)
+        Exec("DELETE FROM SalesOrderTemplate")
+        OnMenu(Of SalesOrderTemplateFrm)(
+            Function(m) m.SalesOrderTemplateMnu,
+            Sub(t)
+                t.NewCmd.PerformClick()
+                For Each l In {("S-930", "2", "4.00"), ("S-940", "1", "9.50")}
+                    t.StockNumTxt.Text = l.Item1
+                    t.QtyTxt.Text = l.Item2
+                    t.PriceTxt.Text = l.Item3
+                    t.AddItemCmd.PerformClick()
+                Next
+            End Sub,
+            Function(d)
+                Dim n = TryCast(d, NewSalesOrderTemplateFrm)
+                If n Is Nothing Then Return Dialogs(d)
+                n.TemplateNumTxt.Text = "KIT-1"
+                n.TemplateNameTxt.Text = "Starter kit"
+                n.CreateCmd.PerformClick()
+                Return True
+            End Function)
+        Dim shown As New List(Of String)
+        OnMenu(Of InvSalesOrderFrm)(
+            Function(m) m.ScanSalesMnu,
+            Sub(f)
+                ' The order takes the stock (set after MainForm's start has read the setup).
+                GlobalS.SalesOrderDecreaseInvQty = 1
+                NewOrder(f, "SO-T", {})
+                f.ServiceCmb.Text = "Ground"
+                f.ApplyTemplateCmd.PerformClick()
+                shown.Add(f.StockNumLst.Items.Count & " " & f.TotalSalesCostLbl.Text & " " & Qty("S-930") & " " & Qty("S-940"))
+            End Sub,
+            Function(d)
+                Dim s = TryCast(d, SalesTemplateSelectFrm)
+                If s Is Nothing Then Return Dialogs(d)
+                s.TemplateNumberCmb.SelectedIndex = 0
+                shown.Add(s.TemplateDescriptionLbl.Text)
+                s.SelectCmd.PerformClick()
+                Return True
+            End Function)
+        ' 2 x 4.00 + 1 x 9.50 + 5.00 shipping.
+        Assert.Equal({"Starter kit", "2 22.50 18 19"}, shown)
+        Assert.Equal({"SO-T|S-930|2|4|8", "SO-T|S-940|1|9.5|9.5"}, Rows("SELECT SalesOrderNum, StockNum, Qty, UnitPrice, TotalPrice FROM Sales ORDER BY StockNum"))
+    End Sub
+    ''' <summary>
+    ''' Sales tax: only taxable lines bear the customer's rate (8 %), shipping is counted once; the totals stay right when a
+    ''' taxed line is followed by an untaxed one, and when the first line is deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub SalesTaxFallsOnTaxableLinesOnly()
+        Setup()
+        AddPart("S-950", "MS-950", "Part S-950", 20, 2)
+        AddPart("S-960", "MS-960", "Part S-960", 20, 1)
+        AddPart("S-970", "MS-970", "Part S-970", 20, 1)
+        GlobalS.SalesOrderDecreaseInvQty = 0
+        GlobalS.UseSalesTaxFlag = 1
+        Dim shown As New List(Of String)
+        Try
+            Dim f As New InvSalesOrderFrm
+            GlobalS.InvSalesOrderForm = f
+            Play(f, Sub()
+                        NewOrder(f, "SO-X", {})
+                        Dim lines = {("S-950", "2", "10.00", True), ("S-960", "1", "5.00", False), ("S-970", "1", "2.50", True)}
+                        For i = 0 To lines.Length - 1
+                            If i > 0 Then f.AddCmd.PerformClick()
+                            pick = lines(i).Item1
+                            f.SearchAndSelectPartNumsCmd.PerformClick()
+                            f.QtyTxt.Text = lines(i).Item2
+                            f.UnitPriceTxt.Text = lines(i).Item3
+                            Leave(f.UnitPriceTxt)
+                            f.TaxableChk.Checked = lines(i).Item4
+                            If i = 0 Then f.NewCmd.PerformClick() Else f.AddCmd.PerformClick()
+                        Next
+                        shown.Add(f.TotalSalesCostLbl.Text & " " & f.TotalSalesTaxLbl.Text)
+                        shown.AddRange(Rows("SELECT ROUND(SalesOrderTotalCost, 2), ROUND(TotalSalesTax, 2) FROM SalesLastItemNum"))
+                        f.StockNumLst.SelectedIndex = 0
+                        f.DelCmd.PerformClick()
+                        shown.Add(f.TotalSalesCostLbl.Text & " " & f.TotalSalesTaxLbl.Text)
+                    End Sub, AddressOf Dialogs)
+        Finally
+            GlobalS.UseSalesTaxFlag = 0
+        End Try
+        ' 5.00 shipping + 20.00 + 1.60 tax + 5.00 + 2.50 + 0.20 tax; then without the first line.
+        Assert.Equal({"34.30 1.80", "34.3|1.8", "12.70 0.20"}, shown)
+    End Sub
+    ''' <summary>
+    ''' On a new order the ship-to label offers another customer's address, and the comments popup edits the comments
+    ''' (Cancel keeps them); both are saved with the order.
+    ''' </summary>
+    <Fact>
+    Public Sub ShipToOtherCustomerAndCommentsPopupFillTheOrder()
+        Setup()
+        AddCustomer("Dock Ltd")
+        Exec("UPDATE Customer SET ShippingAddressMemo = '9 Dock Rd' WHERE CustomerName = 'Dock Ltd'")
+        AddPart("S-980", "MS-980", "Part S-980", 20, 2)
+        GlobalS.SalesOrderDecreaseInvQty = 0
+        Dim shown As New List(Of String)
+        Dim comment = "Rush order"
+        Dim f As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = f
+        Play(f, Sub()
+                    NewOrder(f, "SO-C", {})
+                    Raise(f.ShipToLbl, "OnDoubleClick", EventArgs.Empty)
+                    f.CommentPopupCmd.PerformClick()
+                    comment = Nothing
+                    f.CommentPopupCmd.PerformClick()
+                    shown.Add(f.ShipToRTxt.Text & "|" & f.CommentsRTxt.Text)
+                    pick = "S-980"
+                    f.SearchAndSelectPartNumsCmd.PerformClick()
+                    f.QtyTxt.Text = "1"
+                    f.UnitPriceTxt.Text = "3.00"
+                    Leave(f.UnitPriceTxt)
+                    f.NewCmd.PerformClick()
+                End Sub,
+             Function(d)
+                 Dim s = TryCast(d, SalesSelectShipToOtherFrm)
+                 If s IsNot Nothing Then
+                     s.CustomerNameCmb.SelectedItem = "Dock Ltd"
+                     s.SelectAndCloseCmd.PerformClick()
+                     Return True
+                 End If
+                 Dim c = TryCast(d, CommentPopupFrm)
+                 If c IsNot Nothing Then
+                     shown.Add(c.Text & ": " & c.CommentsRTxt.Text)
+                     If comment Is Nothing Then
+                         c.CommentsRTxt.Text = "lost"
+                         c.CancelCmd.PerformClick()
+                     Else
+                         c.CommentsRTxt.Text = comment
+                         c.OKCmd.PerformClick()
+                     End If
+                     Return True
+                 End If
+                 Return Dialogs(d)
+             End Function)
+        Assert.Equal({"Sales Comments: ", "Sales Comments: Rush order", "9 Dock Rd|Rush order"}, shown)
+        Assert.Equal({"SO-C|Rush order|9 Dock Rd"}, Rows("SELECT SalesOrderNum, Comment, DropShipAddress FROM Sales"))
+    End Sub
+    ''' <summary>Proposal report criteria: a customer is required for "by customer"; with a date range only that customer's proposals of the range are listed.</summary>
+    <Fact>
+    Public Sub ProposalReportCriteriaChoosesCustomerAndDates()
+        Setup()
+        AddCustomer("Dock Ltd")
+        Dim day = Function(n As Integer) "'" & Today.AddDays(n).ToString("yyyy-MM-dd HH:mm:ss") & "'"
+        For Each p In {("PR-7", "Bolt Corp", 0), ("PR-8", "Dock Ltd", 0), ("PR-9", "Bolt Corp", -30)}
+            Exec("INSERT INTO Proposal (SalesOrderNum, CustomerName, SODate, StockNum, Qty, UnitPrice, TotalPrice) VALUES ('" & p.Item1 & "', '" & p.Item2 & "', " & day(p.Item3) & ", 'S-1', 1, 10, 10)")
+        Next
+        Dim shown As New List(Of String)
+        OnMenu(Of ProposalReportFrm)(
+            Function(m) m.ProposalReportsMnu,
+            Sub(r) shown.Add(r.CriteriaLbl.Text & " " & String.Join(",", CType(r.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(x) x("SalesOrderNum")))),
+            Function(d)
+                Dim c = TryCast(d, ProposalReportCriteria)
+                If c Is Nothing Then Return Dialogs(d)
+                c.Opt2.Checked = True
+                c.SelectCmd.PerformClick()
+                c.CustomerNameCmb.SelectedItem = "Bolt Corp"
+                c.WithInDateRange.Checked = True
+                c.StartDateTxt.Value = Today.AddDays(-1)
+                c.EndDateTxt.Value = Today.AddDays(1)
+                c.SelectCmd.PerformClick()
+                Return True
+            End Function)
+        Assert.Equal({"Please Select Customer Name"}, Msgs)
+        Assert.Equal({"All Proposal(s) With Customer { Bolt Corp } And Proposal Date Between " & Format(Today.AddDays(-1), GlobalS.ComputerDateFormat) & " - " & Format(Today.AddDays(1), GlobalS.ComputerDateFormat) & " PR-7"}, shown)
+    End Sub
+    ''' <summary>
+    ''' Packing more pieces than the order holds asks first (No keeps the item open, unsaved); a packing list with an
+    ''' empty box is not finished until the box is removed.
+    ''' </summary>
+    <Fact>
+    Public Sub PackingListAsksWhenOverpackedAndRefusesEmptyBox()
+        Setup()
+        AddPart("S-990", "MS-990", "Part S-990", 20, 2)
+        Exec("DELETE FROM PackingList", "DELETE FROM PackingListPackagingType", "DELETE FROM PackingListItemType",
+             "INSERT INTO PackingListPackagingType (PackagingType) VALUES ('Carton')", "INSERT INTO PackingListItemType (ItemType) VALUES ('Part')")
+        GlobalS.SalesOrderDecreaseInvQty = 0
+        Dim so As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = so
+        Play(so, Sub() NewOrder(so, "SO-Q", {("S-990", "2", "5.00")}), AddressOf Dialogs)
+        SayNo.Add("Total Number Of Pieces Exceed")
+        Dim shown As New List(Of String)
+        OnMenu(Of PackingListFrm)(
+            Function(m) m.PackingListMnu,
+            Sub(p)
+                p.EnterTxt.Text = If(GlobalS.SmartCMBFlag, "SO-", "SO-Q")
+                Raise(p.EnterTxt, "OnKeyPress", New KeyPressEventArgs(If(GlobalS.SmartCMBFlag, "Q"c, ChrW(13))))
+                p.SearchLst.SelectedIndex = 0
+                p.CreateNewCmd.PerformClick()
+                p.BoxWeightTxt.Text = "2"
+                p.AddItemCmd.PerformClick()
+                p.DisplayAndSelectPartNumCmd.PerformClick()
+                p.PackagingTypeCmb.SelectedIndex = 0
+                p.ItemTypeCmb.SelectedIndex = 0
+                p.QtyOfPkgTxt.Text = "1"
+                p.QtyEachPkgTxt.Text = "3"
+                Leave(p.QtyEachPkgTxt)
+                p.AddItemCmd.PerformClick()
+                shown.Add(p.AddItemCmd.Text & " " & Rows("SELECT COUNT(*) FROM PackingList")(0))
+                p.QtyEachPkgTxt.Text = "2"
+                Leave(p.QtyEachPkgTxt)
+                p.AddItemCmd.PerformClick()
+                p.CreateNewCmd.PerformClick()
+                shown.Add(p.CreateNewCmd.Text & " " & Rows("SELECT COUNT(*) FROM PackingList")(0))
+                p.BoxNumberLst.SelectedIndex = 1
+                p.RemoveBoxCmd.PerformClick()
+                p.CreateNewCmd.PerformClick()
+                shown.Add(p.CreateNewCmd.Text & " " & p.TotalNumOfBoxesLbl.Text)
+            End Sub,
+            Function(d)
+                Dim s = TryCast(d, PackingListStockSelectFrm)
+                If s IsNot Nothing Then
+                    s.SearchList.SelectedIndex = 0
+                    Raise(s.SearchList, "OnDoubleClick", EventArgs.Empty)
+                    s.SubmitAndCloseCmd.PerformClick()
+                    Return True
+                End If
+                If InputAnswer(d, "2") Then Return True
+                Return Dialogs(d)
+            End Function)
+        Assert.Equal({"Done 0", "Done 1", "Create New 1"}, shown)
+        Assert.Equal({"Enter Another Line Item", "Total Number Of Pieces Exceed Qty In the Sales Order " & vbCrLf & "                           Is this Ok", "This Box is Empty Please Fill or Remove", "Are You Sure"}, Msgs)
+        Assert.Equal({"1|1|S-990|2|1"}, Rows("SELECT BoxNum, ItemNum, StockNum, TotalNumPiecesInBox, TotalNumOfBoxes FROM PackingList"))
     End Sub
 End Class

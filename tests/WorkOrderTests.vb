@@ -14,6 +14,14 @@ Public Class WorkOrderTests
         db.Use()
         GlobalS.SystemReportDir = ReportDir()
         Call New ConnectionStrings().SaveSetup()
+        ' Configuration's traveler settings: operation and sign-off stop, lead days, sales orders, FAA 8130 forms.
+        GlobalS.OperationStartStopEnable = 1
+        GlobalS.TravelerLeadDaysFlag = 1
+        GlobalS.TravelerCreateSalesOrderFlag = 1
+        GlobalS.FAA8130FormFlag = 1
+        GlobalS.SerializedAssemblyFlag = 1
+        GlobalS.PromptReturnToServiceFlag = 0
+        Call New ConnectionStrings().SaveConfig()
     End Sub
 
     ''' <summary>002_AllaTo/Reports/ beside this file's tests folder.</summary>
@@ -78,29 +86,50 @@ Public Class WorkOrderTests
 
     ''' <summary>Starts MainForm, opens the work order menu through its menu item and plays step on it.</summary>
     Private Function OnWorkOrderMenu(ByVal [step] As Action(Of WorkOrderFrm), ByVal ParamArray answers As Func(Of Form, Boolean)()) As UiDriver
+        Return OnMenu(Function(m) m.ViewEnterWorkOrderMnu, [step], answers)
+    End Function
+
+    ''' <summary>Starts MainForm, clicks the menu item, plays step on the screen of type T that it opens and closes all.</summary>
+    Private Function OnMenu(Of T As Form)(ByVal item As Func(Of MainForm, MenuItem), ByVal [step] As Action(Of T), ByVal ParamArray answers As Func(Of Form, Boolean)()) As UiDriver
         Dim ui As New UiDriver With {.Reply = Function(text) DialogResult.Yes}
         Dim started = False
+        Dim stepped = False
+        Dim modal = False
+        Dim failure As Exception = Nothing
         ui.Run(New MainForm, Function(f)
                                  If TypeOf f Is MainForm Then
                                      If started Then Return False
                                      started = True
-                                     AllaToDb.Later(f, Sub() CType(f, MainForm).ViewEnterWorkOrderMnu.PerformClick())
+                                     AllaToDb.Later(f, Sub()
+                                                           item(CType(f, MainForm)).PerformClick()
+                                                           ' A dialog has ended here; a window shown with Show is closed by the step.
+                                                           If modal Then f.Close()
+                                                       End Sub)
                                      Return True
                                  End If
-                                 If TypeOf f Is WorkOrderFrm Then
+                                 If TypeOf f Is T AndAlso Not stepped Then
+                                     stepped = True
+                                     modal = f.Modal
                                      AllaToDb.Later(f, Sub()
                                                            Try
-                                                               [step](CType(f, WorkOrderFrm))
+                                                               [step](CType(f, T))
+                                                           Catch ex As Exception
+                                                               failure = ex
                                                            Finally
-                                                               For Each o In Application.OpenForms.Cast(Of Form).ToList()
-                                                                   o.Close()
-                                                               Next
+                                                               If modal Then
+                                                                   If Not f.IsDisposed Then f.Close()
+                                                               Else
+                                                                   For Each o In Application.OpenForms.Cast(Of Form).ToList()
+                                                                       o.Close()
+                                                                   Next
+                                                               End If
                                                            End Try
                                                        End Sub)
                                      Return True
                                  End If
                                  Return answers.Any(Function(a) a(f))
                              End Function, 60)
+        If failure IsNot Nothing Then Throw New Exception("the step failed", failure)
         Return ui
     End Function
 
@@ -230,9 +259,6 @@ Public Class WorkOrderTests
         AddAssembly()
         Call New EmployeeInfo().AddEmployee("ann", "ANN", "")
         Exec("Wholesale.mdb", "INSERT INTO OperationTemplate (TemplateName, OperationName, ItemNum) VALUES ('OP1', 'Solder', 1)")
-        ' Configuration's "Enable Operation Start/Stop" setting.
-        GlobalS.OperationStartStopEnable = 1
-        Call New ConnectionStrings().SaveConfig()
         Dim shown As New List(Of String)
         Dim ui = OnWorkOrderMenu(Sub(w)
                                      CreateWithBoard(w, 2)
@@ -259,5 +285,358 @@ Public Class WorkOrderTests
                                  End Sub, NewWorkOrder("wo3", "Third"))
         Assert.Equal({"WO3|Third|1|ASSY1|2", "True|1", "ann/Start,ann/Stop", "YES", "NO"}, shown)
         Assert.Equal({"You have already Started This Operation", "Are you Sure you Want to Close This Traveler", "This Traveler is Closed Cannot Delete", "This Traveler is Closed, Re-Open it ?"}, ui.Messages)
+    End Sub
+
+    ''' <summary>Creates work order num for 2 ASSY1 from the menu, makes its traveler (Create Traveler) and plays step on it.</summary>
+    Private Function OnTraveler(ByVal num As String, ByVal [step] As Action(Of WorkOrderTravelerFrm), ByVal ParamArray answers As Func(Of Form, Boolean)()) As UiDriver
+        Return OnWorkOrderMenu(Sub(w)
+                                   CreateWithBoard(w, 2)
+                                   w.CreateTravelerCmd.PerformClick()
+                                   [step](Application.OpenForms.OfType(Of WorkOrderTravelerFrm).Single())
+                               End Sub, {NewWorkOrder(num, "Run")}.Concat(answers).ToArray())
+    End Function
+
+    ''' <summary>Answers a dialog of type T with act, after the dialog has shown.</summary>
+    Private Shared Function Answer(Of T As Form)(ByVal act As Action(Of T)) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If Not TypeOf f Is T Then Return False
+                   AllaToDb.Later(f, Sub() act(CType(f, T)))
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>Picks operation template name in OperationTemplateFrm, which Add Operation Template shows.</summary>
+    Private Shared Function PickOperations(ByVal name As String) As Func(Of Form, Boolean)
+        Return Answer(Of OperationTemplateFrm)(Sub(o)
+                                                   o.SearchLst.SelectedIndex = o.SearchLst.FindStringExact(name)
+                                                   o.SubmitAndCloseCmd.PerformClick()
+                                               End Sub)
+    End Function
+
+    ''' <summary>Picks sign-off template name in ProcessSignoffTemplateFrm, which Add Sign Off Template shows.</summary>
+    Private Shared Function PickSignOffs(ByVal name As String) As Func(Of Form, Boolean)
+        Return Answer(Of ProcessSignoffTemplateFrm)(Sub(p)
+                                                        p.TemplateLst.SelectedIndex = p.TemplateLst.FindStringExact(name)
+                                                        p.SelectCmd.PerformClick()
+                                                    End Sub)
+    End Function
+
+    ''' <summary>Operation template OP2 (Wash) and sign-off template SO1 (Inspect).</summary>
+    Private Sub AddTemplates()
+        Exec("Wholesale.mdb", "DELETE FROM OperationTemplate", "INSERT INTO OperationTemplate (TemplateName, OperationName, ItemNum) VALUES ('OP2', 'Wash', 1)",
+             "DELETE FROM ProcessSignOffTemplate", "INSERT INTO ProcessSignOffTemplate (TemplateName, ProcessSignOffName, ItemNum) VALUES ('SO1', 'Inspect', 1)")
+    End Sub
+
+    <Fact>
+    Public Sub TravelerIsEdited()
+        AddAssembly()
+        Dim shown As New List(Of String)
+        Dim ui = OnTraveler("wo4", Sub(t)
+                                       t.EditTravelerCmd.PerformClick()
+                                       t.WorkOrderTravelerNameTxt.Text = "Board run"
+                                       t.CustomerOrderNumTxt.Text = "PO-7"
+                                       t.WorkStatusTxt.Text = "Waiting"
+                                       t.TotalLaborHrsTxt.Text = "x"
+                                       t.EditTravelerCmd.PerformClick()
+                                       shown.Add(t.EditTravelerCmd.Text)
+                                       t.TotalLaborHrsTxt.Text = "2.5"
+                                       t.EditTravelerCmd.PerformClick()
+                                       shown.Add(t.EditTravelerCmd.Text & "|" & t.TravelerNameLbl.Text & "|" & t.CustomerOrderNumLbl.Text & "|" & t.WorkStatusLbl.Text & "|" & t.WOTotalHours.Text)
+                                   End Sub)
+        Assert.Equal({"Done", "Edit Traveler|Board run|PO-7|Waiting|2.5"}, shown)
+        Assert.Equal({"Please Enter Numeric Labor Hours"}, ui.Messages)
+        Assert.Equal("Board run|PO-7|Waiting|2.5", Scalar("Assembly.mdb", "SELECT WorkOrderTravelerName || '|' || CustomerOrderNum || '|' || WorkStatus || '|' || WOTotalHours FROM WorkOrderTraveler WHERE WorkOrderTravelerNum = 'WO4'"))
+    End Sub
+
+    <Fact>
+    Public Sub TravelerOperationLeadDaysAndSignOffsAreChanged()
+        AddAssembly()
+        Call New EmployeeInfo().AddEmployee("bob", "BOB", "")
+        AddTemplates()
+        Dim shown As New List(Of String)
+        Dim ui = OnTraveler("wo5", Sub(t)
+                                       t.AddOperationTemplateCmd.PerformClick()
+                                       t.EditLeadDaysCmd.PerformClick()
+                                       t.LeadDaysTxt.Text = "x"
+                                       t.EditLeadDaysCmd.PerformClick()
+                                       t.LeadDaysTxt.Text = "4"
+                                       t.EditLeadDaysCmd.PerformClick()
+                                       shown.Add(t.EditLeadDaysCmd.Text & "|" & t.LeadDaysLbl.Text & "|" & CType(t.DBGrid2.DataSource, DataView)(0)("OperationName"))
+                                       t.AddSignOffTemplateCmd.PerformClick()
+                                       t.LoginUserNameDrop1.Text = "bob"
+                                       t.StopSignOffCmd.PerformClick()
+                                       t.LoginUserNameDrop1.Text = "bob"
+                                       t.StartSignOffCmd.PerformClick()
+                                       t.LoginUserNameDrop1.Text = "bob"
+                                       t.StopSignOffCmd.PerformClick()
+                                       shown.Add(t.ProcessSignOffFrame.Visible & "|" & String.Join(",", CType(t.DBGrid5.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("User") & "/" & r("Function"))))
+                                   End Sub,
+                                   PickOperations("OP2"), PickSignOffs("SO1"))
+        Assert.Equal({"Please Enate Numeric Lead Days", "You Must Start This Sign Off First"}, ui.Messages)
+        Assert.Equal({"Edit Days|4|Wash", "True|bob/Start,bob/Stop"}, shown)
+        Assert.Equal(4L, Scalar("Assembly.mdb", "SELECT LeadDays FROM WorkOrderTravelerItems WHERE WorkOrderTravelerNum = 'WO5' AND OperationName = 'Wash'"))
+    End Sub
+
+    <Fact>
+    Public Sub SalesOrderIsCreatedFromAClosedTravelerWithItsShipping()
+        AddAssembly()
+        ' The cost that the parts list records for the board when it goes into inventory.
+        Exec("Wholesale.mdb", "INSERT INTO Purchase (PONum, SupplierName, PoDate, StockNum, Qty, UnitCost, TotalCost) VALUES ('Assembly', 'Us', '2026-01-05 00:00:00', 'ASSY1', 1, 12.5, 12.5)")
+        Dim shown As New List(Of String)
+        Dim ui = OnTraveler("wo6", Sub(t)
+                                       t.CreateSalesOrderCmd.PerformClick()
+                                       t.EditTravelerCmd.PerformClick()
+                                       t.CustomerOrderNumTxt.Text = "PO-9"
+                                       t.EditTravelerCmd.PerformClick()
+                                       t.CreateSalesOrderCmd.PerformClick()
+                                       t.ChangeShippingCmd.PerformClick()
+                                       t.CloseTravelerCmd.PerformClick()
+                                       t.CreateSalesOrderCmd.PerformClick()
+                                       shown.Add(t.SalesOrderNumLbl.Text)
+                                       t.CreateSalesOrderCmd.PerformClick()
+                                   End Sub,
+                                   Answer(Of DefaultShippingInfoFrm)(Sub(d)
+                                                                         d.ShipViaCmb.Text = "Truck"
+                                                                         d.Close()
+                                                                     End Sub))
+        Assert.Equal({"Please Edit the Customer Order #", "Must Close Work Order Traveler First", "Are you Sure you Want to Close This Traveler", "A Sales Order Already Exists"}, ui.Messages)
+        Assert.Equal({"WO6"}, shown)
+        Assert.Equal("ASSY1/2/Truck,Parts Cost/1/Truck,Labor Cost/1/Truck", Scalar("Wholesale.mdb", "SELECT group_concat(StockNum || '/' || Qty || '/' || ShipVia) FROM (SELECT * FROM Sales WHERE SalesOrderNum = 'WO6' ORDER BY ItemNum)"))
+        Assert.Equal("WO6", Scalar("Assembly.mdb", "SELECT SalesOrderNum FROM WorkOrderTraveler WHERE WorkOrderTravelerNum = 'WO6'"))
+    End Sub
+
+    <Fact>
+    Public Sub TravelerIsPrintedAndDeleted()
+        AddAssembly()
+        Dim prints As New List(Of String)
+        Dim shown As New List(Of String)
+        AddTemplates()
+        Dim ui = OnTraveler("wo7", Sub(t)
+                                       t.AddOperationTemplateCmd.PerformClick()
+                                       prints.Add(Print(t.PrintTravelerCmd, "AssemblyNum", "OperationName"))
+                                       t.DeleteTravelerCmd.PerformClick()
+                                       shown.Add(t.TravelerInfoFrame.Visible.ToString())
+                                   End Sub, PickOperations("OP2"), AddressOf CloseViewer)
+        Assert.Equal({"WorkOrderTraveler2.rpt:ASSY1/Wash"}, prints)
+        Assert.Equal({"False"}, shown)
+        Assert.Equal({"Are you Sure you Want to Delete This Traveler"}, ui.Messages)
+        Assert.Equal(0L, Scalar("Assembly.mdb", "SELECT COUNT(*) FROM WorkOrderTraveler WHERE WorkOrderTravelerNum = 'WO7'"))
+        Assert.Equal(0L, Scalar("Assembly.mdb", "SELECT COUNT(*) FROM WorkOrderTravelerItems WHERE WorkOrderTravelerNum = 'WO7'"))
+    End Sub
+
+    <Fact>
+    Public Sub TravelerRequiredPartsAreAddedEditedAndRemoved()
+        AddAssembly()
+        Call New EmployeeInfo().AddEmployee("cy", "CY", "")
+        Dim shown As New List(Of String)
+        Dim qty = Function(r As WorkOrderTravelerReqFrm) String.Join(",", CType(r.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(x) x("StockNum") & "/" & x("QtyReq") & "/" & x("PartDescription")))
+        AddTemplates()
+        ' Parts are required once the traveler's operations and sign-offs are set.
+        Dim ui = OnTraveler("wo8", Sub(t)
+                                       t.AddOperationTemplateCmd.PerformClick()
+                                       t.AddSignOffTemplateCmd.PerformClick()
+                                       ' The user clicks the item again.
+                                       t.DBGrid1.CurrentCell = New DataGridCell(0, 1)
+                                       t.ViewEditReqPartsCmd.PerformClick()
+                                   End Sub, PickOperations("OP2"), PickSignOffs("SO1"),
+                            Answer(Of WorkOrderTravelerReqFrm)(Sub(r)
+                                                                   r.AddNonReqPart.PerformClick()
+                                                                   r.LoginUserNameDrop2.Text = "cy"
+                                                                   r.AddNonReqPart.PerformClick()
+                                                                   shown.Add(qty(r))
+                                                                   r.EditQtyCmd.PerformClick()
+                                                                   r.QtyTxt.Text = "5"
+                                                                   r.EditQtyCmd.PerformClick()
+                                                                   shown.Add(qty(r))
+                                                                   r.RemoveItemCmd.PerformClick()
+                                                                   shown.Add(qty(r))
+                                                                   r.Close()
+                                                               End Sub),
+                            Answer(Of GetNewStockNumFrm)(Sub(g)
+                                                             g.StockNumTxt.Text = "GASKET"
+                                                             g.ManfPartNumTxt.Text = "G-1"
+                                                             g.ItemTypeTxt.Text = "Part"
+                                                             g.QtyTxt.Text = "3"
+                                                             g.PartDescriptionTxt.Text = "Gasket"
+                                                             g.SellPriceTxt.Text = "2.5"
+                                                             g.SubmitAndCloseCmd.PerformClick()
+                                                         End Sub))
+        Assert.Equal({"GASKET/3/Gasket", "GASKET/5/Gasket", ""}, shown)
+        Assert.Equal({"Please Select a User Name", "Ok to Remove Manf Part # G-1"}, ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub FAA8130FormIsCreatedAndPrinted()
+        AddAssembly()
+        Dim prints As New List(Of String)
+        Dim ui = OnTraveler("wo10", Sub(t)
+                                        t.Print8130Cmd.PerformClick()
+                                        t.CreateEdit8130Cmd.PerformClick()
+                                        prints.Add(Print(t.Print8130Cmd, "Field1", "Field3", "Field6", "Field8", "Field10"))
+                                    End Sub,
+                            Answer(Of GetNewFAA8130Frm)(Sub(g)
+                                                            g.Field1Txt.Text = "FAA"
+                                                            g.Field3Txt.Text = "F-1"
+                                                            g.Field6Txt.Text = "x"
+                                                            g.SaveAndCloseCmd.PerformClick()
+                                                            g.Field6Txt.Text = "1"
+                                                            g.SaveAndCloseCmd.PerformClick()
+                                                        End Sub), AddressOf CloseViewer)
+        Assert.Equal({"FAA Form 8130-3 Not Found For item # ASSY1", "Please Enter Numeric Number for box 6"}, ui.Messages)
+        Assert.Equal({"FAA8130_3.rpt:FAA/F-1/1/ASSY1/2"}, prints)
+    End Sub
+
+    <Fact>
+    Public Sub TravelerListViewOpensATraveler()
+        AddAssembly()
+        Dim shown As New List(Of String)
+        OnWorkOrderMenu(Sub(w)
+                            CreateWithBoard(w, 2)
+                            w.CreateTravelerCmd.PerformClick()
+                            Application.OpenForms.OfType(Of WorkOrderTravelerFrm).Single().Close()
+                            Application.OpenForms.OfType(Of MainForm).Single().TravelerListViewMnu.PerformClick()
+                        End Sub, NewWorkOrder("wo11", "Listed"),
+                        Answer(Of WorkOrderTravelerListViewFrm)(Sub(l)
+                                                                    Dim rows = CType(l.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow)
+                                                                    shown.Add(String.Join(",", rows.Select(Function(r) r("WorkOrderTravelerNum") & "/" & r("AssemblyNum") & "/" & r("WOClosedTxt"))))
+                                                                    l.DBGrid1.CurrentRowIndex = rows.ToList().FindIndex(Function(r) r("WorkOrderTravelerNum") = "WO11")
+                                                                    l.ViewTravelerCmd.PerformClick()
+                                                                    l.Close()
+                                                                End Sub),
+                        Function(f)
+                            Dim t = TryCast(f, WorkOrderTravelerFrm)
+                            If t Is Nothing OrElse Not t.Modal Then Return False
+                            AllaToDb.Later(f, Sub()
+                                                  shown.Add(t.TravelerNumLbl.Text & "|" & t.TravelerNameLbl.Text & "|" & t.CreateNewCmd.Visible)
+                                                  t.Close()
+                                              End Sub)
+                            Return True
+                        End Function)
+        Assert.Contains("WO11/ASSY1/Open", shown(0))
+        Assert.Equal("WO11|Listed|False", shown(1))
+    End Sub
+
+    <Fact>
+    Public Sub TravelerItemInfoBoxAddsAFieldToTravelers()
+        AddAssembly()
+        OnMenu(Of WorkOrderTravelerItemInfoFrm)(Function(m) m.TravelerInformationBox,
+                                                Sub(i)
+                                                    i.IncludeUsr1Chk.Checked = True
+                                                    i.UserDefField1Txt.Text = "Lot"
+                                                    i.SaveCmd.PerformClick()
+                                                End Sub)
+        Dim shown As New List(Of String)
+        OnTraveler("wo12", Sub(t)
+                               shown.Add(t.UserDefField1Lbl.Text & "|" & t.UserDefField1Lbl.Visible)
+                               t.EditTravelerCmd.PerformClick()
+                               t.UserDefField1Txt.Text = "L-42"
+                               t.EditTravelerCmd.PerformClick()
+                               shown.Add(t.UserDefField1Lbl_Info.Text)
+                           End Sub)
+        Assert.Equal({"Lot|True", "L-42"}, shown)
+        Assert.Equal("L-42", Scalar("Assembly.mdb", "SELECT UserDef1 FROM WorkOrderTraveler WHERE WorkOrderTravelerNum = 'WO12'"))
+    End Sub
+
+    <Fact>
+    Public Sub TravelerSerialNumbersAreAdded()
+        AddAssembly()
+        Call New WorkOrderTravelerInfo().SaveAllInfo(True, False, False, True, False, False, False, False, "", "", "", "", "", "", "", "")
+        Dim shown As New List(Of String)
+        Dim ui = OnTraveler("wo13", Sub(t) Raise(t.SerialNumLbl, "DoubleClick"),
+                            Answer(Of SerialNumberTravelerAddFrm)(Sub(s)
+                                                                      s.SerialNumTxt.Text = "A100"
+                                                                      s.AddCmd.PerformClick()
+                                                                      s.SerialNumTxt.Text = "A100"
+                                                                      s.AddCmd.PerformClick()
+                                                                      s.SerialNumTxt.Text = "A101"
+                                                                      s.AddCmd.PerformClick()
+                                                                      shown.Add(s.InfoLbl.Text & "|" & String.Join(",", s.SerialLst.Items.Cast(Of Object)))
+                                                                      s.CloseCmd.PerformClick()
+                                                                  End Sub))
+        Assert.Equal({"Stock # ASSY1 :  2 of 2 Serial #s entered|A100,A101"}, shown)
+        Assert.Equal({"Duplicate Serial # please Change"}, ui.Messages)
+        Assert.Equal(2L, Scalar("Wholesale.mdb", "SELECT COUNT(*) FROM SerialNumbers WHERE StockNum = 'ASSY1' AND PoNum = 'WO13'"))
+    End Sub
+
+    <Fact>
+    Public Sub SerializedAssemblyGetsItsSerialNumbersWhenTransferredToStock()
+        AddAssembly()
+        Exec("Wholesale.mdb", "UPDATE Inventory SET Serialized = 1 WHERE StockNum = 'ASSY1'")
+        Dim shown As New List(Of String)
+        Dim ui = OnWorkOrderMenu(Sub(w)
+                                     CreateWithBoard(w, 2)
+                                     w.IssueItemCmd.PerformClick()
+                                     w.TransferItemCmd.PerformClick()
+                                     shown.Add(w.WOItemClosedChk.Checked.ToString())
+                                 End Sub, NewWorkOrder("wo14", "Serial"), InputAnswer("2"),
+                                 Answer(Of SerialAssyNumbersFrm)(Sub(a)
+                                                                     Type(a.EnterTxt, "sn1" & vbCr)
+                                                                     Type(a.EnterTxt, "SN1" & vbCr)
+                                                                     Type(a.EnterTxt, "sn2" & vbCr)
+                                                                     a.SaveAndClose.PerformClick()
+                                                                     a.LotNumTxt.Text = "L7"
+                                                                     a.SaveAndClose.PerformClick()
+                                                                 End Sub))
+        Assert.Equal({"True"}, shown)
+        Assert.Equal({"Issue the Parts of ASSY1 From Stock to WIP ?", "This is a Duplicate Serial Number", "Please Enter a Lot Number", "All Items Have Been Transferred" & vbCr & "Close Work Order # WO14 ?"}, ui.Messages)
+        Assert.Equal("SN1/L7,SN2/L7", Scalar("Wholesale.mdb", "SELECT group_concat(SerialNumber || '/' || LotNumber) FROM (SELECT * FROM SerialNumbers WHERE StockNum = 'ASSY1' AND PoNum = 'WO14' ORDER BY SerialNumber)"))
+        Assert.Equal(2, Stock("ASSY1"))
+    End Sub
+
+    <Fact>
+    Public Sub ReturnToServicePromptsAreSetAndAskedWhenATravelerCloses()
+        AddAssembly()
+        OnMenu(Of ConfigFrm)(Function(m) m.ConfigMnu,
+                             Sub(c)
+                                 c.PromptReturnToServiceChk.Checked = True
+                                 AllaToDb.Press(c.EditReturnToServicePromptsCmd)
+                                 c.SaveCmd.PerformClick()
+                             End Sub,
+                             Function(f) TypeOf f Is SystemPasswordFrm AndAlso AllaToDb.Answer(f, False),
+                             Answer(Of ReturnToServicePromptsFrm)(Sub(r)
+                                                                      r.OkPromptTxt.Text = "Airworthy"
+                                                                      r.NOTOkPromptTxt.Text = "Not airworthy"
+                                                                      r.SaveCmd.PerformClick()
+                                                                  End Sub))
+        Dim closing = OnTraveler("wo15", Sub(t) t.CloseTravelerCmd.PerformClick())
+        Assert.Equal({"Are you Sure you Want to Close This Traveler", "Airworthy"}, closing.Messages)
+        Assert.Equal("Airworthy", Scalar("Assembly.mdb", "SELECT ReturnToService FROM WorkOrderTraveler WHERE WorkOrderTravelerNum = 'WO15'"))
+    End Sub
+
+    <Fact>
+    Public Sub TravelerIsCreatedFromTheTravelerMenu()
+        AddAssembly()
+        Exec("Wholesale.mdb", "DELETE FROM Customer", "INSERT INTO Customer (CustomerName, ShippingAddressMemo, BillingAddressMemo, SalesTaxPercent, WebGenerated) VALUES ('Acme Air', '1 Main St', '1 Main St', 0, 0)")
+        Dim shown As New List(Of String)
+        Dim ui = OnMenu(Of WorkOrderTravelerFrm)(Function(m) m.ViewEnterWorkOrderTravelerMnu,
+                                                 Sub(t)
+                                                     t.CreateNewCmd.PerformClick()
+                                                     shown.Add(t.TravelerNumLbl.Text & "|" & t.CustomerNameLbl.Text & "|" & String.Join(",", CType(t.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("AssemblyNum") & "/" & r("ItemQty"))))
+                                                 End Sub,
+                                                 Answer(Of NewWorkOrderTravelerFrm)(Sub(n)
+                                                                                        ' The traveler screen waits for this one to end: on a failure it is cancelled.
+                                                                                        Try
+                                                                                        n.CreateCmd.PerformClick()
+                                                                                        n.WorkOrderTravelerNumTxt.Text = "T-1"
+                                                                                        n.CustomerNameCmb.Text = "Acme Air"
+                                                                                        n.CreateCmd.PerformClick()
+                                                                                        ' The items tab.
+                                                                                        CType(n.TabPage2.Parent, TabControl).SelectedTab = n.TabPage2
+                                                                                        Type(n.EnterTxt, "ASSY1" & vbCr)
+                                                                                        n.SearchLst.SelectedIndex = 0
+                                                                                        Raise(n.SearchLst, "DoubleClick")
+                                                                                        n.AddItemCmd.PerformClick()
+                                                                                        n.ItemQtyTxt.Text = "3"
+                                                                                        n.AddItemCmd.PerformClick()
+                                                                                        n.CreateCmd.PerformClick()
+                                                                                        Catch ex As Exception
+                                                                                            shown.Add(ex.ToString())
+                                                                                        Finally
+                                                                                            If Not n.IsDisposed Then n.CancelCmd.PerformClick()
+                                                                                        End Try
+                                                                                    End Sub))
+        Assert.Equal({"Please Enter a Work Order traveler #", "Please Add at Least One Part to the Traveler Items List"}, ui.Messages)
+        Assert.Equal({"T-1|Acme Air|ASSY1/3"}, shown)
+        Assert.Equal("Acme Air", Scalar("Assembly.mdb", "SELECT CustomerName FROM WorkOrderTraveler WHERE WorkOrderTravelerNum = 'T-1'"))
     End Sub
 End Class

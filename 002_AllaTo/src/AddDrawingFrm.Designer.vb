@@ -27,6 +27,7 @@ Partial Class AddDrawingFrm
         Me.ViewCmd = New System.Windows.Forms.Button
         Me.DelCmd = New System.Windows.Forms.Button
         Me.CloseCmd = New System.Windows.Forms.Button
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
         CType(Me.DBGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -104,4 +105,5 @@ Partial Class AddDrawingFrm
     Friend WithEvents ViewCmd As System.Windows.Forms.Button
     Friend WithEvents DelCmd As System.Windows.Forms.Button
     Friend WithEvents CloseCmd As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
 End Class

@@ -18,12 +18,13 @@ Public Class AddDrawingFrm
     Private Sub DisplayGrid()
         Dim Drawing As New VIC.DrawingInfo
         DrawingDs = Drawing.GetInfo(GlobalStockNumber)
+        DrawingDs.Tables(0).DefaultView.AllowNew = False ' read-only list: no new row (Mono's DataGrid throws on focus when empty)
         DBGrid1.DataSource = DrawingDs.Tables(0)
     End Sub
 
     Private Sub AddCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddCmd.Click
         Dim Drawing As New VIC.DrawingInfo
-        Dim FileDialog As New OpenFileDialog
+        Dim FileDialog As OpenFileDialog = OpenFileDialog1
         Dim DrawingNumber, Title As String
         If FileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         DrawingNumber = System.IO.Path.GetFileNameWithoutExtension(FileDialog.FileName)

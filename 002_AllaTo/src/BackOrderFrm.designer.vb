@@ -625,6 +625,7 @@ Partial Class BackorderFrm
 		Me.DBGrid1.Font = Nothing
 		Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
 		Me.DBGrid1.Name = "DBGrid1"
+		Me.DBGrid1.AllowNavigation = False
 		Me.DBGrid1.ReadOnly = True
 		Me.ToolTip1.SetToolTip(Me.DBGrid1, resources.GetString("DBGrid1.ToolTip"))
 		'

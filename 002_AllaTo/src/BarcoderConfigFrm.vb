@@ -600,7 +600,17 @@ Friend Class BarcoderConfigFrm
         CurrentVoiceName = VoiceLst.Text
         Me.Text = "Current Voice Name = " & CurrentVoiceName
         ConnectionStrings.SaveSetup()
-        MyDS = BarcoderVoice.GetBarcoderNamePrompts(CurrentVoiceName)
+        SetBarcoderPrompts(CurrentVoiceName)
+    End Sub
+
+    ''' <summary>
+    ''' Copies a prompt set into the running prompts: on Set, and when BarcoderFrm opens (the set
+    ''' saved as CurrentVoiceName).
+    ''' </summary>
+    Friend Shared Sub SetBarcoderPrompts(ByVal VoiceName As String)
+        Dim BarcoderVoice As New BarcoderVoice
+        Dim MyDS As DataSet
+        MyDS = BarcoderVoice.GetBarcoderNamePrompts(VoiceName)
         If MyDS.Tables("Voice").Rows.Count > 0 Then
             ' Unlike Load, a null text column here leaves the running prompt's existing value in
             ' place instead of blanking it.

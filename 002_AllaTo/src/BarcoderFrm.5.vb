@@ -127,6 +127,8 @@ Partial Friend Class BarcoderFrm
         Dim EmployeeDataset As DataSet
         Dim Counter As Integer
         Dim Response As MsgBoxResult
+        ' The prompt set chosen in BarcoderConfigFrm, saved as CurrentVoiceName.
+        BarcoderConfigFrm.SetBarcoderPrompts(CurrentVoiceName)
         If GlobalS.MultiWarehouseFlag = 1 Then
             WarehouseDataset = WareHouseInfo.LoadWarehouseDataset
 

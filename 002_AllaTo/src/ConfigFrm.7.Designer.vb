@@ -1229,7 +1229,7 @@ Partial Class ConfigFrm
         Me.EditFAA8130DefaultsCmd.Size = New System.Drawing.Size(160, 24)
         Me.EditFAA8130DefaultsCmd.Name = "EditFAA8130DefaultsCmd"
         Me.EditFAA8130DefaultsCmd.TabIndex = 135
-        Me.EditFAA8130DefaultsCmd.Text = "Edit"
+        Me.EditFAA8130DefaultsCmd.Text = "Edit Defaults"
         Me.FAA8130DefailtsFrame.Controls.Add(Me.EditFAA8130DefaultsCmd)
         Me.FAA8130DefailtsFrame.Location = New System.Drawing.Point(6, 136)
         Me.FAA8130DefailtsFrame.Size = New System.Drawing.Size(306, 52)

@@ -29,6 +29,7 @@ Partial Public Class DisplayAllWarehousesFrm
         Me.DBGrid1.AccessibleDescription = resources.GetString("DBGrid1.AccessibleDescription")
         Me.DBGrid1.AccessibleName = resources.GetString("DBGrid1.AccessibleName")
         Me.DBGrid1.AllowSorting = False
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.AlternatingBackColor = System.Drawing.Color.PowderBlue
         Me.DBGrid1.Anchor = CType(resources.GetObject("DBGrid1.Anchor"), System.Windows.Forms.AnchorStyles)
         Me.DBGrid1.BackgroundImage = CType(resources.GetObject("DBGrid1.BackgroundImage"), System.Drawing.Image)

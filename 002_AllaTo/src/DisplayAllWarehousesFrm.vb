@@ -36,8 +36,9 @@ Partial Public Class DisplayAllWarehousesFrm
     End Sub
 
     Private Sub DisplayAllWarehousesFrm_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-        ' A disposed form cannot be shown again, so each display needs a new instance.
-        Me.Dispose()
+        ' A disposed form cannot be shown again, so each display needs a new instance. A dialog is
+        ' left to its caller: closed from Load, it is still inside ShowDialog.
+        If Not Me.Modal Then Me.Dispose()
     End Sub
 
     Private Sub SetupGrid1()

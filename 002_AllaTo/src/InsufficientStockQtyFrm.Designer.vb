@@ -32,6 +32,7 @@ Partial Class InsufficientStockQtyFrm
         Me.QtyInStockLbl = New System.Windows.Forms.Label
         Me.Label5 = New System.Windows.Forms.Label
         Me.OKCmd = New System.Windows.Forms.Button
+        Me.DoNotShowChk = New System.Windows.Forms.CheckBox
         Me.SuspendLayout()
         '
         'Label1
@@ -115,6 +116,15 @@ Partial Class InsufficientStockQtyFrm
         Me.OKCmd.Text = "OK"
         Me.OKCmd.UseVisualStyleBackColor = True
         '
+        'DoNotShowChk
+        '
+        Me.DoNotShowChk.Location = New System.Drawing.Point(12, 154)
+        Me.DoNotShowChk.Name = "DoNotShowChk"
+        Me.DoNotShowChk.Size = New System.Drawing.Size(240, 24)
+        Me.DoNotShowChk.TabIndex = 10
+        Me.DoNotShowChk.Text = "Do not show this message again"
+        Me.DoNotShowChk.UseVisualStyleBackColor = True
+        '
         'InsufficientStockQtyFrm
         '
         Me.AcceptButton = Me.OKCmd
@@ -122,6 +132,7 @@ Partial Class InsufficientStockQtyFrm
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(380, 190)
+        Me.Controls.Add(Me.DoNotShowChk)
         Me.Controls.Add(Me.OKCmd)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.QtyInStockLbl)
@@ -152,4 +163,5 @@ Partial Class InsufficientStockQtyFrm
     Friend WithEvents QtyInStockLbl As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents OKCmd As System.Windows.Forms.Button
+    Friend WithEvents DoNotShowChk As System.Windows.Forms.CheckBox
 End Class

@@ -14,6 +14,11 @@ Public Class InsufficientStockQtyFrm
     End Sub
 
     Private Sub OKCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKCmd.Click
+        ' The workstation setting that BarcoderFrm reads (GetInsufficientStockQtyShowFlag).
+        If DoNotShowChk.Checked Then
+            Dim ConObj As New VIC.ConnectionStrings
+            ConObj.SetInsufficientStockQtyShowFlag_False()
+        End If
         Me.Close()
     End Sub
 End Class

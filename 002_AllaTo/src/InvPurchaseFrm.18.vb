@@ -210,9 +210,13 @@ Partial Friend Class InvPurchaseFrm
                     EmailPoCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("BOEmailPurchase")
             End Select
             ' Bug 848  Made sure the correct command butons are disabled on all 3 purchase methods.
-            AddCmd.Enabled = False
-            EditCmd.Enabled = False
-            DelCmd.Enabled = False
+            ' P.O. # and Stock # are also set when a P.O. is shown (GetAndDispPONumScreen,
+            ' GetAndDispStockNumScreen); its buttons stay as the rights set them.
+            If eventSender IsNot PoNumOpt And eventSender IsNot StockNumOpt Then
+                AddCmd.Enabled = False
+                EditCmd.Enabled = False
+                DelCmd.Enabled = False
+            End If
             '*** BUG 876 Fix
             Picture1.Visible = False
             EnterTxt.Text = ""

@@ -347,6 +347,11 @@ Partial Friend Class InvPurchaseFrm
       InfoAry(46) = Microsoft.VisualBasic.Left(Trim(SubCategoryCmb.Text), 30)
 
       InfoAry(48) = CostCodeCmb.Text
+      ' The P.O.'s and the line's custom fields, as Set Custom Fields left them.
+      For i As Integer = 1 To 4
+        InfoAry(60 + i) = GlobalCustomPurchaseTxt(i)
+        InfoAry(64 + i) = GlobalCustomPurchaseLineTxt(i)
+      Next
     End Sub
 
     Public Sub LoadSubCategoryCmb(ByVal CategoryName As String)

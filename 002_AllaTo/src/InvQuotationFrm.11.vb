@@ -1414,6 +1414,10 @@ Partial Friend Class InvQuotationFrm
                 nRow("FobPoint") = PoDDS.Tables("Quotation").Rows(X - 1)("FobPoint")
             End If
             nRow("DropShipItem") = PoDDS.Tables("Quotation").Rows(X - 1)("DropShipItem")
+            ' A quotation has no cancel, shipping-paid or on-time flags; the print table needs them set.
+            nRow("POCanceled") = False
+            nRow("GPShippingPaid") = False
+            nRow("OnTime") = False
 
             ' Lines that are not drop-shipped get fixed billing text. Drop-ship lines with a null
             ' address leave the column empty.

@@ -386,6 +386,8 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.WaitCursor
         ' The flag is set before the dialog opens and is not reset here after it closes.
         ItemMasterEditFlag = 1
+        ' Mono's ShowDialog on a disposed form disables every open form before it fails.
+        If ItemMasterForm.IsDisposed Then ItemMasterForm = New ItemMasterFrm
         Try
             ' ItemMasterForm is never cleared here, and a form closed after ShowDialog is hidden
             ' rather than disposed. Later clicks therefore show the same instance with whatever
@@ -548,6 +550,8 @@ Partial Public Class MainForm
 
     Private Sub EcoViewEnterMnu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EcoViewEnterMnu.Click
         Me.Cursor = Cursors.WaitCursor
+        ' Mono's ShowDialog on a disposed form disables every open form before it fails.
+        If EcoForm.IsDisposed Then EcoForm = New EcoFrm
         Try
             ' Like ItemMasterForm, EcoForm is reused across clicks rather than rebuilt, so it
             ' keeps its state between openings.

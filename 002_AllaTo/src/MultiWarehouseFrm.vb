@@ -94,6 +94,16 @@ Public Class MultiWarehouseFrm
         Else
             If BadEntry("") Then Exit Sub
             Info.AddWarehouse(NumTxt.Text, NameTxt.Text)
+            ' Each warehouse keeps its stock in columns of its own in Inventory and Purchase.
+            Dim Fields As New VIC.DatabaseFieldInfo
+            Dim Result As String = Fields.AddWarehouseInventoryFields(NumTxt.Text)
+            If Result = "OK" Then Result = Fields.AddWarehousePurchaseFields(NumTxt.Text)
+            If Result = "OK" Then
+                Fields.FillInventoryNullFields(NumTxt.Text, New ProgressBar)
+                Fields.FillPurchaseNullFields(NumTxt.Text, New ProgressBar)
+            Else
+                MsgBox(Result, MsgBoxStyle.Critical, NumTxt.Text)
+            End If
             AddCmd.Text = "Add"
             SetEditing(False, False)
             FillList()
@@ -123,6 +133,10 @@ Public Class MultiWarehouseFrm
         If ItemLst.SelectedIndex = -1 Then Exit Sub
         If MsgBox("Delete " & ItemLst.Text & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Delete Warehouse") <> MsgBoxResult.Yes Then Exit Sub
         Info.DeleteWarehouse(NumTxt.Text)
+        Dim Fields As New VIC.DatabaseFieldInfo
+        Dim Result As String = Fields.DeleteWarehouseInventoryFields(NumTxt.Text)
+        If Result = "OK" Then Result = Fields.DeleteWarehousePurchaseFields(NumTxt.Text)
+        If Result <> "OK" Then MsgBox(Result, MsgBoxStyle.Critical, NumTxt.Text)
         FillList()
     End Sub
 

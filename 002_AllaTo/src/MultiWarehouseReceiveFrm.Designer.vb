@@ -487,6 +487,7 @@ Partial Class MultiWarehouseReceiveFrm
         Me.WarehouseGrid.ImeMode = CType(resources.GetObject("WarehouseGrid.ImeMode"), System.Windows.Forms.ImeMode)
         Me.WarehouseGrid.Location = CType(resources.GetObject("WarehouseGrid.Location"), System.Drawing.Point)
         Me.WarehouseGrid.Name = "WarehouseGrid"
+        Me.WarehouseGrid.AllowNavigation = False
         Me.WarehouseGrid.RightToLeft = CType(resources.GetObject("WarehouseGrid.RightToLeft"), System.Windows.Forms.RightToLeft)
         Me.WarehouseGrid.Size = CType(resources.GetObject("WarehouseGrid.Size"), System.Drawing.Size)
         Me.WarehouseGrid.TabIndex = CType(resources.GetObject("WarehouseGrid.TabIndex"), Integer)

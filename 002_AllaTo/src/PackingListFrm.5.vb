@@ -412,7 +412,7 @@ Partial Friend Class PackingListFrm
             e.Graphics.DrawString("Box " & PrintBoxIndex & " of " & TotalBoxes & "    " & Weight, FB, Brushes.Black, X + 10, Y + LabelH / 2 + 60)
             Dim BarcodeFile As String = GlobalS.SystemBarcodeImageDir & "CON" & First("CustomerOrderNum").ToString & ".jpg"
             If System.IO.File.Exists(BarcodeFile) Then
-                Using Img As System.Drawing.Image = System.Drawing.Image.FromFile(BarcodeFile)
+                Using Fs As New System.IO.FileStream(BarcodeFile, System.IO.FileMode.Open, System.IO.FileAccess.Read), Img As System.Drawing.Image = System.Drawing.Image.FromStream(Fs)
                     e.Graphics.DrawImage(Img, X + 10, Y + LabelH / 2 + 90, Math.Min(LabelW - 20, Img.Width), Math.Min(LabelH / 2 - 100, Img.Height))
                 End Using
             End If

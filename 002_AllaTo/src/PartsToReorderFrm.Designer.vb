@@ -30,6 +30,9 @@ Partial Class PartsToReorderFrm
         Me.RefreshCmd = New System.Windows.Forms.Button
         Me.DBGrid1 = New System.Windows.Forms.DataGrid
         Me.CloseCmd = New System.Windows.Forms.Button
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.SupplierCmb = New System.Windows.Forms.ComboBox
+        Me.CreatePOCmd = New System.Windows.Forms.Button
         CType(Me.DBGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -104,12 +107,40 @@ Partial Class PartsToReorderFrm
         Me.CloseCmd.Text = "Close"
         Me.CloseCmd.UseVisualStyleBackColor = True
         '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(12, 438)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(60, 16)
+        Me.Label3.TabIndex = 8
+        Me.Label3.Text = "Supplier"
+        '
+        'SupplierCmb
+        '
+        Me.SupplierCmb.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SupplierCmb.Location = New System.Drawing.Point(75, 435)
+        Me.SupplierCmb.Name = "SupplierCmb"
+        Me.SupplierCmb.Size = New System.Drawing.Size(250, 21)
+        Me.SupplierCmb.TabIndex = 9
+        '
+        'CreatePOCmd
+        '
+        Me.CreatePOCmd.Location = New System.Drawing.Point(340, 430)
+        Me.CreatePOCmd.Name = "CreatePOCmd"
+        Me.CreatePOCmd.Size = New System.Drawing.Size(160, 30)
+        Me.CreatePOCmd.TabIndex = 10
+        Me.CreatePOCmd.Text = "Create Purchase Order"
+        Me.CreatePOCmd.UseVisualStyleBackColor = True
+        '
         'PartsToReorderFrm
         '
         Me.CancelButton = Me.CloseCmd
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(760, 470)
+        Me.Controls.Add(Me.CreatePOCmd)
+        Me.Controls.Add(Me.SupplierCmb)
+        Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.CloseCmd)
         Me.Controls.Add(Me.DBGrid1)
         Me.Controls.Add(Me.RefreshCmd)
@@ -135,4 +166,7 @@ Partial Class PartsToReorderFrm
     Friend WithEvents RefreshCmd As System.Windows.Forms.Button
     Friend WithEvents DBGrid1 As System.Windows.Forms.DataGrid
     Friend WithEvents CloseCmd As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents SupplierCmb As System.Windows.Forms.ComboBox
+    Friend WithEvents CreatePOCmd As System.Windows.Forms.Button
 End Class

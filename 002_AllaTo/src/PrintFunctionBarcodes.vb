@@ -246,6 +246,12 @@ PortAreadyOpen:
 						Case "Place on Order"
 							ExtraInfo = "Place on Order"
 							ReqString = "PLACEODR"
+						Case "Check if Donation Offer/ On order"
+							ExtraInfo = "Check if on Order"
+							ReqString = "CHKONORDER"
+						Case "Place on Donation Offer/On order"
+							ExtraInfo = "Place on Donation Offer/On order"
+							ReqString = "PLACEODR"
 					End Select
 					
 					AxMSComm1.Output = "^XA" & Chr(13)
@@ -292,6 +298,12 @@ PortAreadyOpen:
 							ReqString = "CHKONORDER"
 						Case "Place on Order"
 							ExtraInfo = "Place on Order"
+							ReqString = "PLACEODR"
+						Case "Check if Donation Offer/ On order"
+							ExtraInfo = "Check if on Order"
+							ReqString = "CHKONORDER"
+						Case "Place on Donation Offer/On order"
+							ExtraInfo = "Place on Donation Offer/On order"
 							ReqString = "PLACEODR"
 					End Select
 					

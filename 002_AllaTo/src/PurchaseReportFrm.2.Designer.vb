@@ -448,6 +448,7 @@ Partial Class PurchaseReportFrm
         Me.DBGrid1.DataMember = ""
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.ReadOnly = True
         Me.ToolTip1.SetToolTip(Me.DBGrid1, resources.GetString("DBGrid1.ToolTip"))
         '
@@ -970,6 +971,7 @@ Partial Class PurchaseReportFrm
         Me.DBGrid2.Font = Nothing
         Me.DBGrid2.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid2.Name = "DBGrid2"
+        Me.DBGrid2.AllowNavigation = False
         Me.DBGrid2.ReadOnly = True
         Me.ToolTip1.SetToolTip(Me.DBGrid2, resources.GetString("DBGrid2.ToolTip"))
         '

@@ -56,8 +56,8 @@ Partial Friend Class PurchaseReportFrm
         ' already be set.
         PurchaseDs = clsPurchaseInfo.GetPurchaseReportInfo(GlobalPurchaseReportOpt, GlobalPurchaseReportDateRangeOpt, GlobalPurchaseReportStartDate, GlobalPurchaseReportEndDate, GlobalPurchaseReportBuyer, GlobalPurchaseReportSupplier, GlobalPurchaseReportCostCode, GlobalPurchaseReportNum, GlobalPurchaseReportPaidOpt, GlobalPurchaseReportWarehouseNum)
 
-        ' Each report option picks one of four grid layouts. Option 10, and any value not listed,
-        ' calls no setup, so the grid keeps its previous layout.
+        ' Each report option picks one of four grid layouts. A value not listed calls no setup, so
+        ' the grid keeps its previous layout.
         Select Case GlobalPurchaseReportOpt
             Case 1
                 SetupGrid1()
@@ -76,6 +76,8 @@ Partial Friend Class PurchaseReportFrm
             Case 8
                 SetupGrid3()
             Case 9
+                SetupGrid1()
+            Case 10
                 SetupGrid1()
             Case 11
                 SetupGrid1()

@@ -93,8 +93,9 @@ Partial Friend Class PurchaseReportFrm
                 .Add(PartDescriptionColumn)
                 .Add(QtyColumn)
                 .Add(UnitCostColumn)
-                .Add(TotalCostColumn)
+                ' DetailsCmd reads the line's AutoNumber from column 5.
                 .Add(AutoNumberColumn)
+                .Add(TotalCostColumn)
             End With
         Catch ERR As Exception
         End Try

@@ -141,6 +141,7 @@ Partial Class ReorderListOfPartsFrm
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid1.Location = New System.Drawing.Point(5, 0)
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.ReadOnly = True
         Me.DBGrid1.Size = New System.Drawing.Size(715, 135)
         Me.DBGrid1.TabIndex = 43

@@ -188,12 +188,13 @@ Public Class SQLImportFrm
     End Sub
 
     ''' <summary>
-    ''' The form closes itself as soon as it loads, after telling the user it is only for the SQL
-    ''' Server version.
+    ''' Outside the SQL Server version the form closes itself as soon as it loads, after telling
+    ''' the user it is only for that version.
     ''' </summary>
     Private Sub SQLImportFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Answer As MsgBoxResult
 
+        If SystemDatabaseType = "SQL" Then Exit Sub
         Answer = MsgBox("This is only Available for the SQL Server Version", MsgBoxStyle.Critical, "Wrong Program Type")
 
         Me.Close()
@@ -212,10 +213,9 @@ Public Class SQLImportFrm
         Conn = New SqlConnection(ConnectionStr)
         SqlCmd = New SqlCommand("BackOrder", Conn)
 
-        ' Only the folder part is upper-cased, and the table name keeps its case. Windows paths
-        ' ignore case and accept both separators, so this folder matches the "Import/" used on the
+        ' Windows paths accept both separators, so this folder matches the "Import/" used on the
         ' import side.
-        ExportStr = UCase(SystemBaseDir & "Import\")
+        ExportStr = SystemBaseDir & "Import\"
         SqlCmd.Connection = Conn
         SqlCmd.CommandText = "SELECT * FROM [" & Replace(TableName, "]", "]]") & "] ;"
         SqlDap.SelectCommand = SqlCmd
@@ -248,7 +248,7 @@ Public Class SQLImportFrm
 
         ' The folder must exist, because GetFiles below throws otherwise, before any table is
         ' emptied.
-        ImportStr = UCase(SystemBaseDir & "Import/")
+        ImportStr = SystemBaseDir & "Import/"
 
         Dim AnswerWholesale As MsgBoxResult
         Dim TotalCount As Integer
@@ -459,7 +459,7 @@ Public Class SQLImportFrm
 
         ImportStr = ""
         TableNameGet = ""
-        ImportStr = UCase(SystemBaseDir & "Import/")
+        ImportStr = SystemBaseDir & "Import/"
 
         SqlCmd = New SqlCommand("BackOrder", Conn)
 
@@ -574,7 +574,7 @@ Public Class SQLImportFrm
         Dim strFile As String
         Dim ReInit As String = ""
 
-        ImportStr = UCase(SystemBaseDir & "Import/")
+        ImportStr = SystemBaseDir & "Import/"
 
         Dim AnswerWholesale As MsgBoxResult
         Dim TotalCount As Integer

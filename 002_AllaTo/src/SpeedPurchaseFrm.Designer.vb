@@ -414,6 +414,7 @@ Partial Class SpeedPurchaseFrm
         Me.DBGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DBGrid1.Location = New System.Drawing.Point(10, 185)
         Me.DBGrid1.Name = "DBGrid1"
+        Me.DBGrid1.AllowNavigation = False
         Me.DBGrid1.ReadOnly = True
         Me.DBGrid1.Size = New System.Drawing.Size(820, 355)
         Me.DBGrid1.TabIndex = 43

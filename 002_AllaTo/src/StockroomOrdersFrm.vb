@@ -18,6 +18,7 @@ Public Class StockroomOrdersFrm
     Private Sub DisplayGrid()
         Dim Orders As New VIC.StockRoomOrders
         OrdersDs = Orders.GetStockroomOrdersInfo
+        OrdersDs.Tables("OrdersFromStockRoom").DefaultView.AllowNew = False ' read-only list: no new row (Mono's DataGrid throws on focus when empty)
         DBGrid1.DataSource = OrdersDs.Tables("OrdersFromStockRoom")
     End Sub
 

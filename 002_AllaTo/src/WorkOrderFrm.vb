@@ -710,8 +710,10 @@ Partial Class WorkOrderFrm
 			Traveler.AddWorkOrderTravelerItemsDS(GlobalWorkOrderNum, ItemsDS)
 		End If
 
-		' WorkOrderTravelerFrm opens the traveler named in GlobalBuildOrderNum when it loads.
+		' WorkOrderTravelerFrm opens the traveler named in GlobalBuildOrderNum when it loads, as
+		' from the traveler menu (the traveler list view leaves MinMaxHasBeenSetFlag set).
 		GlobalBuildOrderNum = GlobalWorkOrderNum
+		MinMaxHasBeenSetFlag = False
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 		WorkOrderTravelerForm = New WorkOrderTravelerFrm
 		WorkOrderTravelerForm.Show()

@@ -109,11 +109,13 @@ Partial Public Class WorkOrderTravelerFrm
         TravelerStartStopDT.DefaultView.Sort = "User"
         TravelerStartStopDT1 = WOTInfo.CreateBlankStartStopDT
         TravelerStartStopDT1.DefaultView.Sort = "User"
-        ' The stop button shows only when the setting is exactly 1.
+        ' The stop buttons show only when the setting is exactly 1.
         If OperationStartStopEnable = 1 Then
             StopOperationCmd.Visible = True
+            StopSignOffCmd.Visible = True
         Else
             StopOperationCmd.Visible = False
+            StopSignOffCmd.Visible = False
         End If
 
 

@@ -231,7 +231,7 @@ Partial Public Class WorkOrderTravelerFrm
             End If
 
             'Customer Memo
-            CompanyInfoDS = CustomerClass.GetSingleInfo((TravelerOpsDS.Tables("WorkOrderTravelerItems").Rows(0)("CustomerName")))
+            CompanyInfoDS = CustomerClass.GetSingleInfo(TravelerOpsDS.Tables("WorkOrderTravelerItems").Rows(0)("CustomerName") & "")
 
             ' ShipMemo is set only when the customer is found, and a null memo becomes an empty
             ' string.

@@ -45,7 +45,7 @@ Partial Public Class WorkOrderTravelerFrm
     ''' Declared with an upper bound, not a length, so this holds 61 slots (indices 0 to 60).
     ''' Indices above 60 throw IndexOutOfRangeException.
     ''' </summary>
-    Dim InfoAry(60) As String 'String arrya to save values in the table variables for speed later
+    Dim InfoAry(70) As String 'String arrya to save values in the table variables for speed later
     ''' <summary>
     ''' Same rule as InfoAry: 51 slots, indices 0 to 50.
     ''' </summary>

@@ -146,6 +146,7 @@ Public Class WorkOrderTravelerReqFrm
     End Sub
 
     Private Sub DisplayGrid1()
+        WOReqDt.DefaultView.AllowNew = False ' read-only list: no new row (Mono's DataGrid throws on focus when empty)
         With DBGrid1
             .DataSource = WOReqDt
             If WOReqDt.Rows.Count > 0 Then

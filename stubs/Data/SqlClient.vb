@@ -258,6 +258,8 @@ Namespace Global.System.Data.SqlClient
         Inherits DbDataAdapter
 
         Public Event RowUpdating As EventHandler(Of RowUpdatingEventArgs)
+        ''' <summary>The command builder that answers this adapter's updates.</summary>
+        Friend Builder As SqlCommandBuilder
 
         Public Sub New()
         End Sub
@@ -361,7 +363,11 @@ Namespace Global.System.Data.SqlClient
             Dim a As SqlDataAdapter = DirectCast(adapter, SqlDataAdapter)
             If a Is MyBase.DataAdapter Then
                 RemoveHandler a.RowUpdating, AddressOf OnRowUpdating
+                If a.Builder Is Me Then a.Builder = Nothing
             Else
+                ' As on .NET, a new builder on the adapter takes the place of the one before.
+                If a.Builder IsNot Nothing Then a.Builder.DataAdapter = Nothing
+                a.Builder = Me
                 AddHandler a.RowUpdating, AddressOf OnRowUpdating
             End If
         End Sub

@@ -48,7 +48,12 @@ Namespace Global.IDAutomation.LinearServerControl
                         g.DrawString(DataToEncode, font, Brushes.Black, New RectangleF(0, barHeight + 1, bmp.Width, textHeight), sf)
                     End If
                 End Using
-                bmp.Save(FileName, Format)
+                ' Through a file stream, so the path is read as the program's other file paths are (the
+                ' folder, e.g. BarcodeImage, made when the installation lacks it).
+                System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(FileName.Replace("\"c, "/"c)))
+                Using file As New System.IO.FileStream(FileName, System.IO.FileMode.Create)
+                    bmp.Save(file, Format)
+                End Using
             End Using
             font.Dispose()
         End Sub

@@ -295,6 +295,8 @@ Partial Public Class SalesInfo
 
         Dim x As Integer
         For x = 0 To ds.Tables("Sales").Rows.Count - 1
+            ' Reset per row so a non-taxable row adds no tax.
+            AdjustedSalesTax = 0
 
             If ds.Tables("Sales").Rows(x).Item("Taxable") = True Then
                 SalesTaxPercent = SalesTaxInfo.GetCustomerSalesTaxPercent(ds.Tables("Sales").Rows(0).Item("CustomerName"))

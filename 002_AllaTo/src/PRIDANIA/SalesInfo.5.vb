@@ -100,9 +100,10 @@ Partial Public Class SalesInfo
         If dscmd2.Tables("Sales").Rows.Count > 0 Then
             Dim x As Integer
             For x = 0 To dscmd2.Tables("Sales").Rows.Count - 1
-                ' The Taxable flag and customer name are read from the first line, so they apply
-                ' to the whole order.
-                If dscmd2.Tables("Sales").Rows(0)("Taxable") = True Then
+                ' Each line's own Taxable flag counts, as when lines are added; the customer name
+                ' is read from the first line. Reset per row so a non-taxable row adds no tax.
+                SalesTaxAmount = 0
+                If dscmd2.Tables("Sales").Rows(x)("Taxable") = True Then
                     SalesTaxPercent = SalesTaxInfo.GetCustomerSalesTaxPercent(CStr(dscmd2.Tables("Sales").Rows(0)("CustomerName")))
                     ' Tax is the line's TotalPrice times the customer's percent. For example, 200
                     ' at 0.05 gives 10.

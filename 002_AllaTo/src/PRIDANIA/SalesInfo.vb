@@ -104,6 +104,8 @@ Partial Public Class SalesInfo
     ''' </summary>
     Private Shared Function LikeSearchValue(ByVal KeySearch As String) As String
         Dim value As String = If(KeySearch, "").Trim()
+        ' Callers written for SQL text pass a trailing " ORDER BY ...;"; the LIKE value is what precedes it.
+        If value.ToUpper().Contains(" ORDER BY") Then value = value.Substring(0, value.ToUpper().IndexOf(" ORDER BY")).Trim()
         ' A one-character value, such as a lone quote, is returned unchanged.
         If value.Length >= 2 Then
             Dim q As Char = value(0)
