@@ -505,7 +505,7 @@ Public Class PurchasingTests
 
     ' Receiving with several warehouses: the quantities typed per warehouse go into each warehouse's stock.
     <Fact>
-    Public Sub LineIsReceivedIntoSeveralWarehouses()
+    Public Sub LineIsReceivedIntoSeveralWarehousesWithTheirMinMax()
         Dim fields As New PRIDANIA.DatabaseFieldInfo
         For Each w In {"A" & Id, "B" & Id}
             Call New PRIDANIA.WareHouseInfo().AddWarehouse(w, "Store " & w)
@@ -518,15 +518,17 @@ Public Class PurchasingTests
                          GlobalS.MultiWarehouseFlag = 1
                          GlobalS.CurrentUserWarehouse = "A" & Id
                      End Sub)
+        ' Min Max: the reorder and maximum quantities of each warehouse, typed in before the line is saved.
+        Dim typedIn = Typed("4", "9", "2", "8", "5")
         OnMenu(Of InvPurchaseFrm)(Function(m) m.ScanPurchaseMnu,
             Sub(f)
-                EnterPo(f, "6", "2.00")
+                EnterPo(f, "6", "2.00", more:=AddressOf f.MinMaxCmd.PerformClick)
                 OpenPo(f)
                 f.ReceiveCmd.PerformClick()
             End Sub,
             Function(x)
                 Dim r = TryCast(x, MultiWarehouseReceiveFrm)
-                If r Is Nothing Then Return Typed("5")(x)
+                If r Is Nothing Then Return typedIn(x)
                 AllaToDb.Later(r, Sub()
                                       For Each row As DataRow In CType(r.WarehouseGrid.DataSource, DataTable).Rows
                                           If row("WareHouseNum") = "A" & Id Then row("RecvQty") = 3
@@ -540,6 +542,7 @@ Public Class PurchasingTests
             End Function, {"Ok to Receive Line Item"})
         Dim inv = Query("SELECT * FROM Inventory WHERE StockNum = '" & Stock & "'").Rows(0)
         Assert.Equal({3, 2}, {CInt(inv("A" & Id & "QtyInStock")), CInt(inv("B" & Id & "QtyInStock"))})
+        Assert.Equal({4, 9, 2, 8}, {CInt(inv("A" & Id & "ReOrderQty")), CInt(inv("A" & Id & "MaxQty")), CInt(inv("B" & Id & "ReOrderQty")), CInt(inv("B" & Id & "MaxQty"))})
         Assert.Equal(5, CInt(Line()("QtyRecv1")))
     End Sub
 

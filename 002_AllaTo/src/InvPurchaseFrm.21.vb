@@ -1397,4 +1397,21 @@ EndSearch:
         Image.FindImage(Picture1, GlobalS.PictureFilename)
     End Sub
 
+    Private Sub MinMaxCmd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MinMaxCmd.Click
+        ' Each warehouse's reorder and maximum quantities, kept in PrintDt until the line item is saved
+        ' (InventoryInfo.SetMultiMinMax).
+        Dim WareHouse As New VIC.WareHouseInfo
+        Dim MinMaxDt As New ReportDataset.MinMaxDataTable
+        Dim MinQty, MaxQty As String
+        For Each Row As DataRow In WareHouse.LoadWarehouseDataset.Tables("WarehouseNames").Rows
+            MinQty = InputBox("Enter the Reorder Qty for Warehouse " & Row.Item("WareHouseNum"), "Min Max", "0")
+            If Not IsNumeric(MinQty) Then Exit Sub
+            MaxQty = InputBox("Enter the Max Qty for Warehouse " & Row.Item("WareHouseNum"), "Min Max", MinQty)
+            If Not IsNumeric(MaxQty) Then Exit Sub
+            MinMaxDt.AddMinMaxRow(Row.Item("WareHouseNum"), CLng(MinQty), CLng(MaxQty))
+        Next
+        GlobalS.PrintDt = MinMaxDt
+        GlobalS.MinMaxHasBeenSetFlag = True
+    End Sub
+
 End Class
