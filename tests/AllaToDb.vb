@@ -109,3 +109,18 @@ Public Class AllaToSqlDb
         MyBase.New(True)
     End Sub
 End Class
+
+Public Module DatabaseFiles
+    ''' <summary>Runs SQL on one of the program's database files (Wholesale.mdb, Assembly.mdb ...).</summary>
+    Public Sub Exec(ByVal file As String, ByVal ParamArray sql As String())
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
+            c.Open()
+            For Each s In sql
+                Using cmd = c.CreateCommand()
+                    cmd.CommandText = s
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+End Module

@@ -26,18 +26,6 @@ Public Class AssemblyTests
         Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
     End Function
 
-    Private Sub Exec(ByVal file As String, ByVal ParamArray sql As String())
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
-            c.Open()
-            For Each s In sql
-                Using cmd = c.CreateCommand()
-                    cmd.CommandText = s
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
-    End Sub
-
     ''' <summary>The rows of a query, cells joined by "/" and rows by ",".</summary>
     Private Function Rows(ByVal file As String, ByVal sql As String) As String
         Dim t As New DataTable

@@ -264,18 +264,6 @@ Public Class BarcodeTests
         Assert.Empty(msgs)
     End Sub
 
-    Private Sub Exec(ByVal file As String, ByVal ParamArray sql As String())
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
-            c.Open()
-            For Each q In sql
-                Using cmd = c.CreateCommand()
-                    cmd.CommandText = q
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
-    End Sub
-
     Private Sub StockAndPeople()
         Call New EmployeeInfo().DeleteEmployee("Bob Jones")
         Call New EmployeeInfo().AddEmployee("Bob Jones", "BOB", "")

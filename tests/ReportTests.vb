@@ -26,19 +26,6 @@ Public Class ReportTests
         Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
     End Function
 
-    ''' <summary>Runs SQL on one of the program's database files (Wholesale.mdb, Assembly.mdb ...).</summary>
-    Private Sub Exec(ByVal file As String, ByVal ParamArray sql As String())
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
-            c.Open()
-            For Each s In sql
-                Using cmd = c.CreateCommand()
-                    cmd.CommandText = s
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
-    End Sub
-
     ''' <summary>
     ''' Starts MainForm and clicks the menu item; the forms that the screen opens go to answer. MainForm is closed
     ''' when the click returns (a screen shown as a dialog has closed then) and only it is open or done() holds.

@@ -29,18 +29,6 @@ Public Class WorkOrderTests
         Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
     End Function
 
-    Private Sub Exec(ByVal file As String, ByVal ParamArray sql As String())
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
-            c.Open()
-            For Each s In sql
-                Using cmd = c.CreateCommand()
-                    cmd.CommandText = s
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
-    End Sub
-
     Private Function Scalar(ByVal file As String, ByVal sql As String) As Object
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
             c.Open()
