@@ -8,46 +8,6 @@ Imports Interop.QBFC6
 ''' </summary>
 Public Class QuickBooksSynchronizeVICSOFrm
 
-    Private qbSessionManager As QBSessionManager
-    Private msgSetRequest As IMsgSetRequest
-    Private booSessionBegun As Boolean
-
-    ''' <summary>
-    ''' Opens the QuickBooks session the way the Quick Books configuration screen does (qbXML 2.0,
-    ''' whichever company file is open). False when it cannot be opened.
-    ''' </summary>
-    Private Function OpenConnectionBeginSession() As Boolean
-        booSessionBegun = False
-        Try
-            qbSessionManager = New QBSessionManager
-            qbSessionManager.OpenConnection("", "Visual Inventory Control - QBFC")
-            qbSessionManager.BeginSession("", ENOpenMode.omDontCare)
-            booSessionBegun = True
-            For Each Version As String In qbSessionManager.QBXMLVersionsForSession
-                If Version = "2.0" Then
-                    msgSetRequest = qbSessionManager.CreateMsgSetRequest("US", 2, 0)
-                    Return True
-                End If
-            Next
-            MsgBox("This program only runs against QuickBooks installations which support the 2.0 qbXML spec.  Your version of QuickBooks does not support qbXML 2.0")
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Opening Quick Books")
-        End Try
-        EndSessionCloseConnection()
-        Return False
-    End Function
-
-    Private Sub EndSessionCloseConnection()
-        Try
-            If booSessionBegun = True Then
-                qbSessionManager.EndSession()
-                qbSessionManager.CloseConnection()
-            End If
-        Catch ex As Exception
-        End Try
-        booSessionBegun = False
-    End Sub
-
     Private Sub CloseCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseCmd.Click
         Me.Close()
     End Sub
