@@ -1232,4 +1232,37 @@ End Sub
     Public txtDosName As String
     Public txtDosPath1 As String
     Public txtDosPath2 As String
+    ''' <summary>
+    ''' Exports the report PrintReportName over Dt to the PDF file FileName and mails it, with the
+    ''' e-mail body of the settings, through EmailServer and the authentication configured. What the
+    ''' export or the mail server throws goes to the caller.
+    ''' </summary>
+    Public Sub EmailReportPdf(ByVal Dt As DataTable, ByVal FileName As String, ByVal FromAddress As String, ByVal ToAddress As String, ByVal Subject As String)
+        Dim crReportDocument As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim crDiskFileDestinationOptions As New CrystalDecisions.Shared.DiskFileDestinationOptions()
+        crReportDocument.Load(SystemReportDir & PrintReportName)
+        crReportDocument.SetDataSource(Dt)
+        crDiskFileDestinationOptions.DiskFileName = FileName
+        With crReportDocument.ExportOptions
+            .DestinationOptions = crDiskFileDestinationOptions
+            .ExportDestinationType = CrystalDecisions.[Shared].ExportDestinationType.DiskFile
+            .ExportFormatType = CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat
+        End With
+        crReportDocument.Export()
+
+        Dim Mail As New System.Net.Mail.MailMessage(FromAddress, ToAddress)
+        Mail.Subject = Subject
+        Mail.Body = EmailPurchaseBody
+        Mail.Attachments.Add(New System.Net.Mail.Attachment(FileName))
+        Dim Smtp As New System.Net.Mail.SmtpClient(EmailServer)
+        If UseAuthenticationBol Then
+            If SystemAuthenticationBol Then
+                Smtp.UseDefaultCredentials = True
+            Else
+                Smtp.Credentials = New System.Net.NetworkCredential(AuthenticationName, AuthenticationPassword)
+            End If
+        End If
+        Smtp.Send(Mail)
+        Mail.Dispose()
+    End Sub
 End Module

@@ -94,32 +94,7 @@ Partial Friend Class InvQuotationFrm
         PrintReportName = "Quoterpt1salestax.rpt"
         FileName = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "Quote_" & PoNumTxt.Text & ".pdf")
         Try
-            Dim crReportDocument As New CrystalDecisions.CrystalReports.Engine.ReportDocument
-            Dim crDiskFileDestinationOptions As New CrystalDecisions.Shared.DiskFileDestinationOptions()
-            crReportDocument.Load(SystemReportDir & PrintReportName)
-            crReportDocument.SetDataSource(PrintPoDt)
-            crDiskFileDestinationOptions.DiskFileName = FileName
-            With crReportDocument.ExportOptions
-                .DestinationOptions = crDiskFileDestinationOptions
-                .ExportDestinationType = CrystalDecisions.[Shared].ExportDestinationType.DiskFile
-                .ExportFormatType = CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat
-            End With
-            crReportDocument.Export()
-
-            Dim Mail As New System.Net.Mail.MailMessage(FromAddress, ToAddress)
-            Mail.Subject = "Quotation # " & PoNumTxt.Text
-            Mail.Body = EmailPurchaseBody
-            Mail.Attachments.Add(New System.Net.Mail.Attachment(FileName))
-            Dim Smtp As New System.Net.Mail.SmtpClient(EmailServer)
-            If UseAuthenticationBol Then
-                If SystemAuthenticationBol Then
-                    Smtp.UseDefaultCredentials = True
-                Else
-                    Smtp.Credentials = New System.Net.NetworkCredential(AuthenticationName, AuthenticationPassword)
-                End If
-            End If
-            Smtp.Send(Mail)
-            Mail.Dispose()
+            EmailReportPdf(PrintPoDt, FileName, FromAddress, ToAddress, "Quotation # " & PoNumTxt.Text)
             If LanguageFlag = 0 Then Msg = MsgBox("Quotation Sent to " & ToAddress, MsgBoxStyle.Information, "E-mail Quotation # " & PoNumTxt.Text)
             If LanguageFlag = 1 Then Msg = MsgBox("Cotización enviada a " & ToAddress, MsgBoxStyle.Information, "E-mail Quotation # " & PoNumTxt.Text)
         Catch ex As Exception
