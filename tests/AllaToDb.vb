@@ -111,6 +111,11 @@ Public Class AllaToSqlDb
 End Class
 
 Public Module DatabaseFiles
+    ''' <summary>002_AllaTo/Reports/ beside the tests folder.</summary>
+    Public Function ReportDir(<Runtime.CompilerServices.CallerFilePath> Optional ByVal here As String = "") As String
+        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
+    End Function
+
     ''' <summary>Runs SQL on one of the program's database files (Wholesale.mdb, Assembly.mdb ...).</summary>
     Public Sub Exec(ByVal file As String, ByVal ParamArray sql As String())
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)

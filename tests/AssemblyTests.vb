@@ -21,11 +21,6 @@ Public Class AssemblyTests
         Directory.CreateDirectory(GlobalS.SystemImageDir)
     End Sub
 
-    ''' <summary>002_AllaTo/Reports/ beside this file's tests folder.</summary>
-    Private Shared Function ReportDir(<Runtime.CompilerServices.CallerFilePath> Optional ByVal here As String = "") As String
-        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
-    End Function
-
     ''' <summary>The rows of a query, cells joined by "/" and rows by ",".</summary>
     Private Function Rows(ByVal file As String, ByVal sql As String) As String
         Dim t As New DataTable

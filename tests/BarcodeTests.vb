@@ -616,11 +616,6 @@ Public Class BarcodeTests
         Assert.Contains("^FDCheck if on Order^FS" & vbCr & "^BY2,3.0^FO71,108^B3N,N,100,N,Y^FR^FDCHKONORDER^FS", label)
     End Sub
 
-    ''' <summary>002_AllaTo/Reports/ beside this file's tests folder.</summary>
-    Private Shared Function ReportDir(<Runtime.CompilerServices.CallerFilePath> Optional ByVal here As String = "") As String
-        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
-    End Function
-
     ''' <summary>
     ''' Labels through the report: opens the label screen from the menu, selects the entries, presses Print and then the
     ''' report window's Print button. Returns what the report stand-in printed (its file under ALLATO_PRINTDIR).

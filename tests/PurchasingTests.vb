@@ -780,10 +780,6 @@ Public Class PurchasingTests
                      End Sub)
     End Sub
 
-    Private Shared Function ReportDir(<Runtime.CompilerServices.CallerFilePath> Optional ByVal here As String = "") As String
-        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
-    End Function
-
     ' E-mail P.O.: the P.O. goes to the supplier's address (offered, confirmed) with its report attached, and is marked e-mailed.
     <Fact>
     Public Sub OrderIsEmailedToSupplier()

@@ -21,11 +21,6 @@ Public Class ReportTests
         Call New PRIDANIA.ConnectionStrings().SaveSetup()
     End Sub
 
-    ''' <summary>002_AllaTo/Reports/ beside this file's tests folder.</summary>
-    Private Shared Function ReportDir(<CallerFilePath> Optional ByVal here As String = "") As String
-        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
-    End Function
-
     ''' <summary>
     ''' Starts MainForm and clicks the menu item; the forms that the screen opens go to answer. MainForm is closed
     ''' when the click returns (a screen shown as a dialog has closed then) and only it is open or done() holds.

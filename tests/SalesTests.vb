@@ -24,11 +24,6 @@ Public Class SalesTests
         Next
     End Sub
 
-    ''' <summary>002_AllaTo/Reports/ beside this file's tests folder.</summary>
-    Private Shared Function ReportDir(<Runtime.CompilerServices.CallerFilePath> Optional ByVal here As String = "") As String
-        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
-    End Function
-
     ''' <summary>Runs SQL on Wholesale.mdb.</summary>
     Private Sub Exec(ByVal ParamArray sql As String())
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Wholesale.mdb")

@@ -24,11 +24,6 @@ Public Class WorkOrderTests
         Call New ConnectionStrings().SaveConfig()
     End Sub
 
-    ''' <summary>002_AllaTo/Reports/ beside this file's tests folder.</summary>
-    Private Shared Function ReportDir(<CallerFilePath> Optional ByVal here As String = "") As String
-        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
-    End Function
-
     Private Function Scalar(ByVal file As String, ByVal sql As String) As Object
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
             c.Open()
