@@ -265,6 +265,15 @@ Public Class MainTests
         Dim rights = New EmployeeInfo().GetRights("ann", "pw1").Tables("Passwords")
         Assert.Equal(1, rights.Rows.Count)
         Assert.True(CBool(rights.Rows(0)("UtilityChangeLastPoNum")))
+        ' A wrong password is told and ends the program.
+        Dim wrong As New UiDriver
+        wrong.Run(New MainForm, Function(f)
+                                    If TypeOf f Is MainForm Then Return False
+                                    f.Controls.OfType(Of TextBox).Single().Text = If(f.Text = "User Name", "ann", "pw2")
+                                    CType(f.AcceptButton, Button).PerformClick()
+                                    Return True
+                                End Function)
+        Assert.Equal({"Incorrect User Name or Password"}, wrong.Messages)
         ' With rights set, the start asks for the user and the password.
         Dim asked As New List(Of String)
         Dim ui As New UiDriver

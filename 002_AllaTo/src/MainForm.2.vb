@@ -75,7 +75,7 @@ Partial Public Class MainForm
                     Else
                         Answer = MsgBox("Incorrect User Name or Password", MsgBoxStyle.Exclamation, "No Action Taken")
                     End If
-                    Me.Close()
+                    Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                     Exit Sub
                 End If
             End If
