@@ -316,15 +316,35 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub OwnerConnectionStringsAreTestedAndSaved()
-        Dim owner = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & db.DbDir & "Wholesale.mdb"
-        Dim ui = RunForm(New DbOwnerConnectionFrm, Sub(f)
-                                                       Dim o = CType(f, DbOwnerConnectionFrm)
-                                                       o.TestAndSaveCmd.PerformClick()
-                                                       o.ConnStr1.Text = owner
-                                                       o.TestAndSaveCmd.PerformClick()
-                                                   End Sub)
-        Assert.Empty(ui.Messages)
+    Public Sub OwnerConnectionStringsAreEditedTestedSavedAndReadBack()
+        Dim owner = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & db.DbDir & "Wholesale.mdb;User ID=Admin;Password="
+        Dim shown As New List(Of String)
+        Dim onOwner = Function(ByVal [step] As Action(Of DbOwnerConnectionFrm)) _
+            OnConfig(GlobalS.SP, Sub(c) AllaToDb.Press(c.DbOwnerConnectionStringsCmd),
+                     Function(f)
+                         If TypeOf f IsNot DbOwnerConnectionFrm Then Return False
+                         AllaToDb.Later(f, Sub()
+                                               [step](CType(f, DbOwnerConnectionFrm))
+                                               f.Close()
+                                           End Sub)
+                         Return True
+                     End Function)
+        ' Edit opens the strings; a string that names another database is refused.
+        Dim ui = onOwner(Sub(o)
+                             shown.Add(o.TestAndSaveCmd.Text)
+                             o.TestAndSaveCmd.PerformClick()
+                             shown.Add(o.TestAndSaveCmd.Text & "|" & o.ConnStr1.ReadOnly)
+                             o.ConnStr1.Text = owner.Replace("Wholesale.mdb", "Other.mdb")
+                             o.TestAndSaveCmd.PerformClick()
+                             o.ConnStr1.Text = owner
+                             o.TestAndSaveCmd.PerformClick()
+                             shown.Add(o.TestAndSaveCmd.Text & "|" & o.ConnStr1.ReadOnly)
+                         End Sub)
+        Assert.Equal({"Edit", "Test and Save|False", "Edit|True"}, shown)
+        Assert.Equal({"String MUST Contain WHOLESALE.MDB or VICDB1.MDB"}, ui.Messages)
+        ' The next time the screen opens it shows the saved string.
+        onOwner(Sub(o) shown.Add(o.ConnStr1.Text))
+        Assert.Equal(owner, shown.Last())
         Assert.Equal(owner, cs.ReadAccessDBOwnerConnectionStrings()(1))
     End Sub
 
