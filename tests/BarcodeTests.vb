@@ -396,13 +396,8 @@ Public Class BarcodeTests
     Public Sub WirelessScannerOnTheTcpPortTakesPartsOutOfStock()
         StockAndPeople()
         SetPrompts("Wifi Set", "Badge?", "Account?", "Part?", "Qty?", "Requisition", "On Order?", "Order", "Count")
-        ' The workstation's settings: a WIFI scanner on a free TCP port (other runs on this machine may hold a fixed one).
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
+        ' The workstation's settings: a WIFI scanner; no screen sets the TCP port, so it keeps the default.
         GlobalS.BarcoderType = "WIFI"
-        GlobalS.TcpipPortNum = port
         Call New ConnectionStrings().SaveSetup()
         Directory.CreateDirectory(db.DbDir & "Images")
         Using bmp As New Drawing.Bitmap(32, 24)
@@ -425,7 +420,7 @@ Public Class BarcodeTests
                                                 Return True
                                             End Function)
         Assert.Empty(msgs)
-        Assert.Equal(port, GlobalS.TcpipPortNum)
+        Assert.Equal(10200, GlobalS.TcpipPortNum)
         Assert.Equal("Bob Jones|Machine Shop|R-100|3", status)
         Assert.Equal("Pmt~Requisition~ ~Badge?~ ~ ~ ~ ~ ~", heard(0))
         Assert.Contains(heard, Function(m) m.StartsWith("Pmt~Requisition~Stock # R-100~Qty?~ ~Stk Qty= 7 Bin Loc A1~RC10K~Resistor 10k~"))

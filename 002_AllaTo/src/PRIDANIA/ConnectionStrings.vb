@@ -1074,7 +1074,7 @@ Namespace PRIDANIA
             GlobalS.UsePrinterDialog = ConfigFile.GetValue("appSettings", "UsePrinterDialog")
             GlobalS.CheckStockSearchIndex = ConfigFile.GetValue("appSettings", "CheckStockSearchIndex")
             GlobalS.InsufficientStockQtyFlag = ConfigFile.GetValue("appSettings", "InsufficientStockQtyFrm")
-            GlobalS.TcpipPortNum = ConfigFile.GetValue("appSettings", "TcpipPortNum")
+            GlobalS.TcpipPortNum = ConfigFile.GetValue("appSettings", "TcpipPortNum", "10200")
             GlobalS.BuildOrderCreateMethod = ConfigFile.GetValue("appSettings", "BuildOrderCreateMethod")
 
             'get the current warehouse
