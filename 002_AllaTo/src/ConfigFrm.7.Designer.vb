@@ -1752,13 +1752,13 @@ Partial Class ConfigFrm
         Me.ConnStr1.TabIndex = 224
         Me.TabPage6.Controls.Add(Me.ConnStr1)
         Me.CheckForTablesAndFieldsCmd.Location = New System.Drawing.Point(638, 30)
-        Me.CheckForTablesAndFieldsCmd.Size = New System.Drawing.Size(160, 24)
+        Me.CheckForTablesAndFieldsCmd.Size = New System.Drawing.Size(280, 24)
         Me.CheckForTablesAndFieldsCmd.Name = "CheckForTablesAndFieldsCmd"
         Me.CheckForTablesAndFieldsCmd.TabIndex = 225
         Me.CheckForTablesAndFieldsCmd.Text = "Check For Tables And Fields"
         Me.TabPage6.Controls.Add(Me.CheckForTablesAndFieldsCmd)
         Me.RestoreDefaulsConnectionStringsCmd.Location = New System.Drawing.Point(638, 58)
-        Me.RestoreDefaulsConnectionStringsCmd.Size = New System.Drawing.Size(160, 24)
+        Me.RestoreDefaulsConnectionStringsCmd.Size = New System.Drawing.Size(280, 24)
         Me.RestoreDefaulsConnectionStringsCmd.Name = "RestoreDefaulsConnectionStringsCmd"
         Me.RestoreDefaulsConnectionStringsCmd.TabIndex = 226
         Me.RestoreDefaulsConnectionStringsCmd.Text = "Restore Defauls Connection Strings"
@@ -1855,7 +1855,7 @@ Partial Class ConfigFrm
         Me.ScanWebChk.Text = "Scan Web"
         Me.TabPage6.Controls.Add(Me.ScanWebChk)
         Me.DbOwnerConnectionStringsCmd.Location = New System.Drawing.Point(638, 466)
-        Me.DbOwnerConnectionStringsCmd.Size = New System.Drawing.Size(160, 24)
+        Me.DbOwnerConnectionStringsCmd.Size = New System.Drawing.Size(280, 24)
         Me.DbOwnerConnectionStringsCmd.Name = "DbOwnerConnectionStringsCmd"
         Me.DbOwnerConnectionStringsCmd.TabIndex = 243
         Me.DbOwnerConnectionStringsCmd.Text = "Db Owner Connection Strings"
@@ -2752,7 +2752,7 @@ Partial Class ConfigFrm
         Me.Panel1.Name = "Panel1"
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.Panel1)
-        Me.ClientSize = New System.Drawing.Size(1000, 640)
+        Me.ClientSize = New System.Drawing.Size(1264, 640)
         Me.Name = "ConfigFrm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Configuration"
