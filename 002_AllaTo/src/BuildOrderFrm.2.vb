@@ -94,12 +94,12 @@ Partial Public Class BuildOrderFrm
                 If LanguageFlag = 0 Then EditCmd.Text = "Edit Build Order"
                 If LanguageFlag = 1 Then EditCmd.Text = "Editar la orden de la estructura"
                 ' The high bit marks a system colour index rather than an RGB value.
-                DoWhatLbl.ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+                DoWhatLbl.ForeColor = System.Drawing.SystemColors.ControlText
                 DoWhatLbl.Text = "Select Build Order"
                 CreateNewCmd.Enabled = True
                 DeleteCmd.Enabled = True
                 PrintCmd.Enabled = True
-                DoWhatLbl.ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+                DoWhatLbl.ForeColor = System.Drawing.SystemColors.ControlText
                 DoWhatLbl.Text = "Select Build Order"
                 EditCmd.Enabled = True
                 DeleteCmd.Enabled = True

@@ -473,7 +473,7 @@ Partial Public Class BuildOrderFrm
                 RemoveItemCmd.Enabled = True
                 QtyToBuildLbl.Visible = False
                 QtyToBuildTxt.Visible = False
-                QtyToBuildTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                QtyToBuildTxt.BackColor = System.Drawing.SystemColors.Window
                 QtyToBuildTxt.ReadOnly = True
                 AssySearchByFrame.Enabled = True
                 SearchAsyLst.Enabled = True

@@ -204,19 +204,19 @@ Partial Friend Class CheckStockFrm
                 Me.SubCategoryCmb.Visible = False
             If GlobalS.MultiWarehouseFlag = 1 Then
                 Me.MaxTxt.ReadOnly = True
-                Me.MaxTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                Me.MaxTxt.BackColor = System.Drawing.SystemColors.Window
             End If
-            Me.CategoryCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            Me.SubCategoryCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            Me.BinLocationTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            Me.InHouseQtyInStockTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            Me.ReOrderQtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            Me.CategoryCmb.BackColor = System.Drawing.SystemColors.Window
+            Me.SubCategoryCmb.BackColor = System.Drawing.SystemColors.Window
+            Me.BinLocationTxt.BackColor = System.Drawing.SystemColors.Window
+            Me.InHouseQtyInStockTxt.BackColor = System.Drawing.SystemColors.Window
+            Me.ReOrderQtyTxt.BackColor = System.Drawing.SystemColors.Window
                 Me.ReOrderQtyTxt.ReadOnly = True
                 Me.BinLocationTxt.ReadOnly = True
                 Me.InHouseQtyInStockTxt.ReadOnly = True
 
                 Me.CycleCountCodeTxt.ReadOnly = True
-                Me.CycleCountCodeTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                Me.CycleCountCodeTxt.BackColor = System.Drawing.SystemColors.Window
                 If GlobalS.SerializedInvFlag = 1 Then
                     ' Item newly marked as serialized. Enough blank serial rows are added to cover
                     ' the stock not yet numbered. For example, a quantity of 10 with 4 existing
@@ -273,7 +273,7 @@ Partial Friend Class CheckStockFrm
             If GlobalS.IncludeRetailSellPrice = 1 Then
 
                     Me.SellPriceTxt.ReadOnly = True
-                    Me.SellPriceTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    Me.SellPriceTxt.BackColor = System.Drawing.SystemColors.Window
 
             End If
 

@@ -234,10 +234,10 @@ exit_addpartcmd:
             QtyTxt.ReadOnly = True
             HistoryFrame.Visible = True
             PartListLst.Enabled = True
-            QtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)      'restore all the bad backgound colors changed
-            RefDesRTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            ItemNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            UnitsLbl.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            QtyTxt.BackColor = System.Drawing.SystemColors.Window      'restore all the bad backgound colors changed
+            RefDesRTxt.BackColor = System.Drawing.SystemColors.Window
+            ItemNumTxt.BackColor = System.Drawing.SystemColors.Window
+            UnitsLbl.BackColor = System.Drawing.SystemColors.Window
 
         End If
         ' The "Add Part" branch exits before reaching this point. The early exits under Done also
@@ -355,7 +355,7 @@ exit_addpartcmd:
             If Not IsNumeric(AssyHrsTxt.Text) Then AssyHrsTxt.Text = "0.0"
             If NeedToReCalcCostflag Then AssyInfoTbl.GetAssemblyCompleteCost(GlobalAssemblyStockNum, ProgressBar1)
             Me.Cursor = System.Windows.Forms.Cursors.Default
-            DoWhatLbl.ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+            DoWhatLbl.ForeColor = System.Drawing.SystemColors.ControlText
             DoWhatLbl.Text = "Select Assembly"
             CreateNewCmd.Text = "Create New BOM"
             ' For any password other than SP, the buttons follow row 0 of the Passwords rights

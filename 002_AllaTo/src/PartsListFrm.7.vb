@@ -237,10 +237,10 @@ Partial Friend Class PartsListFrm
 		RefDesRTxt.ReadOnly = True
 		ItemNumTxt.ReadOnly = True
 		RevNumTxt.ReadOnly = True
-		QtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-		RefDesRTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-		ItemNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-		RevNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+		QtyTxt.BackColor = System.Drawing.SystemColors.Window
+		RefDesRTxt.BackColor = System.Drawing.SystemColors.Window
+		ItemNumTxt.BackColor = System.Drawing.SystemColors.Window
+		RevNumTxt.BackColor = System.Drawing.SystemColors.Window
 		ListIndex = PartListLst.SelectedIndex
 		DispPartsList(GlobalAssemblyStockNum)
 		If ListIndex < PartListLst.Items.Count Then PartListLst.SelectedIndex = ListIndex
@@ -382,9 +382,9 @@ Partial Friend Class PartsListFrm
 		AssyHrsTxt.ReadOnly = True
 		OffsetDaysTxt.ReadOnly = True
 		DropShipChk.Enabled = False
-		AssyRevLevelTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-		AssyHrsTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-		OffsetDaysTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+		AssyRevLevelTxt.BackColor = System.Drawing.SystemColors.Window
+		AssyHrsTxt.BackColor = System.Drawing.SystemColors.Window
+		OffsetDaysTxt.BackColor = System.Drawing.SystemColors.Window
 		EndBomEdit()
 	End Sub
 
@@ -393,7 +393,7 @@ Partial Friend Class PartsListFrm
 	''' Done does.
 	''' </summary>
 	Private Sub EndBomEdit()
-		DoWhatLbl.ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+		DoWhatLbl.ForeColor = System.Drawing.SystemColors.ControlText
 		DoWhatLbl.Text = "Select Assembly"
 		If UCase(GlobalPassword) <> SP Then
 			CreateNewCmd.Enabled = RightsDs.Tables("Passwords").Rows(0).Item("AssyNew")

@@ -271,16 +271,16 @@ Partial Friend Class PlanningFrm
             Frame1.Enabled = True
             AddItemCmd.Enabled = True
             RemoveItemCmd.Enabled = True
-            ' &H80000005 and &H8000000F are the system window background and button face colours,
+            ' The system window background and button face colours (SystemColors.Window, Control),
             ' restoring the read-only look.
-            PlanItemQtyTxt.BackColor = ColorTranslator.FromOle(&H80000005)
+            PlanItemQtyTxt.BackColor = SystemColors.Window
             PlanItemQtyTxt.ReadOnly = True
-            PlanCommentTxt.BackColor = ColorTranslator.FromOle(&H80000005)
+            PlanCommentTxt.BackColor = SystemColors.Window
             PlanCommentTxt.ReadOnly = True
             PlanItemRevTxt.TabStop = True
             DBGrid1.Enabled = True
             IncludeLevelsChk.Enabled = False
-            IncludeLevelsChk.BackColor = ColorTranslator.FromOle(&H8000000F)
+            IncludeLevelsChk.BackColor = SystemColors.Control
         End If
 
     End Sub

@@ -440,8 +440,8 @@ Partial Friend Class PlanningFrm
 			EditItemCmd.Enabled = False
 			RemoveItemCmd.Enabled = False
 			PlanItemQtyTxt.Text = "1"
-			' &HC0FFFF is a light yellow that marks fields open for entry; &H80000005 and
-			' &H8000000F are the system Window and button-face colors used when they are locked
+			' &HC0FFFF is a light yellow that marks fields open for entry; the system Window and
+			' button-face colors (SystemColors) are used when they are locked
 			' again.
 			PlanItemQtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			PlanItemQtyTxt.ReadOnly = False
@@ -482,9 +482,9 @@ Partial Friend Class PlanningFrm
 			Frame1.Enabled = True
 			EditItemCmd.Enabled = True
 			RemoveItemCmd.Enabled = True
-			PlanItemQtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			PlanItemQtyTxt.BackColor = System.Drawing.SystemColors.Window
 			PlanItemQtyTxt.ReadOnly = True
-			PlanCommentTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			PlanCommentTxt.BackColor = System.Drawing.SystemColors.Window
 			PlanCommentTxt.ReadOnly = True
 			PlanItemRevTxt.TabStop = True
 			AssySearchByFrame.Enabled = True
@@ -493,7 +493,7 @@ Partial Friend Class PlanningFrm
 			EnterAsyTxt.Enabled = True
 			DBGrid1.Enabled = True
 			IncludeLevelsChk.Enabled = False
-			IncludeLevelsChk.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			IncludeLevelsChk.BackColor = System.Drawing.SystemColors.Control
 			Dim tempQty As Integer
 			tempQty = CInt(PlanItemQtyTxt.Text)
 			' The item is saved, the plan's shortage date recalculated and the BOM snapshot built

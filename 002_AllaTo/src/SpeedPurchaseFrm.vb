@@ -101,22 +101,22 @@ Friend Class SpeedPurchaseFrm
     End Function
 
     ''' <summary>
-    ''' Resets each entry field to the &amp;H80000005 background before one field gets the
+    ''' Resets each entry field to the system Window background before one field gets the
     ''' &amp;HC0C0FF highlight that marks where input goes next.
     ''' </summary>
     Public Sub ClearAllSelected()
 
-        PoNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-        SupplierNameCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        PoNumTxt.BackColor = System.Drawing.SystemColors.Window
+        SupplierNameCmb.BackColor = System.Drawing.SystemColors.Window
         ' A description filled from the online lookup keeps its &HFFFFC0 background here, so that
         ' marking survives moving between fields.
         If System.Drawing.ColorTranslator.ToOle(PartDescriptionTxt.BackColor) <> &HFFFFC0 Then
-            PartDescriptionTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            PartDescriptionTxt.BackColor = System.Drawing.SystemColors.Window
         End If
-        StockNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-        QtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-        CategoryCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-        UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        StockNumTxt.BackColor = System.Drawing.SystemColors.Window
+        QtyTxt.BackColor = System.Drawing.SystemColors.Window
+        CategoryCmb.BackColor = System.Drawing.SystemColors.Window
+        UnitCostTxt.BackColor = System.Drawing.SystemColors.Window
     End Sub
     ''' <summary>
     ''' Clears the entry fields after a line is added or edited. A UnitCostDecimalPlaces other than
@@ -124,7 +124,7 @@ Friend Class SpeedPurchaseFrm
     ''' </summary>
     Public Sub ClearAllText()
         PartDescriptionTxt.Text = ""
-        PartDescriptionTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        PartDescriptionTxt.BackColor = System.Drawing.SystemColors.Window
         StockNumTxt.Text = ""
 
         QtyTxt.Text = "0"
@@ -236,7 +236,7 @@ again:
     ''' to it.
     ''' </summary>
     Private Sub CategoryCmb_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CategoryCmb.TextChanged
-        CategoryCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        CategoryCmb.BackColor = System.Drawing.SystemColors.Window
         UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
         If GlobalS.UnitCostDecimalPlaces = 2 Then
             UnitCostTxt.Text = "0.00"
@@ -264,7 +264,7 @@ again:
     Private Sub CategoryCmb_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles CategoryCmb.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         If KeyAscii = 13 Then
-            CategoryCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            CategoryCmb.BackColor = System.Drawing.SystemColors.Window
             UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
             If GlobalS.UnitCostDecimalPlaces = 2 Then
                 UnitCostTxt.Text = "0.00"
@@ -400,18 +400,18 @@ again:
 
 
             StockNumTxt.ReadOnly = True
-            StockNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            StockNumTxt.BackColor = System.Drawing.SystemColors.Window
             InvDs = InvInfo.GetInfo(StockNumTxt.Text)
             ' A stock number found in inventory keeps its inventory description, and its category
             ' is locked when inventory has one.
             If InvDs.Tables("Inventory").Rows.Count > 0 Then
                 StockNumTxt.ReadOnly = True
                 PartDescriptionTxt.ReadOnly = True
-                StockNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                PartDescriptionTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                StockNumTxt.BackColor = System.Drawing.SystemColors.Window
+                PartDescriptionTxt.BackColor = System.Drawing.SystemColors.Window
 
                 If Not GlobalS.CheckNull(InvDs.Tables("Inventory").Rows(0).Item("Category")) Then
-                    CategoryCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    CategoryCmb.BackColor = System.Drawing.SystemColors.Window
                     CategoryCmb.Enabled = False
                 End If
                 ViewImage.FindImage(Picture1, StockNumTxt.Text)
@@ -786,7 +786,7 @@ PortErr:
         End If
 
         If KeyAscii = 13 Then
-            PartDescriptionTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            PartDescriptionTxt.BackColor = System.Drawing.SystemColors.Window
             QtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
             ' Enter in the description moves to quantity and resets it to "0".
             QtyTxt.Text = "0"
@@ -823,7 +823,7 @@ PortErr:
             ' missing P.O. number.
             If WhereToReturn = "UnitCostTxt" Then
                 WhereToReturn = ""
-                PoNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                PoNumTxt.BackColor = System.Drawing.SystemColors.Window
                 UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
                 UnitCostTxt.Focus()
             End If
@@ -848,7 +848,7 @@ PortErr:
     Private Sub QtyTxt_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles QtyTxt.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         If KeyAscii = 13 Then
-            QtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            QtyTxt.BackColor = System.Drawing.SystemColors.Window
             CategoryCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
             CategoryCmb.Focus()
 
@@ -919,7 +919,7 @@ PortErr:
                     If GlobalS.CheckNull(InvDs.Tables("Inventory").Rows(0).Item("Category")) = False Then
                         CategoryCmb.Text = InvDs.Tables("Inventory").Rows(0).Item("Category")
                     End If
-                    StockNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    StockNumTxt.BackColor = System.Drawing.SystemColors.Window
                     ViewImage.FindImage(Picture1, StockNumTxt.Text)
 
                     QtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
@@ -928,7 +928,7 @@ PortErr:
                     ' When the user was sent here from unit cost, focus goes straight back there
                     ' and skips quantity.
                     If WhereToReturn = "UnitCostTxt" Then
-                        QtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                        QtyTxt.BackColor = System.Drawing.SystemColors.Window
                         UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
                         UnitCostTxt.Focus()
                     End If
@@ -940,11 +940,11 @@ PortErr:
                         If UCase(CodeDescription) <> "(UNKNOWN)" And VB.Len(VB.Trim(CodeDescription)) > 0 Then
                             webDescription = CheckWebUpcDescription(CodeDescription)
                             PartDescriptionTxt.Text = webDescription
-                            StockNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                            StockNumTxt.BackColor = System.Drawing.SystemColors.Window
                             QtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
                             QtyTxt.Text = "0"
                             If WhereToReturn = "UnitCostTxt" Then
-                                QtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                                QtyTxt.BackColor = System.Drawing.SystemColors.Window
                                 UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
                                 UnitCostTxt.Focus()
                             End If
@@ -966,7 +966,7 @@ PortErr:
                     End If
                     PartDescriptionTxt.ReadOnly = False
                     PartDescriptionTxt.Text = ""
-                    StockNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    StockNumTxt.BackColor = System.Drawing.SystemColors.Window
                     PartDescriptionTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
                     If GlobalS.BarcoderType = "KBD Wedge" And StockNumTxt.Enabled = True And StockNumTxt.Visible = True And StockNumTxt.ReadOnly = False Then
                         StockNumTxt.Focus()
@@ -998,7 +998,7 @@ DuplicateExit:
 
         If WhereToReturn = "UnitCostTxt" Then
             WhereToReturn = ""
-            SupplierNameCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            SupplierNameCmb.BackColor = System.Drawing.SystemColors.Window
             UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
             UnitCostTxt.Focus()
         End If
@@ -1063,16 +1063,16 @@ DuplicateExit:
                 WhereToReturn = "UnitCostTxt"
                 PoNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
                 PoNumTxt.Focus()
-                UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                UnitCostTxt.BackColor = System.Drawing.SystemColors.Window
             ElseIf VB.Len(VB.Trim(SupplierNameCmb.Text)) = 0 Then
                 response = VB.MsgBox("Please Select a Supplier", MsgBoxStyle.Critical, "Information Required")
-                UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                UnitCostTxt.BackColor = System.Drawing.SystemColors.Window
                 SupplierNameCmb.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
                 WhereToReturn = "UnitCostTxt"
                 SupplierNameCmb.Focus()
             ElseIf VB.Len(VB.Trim(StockNumTxt.Text)) = 0 Then
                 response = VB.MsgBox("Please Enter a Stock #", MsgBoxStyle.Critical, "Information Required")
-                UnitCostTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                UnitCostTxt.BackColor = System.Drawing.SystemColors.Window
                 StockNumTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0FF)
                 WhereToReturn = "UnitCostTxt"
                 StockNumTxt.Focus()

@@ -639,7 +639,7 @@ Partial Class WorkOrderFrm
 			If WorkOrderPromptForCostCodeFlag = 1 Then WorkOrder.EditWorkOrderCostCode(GlobalWorkOrderNum, CostCodeCmb.Text)
 			WorkOrder.MarkWorkOrderOpenForEdit(GlobalWorkOrderNum, False)
 			EditCmd.Text = "Edit W.O."
-			DoWhatLbl.ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000012)
+			DoWhatLbl.ForeColor = System.Drawing.SystemColors.ControlText
 			DoWhatLbl.Text = "Select Work Order"
 			ItemControlFrame.Enabled = True
 			WOCommentTxt.ReadOnly = True
@@ -869,7 +869,7 @@ Partial Class WorkOrderFrm
 		SearchAsyLst.Enabled = True
 		EnterAsyTxt.Enabled = True
 		WOItemQtyTxt.ReadOnly = True
-		WOItemQtyTxt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+		WOItemQtyTxt.BackColor = System.Drawing.SystemColors.Window
 		ProgressBar1.Visible = False
 		Me.Cursor = Cursors.Default
 	End Sub
