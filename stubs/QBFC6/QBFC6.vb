@@ -6,10 +6,14 @@
 ' by the environment variable ALLATO_QBLOG (default qb-requests.log in the temp folder) and
 ' answers as the host program would, with a qbXML response that the callers read through
 ' ToXMLString: every add and modify succeeds (statusCode 0) and returns its record (ListID or
-' TxnID, EditSequence, the fields sent, TxnLineID for each line); the records live in memory for
-' the rest of the run, so a query answers with the records that match (statusCode 0), or with
-' statusCode 1 when none does. An item receipt linked to a purchase order line adds its quantity
-' to that line's ReceivedQuantity.
+' TxnID, EditSequence, the fields sent, TxnLineID for each line); a query answers with the records
+' that match (statusCode 0), or with statusCode 1 when none does. An item receipt linked to a
+' purchase order line adds its quantity to that line's ReceivedQuantity.
+' The records are kept in the company file: the file named to BeginSession, else the one named by
+' ALLATO_QBFILE (default qb-company.xml in the temp folder). It is read at BeginSession and written
+' back at EndSession: an XML file whose root holds one ...Ret element per record, as a query
+' answers them, so a chart of accounts is written by hand as AccountRet elements with a Name and
+' an AccountType (see the README).
 Imports System.Collections.Generic
 Imports System.Globalization
 Imports System.IO
@@ -662,18 +666,15 @@ Namespace Global.Interop.QBFC6
     End Class
 
     Public Class QBSessionManager
-        ' The host program's records, kept for the rest of the run.
-        Private Shared ReadOnly Store As New XmlDocument
+        ' The host program's records: the company file, for this session.
+        Private ReadOnly Store As New XmlDocument
         Private Shared NextID As Integer = &H10000
         Private m_AppName As String = ""
         Private m_Connected As Boolean
         Private m_SessionBegun As Boolean
+        Private m_File As String
 
         Private Shared ReadOnly TxnTypes() As String = {"PurchaseOrder", "SalesOrder", "SalesReceipt", "Invoice", "ItemReceipt"}
-
-        Shared Sub New()
-            Store.AppendChild(Store.CreateElement("Store"))
-        End Sub
 
         Public ReadOnly Property QBXMLVersionsForSession As String()
             Get
@@ -689,11 +690,23 @@ Namespace Global.Interop.QBFC6
 
         Public Sub BeginSession(ByVal QBFile As String, ByVal OpenMode As ENOpenMode)
             If Not m_Connected Then Throw New InvalidOperationException("OpenConnection must be called before BeginSession.")
+            m_File = QBFile
+            If String.IsNullOrEmpty(m_File) Then m_File = Environment.GetEnvironmentVariable("ALLATO_QBFILE")
+            If String.IsNullOrEmpty(m_File) Then m_File = Path.Combine(Path.GetTempPath(), "qb-company.xml")
+            If File.Exists(m_File) Then
+                Using r As XmlReader = XmlReader.Create(m_File, New XmlReaderSettings With {.IgnoreComments = True})
+                    Store.Load(r)
+                End Using
+            Else
+                Store.RemoveAll()
+                Store.AppendChild(Store.CreateElement("QBCompany"))
+            End If
             m_SessionBegun = True
-            Log("BeginSession " & QBFile & " " & OpenMode.ToString())
+            Log("BeginSession " & m_File & " " & OpenMode.ToString())
         End Sub
 
         Public Sub EndSession()
+            If m_SessionBegun Then Store.Save(m_File)
             m_SessionBegun = False
             Log("EndSession")
         End Sub
@@ -760,7 +773,7 @@ Namespace Global.Interop.QBFC6
         End Sub
 
         ' A new line record from the fields of a ...LineAdd or ...LineMod element.
-        Private Shared Function NewLine(ByVal fields As XmlElement) As XmlElement
+        Private Function NewLine(ByVal fields As XmlElement) As XmlElement
             Dim baseName As String = fields.Name.Substring(0, fields.Name.Length - 3)
             Dim line As XmlElement = Store.CreateElement(baseName & "Ret")
             SetField(line, "TxnLineID", NewID())
@@ -773,13 +786,13 @@ Namespace Global.Interop.QBFC6
         End Function
 
         ' Each field replaces the one of the same name; a record keeps its own TxnLineID.
-        Private Shared Sub CopyFields(ByVal fromElement As XmlElement, ByVal toElement As XmlElement)
+        Private Sub CopyFields(ByVal fromElement As XmlElement, ByVal toElement As XmlElement)
             For Each f As XmlElement In fromElement.ChildNodes
                 CopyField(f, toElement)
             Next
         End Sub
 
-        Private Shared Sub CopyField(ByVal f As XmlElement, ByVal toElement As XmlElement)
+        Private Sub CopyField(ByVal f As XmlElement, ByVal toElement As XmlElement)
             Dim old As XmlNode = toElement.Item(f.Name)
             If old Is Nothing Then
                 toElement.AppendChild(Store.ImportNode(f, True))
@@ -788,7 +801,7 @@ Namespace Global.Interop.QBFC6
             End If
         End Sub
 
-        Private Shared Function Add(ByVal baseName As String, ByVal fields As XmlElement) As XmlElement
+        Private Function Add(ByVal baseName As String, ByVal fields As XmlElement) As XmlElement
             Dim ret As XmlElement = Store.CreateElement(baseName & "Ret")
             SetField(ret, If(Array.IndexOf(TxnTypes, baseName) >= 0, "TxnID", "ListID"), NewID())
             SetField(ret, "TimeCreated", Now.ToString("yyyy-MM-dd'T'HH:mm:ss"))
@@ -807,7 +820,7 @@ Namespace Global.Interop.QBFC6
         End Function
 
         ' An item receipt line linked to a purchase order line counts as received on that line.
-        Private Shared Sub Receive(ByVal itemLine As XmlElement)
+        Private Sub Receive(ByVal itemLine As XmlElement)
             Dim link As XmlElement = itemLine.Item("LinkToTxn")
             If link Is Nothing OrElse link.Item("TxnID") Is Nothing OrElse link.Item("TxnLineID") Is Nothing OrElse itemLine.Item("Quantity") Is Nothing Then Return
             For Each po As XmlElement In Store.DocumentElement.SelectNodes("PurchaseOrderRet[TxnID='" & link.Item("TxnID").InnerText.Replace("'", "") & "']")
@@ -820,7 +833,7 @@ Namespace Global.Interop.QBFC6
 
         ' A modify replaces the fields it sends; when it sends lines, they become the record's lines
         ' (TxnLineID -1 adds a line, any other ID keeps and updates that line, lines not sent go).
-        Private Shared Function Modify(ByVal baseName As String, ByVal fields As XmlElement) As XmlElement
+        Private Function Modify(ByVal baseName As String, ByVal fields As XmlElement) As XmlElement
             Dim idName As String = If(fields.Item("TxnID") IsNot Nothing, "TxnID", "ListID")
             Dim ret As XmlElement = Nothing
             If fields.Item(idName) IsNot Nothing Then
@@ -864,7 +877,7 @@ Namespace Global.Interop.QBFC6
 
         ' Records of the queried kind (every Item... kind for an item query) that match the names,
         ' reference numbers or IDs the query lists; without such a filter, all of them.
-        Private Shared Function Query(ByVal baseName As String, ByVal rq As XmlElement, ByVal rs As XmlElement) As Integer
+        Private Function Query(ByVal baseName As String, ByVal rq As XmlElement, ByVal rs As XmlElement) As Integer
             Dim wanted As New Dictionary(Of String, List(Of String))
             For Each f As XmlElement In rq.ChildNodes
                 If f.Name = "FullName" OrElse f.Name = "RefNumber" OrElse f.Name = "TxnID" OrElse f.Name = "ListID" Then
