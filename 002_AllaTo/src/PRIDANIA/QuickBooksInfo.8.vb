@@ -309,9 +309,13 @@ Partial Public Class QuickBooksInfo
     ''' </summary>
     Public Sub SetVicTxId_EditSequence_Sales(ByVal QBDs As DataSet, ByVal SalesOrderNum As String)
         Dim SrchCom As String
+        ' The response holds a sales receipt, an invoice or a sales order.
+        Dim RetName As String = "SalesReceipt"
+        If QBDs.Tables("InvoiceRet") IsNot Nothing Then RetName = "Invoice"
+        If QBDs.Tables("SalesOrderRet") IsNot Nothing Then RetName = "SalesOrder"
 
-        ' Returns without touching the database when the response holds no receipt row.
-        If QBDs.Tables("SalesReceiptRet").Rows.Count = 0 Then
+        ' Returns without touching the database when the response holds no such row.
+        If QBDs.Tables(RetName & "Ret").Rows.Count = 0 Then
             Exit Sub
         End If
 
@@ -347,8 +351,8 @@ Partial Public Class QuickBooksInfo
         End If
         MstrConx.Tables("SalesLastItemNum").Rows(0).BeginEdit()
 
-        MstrConx.Tables("SalesLastItemNum").Rows(0).Item("TxnID") = QBDs.Tables("SalesReceiptRet").Rows(0).Item("TxnID")
-        MstrConx.Tables("SalesLastItemNum").Rows(0).Item("EditSequence") = QBDs.Tables("SalesReceiptRet").Rows(0).Item("EditSequence")
+        MstrConx.Tables("SalesLastItemNum").Rows(0).Item("TxnID") = QBDs.Tables(RetName & "Ret").Rows(0).Item("TxnID")
+        MstrConx.Tables("SalesLastItemNum").Rows(0).Item("EditSequence") = QBDs.Tables(RetName & "Ret").Rows(0).Item("EditSequence")
 
         MstrConx.Tables("SalesLastItemNum").Rows(0).EndEdit()
         ' The command builder must exist before Update so that it can generate the UPDATE
@@ -365,7 +369,7 @@ Partial Public Class QuickBooksInfo
 
 
         MstrSrchCom = SalesOrderNum
-        ' Local rows are ordered by AutoNumber and paired by position with SalesReceiptLineRet
+        ' Local rows are ordered by AutoNumber and paired by position with the returned line
         ' rows. This assumes QuickBooks returns the lines in the order they were sent, and at
         ' least as many as there are local rows. Otherwise the index is out of range.
         myCmd1.CommandText = "SELECT * FROM Sales WHERE SalesOrderNum LIKE ? ORDER BY AutoNumber ;"
@@ -378,7 +382,7 @@ Partial Public Class QuickBooksInfo
         End If
         For ktr = 1 To SubConx1.Tables("Sales").Rows.Count
             SubConx1.Tables("Sales").Rows(ktr - 1).BeginEdit()
-            SubConx1.Tables("Sales").Rows(ktr - 1).Item("TxnLineID") = QBDs.Tables("SalesReceiptLineRet").Rows(ktr - 1).Item("TxnLineID")
+            SubConx1.Tables("Sales").Rows(ktr - 1).Item("TxnLineID") = QBDs.Tables(RetName & "LineRet").Rows(ktr - 1).Item("TxnLineID")
             SubConx1.Tables("Sales").Rows(ktr - 1).EndEdit()
         Next
 
