@@ -150,19 +150,23 @@ Public Class MainTests
         Assert.Contains("ChangePasswordFrm", opened("PasswordMnu"))
     End Sub
 
+    ''' <summary>The user's QuickBooks company file with a chart of accounts, as the README shows it, named as QuickBooks' open file.</summary>
+    Friend Shared Sub UseCompanyFile(ByVal folder As String)
+        Dim company = Path.Combine(folder, "company.xml")
+        File.WriteAllText(company, "<QBCompany><AccountRet><Name>Cost of Goods Sold</Name><AccountType>CostOfGoodsSold</AccountType></AccountRet>" &
+                          "<AccountRet><Name>Sales</Name><AccountType>Income</AccountType></AccountRet>" &
+                          "<AccountRet><Name>Inventory Asset</Name><AccountType>OtherCurrentAsset</AccountType></AccountRet></QBCompany>")
+        Environment.SetEnvironmentVariable("ALLATO_QBFILE", company)
+    End Sub
+
     <Fact>
     Public Sub QuickBooksSettingsAreSavedAndReadBack()
-        ' The company file's accounts, in the stand-in's store of QuickBooks records.
-        Dim store = CType(GetType(Interop.QBFC6.QBSessionManager).GetField("Store", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Xml.XmlDocument)
-        For Each a In {"Cost of Goods Sold|CostOfGoodsSold", "Sales|Income", "Inventory Asset|OtherCurrentAsset"}
-            Dim ret = store.CreateElement("AccountRet")
-            ret.AppendChild(store.CreateElement("Name")).InnerText = a.Split("|"c)(0)
-            ret.AppendChild(store.CreateElement("AccountType")).InnerText = a.Split("|"c)(1)
-            store.DocumentElement.AppendChild(ret)
-        Next
+        UseCompanyFile(db.Root)
+        Dim listed As String = Nothing
         RunForm(New QuickBooksConfigFrm, Sub(f)
                                              Dim q = CType(f, QuickBooksConfigFrm)
                                              q.ReadQBAccountNumsCmd.PerformClick()
+                                             listed = String.Join(",", q.CogsAccountCmb.Items.Cast(Of Object))
                                              q.CogsAccountCmb.SelectedItem = "Cost of Goods Sold"
                                              q.IncomeAccountCmb.SelectedItem = "Sales"
                                              q.AssetAccountCmb.SelectedItem = "Inventory Asset"
@@ -179,6 +183,7 @@ Public Class MainTests
                                              shown = String.Join("|", q.CogsAccountNameLbl.Text, q.PurchaseCOGSAccountTypeLbl.Text, q.IncomeAccountNameLbl.Text,
                                                                  q.InventoryAccountNameLbl.Text, q.ItemNum_ManfPartNumOpt.Checked, q.VICSales_QBSalesOrderOpt.Checked, q.PoPrefixExcludeTxt.Text)
                                          End Sub)
+        Assert.Equal(",Cost of Goods Sold,Sales,Inventory Asset", listed)
         Assert.Equal("Cost of Goods Sold|CostOfGoodsSold|Sales|Inventory Asset|True|True|X-", shown)
     End Sub
 

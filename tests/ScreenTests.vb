@@ -379,9 +379,21 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub QuickBooksExportSendsNewOrdersAndSynchronizesThem()
+    Public Sub QuickBooksExportSendsNewOrdersAndALaterSynchronizeFindsThem()
         Dim log = Path.Combine(db.Root, "qb.log")
         Environment.SetEnvironmentVariable("ALLATO_QBLOG", log)
+        MainTests.UseCompanyFile(db.Root)
+        OnMenu(Of QuickBooksConfigFrm)(Function(m) m.ConFigQuickBooksMnu, Sub(f)
+                                                                          f.ReadQBAccountNumsCmd.PerformClick()
+                                                                          f.CogsAccountCmb.SelectedItem = "Cost of Goods Sold"
+                                                                          f.IncomeAccountCmb.SelectedItem = "Sales"
+                                                                          f.AssetAccountCmb.SelectedItem = "Inventory Asset"
+                                                                          f.InventoryAccountCmb.SelectedItem = "Inventory Asset"
+                                                                          f.ItemNum_StockNumOpt.Checked = True
+                                                                          f.QuickBooksEnterpriseOpt.Checked = True
+                                                                          f.VICSales_QBSalesOrderOpt.Checked = True
+                                                                          f.ReadQBAccountNumsCmd.PerformClick()
+                                                                      End Sub)
         AddParts()
         Dim today = "'" & Now.ToString("yyyy-MM-dd HH:mm:ss") & "'"
         Exec("Wholesale.mdb", "DELETE FROM Purchase", "DELETE FROM PoLastItemNum", "DELETE FROM Sales", "DELETE FROM SalesLastItemNum", "DELETE FROM Customer",
@@ -401,6 +413,8 @@ Public Class ScreenTests
                                                                                         f.ExportCmd.PerformClick()
                                                                                         shown.Add(Items(f.StatusLst) & "|" & f.InfoLbl.Text)
                                                                                     End Sub)
+        ' Each Quick Books session reads the company file afresh, as a later run does: the synchronize finds what the
+        ' export wrote there.
         OnMenu(Of QuickBooksSynchronizeVICPOFrm)(Function(m) m.SynchronizeVicPOMnu, Sub(f)
                                                                                         f.OrderLst.SelectedIndex = 0
                                                                                         f.SynchronizeCmd.PerformClick()
@@ -416,6 +430,9 @@ Public Class ScreenTests
         Assert.Contains("<PurchaseOrderAddRq", requests)
         Assert.Contains("<VendorAddRq", requests)
         Assert.Contains("PO1", requests)
+        Assert.Matches("<COGSAccountRef>\s*<FullName>Cost of Goods Sold</FullName>", requests)
+        Assert.Matches("<PurchaseOrderLineAdd>\s*<ItemRef>\s*<FullName>R-1</FullName>", requests)
+        Assert.Matches("<SalesOrderLineAdd>\s*<ItemRef>\s*<FullName>R-1</FullName>", requests)
         Assert.Equal(1L, Scalar("Wholesale.mdb", "SELECT QBImportFlag1 FROM PoLastItemNum"))
         Assert.Equal(10L, Scalar("Wholesale.mdb", "SELECT QBImportFlag FROM Purchase"))
     End Sub
