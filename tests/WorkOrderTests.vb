@@ -198,7 +198,7 @@ Public Class WorkOrderTests
     <Fact>
     Public Sub WorkOrderFromATemplateIsRenamedAndDeleted()
         AddAssembly()
-        Exec("Assembly.mdb", "INSERT INTO WorkOrderTemplate (TemplateName, AssemblyNumber, AssemblyName, Qty, OffsetDays, IsPiecePart) VALUES ('T1', 'ASSY1', 'Board', 2, 0, 0)")
+        Exec("Assembly.mdb", "DELETE FROM WorkOrderTemplate", "INSERT INTO WorkOrderTemplate (TemplateName, AssemblyNumber, AssemblyName, Qty, OffsetDays, IsPiecePart) VALUES ('T1', 'ASSY1', 'Board', 2, 0, 0)")
         Dim shown As New List(Of String)
         Dim ui = OnWorkOrderMenu(Sub(w)
                                      w.CreateNewCmd.PerformClick()
@@ -237,6 +237,101 @@ Public Class WorkOrderTests
         Assert.Equal(3, Stock("C-2"))
         Assert.Equal(0L, Scalar("Assembly.mdb", "SELECT COUNT(*) FROM WorkOrderShortParts"))
     End Sub
+    ''' <summary>The position of the row whose column holds value in the table a grid shows.</summary>
+    Private Shared Function RowOf(ByVal grid As DataGrid, ByVal column As String, ByVal value As String) As Integer
+        Dim view = CType(grid.DataSource, DataTable).DefaultView
+        For i = 0 To view.Count - 1
+            If Convert.ToString(view(i)(column)) = value Then Return i
+        Next
+        Return -1
+    End Function
+
+    <Fact>
+    Public Sub TemplateIsMadeWithTwoPartsEditedAndAddedToAWorkOrder()
+        AddAssembly()
+        Exec("Assembly.mdb", "DELETE FROM WorkOrderTemplate")
+        Dim shown As New List(Of String)
+        Dim ui = OnMenu(Of WorkOrderTemplateFrm)(Function(m) m.CreateEditAyyemblyTemplateMnu,
+                                                 Sub(f)
+                                                     f.NewCmd.PerformClick()
+                                                     f.SearchCmd.PerformClick()
+                                                     ' Parts only: the assembly's own stock number is left out.
+                                                     shown.Add(String.Join(",", CType(f.SearchGrid.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("StockNum"))))
+                                                     For Each item In {("R-1", "2"), ("C-2", "1")}
+                                                         f.SearchGrid.CurrentRowIndex = RowOf(f.SearchGrid, "StockNum", item.Item1)
+                                                         f.QtyTxt.Text = item.Item2
+                                                         f.AddItemCmd.PerformClick()
+                                                     Next
+                                                     f.NewCmd.PerformClick()
+                                                     shown.Add(String.Join(",", f.TemplateLst.Items.Cast(Of Object)) & "|" & CType(f.DBGrid1.DataSource, DataTable).Rows.Count)
+                                                     ' Edited: C-2 takes 3, R-1 goes, the assembly comes in.
+                                                     f.EditCmd.PerformClick()
+                                                     f.DBGrid1.CurrentRowIndex = RowOf(f.DBGrid1, "AssemblyNumber", "C-2")
+                                                     f.QtyTxt.Text = "3"
+                                                     f.EditItemCmd.PerformClick()
+                                                     f.DBGrid1.CurrentRowIndex = RowOf(f.DBGrid1, "AssemblyNumber", "R-1")
+                                                     f.RemoveItemCmd.PerformClick()
+                                                     f.AssyNumOpt.Checked = True
+                                                     f.SearchTxt.Text = "AS"
+                                                     f.SearchCmd.PerformClick()
+                                                     f.SearchGrid.CurrentRowIndex = 0
+                                                     f.QtyTxt.Text = "1"
+                                                     f.AddItemCmd.PerformClick()
+                                                     f.EditCmd.PerformClick()
+                                                     shown.Add(f.Text & "|" & f.EditCmd.Text & "|" & f.ItemEditFrame.Visible)
+                                                 End Sub, InputAnswer("Kit9"))
+        Assert.Equal({"R-1,C-2", "Kit9|2", "Work Order Templates|Edit Template|False"}, shown)
+        Assert.Equal({"Are you sure you want to Remove R-1"}, ui.Messages)
+        Assert.Equal("ASSY1/1/0;C-2/3/1", Scalar("Assembly.mdb", "SELECT group_concat(AssemblyNumber || '/' || Qty || '/' || IsPiecePart, ';') FROM (SELECT * FROM WorkOrderTemplate WHERE TemplateName = 'Kit9' ORDER BY AssemblyNumber)"))
+        OnWorkOrderMenu(Sub(w)
+                            w.CreateNewCmd.PerformClick()
+                            w.AddTemplateCmd.PerformClick()
+                            w.WOItemQtyTxt.Text = "2"
+                            w.AddTemplateCmd.PerformClick()
+                            w.EditCmd.PerformClick()
+                            shown.Add(String.Join(",", w.WOItemList.Items.Cast(Of Object).Select(Function(o) Trim(CStr(o)).Split(" "c)(0))))
+                        End Sub, NewWorkOrder("wo9", "Ninth"),
+                        Function(f)
+                            Dim t = TryCast(f, WorkOrderTemplateDisplayFrm)
+                            If t Is Nothing Then Return False
+                            AllaToDb.Later(f, Sub()
+                                                  t.SearchLst.SelectedItem = "Kit9"
+                                                  t.SelectAndClose.PerformClick()
+                                              End Sub)
+                            Return True
+                        End Function)
+        Assert.Equal("ASSY1,C-2", shown.Last())
+        Assert.Equal("ASSY1/2/0;C-2/6/1", Scalar("Assembly.mdb", "SELECT group_concat(AssemblyNum || '/' || ItemQty || '/' || IsPiecePart, ';') FROM (SELECT * FROM WorkOrderItems WHERE WorkOrderNum = 'WO9' ORDER BY AssemblyNum)"))
+    End Sub
+
+    <Fact>
+    Public Sub WorkOrderReportListsAllWorkOrdersAndOpenOnesWithinDates()
+        AddAssembly()
+        Exec("Assembly.mdb", "DELETE FROM WorkOrder", "DELETE FROM WorkOrderItems",
+             "INSERT INTO WorkOrder (WorkOrderNum, WorkOrderName, WOClosed, WODateCreated) VALUES ('WO7', 'Old', 0, '" & Today.AddMonths(-2).ToString("yyyy-MM-dd") & " 09:00:00')",
+             "INSERT INTO WorkOrderItems (WorkOrderNum, AssemblyNum, AssemblyName, ItemQty) VALUES ('WO7', 'ASSY1', 'Board', 1)",
+             "INSERT INTO WorkOrder (WorkOrderNum, WorkOrderName, WOClosed, WODateCreated, WODateClosed) VALUES ('WO8', 'Done', 1, '" & Today.ToString("yyyy-MM-dd") & " 08:00:00', '" & Today.ToString("yyyy-MM-dd") & " 09:00:00')",
+             "INSERT INTO WorkOrderItems (WorkOrderNum, AssemblyNum, AssemblyName, ItemQty) VALUES ('WO8', 'ASSY1', 'Board', 1)")
+        ' One made now on the Work Order screen.
+        OnWorkOrderMenu(Sub(w) CreateWithBoard(w, 1), NewWorkOrder("wo10", "New"))
+        Dim shown As New List(Of String)
+        Dim orders = Function(f As WorkOrderReportFrm) String.Join(",", CType(f.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("WorkOrderNum")))
+        OnMenu(Of WorkOrderReportFrm)(Function(m) m.WorkOrderReportMnu,
+                                      Sub(f)
+                                          f.AllOpt.Checked = True
+                                          f.NoDateRangeOpt.Checked = True
+                                          f.SearchCmd.PerformClick()
+                                          shown.Add(orders(f))
+                                          f.OpenOpt.Checked = True
+                                          f.WithInDateRangeOpt.Checked = True
+                                          f.StartDateTxt.Value = Today.AddDays(-7)
+                                          f.EndDateTxt.Value = Today
+                                          f.SearchCmd.PerformClick()
+                                          shown.Add(f.OpenOpt.Checked & "|" & f.WithInDateRangeOpt.Checked & "|" & orders(f))
+                                      End Sub)
+        Assert.Equal({"WO10,WO7,WO8", "True|True|WO10"}, shown)
+    End Sub
+
     <Fact>
     Public Sub TravelerIsMadeFromAWorkOrderOperatedClosedAndReopened()
         AddAssembly()

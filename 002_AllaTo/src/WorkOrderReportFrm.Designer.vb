@@ -22,6 +22,7 @@ Partial Class WorkOrderReportFrm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.StatusFrame = New System.Windows.Forms.Panel
         Me.AllOpt = New System.Windows.Forms.RadioButton
         Me.OpenOpt = New System.Windows.Forms.RadioButton
         Me.NoDateRangeOpt = New System.Windows.Forms.RadioButton
@@ -35,10 +36,19 @@ Partial Class WorkOrderReportFrm
         CType(Me.DBGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
+        'StatusFrame
+        '
+        Me.StatusFrame.Controls.Add(Me.AllOpt)
+        Me.StatusFrame.Controls.Add(Me.OpenOpt)
+        Me.StatusFrame.Location = New System.Drawing.Point(12, 8)
+        Me.StatusFrame.Name = "StatusFrame"
+        Me.StatusFrame.Size = New System.Drawing.Size(260, 29)
+        Me.StatusFrame.TabIndex = 0
+        '
         'AllOpt
         '
         Me.AllOpt.Checked = True
-        Me.AllOpt.Location = New System.Drawing.Point(12, 12)
+        Me.AllOpt.Location = New System.Drawing.Point(0, 4)
         Me.AllOpt.Name = "AllOpt"
         Me.AllOpt.Size = New System.Drawing.Size(120, 21)
         Me.AllOpt.TabIndex = 0
@@ -46,7 +56,7 @@ Partial Class WorkOrderReportFrm
         '
         'OpenOpt
         '
-        Me.OpenOpt.Location = New System.Drawing.Point(135, 12)
+        Me.OpenOpt.Location = New System.Drawing.Point(123, 4)
         Me.OpenOpt.Name = "OpenOpt"
         Me.OpenOpt.Size = New System.Drawing.Size(120, 21)
         Me.OpenOpt.TabIndex = 1
@@ -136,8 +146,7 @@ Partial Class WorkOrderReportFrm
         Me.Controls.Add(Me.StartDateTxt)
         Me.Controls.Add(Me.WithInDateRangeOpt)
         Me.Controls.Add(Me.NoDateRangeOpt)
-        Me.Controls.Add(Me.OpenOpt)
-        Me.Controls.Add(Me.AllOpt)
+        Me.Controls.Add(Me.StatusFrame)
         Me.MinimizeBox = False
         Me.Name = "WorkOrderReportFrm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -147,6 +156,7 @@ Partial Class WorkOrderReportFrm
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents StatusFrame As System.Windows.Forms.Panel
     Friend WithEvents AllOpt As System.Windows.Forms.RadioButton
     Friend WithEvents OpenOpt As System.Windows.Forms.RadioButton
     Friend WithEvents NoDateRangeOpt As System.Windows.Forms.RadioButton

@@ -24,7 +24,7 @@ Public Class WorkOrderReportFrm
         Dim Opt As Integer = 2
         If OpenOpt.Checked Then Opt = 3
         Me.Cursor = Cursors.WaitCursor
-        DBGrid1.DataSource = WorkOrder.GetWorkOrderReportInfo(Opt, DateRangeOpt, StartDateTxt.Value.Date, EndDateTxt.Value.Date, "", "", "").Tables(0)
+        DBGrid1.DataSource = WorkOrder.GetWorkOrderReportInfo(Opt, DateRangeOpt, StartDateTxt.Value.Date, EndDateTxt.Value.Date, "", "", "%").Tables(0)
         Me.Cursor = Cursors.Default
     End Sub
 
