@@ -777,6 +777,74 @@ Public Class SalesTests
         Assert.Equal({"Please Select Customer Name"}, Msgs)
         Assert.Equal({"All Proposal(s) With Customer { Bolt Corp } And Proposal Date Between " & Format(Today.AddDays(-1), GlobalS.ComputerDateFormat) & " - " & Format(Today.AddDays(1), GlobalS.ComputerDateFormat) & " PR-7"}, shown)
     End Sub
+    ''' <summary>Sales With Packing List: one customer's packing lists within a date range (the two choices are two groups).</summary>
+    <Fact>
+    Public Sub PackingListsOfOneCustomerWithinDatesAreListed()
+        Setup()
+        AddCustomer("Dock Ltd")
+        Dim day = Function(n As Integer) "'" & Today.AddDays(n).ToString("yyyy-MM-dd") & " 00:00:00'"
+        Exec("DELETE FROM PackingList")
+        For Each p In {("SO-1", "Bolt Corp", 0), ("SO-2", "Dock Ltd", 0), ("SO-3", "Bolt Corp", -60)}
+            Exec("INSERT INTO Sales (SalesOrderNum, CustomerName, SODate, StockNum, Qty, UnitPrice, TotalPrice) VALUES ('" & p.Item1 & "', '" & p.Item2 & "', " & day(p.Item3) & ", 'S-1', 1, 10, 10)",
+                 "INSERT INTO PackingList (SalesOrderNum, StockNum, BoxNum, ItemNum, DateShipped) VALUES ('" & p.Item1 & "', 'S-1', 1, 1, " & day(p.Item3) & ")")
+        Next
+        Dim shown As New List(Of String)
+        OnMenu(Of PackingListReportFrm)(Function(m) m.SalesWithPackingListMnu,
+                                        Sub(f)
+                                            f.CustomerOpt.Checked = True
+                                            f.NumTxt.Text = "Bolt Corp"
+                                            f.WithInDateRangeOpt.Checked = True
+                                            f.StartDateTxt.Value = Today.AddDays(-7)
+                                            f.EndDateTxt.Value = Today
+                                            f.SearchCmd.PerformClick()
+                                            shown.Add(f.CustomerOpt.Checked & "|" & f.WithInDateRangeOpt.Checked & "|" & String.Join(",", CType(f.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("SalesOrderNum"))))
+                                        End Sub)
+        Assert.Equal({"True|True|SO-1"}, shown)
+    End Sub
+
+    ''' <summary>Pending Orders: a pending web order within dates is closed with the sales order number it became.</summary>
+    <Fact>
+    Public Sub PendingWebOrderIsClosedWithItsSalesOrderNumber()
+        Dim day = Function(n As Integer) "'" & Today.AddDays(n).ToString("yyyy-MM-dd") & " 10:00:00'"
+        Dim cart = Sub(sql As String)
+                       Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "WholesaleRequisitions.mdb")
+                           c.Open()
+                           Using cmd = c.CreateCommand()
+                               cmd.CommandText = sql
+                               cmd.ExecuteNonQuery()
+                           End Using
+                       End Using
+                   End Sub
+        cart("DELETE FROM ShoppingCartOrders")
+        For Each o In {("W-100", "RC1", 0), ("W-100", "RC2", 0), ("W-200", "RC1", -60)}
+            cart("INSERT INTO ShoppingCartOrders (CustomerOrderNum, CustomerName, ManfPartNum, Quantity, DateOrdered, Pending) VALUES ('" & o.Item1 & "', 'Web Buyer', '" & o.Item2 & "', 1, " & day(o.Item3) & ", 1)")
+        Next
+        Dim orders = Function(f As PendingOrdersFrm) String.Join(",", CType(f.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("CustomerOrderNum") & "/" & r("SalesOrderNum").ToString()))
+        Dim shown As New List(Of String)
+        OnMenu(Of PendingOrdersFrm)(Function(m) m.PendingOrdersMnu,
+                                    Sub(f)
+                                        shown.Add(orders(f))
+                                        f.WithInDateRangeOpt.Checked = True
+                                        f.StartDateTxt.Value = Today.AddDays(-7)
+                                        f.EndDateTxt.Value = Today
+                                        f.SearchCmd.PerformClick()
+                                        shown.Add(f.PendingOpt.Checked & "|" & orders(f))
+                                        f.DBGrid1.CurrentRowIndex = 0
+                                        f.CloseOrderCmd.PerformClick()
+                                        shown.Add(orders(f))
+                                        f.NotPendingOpt.Checked = True
+                                        f.SearchCmd.PerformClick()
+                                        shown.Add(orders(f))
+                                    End Sub,
+                                    Function(d) InputAnswer(d, "SO-7"))
+        Assert.Equal({"W-100/,W-200/", "True|W-100/", "", "W-100/SO-7"}, shown)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "WholesaleRequisitions.mdb")
+            Dim t As New DataTable
+            Call New Mono.Data.Sqlite.SqliteDataAdapter("SELECT CustomerOrderNum, ManfPartNum, Pending, SalesOrderNum FROM ShoppingCartOrders ORDER BY CustomerOrderNum, ManfPartNum", c).Fill(t)
+            Assert.Equal({"W-100|RC1|False|SO-7", "W-100|RC2|False|SO-7", "W-200|RC1|True|"}, t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Packing more pieces than the order holds asks first (No keeps the item open, unsaved); a packing list with an
     ''' empty box is not finished until the box is removed.

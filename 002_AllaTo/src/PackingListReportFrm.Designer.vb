@@ -22,6 +22,7 @@ Partial Class PackingListReportFrm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.SearchByFrame = New System.Windows.Forms.Panel
         Me.AllOpt = New System.Windows.Forms.RadioButton
         Me.NumOpt = New System.Windows.Forms.RadioButton
         Me.CustomerOpt = New System.Windows.Forms.RadioButton
@@ -37,10 +38,20 @@ Partial Class PackingListReportFrm
         CType(Me.DBGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
+        'SearchByFrame
+        '
+        Me.SearchByFrame.Controls.Add(Me.AllOpt)
+        Me.SearchByFrame.Controls.Add(Me.NumOpt)
+        Me.SearchByFrame.Controls.Add(Me.CustomerOpt)
+        Me.SearchByFrame.Location = New System.Drawing.Point(12, 8)
+        Me.SearchByFrame.Name = "SearchByFrame"
+        Me.SearchByFrame.Size = New System.Drawing.Size(300, 29)
+        Me.SearchByFrame.TabIndex = 0
+        '
         'AllOpt
         '
         Me.AllOpt.Checked = True
-        Me.AllOpt.Location = New System.Drawing.Point(12, 12)
+        Me.AllOpt.Location = New System.Drawing.Point(0, 4)
         Me.AllOpt.Name = "AllOpt"
         Me.AllOpt.Size = New System.Drawing.Size(90, 21)
         Me.AllOpt.TabIndex = 0
@@ -48,7 +59,7 @@ Partial Class PackingListReportFrm
         '
         'NumOpt
         '
-        Me.NumOpt.Location = New System.Drawing.Point(105, 12)
+        Me.NumOpt.Location = New System.Drawing.Point(93, 4)
         Me.NumOpt.Name = "NumOpt"
         Me.NumOpt.Size = New System.Drawing.Size(110, 21)
         Me.NumOpt.TabIndex = 1
@@ -56,7 +67,7 @@ Partial Class PackingListReportFrm
         '
         'CustomerOpt
         '
-        Me.CustomerOpt.Location = New System.Drawing.Point(220, 12)
+        Me.CustomerOpt.Location = New System.Drawing.Point(208, 4)
         Me.CustomerOpt.Name = "CustomerOpt"
         Me.CustomerOpt.Size = New System.Drawing.Size(90, 21)
         Me.CustomerOpt.TabIndex = 2
@@ -155,9 +166,7 @@ Partial Class PackingListReportFrm
         Me.Controls.Add(Me.WithInDateRangeOpt)
         Me.Controls.Add(Me.NoDateRangeOpt)
         Me.Controls.Add(Me.NumTxt)
-        Me.Controls.Add(Me.CustomerOpt)
-        Me.Controls.Add(Me.NumOpt)
-        Me.Controls.Add(Me.AllOpt)
+        Me.Controls.Add(Me.SearchByFrame)
         Me.MinimizeBox = False
         Me.Name = "PackingListReportFrm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -167,6 +176,7 @@ Partial Class PackingListReportFrm
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents SearchByFrame As System.Windows.Forms.Panel
     Friend WithEvents AllOpt As System.Windows.Forms.RadioButton
     Friend WithEvents NumOpt As System.Windows.Forms.RadioButton
     Friend WithEvents CustomerOpt As System.Windows.Forms.RadioButton

@@ -22,6 +22,7 @@ Partial Class PendingOrdersFrm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.StatusFrame = New System.Windows.Forms.Panel
         Me.PendingOpt = New System.Windows.Forms.RadioButton
         Me.NotPendingOpt = New System.Windows.Forms.RadioButton
         Me.NoDateRangeOpt = New System.Windows.Forms.RadioButton
@@ -33,14 +34,24 @@ Partial Class PendingOrdersFrm
         Me.DBGrid1 = New System.Windows.Forms.DataGrid
         Me.MarkPendingCmd = New System.Windows.Forms.Button
         Me.DelCmd = New System.Windows.Forms.Button
+        Me.CloseOrderCmd = New System.Windows.Forms.Button
         Me.CloseCmd = New System.Windows.Forms.Button
         CType(Me.DBGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
+        'StatusFrame
+        '
+        Me.StatusFrame.Controls.Add(Me.PendingOpt)
+        Me.StatusFrame.Controls.Add(Me.NotPendingOpt)
+        Me.StatusFrame.Location = New System.Drawing.Point(12, 8)
+        Me.StatusFrame.Name = "StatusFrame"
+        Me.StatusFrame.Size = New System.Drawing.Size(260, 29)
+        Me.StatusFrame.TabIndex = 0
+        '
         'PendingOpt
         '
         Me.PendingOpt.Checked = True
-        Me.PendingOpt.Location = New System.Drawing.Point(12, 12)
+        Me.PendingOpt.Location = New System.Drawing.Point(0, 4)
         Me.PendingOpt.Name = "PendingOpt"
         Me.PendingOpt.Size = New System.Drawing.Size(120, 21)
         Me.PendingOpt.TabIndex = 0
@@ -48,7 +59,7 @@ Partial Class PendingOrdersFrm
         '
         'NotPendingOpt
         '
-        Me.NotPendingOpt.Location = New System.Drawing.Point(135, 12)
+        Me.NotPendingOpt.Location = New System.Drawing.Point(123, 4)
         Me.NotPendingOpt.Name = "NotPendingOpt"
         Me.NotPendingOpt.Size = New System.Drawing.Size(120, 21)
         Me.NotPendingOpt.TabIndex = 1
@@ -133,6 +144,15 @@ Partial Class PendingOrdersFrm
         Me.DelCmd.Text = "Delete Order"
         Me.DelCmd.UseVisualStyleBackColor = True
         '
+        'CloseOrderCmd
+        '
+        Me.CloseOrderCmd.Location = New System.Drawing.Point(312, 430)
+        Me.CloseOrderCmd.Name = "CloseOrderCmd"
+        Me.CloseOrderCmd.Size = New System.Drawing.Size(180, 30)
+        Me.CloseOrderCmd.TabIndex = 12
+        Me.CloseOrderCmd.Text = "Close With Sales Order #"
+        Me.CloseOrderCmd.UseVisualStyleBackColor = True
+        '
         'CloseCmd
         '
         Me.CloseCmd.Location = New System.Drawing.Point(648, 430)
@@ -149,6 +169,7 @@ Partial Class PendingOrdersFrm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(760, 470)
         Me.Controls.Add(Me.CloseCmd)
+        Me.Controls.Add(Me.CloseOrderCmd)
         Me.Controls.Add(Me.DelCmd)
         Me.Controls.Add(Me.MarkPendingCmd)
         Me.Controls.Add(Me.DBGrid1)
@@ -158,8 +179,7 @@ Partial Class PendingOrdersFrm
         Me.Controls.Add(Me.StartDateTxt)
         Me.Controls.Add(Me.WithInDateRangeOpt)
         Me.Controls.Add(Me.NoDateRangeOpt)
-        Me.Controls.Add(Me.NotPendingOpt)
-        Me.Controls.Add(Me.PendingOpt)
+        Me.Controls.Add(Me.StatusFrame)
         Me.MinimizeBox = False
         Me.Name = "PendingOrdersFrm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -169,6 +189,7 @@ Partial Class PendingOrdersFrm
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents StatusFrame As System.Windows.Forms.Panel
     Friend WithEvents PendingOpt As System.Windows.Forms.RadioButton
     Friend WithEvents NotPendingOpt As System.Windows.Forms.RadioButton
     Friend WithEvents NoDateRangeOpt As System.Windows.Forms.RadioButton
@@ -180,5 +201,6 @@ Partial Class PendingOrdersFrm
     Friend WithEvents DBGrid1 As System.Windows.Forms.DataGrid
     Friend WithEvents MarkPendingCmd As System.Windows.Forms.Button
     Friend WithEvents DelCmd As System.Windows.Forms.Button
+    Friend WithEvents CloseOrderCmd As System.Windows.Forms.Button
     Friend WithEvents CloseCmd As System.Windows.Forms.Button
 End Class

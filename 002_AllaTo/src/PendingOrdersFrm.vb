@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 ''' <summary>
 ''' Lists the shopping cart orders that are pending (or not), optionally within a date range; an
-''' order can be put back to pending or deleted.
+''' order can be closed with its sales order number, put back to pending or deleted.
 ''' </summary>
 Public Class PendingOrdersFrm
     Dim OrdersDs As DataSet
@@ -40,6 +40,23 @@ Public Class PendingOrdersFrm
         If OrdersDs.Tables(0).Rows.Count = 0 Or DBGrid1.CurrentRowIndex = -1 Then Exit Sub
         If MsgBox("Delete the selected order ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Delete Order") <> MsgBoxResult.Yes Then Exit Sub
         Cart.DeleteOrder(OrdersDs.Tables(0).Rows(DBGrid1.CurrentRowIndex)("CustomerOrderNum"))
+        DisplayGrid()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the selected web order with the sales order it was turned into: each of its lines is
+    ''' marked not pending with that sales order number.
+    ''' </summary>
+    Private Sub CloseOrderCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseOrderCmd.Click
+        Dim Cart As New VIC.ShoppingCartInfo
+        Dim OrderNum, SalesOrderNum As String
+        If OrdersDs.Tables(0).Rows.Count = 0 Or DBGrid1.CurrentRowIndex = -1 Then Exit Sub
+        OrderNum = OrdersDs.Tables(0).Rows(DBGrid1.CurrentRowIndex)("CustomerOrderNum")
+        SalesOrderNum = Trim(InputBox("Please Enter the Sales Order # of Order " & OrderNum, "Close Order"))
+        If Len(SalesOrderNum) = 0 Then Exit Sub
+        For Each Row As DataRow In Cart.GetInfo(OrderNum).Tables("ShoppingCartOrders").Rows
+            Cart.MarkAsNotPending(Row("AutoNumber"), SalesOrderNum)
+        Next
         DisplayGrid()
     End Sub
 
