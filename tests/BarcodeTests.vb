@@ -794,11 +794,13 @@ Public Class BarcodeTests
     End Sub
 
     <Fact>
-    Public Sub ScansStoredInTheSymbolP360AreDownloadedFromItsSerialPort()
+    Public Sub ScansStoredInTheSymbolP360AreDownloadedAndRecordedAsRequisitions()
+        StockAndPeople()
         GlobalS.BarcoderType = "Symbol P360"
         GlobalS.SerialPortNum = "4"
         Call New ConnectionStrings().SaveSetup()
         Dim listed As String = Nothing
+        Dim applied As String = Nothing
         Dim sent = False
         Dim scanner As New Printer(4)
         Using scanner
@@ -815,11 +817,18 @@ Public Class BarcodeTests
                                                           End If
                                                           If d.ScanLst.Items.Count < 4 Then Return False
                                                           listed = String.Join(",", d.ScanLst.Items.Cast(Of Object)) & "|" & d.InfoLbl.Text
-                                                          Later(f, Sub() d.CloseCmd.PerformClick())
+                                                          Later(f, Sub()
+                                                                       d.ApplyCmd.PerformClick()
+                                                                       applied = d.InfoLbl.Text & "|" & d.ScanLst.Items.Count
+                                                                       d.CloseCmd.PerformClick()
+                                                                   End Sub)
                                                           Return True
                                                       End Function)
             Assert.Empty(msgs)
         End Using
         Assert.Equal("NABOB,AC100,R-100,3|4 Scan(s) Received", listed)
+        Assert.Equal("4 Scan(s) Applied, Last: Bob Jones | Machine Shop | R-100 Qty 3 | In Stock 4|0", applied)
+        Assert.Equal(4, New InventoryInfo().GetQtyInStock("R-100", ""))
+        Assert.Equal("R-100|100|Bob Jones|3", Requisitions())
     End Sub
 End Class

@@ -111,6 +111,19 @@ Partial Friend Class BarcoderFrm
 
     End Sub
 
+    ''' <summary>
+    ''' Applies the scans a batch scanner stored (the Symbol P360, through Upload Remote Data) as a
+    ''' scanner session that connects, sends each scan in turn and leaves; prompts go nowhere.
+    ''' </summary>
+    Friend Sub ProcessScans(ByVal Scans As IEnumerable)
+        BarcoderConfigFrm.SetBarcoderPrompts(CurrentVoiceName)
+        ProcessSocketCommand(NotifyCommand.Connected, BarcoderType)
+        For Each Scan As String In Scans
+            ProcessData(Scan)
+        Next
+        ProcessSocketCommand(NotifyCommand.Disconnected, Nothing)
+    End Sub
+
     Private Function BuildPrompt() As String
 
         ' Each of the eight fields is followed by "~". For example, with Prompt1 "R", Prompt3 "N"

@@ -24,6 +24,7 @@ Partial Class DownLoadBarcoderP360Frm
     Private Sub InitializeComponent()
         Me.InfoLbl = New System.Windows.Forms.Label
         Me.ScanLst = New System.Windows.Forms.ListBox
+        Me.ApplyCmd = New System.Windows.Forms.Button
         Me.DownloadCmd = New System.Windows.Forms.Button
         Me.CloseCmd = New System.Windows.Forms.Button
         Me.AxMSComm1 = New AxMSCommLib.AxMSComm
@@ -44,6 +45,15 @@ Partial Class DownLoadBarcoderP360Frm
         Me.ScanLst.Name = "ScanLst"
         Me.ScanLst.Size = New System.Drawing.Size(396, 290)
         Me.ScanLst.TabIndex = 1
+        '
+        'ApplyCmd
+        '
+        Me.ApplyCmd.Location = New System.Drawing.Point(88, 352)
+        Me.ApplyCmd.Name = "ApplyCmd"
+        Me.ApplyCmd.Size = New System.Drawing.Size(100, 30)
+        Me.ApplyCmd.TabIndex = 4
+        Me.ApplyCmd.Text = "Apply Scans"
+        Me.ApplyCmd.UseVisualStyleBackColor = True
         '
         'DownloadCmd
         '
@@ -71,6 +81,7 @@ Partial Class DownLoadBarcoderP360Frm
         Me.ClientSize = New System.Drawing.Size(420, 400)
         Me.Controls.Add(Me.CloseCmd)
         Me.Controls.Add(Me.DownloadCmd)
+        Me.Controls.Add(Me.ApplyCmd)
         Me.Controls.Add(Me.ScanLst)
         Me.Controls.Add(Me.InfoLbl)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -93,6 +104,7 @@ Partial Class DownLoadBarcoderP360Frm
 
     End Sub
     Friend WithEvents InfoLbl As System.Windows.Forms.Label
+    Friend WithEvents ApplyCmd As System.Windows.Forms.Button
     Friend WithEvents ScanLst As System.Windows.Forms.ListBox
     Friend WithEvents DownloadCmd As System.Windows.Forms.Button
     Friend WithEvents CloseCmd As System.Windows.Forms.Button

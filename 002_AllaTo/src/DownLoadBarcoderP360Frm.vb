@@ -3,7 +3,8 @@ Option Explicit On
 ''' <summary>
 ''' Reads the scans stored in the Symbol P360 scanner from its serial port (SerialPortNum, 9600,N,8,1
 ''' as the scan screen uses it) and lists them, one scan a line, with the line end and a leading *
-''' removed as the scan screen does.
+''' removed as the scan screen does; Apply Scans records them as the stockroom requisition screen
+''' (BarcoderFrm) records scans as they come.
 ''' </summary>
 Public Class DownLoadBarcoderP360Frm
     Dim Received As String = ""
@@ -43,6 +44,23 @@ Public Class DownLoadBarcoderP360Frm
             If Len(Trim(Scan)) > 0 Then ScanLst.Items.Add(Scan)
         Loop
         InfoLbl.Text = ScanLst.Items.Count & " Scan(s) Received"
+    End Sub
+
+    ''' <summary>
+    ''' Hands the listed scans to the requisition screen's own processing, shows the last item it
+    ''' took, and clears the list so that no scan is applied twice.
+    ''' </summary>
+    Private Sub ApplyCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplyCmd.Click
+        Dim Barcoder As BarcoderFrm
+        If ScanLst.Items.Count = 0 Then Exit Sub
+        Me.Cursor = Cursors.WaitCursor
+        Barcoder = New BarcoderFrm
+        Barcoder.ProcessScans(ScanLst.Items)
+        InfoLbl.Text = ScanLst.Items.Count & " Scan(s) Applied, Last: " & Barcoder.UserNameLbl.Text & " | " & Barcoder.AccountNameLbl.Text & " | " & _
+            Barcoder.StockNumLbl.Text & " Qty " & Barcoder.QtyEnteredLbl.Text & " | In Stock " & Barcoder.QtyInstkLbl.Text
+        Barcoder.Dispose()
+        ScanLst.Items.Clear()
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub DownLoadBarcoderP360Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

@@ -104,6 +104,8 @@ Public Class ServerSocket
         Dim ByteArray() As Byte
         Dim GenericByte() As Byte
 
+        ' With no scanner connected (scans applied from a batch) there is no one to prompt.
+        If _socket Is Nothing Then Exit Sub
         ReDim GenericByte(0)
         ReDim OkByte(0)
         OkByte(0) = 1
@@ -121,6 +123,7 @@ Public Class ServerSocket
         Dim OkByte() As Byte
         ReDim OkByte(0)
 
+        If _socket Is Nothing Then Exit Sub
         Length = Img.Length
         ReDim Preserve Img(Length + 9)
         Img(Length) = 60
