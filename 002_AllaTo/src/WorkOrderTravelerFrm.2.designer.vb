@@ -1177,7 +1177,7 @@ Partial Class WorkOrderTravelerFrm
 		'
 		Me.CreateSalesOrderCmd.Location = New System.Drawing.Point(10, 95)
 		Me.CreateSalesOrderCmd.Name = "CreateSalesOrderCmd"
-		Me.CreateSalesOrderCmd.Size = New System.Drawing.Size(125, 20)
+		Me.CreateSalesOrderCmd.Size = New System.Drawing.Size(125, 24)
 		Me.CreateSalesOrderCmd.TabIndex = 10
 		Me.CreateSalesOrderCmd.Text = "Create Sales Order"
 		Me.CreateSalesOrderCmd.Visible = False
@@ -1186,7 +1186,7 @@ Partial Class WorkOrderTravelerFrm
 		'
 		Me.Print8130Cmd.Location = New System.Drawing.Point(10, 70)
 		Me.Print8130Cmd.Name = "Print8130Cmd"
-		Me.Print8130Cmd.Size = New System.Drawing.Size(125, 20)
+		Me.Print8130Cmd.Size = New System.Drawing.Size(125, 24)
 		Me.Print8130Cmd.TabIndex = 9
 		Me.Print8130Cmd.Text = "Print FAA Form 8130"
 		Me.Print8130Cmd.Visible = False
@@ -1211,7 +1211,7 @@ Partial Class WorkOrderTravelerFrm
 		'
 		Me.PrintRequisitionInfoCmd.Location = New System.Drawing.Point(10, 45)
 		Me.PrintRequisitionInfoCmd.Name = "PrintRequisitionInfoCmd"
-		Me.PrintRequisitionInfoCmd.Size = New System.Drawing.Size(125, 20)
+		Me.PrintRequisitionInfoCmd.Size = New System.Drawing.Size(125, 24)
 		Me.PrintRequisitionInfoCmd.TabIndex = 5
 		Me.PrintRequisitionInfoCmd.Text = "Print Requisition Info"
 		'
@@ -1219,7 +1219,7 @@ Partial Class WorkOrderTravelerFrm
 		'
 		Me.PrintTravelerCmd.Location = New System.Drawing.Point(10, 20)
 		Me.PrintTravelerCmd.Name = "PrintTravelerCmd"
-		Me.PrintTravelerCmd.Size = New System.Drawing.Size(125, 20)
+		Me.PrintTravelerCmd.Size = New System.Drawing.Size(125, 24)
 		Me.PrintTravelerCmd.TabIndex = 4
 		Me.PrintTravelerCmd.Text = "Print Traveler"
 		'
