@@ -222,8 +222,9 @@ Public Class SalesTests
         Return CInt(Query("SELECT QtyInStock FROM Inventory WHERE StockNum = '" & stock & "'").Rows(0)(0))
     End Function
 
-    ''' <summary>Types a new order with the given lines on f (S-... stock numbers picked in the part search).</summary>
-    Private Sub NewOrder(ByVal f As InvSalesOrderFrm, ByVal so As String, ByVal lines As (Stock As String, Qty As String, Price As String)())
+    ''' <summary>Types a new order with the given lines on f (S-... stock numbers picked in the part search); later lines
+    ''' through Add Line Item, or with another as "Done" offers them ("Enter Another Line Item" answered Yes).</summary>
+    Private Sub NewOrder(ByVal f As InvSalesOrderFrm, ByVal so As String, ByVal lines As (Stock As String, Qty As String, Price As String)(), Optional ByVal another As Boolean = False)
         f.NewCmd.PerformClick()
         If f.SalesOrderTxt.Text = "" Then f.SalesOrderTxt.Text = so
         f.CustomerNameCmb.SelectedItem = "Bolt Corp"
@@ -235,17 +236,24 @@ Public Class SalesTests
         f.FobPointCmb.Text = "Origin"
         f.ShippingCostTxt.Text = "5.00"
         For i = 0 To lines.Length - 1
-            If i > 0 Then f.AddCmd.PerformClick()
+            If i > 0 AndAlso Not another Then f.AddCmd.PerformClick()
             pick = lines(i).Stock
             f.SearchAndSelectPartNumsCmd.PerformClick()
             f.QtyTxt.Text = lines(i).Qty
             f.UnitPriceTxt.Text = lines(i).Price
             Leave(f.UnitPriceTxt)
-            If i = 0 Then f.NewCmd.PerformClick() Else f.AddCmd.PerformClick()
+            If another Then AnotherLine(i < lines.Length - 1)
+            If i = 0 OrElse another Then f.NewCmd.PerformClick() Else f.AddCmd.PerformClick()
         Next
     End Sub
 
     Private pick As String
+
+    ''' <summary>How the next "Enter Another Line Item" is answered: Yes when yes, else No.</summary>
+    Private Sub AnotherLine(ByVal yes As Boolean)
+        SayNo.Remove("Enter Another Line Item")
+        If Not yes Then SayNo.Add("Enter Another Line Item")
+    End Sub
 
     ''' <summary>Plays the dialogs the sales screens open: part search, password, serial numbers, viewers.</summary>
     Private Function Dialogs(ByVal d As Form) As Boolean
@@ -333,6 +341,16 @@ Public Class SalesTests
         Assert.Equal({"SO-1|S-200|4|7.5|30"}, Rows("SELECT SalesOrderNum, StockNum, Qty, UnitPrice, TotalPrice FROM Sales"))
     End Sub
 
+    ''' <summary>Sales Order (its menu): a new order's second line, entered where "Done" asks for another line item, is saved with the next item number.</summary>
+    <Fact>
+    Public Sub SalesOrderTakesAnotherLineWithItsNumber()
+        Setup()
+        AddPart("S-110", "MS-110", "Part S-110", 5, 1)
+        AddPart("S-120", "MS-120", "Part S-120", 5, 1)
+        OnMenu(Of InvSalesOrderFrm)(Function(m) m.ScanSalesMnu, Sub(f) NewOrder(f, "SO-5", {("S-110", "1", "3.00"), ("S-120", "2", "4.00")}, another:=True))
+        Assert.Equal({"1|S-110|1", "2|S-120|2"}, Rows("SELECT ItemNum, StockNum, Qty FROM Sales ORDER BY ItemNum"))
+    End Sub
+
     ''' <summary>Stock left in place by the order: Process Shipment takes it and the serial numbers; invoice, print, delete.</summary>
     <Fact>
     Public Sub SalesOrderShipsWithSerialsInvoicesPrintsAndDeletes()
@@ -418,6 +436,37 @@ Public Class SalesTests
         Assert.Equal({"Call first"}, Rows("SELECT Comment FROM Proposal WHERE StockNum = 'S-500'"))
         Assert.Equal({"0|Bolt Corp|S-500|4|3|12|4", "0|Bolt Corp|S-600|2|9|18|8"}, Rows("SELECT SalesOrderNum, CustomerName, StockNum, Qty, UnitPrice, TotalPrice, GrossItemProfit FROM Sales"))
         Assert.Equal({"0|36|12"}, Rows("SELECT SalesOrderNum, SalesOrderTotalCost, TotalGrossProfit FROM SalesLastItemNum"))
+    End Sub
+
+    ''' <summary>Proposal (its menu): a new proposal's second line, entered where "Done" asks for another line item, is saved with the next item number.</summary>
+    <Fact>
+    Public Sub ProposalTakesAnotherLineWithItsNumber()
+        Setup()
+        AddPart("S-130", "MS-130", "Part S-130", 5, 1)
+        AddPart("S-140", "MS-140", "Part S-140", 5, 1)
+        ' The screen MainForm keeps is made anew: another test closed (and so disposed) it, which Mono's ShowDialog does not refuse.
+        GlobalS.InvProposalOrderForm = New InvProposalOrderFrm
+        OnMenu(Of InvProposalOrderFrm)(Function(m) m.ProposalMnu,
+            Sub(f)
+                f.NewCmd.PerformClick()
+                f.SalesOrderTxt.Text = "PR-2"
+                f.CustomerNameCmb.SelectedItem = "Bolt Corp"
+                f.SalesPersonCmb.SelectedItem = "Ann"
+                f.DateDueTxt.Text = Format(Today.AddDays(7), GlobalS.ComputerDateFormat)
+                f.TermsCmb.Text = "Net 30"
+                f.ShipViaCmb.Text = "UPS"
+                f.FobPointCmb.Text = "Origin"
+                For Each l In {("S-130", "1"), ("S-140", "2")}
+                    pick = l.Item1
+                    f.SearchAndSelectPartNumsCmd.PerformClick()
+                    f.QtyTxt.Text = l.Item2
+                    f.UnitPriceTxt.Text = "3.00"
+                    Leave(f.UnitPriceTxt)
+                    AnotherLine(l.Item1 = "S-130")
+                    f.NewCmd.PerformClick()
+                Next
+            End Sub)
+        Assert.Equal({"1|S-130|1", "2|S-140|2"}, Rows("SELECT ItemNum, StockNum, Qty FROM Proposal ORDER BY ItemNum"))
     End Sub
 
     ''' <summary>Sales report by date range: gross profit shown, invoice # added, purchase and work orders created from it.</summary>

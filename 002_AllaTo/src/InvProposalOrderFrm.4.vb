@@ -208,7 +208,7 @@ Partial Friend Class InvProposalOrderFrm
                     TrackingNumTxt.ReadOnly = True
                     PartRevCmb.Visible = False
                     RevNumTxt.Visible = False
-                    ItemNumTxt.Text = ""
+                    If GlobalS.SalesOrderAutoItemNum = 0 Then ItemNumTxt.Text = Format(GlobalS.SalesOrderLineItemCntr, "#######")
                     CustomerInternalStockNumTxt.Focus()
                     Exit Sub
                 End If

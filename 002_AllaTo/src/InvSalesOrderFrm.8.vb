@@ -380,7 +380,6 @@ Partial Friend Class InvSalesOrderFrm
                     TrackingNumTxt.ReadOnly = True
                     PartRevCmb.Visible = False
                     RevNumTxt.Visible = False
-                    ItemNumTxt.Text = ""
                     ' Leaving here keeps the caption at Done/Completo, so the next click adds
                     ' another line to the same order instead of closing it.
                     CustomerInternalStockNumTxt.Focus()
