@@ -850,8 +850,49 @@ Public Class PurchasingTests
         Assert.True(CBool(paid(1)))
     End Sub
 
+    ' Search by Stock # and by P.O. # (the text typed, as the search takes it): the part and the P.O. are listed, and
+    ' opening either shows the P.O.
+    <Fact>
+    Public Sub OrderIsFoundByStockAndByPoNumber()
+        Dim shown As New List(Of String)
+        OnMenu(Of InvPurchaseFrm)(Function(m) m.ScanPurchaseMnu,
+            Sub(f)
+                EnterPo(f, "2", "1.00")
+                For Each s In {(f.StockNumOpt, Stock), (f.PoNumOpt, Po)}
+                    s.Item1.Checked = True
+                    f.EnterTxt.Text = If(GlobalS.SmartCMBFlag, s.Item2.Substring(0, s.Item2.Length - 1), s.Item2)
+                    Raise(f.EnterTxt, "OnKeyPress", New KeyPressEventArgs(If(GlobalS.SmartCMBFlag, s.Item2.Last(), ChrW(13))))
+                    shown.Add(String.Join(" ", f.SearchLst.Items.Cast(Of Object).Select(AddressOf f.SearchLst.GetItemText)))
+                    If f.SearchLst.Items.Count = 0 Then Continue For
+                    f.SearchLst.SelectedIndex = 0
+                    Raise(f.SearchLst, "OnDoubleClick", EventArgs.Empty)
+                    shown.Add(If(f.PoNumLst.Visible, String.Join(" ", f.PoNumLst.Items.Cast(Of Object)), f.PoNumTxt.Text))
+                Next
+            End Sub)
+        Assert.Equal({Stock, Po, Po, Po}, shown)
+    End Sub
+
+    ' A line received today on the P.O. screen is listed by the receiving report's first search (its own range, today).
+    <Fact>
+    Public Sub TodaysReceiptIsOnReceivingReport()
+        OnMenu(Of InvPurchaseFrm)(Function(m) m.ScanPurchaseMnu,
+            Sub(f)
+                EnterPo(f, "3", "2.00")
+                OpenPo(f)
+                f.ReceiveCmd.PerformClick()
+            End Sub, Typed("3"))
+        Dim rows As List(Of String) = Nothing
+        OnMenu(Of ReceivingReportFrm)(Function(m) m.ReceivingReportMnu,
+            Sub(r)
+                r.SelectCriteria.PerformClick()
+                rows = CType(r.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Where(Function(x) x("PONum") = Po).Select(Function(x) CStr(x("PONum")) & " " & CStr(x("TotalReceivedDateRange")) & " " & CStr(x("TotalReceivedCost"))).ToList()
+            End Sub)
+        Assert.Equal({Po & " 3 6"}, rows)
+    End Sub
+
     ' Parts to reorder (its menu): the parts last bought from the chosen supplier become the lines of a new P.O., each
-    ' taken in turn from the reorder list; a part of another supplier stays out.
+    ' taken in turn from the reorder list, each with its own part # (under the installation's default, where part #s are
+    ' picked, not typed); a part of another supplier stays out.
     <Fact>
     Public Sub ReorderListBecomesOrderOfTheSuppliersParts()
         For Each s In {Stock, Stock & "2", Stock & "3"}
@@ -866,6 +907,7 @@ Public Class PurchasingTests
         ui.Run(New MainForm, Function(f)
                                  If TypeOf f Is MainForm Then
                                      Settings(0)()
+                                     GlobalS.AutoStockNum = 2
                                      AllaToDb.Later(f, AddressOf CType(f, MainForm).ViewPartsToReorderMnu.PerformClick)
                                  ElseIf TypeOf f Is PartsToReorderFrm Then
                                      AllaToDb.Later(f, Sub()
@@ -877,7 +919,7 @@ Public Class PurchasingTests
                                      AllaToDb.Later(f, Sub()
                                                            p.PONumTxt.Text = Po
                                                            For Each qty In {"5", "6"}
-                                                               listed.Add(p.StockNumTxt.Text & "|" & p.SupplierNameCmb.Text)
+                                                               listed.Add(p.StockNumTxt.Text & "|" & p.SupplierNameCmb.Text & "|" & p.ManfPartNumCmb.Text)
                                                                p.BuyerCmb.Text = "Joe"
                                                                p.QtyTxt.Text = qty
                                                                p.UnitCostTxt.Text = "1.00"
@@ -892,7 +934,8 @@ Public Class PurchasingTests
                                  End If
                                  Return True
                              End Function, 60)
-        Assert.Equal({Stock & "|Acme", Stock & "2|Acme"}, listed)
-        Assert.Equal({Stock & "|5|Acme", Stock & "2|6|Acme"}, Query("SELECT StockNum, Qty, SupplierName FROM Purchase WHERE PONum = '" & Po & "' ORDER BY AutoNumber").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+        Assert.Equal({Stock & "|Acme|M" & Stock, Stock & "2|Acme|M" & Stock & "2"}, listed)
+        Assert.Equal({Stock & "|5|Acme|M" & Stock, Stock & "2|6|Acme|M" & Stock & "2"}, Query("SELECT StockNum, Qty, SupplierName, ManfPartNum FROM Purchase WHERE PONum = '" & Po & "' ORDER BY AutoNumber").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+        Assert.Equal({Stock & "|M" & Stock, Stock & "2|M" & Stock & "2"}, Query("SELECT StockNum, ManfPartNum FROM Inventory WHERE StockNum IN ('" & Stock & "', '" & Stock & "2') ORDER BY StockNum").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
     End Sub
 End Class

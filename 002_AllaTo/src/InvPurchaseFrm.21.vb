@@ -1177,7 +1177,7 @@ EndSearch:
             End If
             CancelFlag = False
         Else
-            PurchaseOrder.ReceiveLineItem(ProgressBar1, PurchaseID, PoNum, CInt(ReceiveQty), OnTime, OkToClosePOItemFlag, StockNum, BinLocationTxt.Text, NonInvItemChk, CStr(Now), OkToClosePOItemFlag)
+            PurchaseOrder.ReceiveLineItem(ProgressBar1, PurchaseID, PoNum, CInt(ReceiveQty), OnTime, OkToClosePOItemFlag, StockNum, BinLocationTxt.Text, NonInvItemChk, Format(Now, ComputerDateFormat), OkToClosePOItemFlag)
         End If
         Me.Cursor = System.Windows.Forms.Cursors.Default
         ' The P.O. is shown again with the new receipt.

@@ -576,7 +576,9 @@ Partial Friend Class InvPurchaseFrm
 
 
             If CheckNull(CreatePurchaseReorderPurchaseOrderDT.Rows(0).Item("ManfPartNum")) = False Then
-                ManfPartNumCmb.Text = CreatePurchaseReorderPurchaseOrderDT.Rows(0).Item("ManfPartNum")
+                ManfPartNumCmb.Items.Clear()
+                ManfPartNumCmb.Items.Add(CreatePurchaseReorderPurchaseOrderDT.Rows(0).Item("ManfPartNum"))
+                ManfPartNumCmb.SelectedIndex = 0
             End If
 
             If CheckNull(CreatePurchaseReorderPurchaseOrderDT.Rows(0).Item("StockNum")) = False Then

@@ -276,6 +276,8 @@ Partial Public Class PurchaseInfo
 
     Private Function LikePatternValue(ByVal KeySearch As String) As String
         Dim value As String = KeySearch
+        ' Callers written for SQL text pass a trailing " ORDER BY ...;"; the LIKE value is what precedes it.
+        If value IsNot Nothing AndAlso value.ToUpper().Contains(" ORDER BY") Then value = value.Substring(0, value.ToUpper().IndexOf(" ORDER BY")).Trim()
         If value IsNot Nothing AndAlso value.Length >= 2 Then
             Dim q As Char = value.Chars(0)
             ' A value wrapped in matching quotes is unwrapped and its doubled quotes are
