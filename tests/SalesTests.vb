@@ -444,8 +444,6 @@ Public Class SalesTests
         Setup()
         AddPart("S-130", "MS-130", "Part S-130", 5, 1)
         AddPart("S-140", "MS-140", "Part S-140", 5, 1)
-        ' The screen MainForm keeps is made anew: another test closed (and so disposed) it, which Mono's ShowDialog does not refuse.
-        GlobalS.InvProposalOrderForm = New InvProposalOrderFrm
         OnMenu(Of InvProposalOrderFrm)(Function(m) m.ProposalMnu,
             Sub(f)
                 f.NewCmd.PerformClick()

@@ -237,6 +237,8 @@ Partial Public Class MainForm
 
 
         Cursor = Cursors.WaitCursor
+        ' Mono's ShowDialog on a disposed form hangs where .NET throws.
+        If InvProposalOrderForm.IsDisposed Then InvProposalOrderForm = New InvProposalOrderFrm
 
         Try
             ' If the stored form cannot be shown again, for example because it has been disposed,
