@@ -1,5 +1,7 @@
 Module Globals
     Public SystemImageDir As String
+    ''' <summary>The picture extension that ViewImage looks for: the launcher's logo is a .jpg.</summary>
+    Public PictureType As String = ".jpg"
     Public SystemLabelDir As String
     Public SystemBaseDir As String
     Public SystemReportDir As String

@@ -120,12 +120,12 @@ Friend Class EmployeeBarcodeCrystal
                         Else
                             efile = SystemImageDir & "SCRATCH1" & PictureType
                         End If
-                        ' The barcode file is named "Barcode" + BarcodeName + PictureType, e.g.
-                        ' "BarcodeSMITH" plus the picture extension, and falls back to SCRATCH1
+                        ' The barcode file is named "Barcode" + BarcodeName + ".jpg", as saved, e.g.
+                        ' "BarcodeSMITH.jpg", and falls back to SCRATCH1
                         ' too.
-                        BarcodeFileName = Dir(SystemBarcodeImageDir & Trim("Barcode" & EmployeeDS.Tables("Employee").Rows(j - 1).Item("BarcodeName") & PictureType))
-                        If UCase(BarcodeFileName) = UCase(Trim("Barcode" & EmployeeDS.Tables("Employee").Rows(j - 1).Item("BarcodeName") & PictureType)) Then
-                            reportfile = SystemBarcodeImageDir & "Barcode" & EmployeeDS.Tables("Employee").Rows(j - 1).Item("BarcodeName") + PictureType
+                        BarcodeFileName = Dir(SystemBarcodeImageDir & Trim("Barcode" & EmployeeDS.Tables("Employee").Rows(j - 1).Item("BarcodeName") & ".jpg"))
+                        If UCase(BarcodeFileName) = UCase(Trim("Barcode" & EmployeeDS.Tables("Employee").Rows(j - 1).Item("BarcodeName") & ".jpg")) Then
+                            reportfile = SystemBarcodeImageDir & "Barcode" & EmployeeDS.Tables("Employee").Rows(j - 1).Item("BarcodeName") + ".jpg"
                         Else : reportfile = SystemImageDir & "SCRATCH1" & PictureType
                         End If
                         Dim b() As Byte

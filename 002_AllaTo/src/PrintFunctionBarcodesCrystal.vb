@@ -112,11 +112,11 @@ Friend Class PrintFunctionBarcodesCrystal
 					End Select
 					
 					' For example, REQSTK looks for SystemBarcodeImageDir &
-					' "FunctionBarcodeREQSTK" & PictureType.
-					BarcodeImageExists = IO.File.Exists(SystemBarcodeImageDir & "FunctionBarcode" & ItemCodeDesignatorString & PictureType)
+					' "FunctionBarcodeREQSTK.jpg", as saved.
+					BarcodeImageExists = IO.File.Exists(SystemBarcodeImageDir & "FunctionBarcode" & ItemCodeDesignatorString & ".jpg")
 					If BarcodeImageExists Then
 						
-						BcImageFilename = SystemBarcodeImageDir & "FunctionBarcode" & ItemCodeDesignatorString & PictureType
+						BcImageFilename = SystemBarcodeImageDir & "FunctionBarcode" & ItemCodeDesignatorString & ".jpg"
 					Else
 						' Without a stored image, the SCRATCH1 picture is used so the selected
 						' action still gets a row on the sheet.

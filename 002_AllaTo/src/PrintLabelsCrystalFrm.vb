@@ -114,7 +114,7 @@ Public Class PrintLabelsCrystalFrm
                 Else
                     LabelRow("BinLocation" & Slot) = Row("BinLocation")
                 End If
-                Image = ReadImage(SystemImageDir & Trim(Row("StockNum")) & ".jpg")
+                Image = ReadImage(SystemImageDir & Trim(Row("StockNum")) & PictureType)
                 If Image IsNot Nothing Then LabelRow("Picture" & Slot) = Image
                 Image = ReadImage(SystemBarcodeImageDir & "StockBarcode" & Row("StockNum") & ".jpg")
                 If Image IsNot Nothing Then LabelRow("Barcode" & Slot) = Image

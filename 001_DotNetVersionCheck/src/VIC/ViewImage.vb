@@ -9,15 +9,15 @@ Public Class ViewImage
 
     End Sub
     ''' <summary>
-    ''' Hides Pic when SystemImageDir &amp; Number &amp; ".jpg" does not exist.
+    ''' Hides Pic when SystemImageDir &amp; Number &amp; PictureType does not exist.
     ''' </summary>
     Public Sub FindImage(ByRef Pic As PictureBox, ByVal Number As String)
         Dim FileLocation As String
         Dim ImageFile As FileStream
         Dim ImageByteArray() As Byte
 
-        FileLocation = SystemImageDir & Number & ".jpg"
-        If System.IO.File.Exists(SystemImageDir & Number & ".jpg") = True Then
+        FileLocation = SystemImageDir & Number & PictureType
+        If System.IO.File.Exists(SystemImageDir & Number & PictureType) = True Then
             ImageFile = New FileStream(FileLocation, FileMode.Open, _
             FileAccess.Read)
             ReDim ImageByteArray(CType(ImageFile.Length, Integer))

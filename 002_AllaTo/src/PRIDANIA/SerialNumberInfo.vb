@@ -632,7 +632,7 @@ Public Class SerialNumberInfo
             serialBarcode.BarHeightCM = 1
             serialBarcode.SymbologyID = CType(2, LinearBarcode.Symbologies)
             serialBarcode.DataToEncode = SeialBarCode
-            serialBarcode.SaveImageAs(SystemImageDir & "SerialNumBarcode" & SeialBarCode & ".jpg", ImageFormat.Jpeg)
+            serialBarcode.SaveImageAs(SystemImageDir & "SerialNumBarcode" & SeialBarCode & PictureType, ImageFormat.Jpeg)
         End If
     End Sub
     Public Sub UpdateSerialNumbers(ByVal StockNum As String, ByVal OldDs As DataSet, ByVal newDs As DataSet, ByRef PB As ProgressBar)
