@@ -112,7 +112,7 @@ Partial Public Class AssemblyInfo
 
         If ImageExists = False Then
 
-            CoLogo = "SCRATCH1.jpg"
+            CoLogo = "SCRATCH1"
 
         End If
 

@@ -62,7 +62,7 @@ Partial Public Class AssemblyInfo
 
         'check if logo was uploaded
         If test = False Then
-            companylogo = "SCRATCH1.jpg"
+            companylogo = "SCRATCH1"
         End If
 
         'read image data into ds

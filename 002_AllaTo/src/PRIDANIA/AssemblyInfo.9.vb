@@ -380,7 +380,7 @@ Partial Public Class AssemblyInfo
                     InternetFileString = mydataset.Tables("AssemblyMaster").Rows(J).Item("ChildPartNum")
 
                     InternetFileFound = System.IO.File.Exists(SystemImageDir & InternetFileString & PictureType)
-                    If InternetFileFound = False Then InternetFileString = "SCRATCH1.jpg"
+                    If InternetFileFound = False Then InternetFileString = "SCRATCH1"
 
                     filenum = FreeFile()
                     Filenm = SystemImageDir & InternetFileString & PictureType

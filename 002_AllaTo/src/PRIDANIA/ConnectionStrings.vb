@@ -186,7 +186,37 @@ Namespace PRIDANIA
             GlobalS.GlobalPurchaseLineItemTextField2Title = ConfigFile.GetValue("CustomFields", "PurchaseLineItemTextField2Title", "")
             GlobalS.GlobalPurchaseLineItemTextField3Title = ConfigFile.GetValue("CustomFields", "PurchaseLineItemTextField3Title", "")
             GlobalS.GlobalPurchaseLineItemTextField4Title = ConfigFile.GetValue("CustomFields", "PurchaseLineItemTextField4Title", "")
+            CreateMissingFolders()
 
+        End Sub
+        ''' <summary>
+        ''' Makes the folders that the program reads and writes when they are missing: the picture,
+        ''' barcode picture and label data folders and the Import folder of the base folder. The
+        ''' blank picture SCRATCH1, printed where a part or the company has no picture, is put into
+        ''' the picture folder when it is missing there.
+        ''' </summary>
+        Public Sub CreateMissingFolders()
+            Dim FoundFile As Boolean
+            For Each Folder As String In New String() {GlobalS.SystemImageDir, GlobalS.SystemBarcodeImageDir, GlobalS.ClientLabelImportDir, GlobalS.SystemBaseDir & "Import\"}
+                FoundFile = System.IO.Directory.Exists(Folder)
+                If Not FoundFile Then
+                    Try
+                        System.IO.Directory.CreateDirectory(Folder)
+                    Catch ex As Exception
+                        MsgBox("Unable to Create Folder " & Folder & Chr(13) & ex.Message, MsgBoxStyle.Critical, "Do NOT try to Use Program until the Folder is Created")
+                    End Try
+                End If
+            Next
+            FoundFile = System.IO.File.Exists(GlobalS.SystemImageDir & "SCRATCH1" & GlobalS.PictureType)
+            If Not FoundFile Then
+                Try
+                    Using Blank As Stream = GetType(ConnectionStrings).Assembly.GetManifestResourceStream("SCRATCH1.jpg"), Picture As Stream = File.Create(GlobalS.SystemImageDir & "SCRATCH1" & GlobalS.PictureType)
+                        Blank.CopyTo(Picture)
+                    End Using
+                Catch ex As Exception
+                    MsgBox("Unable to Create " & GlobalS.SystemImageDir & "SCRATCH1" & GlobalS.PictureType & Chr(13) & ex.Message, MsgBoxStyle.Critical, "Do NOT try to Use Program until the Picture is Created")
+                End Try
+            End If
         End Sub
         ''' <summary>
         ''' This writes every general, program type and cart shipping setting from GlobalS to the
