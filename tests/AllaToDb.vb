@@ -31,11 +31,6 @@ Public Class AllaToDb
             "</appSettings></configuration>")
         GlobalS.NeedToCheckForFields = False
         Ui.Run(New MainForm, Function(f) Answer(f, sql), 60)
-        ' The installation's picture folder, with the blank picture printed where a logo is missing.
-        Directory.CreateDirectory(GlobalS.SystemImageDir)
-        Using b As New Drawing.Bitmap(4, 4)
-            b.Save(GlobalS.SystemImageDir & "SCRATCH1" & GlobalS.PictureType, Drawing.Imaging.ImageFormat.Jpeg)
-        End Using
         client = File.ReadAllText(ClientConfig)
     End Sub
 
@@ -115,6 +110,15 @@ Public Module DatabaseFiles
     Public Function ReportDir(<Runtime.CompilerServices.CallerFilePath> Optional ByVal here As String = "") As String
         Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "../002_AllaTo/Reports")) & "/"
     End Function
+
+    ''' <summary>Asserts that the picture handed to a report is the file's (the screens' ReDim adds one zero byte).</summary>
+    Public Sub AssertHandedFile(ByVal handed As Object, ByVal file As String)
+        Dim want = IO.File.ReadAllBytes(file)
+        Dim got = CType(handed, Byte())
+        Assert.NotEmpty(want)
+        Assert.Equal(want, got.Take(want.Length))
+        Assert.InRange(got.Length, want.Length, want.Length + 1)
+    End Sub
 
     ''' <summary>Runs SQL on one of the program's database files (Wholesale.mdb, Assembly.mdb ...).</summary>
     Public Sub Exec(ByVal file As String, ByVal ParamArray sql As String())

@@ -17,8 +17,6 @@ Public Class AssemblyTests
         db.Use()
         GlobalS.SystemReportDir = ReportDir()
         Call New ConnectionStrings().SaveSetup()
-        ' The installed picture folder: reports read the company logo from it.
-        Directory.CreateDirectory(GlobalS.SystemImageDir)
     End Sub
 
     ''' <summary>The rows of a query, cells joined by "/" and rows by ",".</summary>
@@ -193,6 +191,7 @@ Public Class AssemblyTests
         AddParts()
         Dim shown As New List(Of String)
         Dim prints As New List(Of String)
+        Dim logos As New List(Of Object)
         Dim ui = OnMenu(Of PartsListFrm)(Function(m) m.AssyVewMnu,
             Sub(p)
                 p.CreateNewCmd.PerformClick()
@@ -214,7 +213,9 @@ Public Class AssemblyTests
                 p.EditCmd.PerformClick()
                 shown.Add(Listed(p.PartListLst))
                 prints.Add(Print(p.PrintCmd, "ChildPartNum", "Quantity"))
+                logos.Add(GlobalS.PrintDt.Rows(0)("Logo"))
                 prints.Add(Print(p.PrintMultiLvlCmd, "ChildPartNum", "Quantity"))
+                logos.Add(GlobalS.PrintDt.Rows(0)("Logo"))
                 p.CopyBomCmd.PerformClick()
                 shown.Add(p.Text & "|" & Listed(p.PartListLst))
                 p.ToFileOpt.Checked = True
@@ -243,6 +244,10 @@ Public Class AssemblyTests
                       "ASSY2/R-1/EA/5,ASSY2/U-3/EA/4",
                       "Assembly # ASSY3 : Imported|1 C-2 Capacitor,2 R-1 Resistor|False"}, shown)
         Assert.Equal({"PrntPl.rpt:R-1/5,U-3/4", "PrntMulti.rpt:R-1/5,U-3/4"}, prints)
+        ' The company has no logo of its own: both lists carry the blank picture.
+        For Each logo In logos
+            AssertHandedFile(logo, GlobalS.SystemImageDir & "SCRATCH1" & GlobalS.PictureType)
+        Next
         ' Re-numbering counts the removed C-2 line too (history kept), in stock # order.
         Assert.Equal("ASSY1/C-2/1//1/0,ASSY1/R-1/5//2/1,ASSY1/U-3/4//3/1,ASSY3/C-2/1/C1/1/1,ASSY3/R-1/2/R1,R2/2/1",
                      Rows("Assembly.mdb", "SELECT ParentAssemblyNumber, ChildPartNum, Quantity, RefDes, ItemNumber, OutDate IS NULL FROM AssemblyMaster ORDER BY ParentAssemblyNumber, ItemNumber"))

@@ -404,10 +404,6 @@ Public Class BarcodeTests
         GlobalS.BarcoderType = "WIFI"
         GlobalS.TcpipPortNum = port
         Call New ConnectionStrings().SaveSetup()
-        Directory.CreateDirectory(db.DbDir & "Images")
-        Using bmp As New Drawing.Bitmap(32, 24)
-            bmp.Save(db.DbDir & "Images/SCRATCH1.JPG", Drawing.Imaging.ImageFormat.Jpeg)
-        End Using
         Dim heard As New List(Of String)
         Dim device As Threading.Thread = Nothing
         Dim status As String = Nothing
@@ -624,8 +620,6 @@ Public Class BarcodeTests
         Dim printDir = db.Root & "/print" & Guid.NewGuid().ToString("N")
         Environment.SetEnvironmentVariable("ALLATO_PRINTDIR", printDir)
         GlobalS.SystemReportDir = ReportDir()
-        ' The installation's folder for the barcode pictures.
-        Directory.CreateDirectory(GlobalS.SystemBarcodeImageDir)
         GlobalS.LabelPrinterType = "Standard Printer"
         Call New ConnectionStrings().SaveSetup()
         Dim msgs = Through(item, Function(f)
@@ -660,7 +654,8 @@ Public Class BarcodeTests
         Assert.StartsWith("Report: EmployeeBarcodebadge.rpt", printed)
         Assert.Contains("(1 rows)", printed)
         Assert.Contains("Bob Jones" & vbTab & "BOB", printed)
-        Assert.True(File.Exists(GlobalS.SystemBarcodeImageDir & "BarcodeBOB.jpg"))
+        ' The badge is handed the barcode made for it.
+        AssertHandedFile(GlobalS.PrintDt.Rows(0)("BarcodeImage"), GlobalS.SystemBarcodeImageDir & "BarcodeBOB.jpg")
     End Sub
 
     <Fact>
@@ -680,7 +675,7 @@ Public Class BarcodeTests
         Assert.Contains("(2 rows)", printed)
         Assert.Contains("Update Inventory" & vbTab, printed)
         Assert.Contains("Check if on Order" & vbTab, printed)
-        Assert.True(File.Exists(GlobalS.SystemBarcodeImageDir & "FunctionBarcodeCHKONORDER.jpg"))
+        AssertHandedFile(GlobalS.PrintDt.Select("BarcodeName = 'Check if on Order'")(0)("BarcodeImage"), GlobalS.SystemBarcodeImageDir & "FunctionBarcodeCHKONORDER.jpg")
     End Sub
 
     <Fact>
@@ -692,7 +687,7 @@ Public Class BarcodeTests
         End Using
         Dim stored = GlobalS.SystemImageDir & "R-100" & GlobalS.PictureType
         File.Delete(stored)
-        Dim chosen As String = Nothing
+        Dim chosen As String = Nothing, shown As String = Nothing
         Dim msgs = Through("ResizeAndUploadImageMnu", Function(f)
                                                           Dim r = TryCast(f, ResizeAndUploadPictureFrm)
                                                           If r Is Nothing Then Return False
@@ -706,12 +701,15 @@ Public Class BarcodeTests
                                                                        r.Resize320x240Opt.Checked = True
                                                                        ChooseFile(r, r.OpenFileDialog1, camera)
                                                                        r.UploadCmd.PerformClick()
+                                                                       ' The screen shows the picture stored for the part.
+                                                                       If r.Picture1.Visible Then shown = r.Picture1.Image.Size.ToString()
                                                                        r.Close()
                                                                    End Sub)
                                                           Return True
                                                       End Function)
         Assert.Empty(msgs)
         Assert.Equal("R-100", chosen)
+        Assert.Equal(New Drawing.Size(320, 240).ToString(), shown)
         Using stored320 = Drawing.Image.FromFile(stored)
             Assert.Equal(New Drawing.Size(320, 240), stored320.Size)
         End Using

@@ -326,9 +326,14 @@ Public Class InventoryTests
                      For Each r As DataRow In CType(u.DBGrid1.DataSource, DataTable).Rows
                          used.Add(r("StockNum").ToString() & ":" & r("Qty_Out").ToString())
                      Next
+                     GlobalS.SystemReportDir = ReportDir()
+                     u.PrintCmd.PerformClick()
                  End Sub)
         Assert.Contains(s1 & ":3", used)
         Assert.Contains(s1 & ":2", used)
+        ' Printed, each line with the blank picture where the part has none.
+        Assert.Equal("UsageRpt2.rpt", GlobalS.PrintReportName)
+        AssertHandedFile(GlobalS.PrintDt.Rows(0)("Picture"), GlobalS.SystemImageDir & "SCRATCH1" & GlobalS.PictureType)
     End Sub
 
     <Fact>
@@ -496,7 +501,6 @@ Public Class InventoryTests
 
             ' Labels: the chosen serial numbers go to the label program's data file.
             GlobalS.LabelPrinterType = "Standard Printer"
-            GlobalS.ClientLabelImportDir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "labels" & Tag)).FullName & "/"
             Dim p As New PrintBarcodeSerialNumbersFrm
             Dim m = Drive(p, Sub()
                                  Search(p, "StockNumOpt", s1)
@@ -505,6 +509,17 @@ Public Class InventoryTests
                              End Sub)
             Assert.Equal("A" & Tag & ",A" & Tag & "," & s1, File.ReadAllLines(GlobalS.ClientLabelImportDir & "SerialNumber.dat")(0))
             Assert.Contains(m, Function(t) t.Contains("LabelRIGHT 3"))
+
+            ' Through the report window: each label is handed the barcode made for its serial number.
+            GlobalS.SystemReportDir = ReportDir()
+            Dim pc As New PrintBarcodeSerialNumbersCrystalFrm
+            Assert.Empty(Drive(pc, Sub()
+                                       Search(pc, "StockNumOpt", s1)
+                                       pc.SerialNumberLst.SelectedIndex = 0
+                                       pc.PrintCmd.PerformClick()
+                                   End Sub))
+            Assert.Equal("CrystalSerialLabel1.rpt", GlobalS.PrintReportName)
+            AssertHandedFile(GlobalS.PrintDt.Rows(0)("SerialBarcode1"), GlobalS.SystemImageDir & "SerialNumBarcode" & GlobalS.PrintDt.Rows(0)("SerialNumber1") & GlobalS.PictureType)
         Finally
             GlobalS.SerializedInvFlag = 0
         End Try

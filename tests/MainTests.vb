@@ -83,6 +83,17 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub FirstStartMakesTheFoldersAndTheBlankPicture()
+        ' The picture, barcode picture and label data folders that the settings name, and the database folder's Import.
+        For Each folder In {GlobalS.SystemImageDir, GlobalS.SystemBarcodeImageDir, GlobalS.ClientLabelImportDir, db.DbDir & "Import/"}
+            Assert.True(Directory.Exists(folder), folder)
+        Next
+        Using blank As New Drawing.Bitmap(db.DbDir & "Images/SCRATCH1" & GlobalS.PictureType)
+            Assert.Equal(Drawing.Color.White.ToArgb(), blank.GetPixel(50, 50).ToArgb())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EveryMenuItemOpensItsScreen()
         ' Exit closes the program; no file gives the next two items a Click handler.
         Dim skip = {"ExitMnu", "VendorReportMnu", "ImportPendingOrdersMnu"}
@@ -185,7 +196,6 @@ Public Class MainTests
     <Fact>
     Public Sub ImportFromConfigurationAddsTheSuppliers()
         Dim import = GlobalS.SystemBaseDir & "Import/"
-        Directory.CreateDirectory(import)
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & import & "Import2.mdb")
             c.Open()
             Using cmd = c.CreateCommand()
@@ -497,6 +507,23 @@ Public Class MainSqlTests
         Assert.Equal(31, New LastNumInfo().GetLastPONum())
         Assert.True(File.Exists(db.Root & "/sql/wholesale_sql.db"))
     End Sub
+
+    <Fact>
+    Public Sub SqlExportWritesEachTableIntoTheImportFolder()
+        Call New LastNumInfo().UpdateLastPONum(42)
+        Dim ui = MainTests.OnConfig("sql", AddressOf MainTests.DoubleClickImportBox,
+                                    Function(f)
+                                        Dim q = TryCast(f, SQLImportFrm)
+                                        If q Is Nothing Then Return False
+                                        AllaToDb.Later(f, Sub()
+                                                              q.ExportWholesaleXMlCmd.PerformClick()
+                                                              f.Close()
+                                                          End Sub)
+                                        Return True
+                                    End Function)
+        Assert.Empty(ui.Messages)
+        Assert.Contains("<LastPoNum>42</LastPoNum>", File.ReadAllText(db.DbDir & "Import/LastPo.xml"))
+    End Sub
 End Class
 
 ''' <summary>SQL Server chosen on a fresh folder of its own; the import replaces its data.</summary>
@@ -511,7 +538,6 @@ Public Class MainSqlImportTests
     <Fact>
     Public Sub SqlImportCopiesTheAccessDataIntoTheSqlDatabases()
         ' The Access tables, saved as XML files in the database folder's Import folder.
-        Directory.CreateDirectory(GlobalS.SystemBaseDir & "Import")
         File.WriteAllText(GlobalS.SystemBaseDir & "Import/WarehouseNames.xml",
                           "<NewDataSet><WarehouseNames><WareHouseNum>7</WareHouseNum><WareHouseName>Dock</WareHouseName></WarehouseNames></NewDataSet>")
         Call New LastNumInfo().UpdateLastPONum(31)

@@ -37,8 +37,6 @@ Public Class PurchasingTests
                          GlobalS.UnitCostDecimalPlaces = 2
                      End Sub)
         Settings(0)()
-        ' The installation's barcode picture folder, where a new employee's barcode is saved.
-        Directory.CreateDirectory(GlobalS.SystemBarcodeImageDir)
         If New PRIDANIA.VendorInfo().GetSingleInfo("Acme").Tables("Supplier").Rows.Count = 0 Then
             Call New PRIDANIA.VendorInfo().AddVendor({"", "Acme", "1 Road", "555", "", "Bob", "bob@acme.example", "", "", "", "Net 30", "Origin", "UPS", "Ground", ""})
             Call New PRIDANIA.EmployeeInfo().AddEmployee("Joe", "JOE", "joe@buyer.example")

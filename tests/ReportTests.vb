@@ -15,8 +15,6 @@ Public Class ReportTests
     Public Sub New(ByVal db As AllaToDb)
         Me.db = db
         db.Use()
-        ' The picture folder that Configuration names exists, as on an installed system.
-        Directory.CreateDirectory(GlobalS.SystemImageDir)
         GlobalS.SystemReportDir = ReportDir()
         Call New PRIDANIA.ConnectionStrings().SaveSetup()
     End Sub

@@ -432,10 +432,9 @@ Public Class ScreenTests
         Dim dat = GlobalS.ClientLabelImportDir & "InvLabel.dat"
         Dim comm = Path.Combine(db.Root, "zebra.out")
         Dim shown As New List(Of String)
-        ' Configuration's label printer choice; the label data folder that the installation holds.
+        ' Configuration's label printer choice.
         GlobalS.LabelPrinterType = "Standard Printer"
         Call New ConnectionStrings().SaveSetup()
-        Directory.CreateDirectory(GlobalS.ClientLabelImportDir)
         Dim ui = OnMenu(Of PrintLabels1Frm)(Function(m) m.PrintInvLabels1Mnu, Sub(f)
                                                                                   TypeEnter(f.EnterTxt, "R")
                                                                                   f.SearchLst.SetSelected(0, True)
@@ -443,7 +442,6 @@ Public Class ScreenTests
                                                                                   f.PrintCmd.PerformClick()
                                                                               End Sub)
         Dim written = File.ReadAllText(dat).Trim()
-        Directory.Delete(GlobalS.ClientLabelImportDir, True)
         Assert.Equal("R-1,RC1,Resistor", written)
         Assert.Equal(1, ui.Messages.Count)
         Assert.StartsWith("To Print to a standard Printer requires a", ui.Messages(0))
@@ -466,17 +464,28 @@ Public Class ScreenTests
         End Try
         Assert.Contains("^FDC-2^FS", File.ReadAllText(comm))
         Assert.Contains("^PQ1,0,0,N", File.ReadAllText(comm))
-        ' Through the report window: three labels a row.
-        Dim printed = ""
-        OnMenu(Of PrintLabelsCrystalFrm)(Function(m) m.PrintInvLabelsCrystal, Sub(f)
+        ' Through the report window: three labels a row, each with the part's picture as the upload stores it.
+        Dim picture = GlobalS.SystemImageDir & "R-1" & GlobalS.PictureType
+        Using bmp As New Drawing.Bitmap(32, 24)
+            bmp.Save(picture, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        GlobalS.SystemReportDir = ReportDir()
+        Call New ConnectionStrings().SaveSetup()
+        Dim printed = "", handed As Object = Nothing
+        ui = OnMenu(Of PrintLabelsCrystalFrm)(Function(m) m.PrintInvLabelsCrystal, Sub(f)
                                                                                   TypeEnter(f.EnterTxt, "")
                                                                                   f.SearchLst.SetSelected(0, True)
                                                                                   f.SearchLst.SetSelected(1, True)
+                                                                                  Dim before = Application.OpenForms.OfType(Of PrintPortrait).ToList()
                                                                                   f.PrintCmd.PerformClick()
                                                                                   Dim r = GlobalS.PrintDt.Rows(0)
                                                                                   printed = GlobalS.PrintReportName & ":" & GlobalS.PrintDt.Rows.Count & ":" & String.Join(",", {1, 2}.Select(Function(i) r("StockNum" & i) & "/" & r("ManfPartNum" & i) & "/" & r("BinLocation" & i)).OrderBy(Function(x) x))
-                                                                              End Sub, Answer(Of PrintPortrait)(Sub(p) shown.Add(p.GetType().Name)))
+                                                                                  handed = r("Picture" & {1, 2}.First(Function(i) r("StockNum" & i) = "R-1"))
+                                                                                  shown.AddRange(Application.OpenForms.OfType(Of PrintPortrait).Except(before).Select(Function(p) p.GetType().Name))
+                                                                              End Sub)
         Assert.Equal("CrystalInvLabel1.rpt:1:C-2/CC2/B2,R-1/RC1/A1", printed)
         Assert.Equal({"R-1 Resistor", "PrintPortrait"}, shown)
+        Assert.Empty(ui.Messages)
+        AssertHandedFile(handed, picture)
     End Sub
 End Class

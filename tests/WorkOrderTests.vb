@@ -456,8 +456,16 @@ Public Class WorkOrderTests
                                         t.Print8130Cmd.PerformClick()
                                         t.CreateEdit8130Cmd.PerformClick()
                                         prints.Add(Print(t.Print8130Cmd, "Field1", "Field3", "Field6", "Field8", "Field10"))
+                                        t.CreateEdit8130Cmd.PerformClick()
+                                        prints.Add(Print(t.Print8130Cmd, "Field3"))
                                     End Sub,
                             Answer(Of GetNewFAA8130Frm)(Sub(g)
+                                                            ' The saved form, opened again: an edit.
+                                                            If g.Field1Txt.Text = "FAA" Then
+                                                                g.Field3Txt.Text = "F-2"
+                                                                g.SaveAndCloseCmd.PerformClick()
+                                                                Return
+                                                            End If
                                                             g.Field1Txt.Text = "FAA"
                                                             g.Field3Txt.Text = "F-1"
                                                             g.Field6Txt.Text = "x"
@@ -466,7 +474,7 @@ Public Class WorkOrderTests
                                                             g.SaveAndCloseCmd.PerformClick()
                                                         End Sub), AddressOf CloseViewer)
         Assert.Equal({"FAA Form 8130-3 Not Found For item # ASSY1", "Please Enter Numeric Number for box 6"}, ui.Messages)
-        Assert.Equal({"FAA8130_3.rpt:FAA/F-1/1/ASSY1/2"}, prints)
+        Assert.Equal({"FAA8130_3.rpt:FAA/F-1/1/ASSY1/2", "FAA8130_3.rpt:F-2"}, prints)
     End Sub
 
     <Fact>
