@@ -287,13 +287,7 @@ Public Class SalesTests
     End Function
 
     Private Sub ExecAsm(ByVal sql As String)
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Assembly.mdb")
-            c.Open()
-            Using cmd = c.CreateCommand()
-                cmd.CommandText = sql
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        DatabaseFiles.Exec("Assembly.mdb", sql)
     End Sub
 
     ''' <summary>Raises a control's protected On... event method, as the user's key or mouse does.</summary>
@@ -853,15 +847,7 @@ Public Class SalesTests
     <Fact>
     Public Sub PendingWebOrderIsClosedWithItsSalesOrderNumber()
         Dim day = Function(n As Integer) "'" & Today.AddDays(n).ToString("yyyy-MM-dd") & " 10:00:00'"
-        Dim cart = Sub(sql As String)
-                       Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "WholesaleRequisitions.mdb")
-                           c.Open()
-                           Using cmd = c.CreateCommand()
-                               cmd.CommandText = sql
-                               cmd.ExecuteNonQuery()
-                           End Using
-                       End Using
-                   End Sub
+        Dim cart = Sub(sql As String) DatabaseFiles.Exec("WholesaleRequisitions.mdb", sql)
         cart("DELETE FROM ShoppingCartOrders")
         For Each o In {("W-100", "RC1", 0), ("W-100", "RC2", 0), ("W-200", "RC1", -60)}
             cart("INSERT INTO ShoppingCartOrders (CustomerOrderNum, CustomerName, ManfPartNum, Quantity, DateOrdered, Pending) VALUES ('" & o.Item1 & "', 'Web Buyer', '" & o.Item2 & "', 1, " & day(o.Item3) & ", 1)")
