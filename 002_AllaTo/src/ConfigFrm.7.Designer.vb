@@ -422,7 +422,7 @@ Partial Class ConfigFrm
         Me.Frame31.Location = New System.Drawing.Point(6, 6)
         Me.Frame31.Size = New System.Drawing.Size(306, 48)
         Me.Frame31.Name = "Frame31"
-        Me.Frame31.Text = "Frame31"
+        Me.Frame31.Text = "Quotations"
         Me.Frame31.TabIndex = 2
         Me.TabPage1.Controls.Add(Me.Frame31)
         Me.MarkUpPercentTxt.Location = New System.Drawing.Point(8, 18)
@@ -446,18 +446,18 @@ Partial Class ConfigFrm
         Me.Label15.Size = New System.Drawing.Size(280, 18)
         Me.Label15.Name = "Label15"
         Me.Label15.TabIndex = 6
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "Mark Up Percent (top box)"
         Me.Frame30.Controls.Add(Me.Label15)
         Me.Frame30.Location = New System.Drawing.Point(6, 60)
         Me.Frame30.Size = New System.Drawing.Size(306, 118)
         Me.Frame30.Name = "Frame30"
-        Me.Frame30.Text = "Frame30"
+        Me.Frame30.Text = "Sell Price and Mark Up"
         Me.Frame30.TabIndex = 7
         Me.TabPage1.Controls.Add(Me.Frame30)
         Me.Frame27.Location = New System.Drawing.Point(6, 184)
         Me.Frame27.Size = New System.Drawing.Size(306, 40)
         Me.Frame27.Name = "Frame27"
-        Me.Frame27.Text = "Frame27"
+        Me.Frame27.Text = ""
         Me.Frame27.TabIndex = 8
         Me.TabPage1.Controls.Add(Me.Frame27)
         Me.DonationChk.Location = New System.Drawing.Point(8, 18)
@@ -469,7 +469,7 @@ Partial Class ConfigFrm
         Me.Frame26.Location = New System.Drawing.Point(6, 230)
         Me.Frame26.Size = New System.Drawing.Size(306, 48)
         Me.Frame26.Name = "Frame26"
-        Me.Frame26.Text = "Frame26"
+        Me.Frame26.Text = "Donation Mode"
         Me.Frame26.TabIndex = 10
         Me.TabPage1.Controls.Add(Me.Frame26)
         Me.BomFormat3Opt.Location = New System.Drawing.Point(8, 18)
@@ -517,7 +517,7 @@ Partial Class ConfigFrm
         Me.Frame25.Location = New System.Drawing.Point(6, 410)
         Me.Frame25.Size = New System.Drawing.Size(306, 72)
         Me.Frame25.Name = "Frame25"
-        Me.Frame25.Text = "Frame25"
+        Me.Frame25.Text = "Shopping Cart and Sales Tax"
         Me.Frame25.TabIndex = 18
         Me.TabPage1.Controls.Add(Me.Frame25)
         Me.IncludeQtyInstockChk.Location = New System.Drawing.Point(8, 18)
@@ -541,7 +541,7 @@ Partial Class ConfigFrm
         Me.Frame29.Location = New System.Drawing.Point(322, 6)
         Me.Frame29.Size = New System.Drawing.Size(306, 96)
         Me.Frame29.Name = "Frame29"
-        Me.Frame29.Text = "Frame29"
+        Me.Frame29.Text = "Cart Displays"
         Me.Frame29.TabIndex = 22
         Me.TabPage1.Controls.Add(Me.Frame29)
         Me.SalesTaxPercentTxt.Location = New System.Drawing.Point(8, 18)
@@ -564,7 +564,7 @@ Partial Class ConfigFrm
         Me.Frame22.Location = New System.Drawing.Point(322, 108)
         Me.Frame22.Size = New System.Drawing.Size(306, 94)
         Me.Frame22.Name = "Frame22"
-        Me.Frame22.Text = "Frame22"
+        Me.Frame22.Text = "Cart Sales Tax Percent"
         Me.Frame22.TabIndex = 26
         Me.TabPage1.Controls.Add(Me.Frame22)
         Me.StartAtLoginScreenChk.Location = New System.Drawing.Point(8, 18)
@@ -636,7 +636,7 @@ Partial Class ConfigFrm
         Me.Frame24.Location = New System.Drawing.Point(322, 208)
         Me.Frame24.Size = New System.Drawing.Size(306, 288)
         Me.Frame24.Name = "Frame24"
-        Me.Frame24.Text = "Frame24"
+        Me.Frame24.Text = "Cart Login, Display and Search"
         Me.Frame24.TabIndex = 38
         Me.TabPage1.Controls.Add(Me.Frame24)
         Me.EmailAddressTxt.Location = New System.Drawing.Point(8, 18)
@@ -671,7 +671,7 @@ Partial Class ConfigFrm
         Me.Frame23.Location = New System.Drawing.Point(638, 6)
         Me.Frame23.Size = New System.Drawing.Size(306, 144)
         Me.Frame23.Name = "Frame23"
-        Me.Frame23.Text = "Frame23"
+        Me.Frame23.Text = "Cart E-mail and Item Options"
         Me.Frame23.TabIndex = 44
         Me.TabPage1.Controls.Add(Me.Frame23)
         Me.UsePasswordChk.Location = New System.Drawing.Point(8, 18)
@@ -705,7 +705,7 @@ Partial Class ConfigFrm
         Me.Frame19.Location = New System.Drawing.Point(6, 6)
         Me.Frame19.Size = New System.Drawing.Size(306, 48)
         Me.Frame19.Name = "Frame19"
-        Me.Frame19.Text = "Frame19"
+        Me.Frame19.Text = "Supplier Tracking"
         Me.Frame19.TabIndex = 49
         Me.TabPage2.Controls.Add(Me.Frame19)
         Me.AddSubAssembliesChk.Location = New System.Drawing.Point(8, 18)
@@ -717,7 +717,7 @@ Partial Class ConfigFrm
         Me.Frame17.Location = New System.Drawing.Point(6, 60)
         Me.Frame17.Size = New System.Drawing.Size(306, 48)
         Me.Frame17.Name = "Frame17"
-        Me.Frame17.Text = "Frame17"
+        Me.Frame17.Text = "Work Order Sub Assemblies"
         Me.Frame17.TabIndex = 51
         Me.TabPage2.Controls.Add(Me.Frame17)
         Me.SerializedAssembliesChk.Location = New System.Drawing.Point(8, 18)
@@ -735,7 +735,7 @@ Partial Class ConfigFrm
         Me.Frame16.Location = New System.Drawing.Point(6, 114)
         Me.Frame16.Size = New System.Drawing.Size(306, 72)
         Me.Frame16.Name = "Frame16"
-        Me.Frame16.Text = "Frame16"
+        Me.Frame16.Text = "Serial Numbers"
         Me.Frame16.TabIndex = 54
         Me.TabPage2.Controls.Add(Me.Frame16)
         Me.SPComm4Opt.Location = New System.Drawing.Point(8, 18)
@@ -777,7 +777,7 @@ Partial Class ConfigFrm
         Me.Frame15.Location = New System.Drawing.Point(6, 318)
         Me.Frame15.Size = New System.Drawing.Size(306, 48)
         Me.Frame15.Name = "Frame15"
-        Me.Frame15.Text = "Frame15"
+        Me.Frame15.Text = "Speed Purchase"
         Me.Frame15.TabIndex = 61
         Me.TabPage2.Controls.Add(Me.Frame15)
         Me.EcoAutoRevUpChk.Location = New System.Drawing.Point(8, 18)
@@ -813,7 +813,7 @@ Partial Class ConfigFrm
         Me.Frame14.Location = New System.Drawing.Point(6, 474)
         Me.Frame14.Size = New System.Drawing.Size(306, 48)
         Me.Frame14.Name = "Frame14"
-        Me.Frame14.Text = "Frame14"
+        Me.Frame14.Text = "E.C.O. Control"
         Me.Frame14.TabIndex = 67
         Me.TabPage2.Controls.Add(Me.Frame14)
         Me.NegativeInvChk.Location = New System.Drawing.Point(8, 18)
@@ -825,7 +825,7 @@ Partial Class ConfigFrm
         Me.Frame12.Location = New System.Drawing.Point(322, 6)
         Me.Frame12.Size = New System.Drawing.Size(306, 48)
         Me.Frame12.Name = "Frame12"
-        Me.Frame12.Text = "Frame12"
+        Me.Frame12.Text = "Negative Inventory"
         Me.Frame12.TabIndex = 69
         Me.TabPage2.Controls.Add(Me.Frame12)
         Me.MultiWHOffOpt.Location = New System.Drawing.Point(8, 18)
@@ -843,7 +843,7 @@ Partial Class ConfigFrm
         Me.Frame11.Location = New System.Drawing.Point(322, 60)
         Me.Frame11.Size = New System.Drawing.Size(306, 72)
         Me.Frame11.Name = "Frame11"
-        Me.Frame11.Text = "Frame11"
+        Me.Frame11.Text = "Multiple Warehouses"
         Me.Frame11.TabIndex = 72
         Me.TabPage2.Controls.Add(Me.Frame11)
         Me.SuppressPromptChk.Location = New System.Drawing.Point(8, 18)
@@ -961,7 +961,7 @@ Partial Class ConfigFrm
         Me.Frame8.Location = New System.Drawing.Point(6, 276)
         Me.Frame8.Size = New System.Drawing.Size(306, 96)
         Me.Frame8.Name = "Frame8"
-        Me.Frame8.Text = "Frame8"
+        Me.Frame8.Text = "Program Type (double-click to change)"
         Me.Frame8.TabIndex = 91
         Me.TabPage3.Controls.Add(Me.Frame8)
         Me.ZebraComm1.Location = New System.Drawing.Point(8, 18)
@@ -1039,7 +1039,7 @@ Partial Class ConfigFrm
         Me.Frame6.Location = New System.Drawing.Point(322, 108)
         Me.Frame6.Size = New System.Drawing.Size(306, 96)
         Me.Frame6.Name = "Frame6"
-        Me.Frame6.Text = "Frame6"
+        Me.Frame6.Text = "Label Printer"
         Me.Frame6.TabIndex = 104
         Me.TabPage3.Controls.Add(Me.Frame6)
         Me.SmartCmbSearchChk.Location = New System.Drawing.Point(8, 18)
@@ -1051,7 +1051,7 @@ Partial Class ConfigFrm
         Me.Frame5.Location = New System.Drawing.Point(322, 210)
         Me.Frame5.Size = New System.Drawing.Size(306, 48)
         Me.Frame5.Name = "Frame5"
-        Me.Frame5.Text = "Frame5"
+        Me.Frame5.Text = "Part Search"
         Me.Frame5.TabIndex = 106
         Me.TabPage3.Controls.Add(Me.Frame5)
         Me.ShowPrinterDialogChk.Location = New System.Drawing.Point(8, 18)
@@ -1063,7 +1063,7 @@ Partial Class ConfigFrm
         Me.Frame4.Location = New System.Drawing.Point(322, 264)
         Me.Frame4.Size = New System.Drawing.Size(306, 48)
         Me.Frame4.Name = "Frame4"
-        Me.Frame4.Text = "Frame4"
+        Me.Frame4.Text = "Printer Dialog"
         Me.Frame4.TabIndex = 108
         Me.TabPage3.Controls.Add(Me.Frame4)
         Me.PictureWMFopt.Location = New System.Drawing.Point(8, 18)
@@ -1093,7 +1093,7 @@ Partial Class ConfigFrm
         Me.Frame3.Location = New System.Drawing.Point(322, 318)
         Me.Frame3.Size = New System.Drawing.Size(306, 120)
         Me.Frame3.Name = "Frame3"
-        Me.Frame3.Text = "Frame3"
+        Me.Frame3.Text = "Picture File Type"
         Me.Frame3.TabIndex = 113
         Me.TabPage3.Controls.Add(Me.Frame3)
         Me.Comm4Opt.Location = New System.Drawing.Point(8, 18)
@@ -1159,7 +1159,7 @@ Partial Class ConfigFrm
         Me.Frame1.Location = New System.Drawing.Point(638, 132)
         Me.Frame1.Size = New System.Drawing.Size(306, 144)
         Me.Frame1.Name = "Frame1"
-        Me.Frame1.Text = "Frame1"
+        Me.Frame1.Text = "Barcode Scanner"
         Me.Frame1.TabIndex = 124
         Me.TabPage3.Controls.Add(Me.Frame1)
         Me.WeightedaverageOpt.Location = New System.Drawing.Point(8, 18)
@@ -1189,7 +1189,7 @@ Partial Class ConfigFrm
         Me.Frame28.Location = New System.Drawing.Point(638, 282)
         Me.Frame28.Size = New System.Drawing.Size(306, 120)
         Me.Frame28.Name = "Frame28"
-        Me.Frame28.Text = "Frame28"
+        Me.Frame28.Text = "Cost Method (double-click to change)"
         Me.Frame28.TabIndex = 129
         Me.TabPage3.Controls.Add(Me.Frame28)
         Me.TabPage3.AutoScroll = True
@@ -1408,7 +1408,7 @@ Partial Class ConfigFrm
         Me.GroupBox5.Location = New System.Drawing.Point(322, 320)
         Me.GroupBox5.Size = New System.Drawing.Size(306, 188)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Text = "Group Box5"
+        Me.GroupBox5.Text = "E-mail Server Sign-In"
         Me.GroupBox5.TabIndex = 166
         Me.TabPage4.Controls.Add(Me.GroupBox5)
         Me.CartReqAccountNumModeOpt.Location = New System.Drawing.Point(8, 18)
@@ -1426,7 +1426,7 @@ Partial Class ConfigFrm
         Me.GroupBox3.Location = New System.Drawing.Point(638, 6)
         Me.GroupBox3.Size = New System.Drawing.Size(306, 72)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Text = "Group Box3"
+        Me.GroupBox3.Text = "Cart Requisition Number"
         Me.GroupBox3.TabIndex = 169
         Me.TabPage4.Controls.Add(Me.GroupBox3)
         Me.UnitCostTwoOpt.Location = New System.Drawing.Point(8, 18)
@@ -1450,7 +1450,7 @@ Partial Class ConfigFrm
         Me.GroupBox11.Location = New System.Drawing.Point(638, 84)
         Me.GroupBox11.Size = New System.Drawing.Size(306, 96)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Text = "Group Box11"
+        Me.GroupBox11.Text = "Unit Cost Decimal Places"
         Me.GroupBox11.TabIndex = 173
         Me.TabPage4.Controls.Add(Me.GroupBox11)
         Me.TabPage4.AutoScroll = True
@@ -1472,55 +1472,55 @@ Partial Class ConfigFrm
         Me.GroupBox16.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox16.Size = New System.Drawing.Size(306, 72)
         Me.GroupBox16.Name = "GroupBox16"
-        Me.GroupBox16.Text = "Group Box16"
+        Me.GroupBox16.Text = "Language"
         Me.GroupBox16.TabIndex = 176
         Me.TabPage5.Controls.Add(Me.GroupBox16)
         Me.Label22.Location = New System.Drawing.Point(8, 18)
         Me.Label22.Size = New System.Drawing.Size(280, 18)
         Me.Label22.Name = "Label22"
         Me.Label22.TabIndex = 177
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "Double-click this box to import data:"
         Me.GroupBox2.Controls.Add(Me.Label22)
         Me.Label32.Location = New System.Drawing.Point(8, 40)
         Me.Label32.Size = New System.Drawing.Size(280, 18)
         Me.Label32.Name = "Label32"
         Me.Label32.TabIndex = 178
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "suppliers, customers, orders, SQL tables"
         Me.GroupBox2.Controls.Add(Me.Label32)
         Me.GroupBox2.Location = New System.Drawing.Point(6, 84)
         Me.GroupBox2.Size = New System.Drawing.Size(306, 68)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Text = "Group Box2"
+        Me.GroupBox2.Text = "Import Tools"
         Me.GroupBox2.TabIndex = 179
         Me.TabPage5.Controls.Add(Me.GroupBox2)
         Me.GroupBox1.Location = New System.Drawing.Point(6, 158)
         Me.GroupBox1.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Text = "Group Box1"
+        Me.GroupBox1.Text = ""
         Me.GroupBox1.TabIndex = 180
         Me.TabPage5.Controls.Add(Me.GroupBox1)
         Me.GroupBox6.Location = New System.Drawing.Point(6, 204)
         Me.GroupBox6.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Text = "Group Box6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.TabIndex = 181
         Me.TabPage5.Controls.Add(Me.GroupBox6)
         Me.GroupBox7.Location = New System.Drawing.Point(6, 250)
         Me.GroupBox7.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Text = "Group Box7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.TabIndex = 182
         Me.TabPage5.Controls.Add(Me.GroupBox7)
         Me.GroupBox8.Location = New System.Drawing.Point(6, 296)
         Me.GroupBox8.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Text = "Group Box8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.TabIndex = 183
         Me.TabPage5.Controls.Add(Me.GroupBox8)
         Me.GroupBox9.Location = New System.Drawing.Point(6, 342)
         Me.GroupBox9.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Text = "Group Box9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.TabIndex = 184
         Me.TabPage5.Controls.Add(Me.GroupBox9)
         Me.PurchaseAutoPoNumFrame.Location = New System.Drawing.Point(6, 388)
@@ -1532,19 +1532,19 @@ Partial Class ConfigFrm
         Me.GroupBox12.Location = New System.Drawing.Point(6, 434)
         Me.GroupBox12.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Text = "Group Box12"
+        Me.GroupBox12.Text = ""
         Me.GroupBox12.TabIndex = 186
         Me.TabPage5.Controls.Add(Me.GroupBox12)
         Me.GroupBox4.Location = New System.Drawing.Point(6, 480)
         Me.GroupBox4.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Text = "Group Box4"
+        Me.GroupBox4.Text = ""
         Me.GroupBox4.TabIndex = 187
         Me.TabPage5.Controls.Add(Me.GroupBox4)
         Me.GroupBox13.Location = New System.Drawing.Point(6, 526)
         Me.GroupBox13.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox13.Name = "GroupBox13"
-        Me.GroupBox13.Text = "Group Box13"
+        Me.GroupBox13.Text = ""
         Me.GroupBox13.TabIndex = 188
         Me.TabPage5.Controls.Add(Me.GroupBox13)
         Me.TabPage5.AutoScroll = True
@@ -1554,44 +1554,44 @@ Partial Class ConfigFrm
         Me.GroupBox10.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox10.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Text = "Group Box10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.TabIndex = 189
         Me.TabPage6.Controls.Add(Me.GroupBox10)
         Me.GroupBox14.Location = New System.Drawing.Point(6, 52)
         Me.GroupBox14.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox14.Name = "GroupBox14"
-        Me.GroupBox14.Text = "Group Box14"
+        Me.GroupBox14.Text = ""
         Me.GroupBox14.TabIndex = 190
         Me.TabPage6.Controls.Add(Me.GroupBox14)
         Me.GroupBox15.Location = New System.Drawing.Point(6, 98)
         Me.GroupBox15.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox15.Name = "GroupBox15"
-        Me.GroupBox15.Text = "Group Box15"
+        Me.GroupBox15.Text = ""
         Me.GroupBox15.TabIndex = 191
         Me.TabPage6.Controls.Add(Me.GroupBox15)
         Me.GroupBox17.Location = New System.Drawing.Point(6, 144)
         Me.GroupBox17.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox17.Name = "GroupBox17"
-        Me.GroupBox17.Text = "Group Box17"
+        Me.GroupBox17.Text = ""
         Me.GroupBox17.TabIndex = 192
         Me.TabPage6.Controls.Add(Me.GroupBox17)
         Me.GroupBox18.Location = New System.Drawing.Point(6, 190)
         Me.GroupBox18.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox18.Name = "GroupBox18"
-        Me.GroupBox18.Text = "Group Box18"
+        Me.GroupBox18.Text = ""
         Me.GroupBox18.TabIndex = 193
         Me.TabPage6.Controls.Add(Me.GroupBox18)
         Me.Label17.Location = New System.Drawing.Point(6, 236)
         Me.Label17.Size = New System.Drawing.Size(280, 18)
         Me.Label17.Name = "Label17"
         Me.Label17.TabIndex = 194
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "Pictures Folder (1st box below)"
         Me.TabPage6.Controls.Add(Me.Label17)
         Me.Label16.Location = New System.Drawing.Point(6, 258)
         Me.Label16.Size = New System.Drawing.Size(280, 18)
         Me.Label16.Name = "Label16"
         Me.Label16.TabIndex = 195
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "Database Folder (2nd box below)"
         Me.TabPage6.Controls.Add(Me.Label16)
         Me.BitmapDirTxt.Location = New System.Drawing.Point(6, 280)
         Me.BitmapDirTxt.Size = New System.Drawing.Size(280, 20)
@@ -1607,43 +1607,43 @@ Partial Class ConfigFrm
         Me.Label2.Size = New System.Drawing.Size(280, 18)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 198
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "DWG Viewer (next column, 1st box)"
         Me.TabPage6.Controls.Add(Me.Label2)
         Me.Label1.Location = New System.Drawing.Point(6, 350)
         Me.Label1.Size = New System.Drawing.Size(280, 18)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 199
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "DSN Viewer (next column, 2nd box)"
         Me.TabPage6.Controls.Add(Me.Label1)
         Me.Label23.Location = New System.Drawing.Point(6, 372)
         Me.Label23.Size = New System.Drawing.Size(280, 18)
         Me.Label23.Name = "Label23"
         Me.Label23.TabIndex = 200
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "DOC Viewer (next column, 3rd box)"
         Me.TabPage6.Controls.Add(Me.Label23)
         Me.Label24.Location = New System.Drawing.Point(6, 394)
         Me.Label24.Size = New System.Drawing.Size(280, 18)
         Me.Label24.Name = "Label24"
         Me.Label24.TabIndex = 201
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "MAX Viewer (next column, 4th box)"
         Me.TabPage6.Controls.Add(Me.Label24)
         Me.Label25.Location = New System.Drawing.Point(6, 416)
         Me.Label25.Size = New System.Drawing.Size(280, 18)
         Me.Label25.Name = "Label25"
         Me.Label25.TabIndex = 202
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "JPG Viewer (next column, 5th box)"
         Me.TabPage6.Controls.Add(Me.Label25)
         Me.Label26.Location = New System.Drawing.Point(6, 438)
         Me.Label26.Size = New System.Drawing.Size(280, 18)
         Me.Label26.Name = "Label26"
         Me.Label26.TabIndex = 203
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "BMP Viewer (next column, 6th box)"
         Me.TabPage6.Controls.Add(Me.Label26)
         Me.Label27.Location = New System.Drawing.Point(322, 6)
         Me.Label27.Size = New System.Drawing.Size(280, 18)
         Me.Label27.Name = "Label27"
         Me.Label27.TabIndex = 204
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "Viewer Programs by File Type (boxes below)"
         Me.TabPage6.Controls.Add(Me.Label27)
         Me.DWGFileViewerTxt.Location = New System.Drawing.Point(322, 28)
         Me.DWGFileViewerTxt.Size = New System.Drawing.Size(280, 20)
@@ -1679,25 +1679,25 @@ Partial Class ConfigFrm
         Me.Label28.Size = New System.Drawing.Size(280, 18)
         Me.Label28.Name = "Label28"
         Me.Label28.TabIndex = 211
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "XLS Viewer (1st box below)"
         Me.TabPage6.Controls.Add(Me.Label28)
         Me.Label29.Location = New System.Drawing.Point(322, 194)
         Me.Label29.Size = New System.Drawing.Size(280, 18)
         Me.Label29.Name = "Label29"
         Me.Label29.TabIndex = 212
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = "PDF Viewer (2nd box below)"
         Me.TabPage6.Controls.Add(Me.Label29)
         Me.Label30.Location = New System.Drawing.Point(322, 216)
         Me.Label30.Size = New System.Drawing.Size(280, 18)
         Me.Label30.Name = "Label30"
         Me.Label30.TabIndex = 213
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "DXF Viewer (3rd box below)"
         Me.TabPage6.Controls.Add(Me.Label30)
         Me.Label31.Location = New System.Drawing.Point(322, 244)
         Me.Label31.Size = New System.Drawing.Size(280, 18)
         Me.Label31.Name = "Label31"
         Me.Label31.TabIndex = 214
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "XLS, PDF, DXF Viewers below; Edit saves all"
         Me.TabPage6.Controls.Add(Me.Label31)
         Me.XLSFileViewerTxt.Location = New System.Drawing.Point(322, 266)
         Me.XLSFileViewerTxt.Size = New System.Drawing.Size(280, 20)
@@ -1808,7 +1808,7 @@ Partial Class ConfigFrm
         Me.Label5.Size = New System.Drawing.Size(280, 18)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 234
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "Closed W.O. and Barcode Image Folders (below)"
         Me.TabPage6.Controls.Add(Me.Label5)
         Me.ClosedWorkOrdersDirTxt.Location = New System.Drawing.Point(638, 272)
         Me.ClosedWorkOrdersDirTxt.Size = New System.Drawing.Size(280, 20)
@@ -1834,7 +1834,7 @@ Partial Class ConfigFrm
         Me.Label3.Size = New System.Drawing.Size(280, 18)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 239
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "Report and Label Folders (above)"
         Me.TabPage6.Controls.Add(Me.Label3)
         Me.SaveSystemSetupCmd.Location = New System.Drawing.Point(638, 390)
         Me.SaveSystemSetupCmd.Size = New System.Drawing.Size(160, 24)
@@ -1899,13 +1899,13 @@ Partial Class ConfigFrm
         Me.Label21.Size = New System.Drawing.Size(280, 18)
         Me.Label21.Name = "Label21"
         Me.Label21.TabIndex = 250
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "E-mail Subject (1st box below)"
         Me.TabPage6.Controls.Add(Me.Label21)
         Me.Label20.Location = New System.Drawing.Point(954, 168)
         Me.Label20.Size = New System.Drawing.Size(280, 18)
         Me.Label20.Name = "Label20"
         Me.Label20.TabIndex = 251
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "E-mail Message (2nd box below)"
         Me.TabPage6.Controls.Add(Me.Label20)
         Me.EmailSubjectTxt.Location = New System.Drawing.Point(954, 190)
         Me.EmailSubjectTxt.Size = New System.Drawing.Size(280, 20)
@@ -1927,7 +1927,7 @@ Partial Class ConfigFrm
         Me.Label19.Size = New System.Drawing.Size(280, 18)
         Me.Label19.Name = "Label19"
         Me.Label19.TabIndex = 254
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "E-mail Server"
         Me.Custom1.Controls.Add(Me.Label19)
         Me.EmailServerTxt.Location = New System.Drawing.Point(6, 28)
         Me.EmailServerTxt.Size = New System.Drawing.Size(280, 20)
@@ -1989,49 +1989,49 @@ Partial Class ConfigFrm
         Me.Label12.Size = New System.Drawing.Size(280, 18)
         Me.Label12.Name = "Label12"
         Me.Label12.TabIndex = 266
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "Company Name (box just above)"
         Me.Custom1.Controls.Add(Me.Label12)
         Me.Label11.Location = New System.Drawing.Point(6, 364)
         Me.Label11.Size = New System.Drawing.Size(280, 18)
         Me.Label11.Name = "Label11"
         Me.Label11.TabIndex = 267
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "Street Address (2nd box up)"
         Me.Custom1.Controls.Add(Me.Label11)
         Me.Label10.Location = New System.Drawing.Point(6, 386)
         Me.Label10.Size = New System.Drawing.Size(280, 18)
         Me.Label10.Name = "Label10"
         Me.Label10.TabIndex = 268
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "City (3rd box up)"
         Me.Custom1.Controls.Add(Me.Label10)
         Me.Label9.Location = New System.Drawing.Point(6, 408)
         Me.Label9.Size = New System.Drawing.Size(280, 18)
         Me.Label9.Name = "Label9"
         Me.Label9.TabIndex = 269
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = "State (4th box up)"
         Me.Custom1.Controls.Add(Me.Label9)
         Me.Label8.Location = New System.Drawing.Point(6, 430)
         Me.Label8.Size = New System.Drawing.Size(280, 18)
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 270
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "Zip (5th box up)"
         Me.Custom1.Controls.Add(Me.Label8)
         Me.Label7.Location = New System.Drawing.Point(6, 452)
         Me.Label7.Size = New System.Drawing.Size(280, 18)
         Me.Label7.Name = "Label7"
         Me.Label7.TabIndex = 271
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "Phone (6th box up)"
         Me.Custom1.Controls.Add(Me.Label7)
         Me.Label6.Location = New System.Drawing.Point(6, 474)
         Me.Label6.Size = New System.Drawing.Size(280, 18)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 272
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "Fax (7th box up)"
         Me.Custom1.Controls.Add(Me.Label6)
         Me.Label4.Location = New System.Drawing.Point(6, 496)
         Me.Label4.Size = New System.Drawing.Size(280, 18)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 273
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "Logo File (8th box up)"
         Me.Custom1.Controls.Add(Me.Label4)
         Me.PrintCommentsChk.Location = New System.Drawing.Point(322, 6)
         Me.PrintCommentsChk.Size = New System.Drawing.Size(290, 20)
@@ -2073,7 +2073,7 @@ Partial Class ConfigFrm
         Me.Label33.Size = New System.Drawing.Size(280, 18)
         Me.Label33.Name = "Label33"
         Me.Label33.TabIndex = 280
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "Custom Field Titles and Percent Prices"
         Me.Custom1.Controls.Add(Me.Label33)
         Me.EditCustomFields.Location = New System.Drawing.Point(322, 172)
         Me.EditCustomFields.Size = New System.Drawing.Size(160, 24)
@@ -2085,7 +2085,7 @@ Partial Class ConfigFrm
         Me.Label34.Size = New System.Drawing.Size(280, 18)
         Me.Label34.Name = "Label34"
         Me.Label34.TabIndex = 282
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "Price 1 and Price 2 Titles (boxes below)"
         Me.Custom1.Controls.Add(Me.Label34)
         Me.PriceField1Txt.Location = New System.Drawing.Point(322, 222)
         Me.PriceField1Txt.Size = New System.Drawing.Size(280, 20)
@@ -2101,7 +2101,7 @@ Partial Class ConfigFrm
         Me.Label35.Size = New System.Drawing.Size(280, 18)
         Me.Label35.Name = "Label35"
         Me.Label35.TabIndex = 285
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "Price 3 Title"
         Me.Custom1.Controls.Add(Me.Label35)
         Me.PriceField3Txt.Location = New System.Drawing.Point(322, 298)
         Me.PriceField3Txt.Size = New System.Drawing.Size(280, 20)
@@ -2112,7 +2112,7 @@ Partial Class ConfigFrm
         Me.Label36.Size = New System.Drawing.Size(280, 18)
         Me.Label36.Name = "Label36"
         Me.Label36.TabIndex = 287
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "Upgrade Info"
         Me.Custom1.Controls.Add(Me.Label36)
         Me.UpgradeInfoTxt.Location = New System.Drawing.Point(322, 344)
         Me.UpgradeInfoTxt.Size = New System.Drawing.Size(280, 20)
@@ -2123,7 +2123,7 @@ Partial Class ConfigFrm
         Me.Label37.Size = New System.Drawing.Size(280, 18)
         Me.Label37.Name = "Label37"
         Me.Label37.TabIndex = 289
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "Price 6 Title (box under the three checks)"
         Me.Custom1.Controls.Add(Me.Label37)
         Me.PromptForTransferAllChk.Location = New System.Drawing.Point(322, 390)
         Me.PromptForTransferAllChk.Size = New System.Drawing.Size(290, 20)
@@ -2152,7 +2152,7 @@ Partial Class ConfigFrm
         Me.Label13.Size = New System.Drawing.Size(280, 18)
         Me.Label13.Name = "Label13"
         Me.Label13.TabIndex = 294
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "Price 5 Title"
         Me.Custom1.Controls.Add(Me.Label13)
         Me.PriceField5Txt.Location = New System.Drawing.Point(638, 28)
         Me.PriceField5Txt.Size = New System.Drawing.Size(280, 20)
@@ -2163,7 +2163,7 @@ Partial Class ConfigFrm
         Me.Label14.Size = New System.Drawing.Size(280, 18)
         Me.Label14.Name = "Label14"
         Me.Label14.TabIndex = 296
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "Price 4 Title"
         Me.Custom1.Controls.Add(Me.Label14)
         Me.PriceField4Txt.Location = New System.Drawing.Point(638, 74)
         Me.PriceField4Txt.Size = New System.Drawing.Size(280, 20)
@@ -2174,7 +2174,7 @@ Partial Class ConfigFrm
         Me.Label38.Size = New System.Drawing.Size(280, 18)
         Me.Label38.Name = "Label38"
         Me.Label38.TabIndex = 298
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "Account # and Cost Code Prompts"
         Me.Custom1.Controls.Add(Me.Label38)
         Me.WorkOrderPromptForAccountNumChk.Location = New System.Drawing.Point(638, 120)
         Me.WorkOrderPromptForAccountNumChk.Size = New System.Drawing.Size(290, 20)
@@ -2216,37 +2216,37 @@ Partial Class ConfigFrm
         Me.Label18.Size = New System.Drawing.Size(280, 18)
         Me.Label18.Name = "Label18"
         Me.Label18.TabIndex = 305
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "Item Master Text Field Titles (boxes below)"
         Me.Custom1.Controls.Add(Me.Label18)
         Me.Label39.Location = New System.Drawing.Point(638, 292)
         Me.Label39.Size = New System.Drawing.Size(280, 18)
         Me.Label39.Name = "Label39"
         Me.Label39.TabIndex = 306
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "Text Field 1 Title (1st box below)"
         Me.Custom1.Controls.Add(Me.Label39)
         Me.Label40.Location = New System.Drawing.Point(638, 314)
         Me.Label40.Size = New System.Drawing.Size(280, 18)
         Me.Label40.Name = "Label40"
         Me.Label40.TabIndex = 307
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "Text Field 2 Title (2nd box below)"
         Me.Custom1.Controls.Add(Me.Label40)
         Me.Label41.Location = New System.Drawing.Point(638, 336)
         Me.Label41.Size = New System.Drawing.Size(280, 18)
         Me.Label41.Name = "Label41"
         Me.Label41.TabIndex = 308
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "Text Field 3 Title (3rd box below)"
         Me.Custom1.Controls.Add(Me.Label41)
         Me.Label42.Location = New System.Drawing.Point(638, 358)
         Me.Label42.Size = New System.Drawing.Size(280, 18)
         Me.Label42.Name = "Label42"
         Me.Label42.TabIndex = 309
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "Text Field 4 Title (next column, 1st box)"
         Me.Custom1.Controls.Add(Me.Label42)
         Me.Label43.Location = New System.Drawing.Point(638, 380)
         Me.Label43.Size = New System.Drawing.Size(280, 18)
         Me.Label43.Name = "Label43"
         Me.Label43.TabIndex = 310
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "Text Field 5 Title (next column, 2nd box)"
         Me.Custom1.Controls.Add(Me.Label43)
         Me.TxtField1LabelTxt.Location = New System.Drawing.Point(638, 402)
         Me.TxtField1LabelTxt.Size = New System.Drawing.Size(280, 20)
@@ -2307,7 +2307,7 @@ Partial Class ConfigFrm
         Me.Label44.Size = New System.Drawing.Size(280, 18)
         Me.Label44.Name = "Label44"
         Me.Label44.TabIndex = 321
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = "Searchable Text Fields"
         Me.Custom1.Controls.Add(Me.Label44)
         Me.SearchableTextField1Chk.Location = New System.Drawing.Point(954, 196)
         Me.SearchableTextField1Chk.Size = New System.Drawing.Size(290, 20)
@@ -2419,13 +2419,13 @@ Partial Class ConfigFrm
         Me.Button1.Size = New System.Drawing.Size(160, 24)
         Me.Button1.Name = "Button1"
         Me.Button1.TabIndex = 340
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "(not used)"
         Me.Custom1.Controls.Add(Me.Button1)
         Me.Label45.Location = New System.Drawing.Point(1270, 178)
         Me.Label45.Size = New System.Drawing.Size(280, 18)
         Me.Label45.Name = "Label45"
         Me.Label45.TabIndex = 341
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = "Prices Set as a Percent (boxes next column)"
         Me.Custom1.Controls.Add(Me.Label45)
         Me.UsePercentagePrice1Chk.Location = New System.Drawing.Point(1270, 200)
         Me.UsePercentagePrice1Chk.Size = New System.Drawing.Size(290, 20)
@@ -2533,7 +2533,7 @@ Partial Class ConfigFrm
         Me.Label48.Size = New System.Drawing.Size(280, 18)
         Me.Label48.Name = "Label48"
         Me.Label48.TabIndex = 360
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "P.O. Text Field 4"
         Me.Custom1.Controls.Add(Me.Label48)
         Me.PurchaseTxtField4UseChk.Location = New System.Drawing.Point(1586, 172)
         Me.PurchaseTxtField4UseChk.Size = New System.Drawing.Size(290, 20)
@@ -2545,7 +2545,7 @@ Partial Class ConfigFrm
         Me.Label49.Size = New System.Drawing.Size(280, 18)
         Me.Label49.Name = "Label49"
         Me.Label49.TabIndex = 362
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = "P.O. Text Field 3"
         Me.Custom1.Controls.Add(Me.Label49)
         Me.PurchaseTxtField3UseChk.Location = New System.Drawing.Point(1586, 218)
         Me.PurchaseTxtField3UseChk.Size = New System.Drawing.Size(290, 20)
@@ -2561,7 +2561,7 @@ Partial Class ConfigFrm
         Me.Label50.Size = New System.Drawing.Size(280, 18)
         Me.Label50.Name = "Label50"
         Me.Label50.TabIndex = 364
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = "P.O. Text Field 2"
         Me.Custom2.Controls.Add(Me.Label50)
         Me.PurchaseTxtField2UseChk.Location = New System.Drawing.Point(6, 28)
         Me.PurchaseTxtField2UseChk.Size = New System.Drawing.Size(290, 20)
@@ -2573,43 +2573,43 @@ Partial Class ConfigFrm
         Me.Label51.Size = New System.Drawing.Size(280, 18)
         Me.Label51.Name = "Label51"
         Me.Label51.TabIndex = 366
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "P.O. Field 4 Title (1st box below)"
         Me.Custom2.Controls.Add(Me.Label51)
         Me.Label52.Location = New System.Drawing.Point(6, 74)
         Me.Label52.Size = New System.Drawing.Size(280, 18)
         Me.Label52.Name = "Label52"
         Me.Label52.TabIndex = 367
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = "P.O. Field 3 Title (2nd box below)"
         Me.Custom2.Controls.Add(Me.Label52)
         Me.Label46.Location = New System.Drawing.Point(6, 96)
         Me.Label46.Size = New System.Drawing.Size(280, 18)
         Me.Label46.Name = "Label46"
         Me.Label46.TabIndex = 368
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = "P.O. Field 2 Title (3rd box below)"
         Me.Custom2.Controls.Add(Me.Label46)
         Me.Label47.Location = New System.Drawing.Point(6, 118)
         Me.Label47.Size = New System.Drawing.Size(280, 18)
         Me.Label47.Name = "Label47"
         Me.Label47.TabIndex = 369
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = "P.O. Field 1 Title (4th box below)"
         Me.Custom2.Controls.Add(Me.Label47)
         Me.Label53.Location = New System.Drawing.Point(6, 140)
         Me.Label53.Size = New System.Drawing.Size(280, 18)
         Me.Label53.Name = "Label53"
         Me.Label53.TabIndex = 370
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = "P.O. Line Item Field 4 Title (5th box below)"
         Me.Custom2.Controls.Add(Me.Label53)
         Me.Label54.Location = New System.Drawing.Point(6, 162)
         Me.Label54.Size = New System.Drawing.Size(280, 18)
         Me.Label54.Name = "Label54"
         Me.Label54.TabIndex = 371
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = "P.O. Line Item Field 3 Title (6th box below)"
         Me.Custom2.Controls.Add(Me.Label54)
         Me.Label55.Location = New System.Drawing.Point(6, 184)
         Me.Label55.Size = New System.Drawing.Size(280, 18)
         Me.Label55.Name = "Label55"
         Me.Label55.TabIndex = 372
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "P.O. Line Item Field 2, 1 Titles (7th, 8th box)"
         Me.Custom2.Controls.Add(Me.Label55)
         Me.PurchaseTxtField4Txt.Location = New System.Drawing.Point(6, 206)
         Me.PurchaseTxtField4Txt.Size = New System.Drawing.Size(280, 20)
