@@ -214,22 +214,22 @@ Partial Class BuildOrderFrm
         Me.Frame1.Location = New System.Drawing.Point(448, 109)
         Me.Frame1.Size = New System.Drawing.Size(480, 80)
         Me.Frame1.Name = "Frame1"
-        Me.Frame1.Text = "Frame1"
+        Me.Frame1.Text = "Build Order"
         Me.Controls.Add(Me.Frame1)
         Me.GroupBox1.Location = New System.Drawing.Point(8, 195)
         Me.GroupBox1.Size = New System.Drawing.Size(160, 40)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Text = "Group Box1"
+        Me.GroupBox1.Text = ""
         Me.Controls.Add(Me.GroupBox1)
         Me.GroupBox3.Location = New System.Drawing.Point(174, 195)
         Me.GroupBox3.Size = New System.Drawing.Size(160, 40)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Text = "Group Box3"
+        Me.GroupBox3.Text = ""
         Me.Controls.Add(Me.GroupBox3)
         Me.Label1.Location = New System.Drawing.Point(340, 195)
         Me.Label1.Size = New System.Drawing.Size(150, 18)
         Me.Label1.Name = "Label1"
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "Ship Date"
         Me.Controls.Add(Me.Label1)
         Me.ShipDateTxt.Location = New System.Drawing.Point(496, 195)
         Me.ShipDateTxt.Size = New System.Drawing.Size(150, 18)
@@ -239,7 +239,7 @@ Partial Class BuildOrderFrm
         Me.Label32.Location = New System.Drawing.Point(652, 195)
         Me.Label32.Size = New System.Drawing.Size(150, 18)
         Me.Label32.Name = "Label32"
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "P.O. Line Taxable"
         Me.Controls.Add(Me.Label32)
         Me.TaxabelChk.Location = New System.Drawing.Point(808, 195)
         Me.TaxabelChk.Size = New System.Drawing.Size(170, 20)
@@ -249,7 +249,7 @@ Partial Class BuildOrderFrm
         Me.Label36.Location = New System.Drawing.Point(8, 241)
         Me.Label36.Size = New System.Drawing.Size(150, 18)
         Me.Label36.Name = "Label36"
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "Cost Code"
         Me.Controls.Add(Me.Label36)
         Me.CostCodeLbl.Location = New System.Drawing.Point(164, 241)
         Me.CostCodeLbl.Size = New System.Drawing.Size(150, 18)
@@ -259,7 +259,7 @@ Partial Class BuildOrderFrm
         Me.Label34.Location = New System.Drawing.Point(320, 241)
         Me.Label34.Size = New System.Drawing.Size(150, 18)
         Me.Label34.Name = "Label34"
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "Line Total Cost"
         Me.Controls.Add(Me.Label34)
         Me.TotalCostLbl.Location = New System.Drawing.Point(476, 241)
         Me.TotalCostLbl.Size = New System.Drawing.Size(150, 18)
@@ -274,7 +274,7 @@ Partial Class BuildOrderFrm
         Me.Label30.Location = New System.Drawing.Point(788, 241)
         Me.Label30.Size = New System.Drawing.Size(150, 18)
         Me.Label30.Name = "Label30"
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "<< Unit Cost"
         Me.Controls.Add(Me.Label30)
         Me.QtyOrderedLbl.Location = New System.Drawing.Point(8, 265)
         Me.QtyOrderedLbl.Size = New System.Drawing.Size(150, 18)
@@ -284,27 +284,27 @@ Partial Class BuildOrderFrm
         Me.Label28.Location = New System.Drawing.Point(164, 265)
         Me.Label28.Size = New System.Drawing.Size(150, 18)
         Me.Label28.Name = "Label28"
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "<< Qty Ordered"
         Me.Controls.Add(Me.Label28)
         Me.Label26.Location = New System.Drawing.Point(320, 265)
         Me.Label26.Size = New System.Drawing.Size(150, 18)
         Me.Label26.Name = "Label26"
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "Invoice # (below)"
         Me.Controls.Add(Me.Label26)
         Me.Label25.Location = New System.Drawing.Point(476, 265)
         Me.Label25.Size = New System.Drawing.Size(150, 18)
         Me.Label25.Name = "Label25"
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "P.O. Total (below left)"
         Me.Controls.Add(Me.Label25)
         Me.Label24.Location = New System.Drawing.Point(632, 265)
         Me.Label24.Size = New System.Drawing.Size(150, 18)
         Me.Label24.Name = "Label24"
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "Part Picture (below left)"
         Me.Controls.Add(Me.Label24)
         Me.Label2.Location = New System.Drawing.Point(788, 265)
         Me.Label2.Size = New System.Drawing.Size(150, 18)
         Me.Label2.Name = "Label2"
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "Paid In Full (below)"
         Me.Controls.Add(Me.Label2)
         Me.TotalLineItemsCostTxt.Location = New System.Drawing.Point(8, 289)
         Me.TotalLineItemsCostTxt.Size = New System.Drawing.Size(150, 18)
@@ -324,7 +324,7 @@ Partial Class BuildOrderFrm
         Me.Label3.Location = New System.Drawing.Point(406, 289)
         Me.Label3.Size = New System.Drawing.Size(150, 18)
         Me.Label3.Name = "Label3"
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "Build Order Search"
         Me.Controls.Add(Me.Label3)
         Me.EnterBOTxt.Location = New System.Drawing.Point(562, 289)
         Me.EnterBOTxt.Size = New System.Drawing.Size(150, 20)
@@ -338,7 +338,7 @@ Partial Class BuildOrderFrm
         Me.Label9.Location = New System.Drawing.Point(8, 355)
         Me.Label9.Size = New System.Drawing.Size(150, 18)
         Me.Label9.Name = "Label9"
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = "P.O. Line Closed"
         Me.Controls.Add(Me.Label9)
         Me.LineItemClosedLbl.Location = New System.Drawing.Point(8, 18)
         Me.LineItemClosedLbl.Size = New System.Drawing.Size(150, 18)
@@ -348,7 +348,7 @@ Partial Class BuildOrderFrm
         Me.Label23.Location = New System.Drawing.Point(164, 18)
         Me.Label23.Size = New System.Drawing.Size(150, 18)
         Me.Label23.Name = "Label23"
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "Total Received"
         Me.PurchaseDetailsFrame.Controls.Add(Me.Label23)
         Me.TotalRecvLbl.Location = New System.Drawing.Point(320, 18)
         Me.TotalRecvLbl.Size = New System.Drawing.Size(150, 18)
@@ -358,7 +358,7 @@ Partial Class BuildOrderFrm
         Me.Label21.Location = New System.Drawing.Point(8, 42)
         Me.Label21.Size = New System.Drawing.Size(150, 18)
         Me.Label21.Name = "Label21"
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "Date Recv 3 >>"
         Me.PurchaseDetailsFrame.Controls.Add(Me.Label21)
         Me.DetailsCmd.Location = New System.Drawing.Point(164, 42)
         Me.DetailsCmd.Size = New System.Drawing.Size(110, 24)
@@ -373,7 +373,7 @@ Partial Class BuildOrderFrm
         Me.Label17.Location = New System.Drawing.Point(8, 72)
         Me.Label17.Size = New System.Drawing.Size(150, 18)
         Me.Label17.Name = "Label17"
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "Qty Recv 3"
         Me.PurchaseDetailsFrame.Controls.Add(Me.Label17)
         Me.QtyRecv3Lbl.Location = New System.Drawing.Point(164, 72)
         Me.QtyRecv3Lbl.Size = New System.Drawing.Size(150, 18)
@@ -383,7 +383,7 @@ Partial Class BuildOrderFrm
         Me.Label19.Location = New System.Drawing.Point(320, 72)
         Me.Label19.Size = New System.Drawing.Size(150, 18)
         Me.Label19.Name = "Label19"
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "Date Recv 2 (next line)"
         Me.PurchaseDetailsFrame.Controls.Add(Me.Label19)
         Me.DateRecv2Lbl.Location = New System.Drawing.Point(8, 96)
         Me.DateRecv2Lbl.Size = New System.Drawing.Size(150, 18)
@@ -393,7 +393,7 @@ Partial Class BuildOrderFrm
         Me.Label11.Location = New System.Drawing.Point(164, 96)
         Me.Label11.Size = New System.Drawing.Size(150, 18)
         Me.Label11.Name = "Label11"
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "Qty Recv 2"
         Me.PurchaseDetailsFrame.Controls.Add(Me.Label11)
         Me.QtyRecv2Lbl.Location = New System.Drawing.Point(320, 96)
         Me.QtyRecv2Lbl.Size = New System.Drawing.Size(150, 18)
@@ -403,7 +403,7 @@ Partial Class BuildOrderFrm
         Me.Label15.Location = New System.Drawing.Point(8, 120)
         Me.Label15.Size = New System.Drawing.Size(150, 18)
         Me.Label15.Name = "Label15"
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "Date Recv 1"
         Me.PurchaseDetailsFrame.Controls.Add(Me.Label15)
         Me.DateRecv1lbl.Location = New System.Drawing.Point(164, 120)
         Me.DateRecv1lbl.Size = New System.Drawing.Size(150, 18)
@@ -413,7 +413,7 @@ Partial Class BuildOrderFrm
         Me.Label7.Location = New System.Drawing.Point(320, 120)
         Me.Label7.Size = New System.Drawing.Size(150, 18)
         Me.Label7.Name = "Label7"
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "Qty Recv 1 (next line)"
         Me.PurchaseDetailsFrame.Controls.Add(Me.Label7)
         Me.QtyRecv1Lbl.Location = New System.Drawing.Point(8, 144)
         Me.QtyRecv1Lbl.Size = New System.Drawing.Size(150, 18)
@@ -503,7 +503,7 @@ Partial Class BuildOrderFrm
         Me.Label10.Location = New System.Drawing.Point(234, 1030)
         Me.Label10.Size = New System.Drawing.Size(150, 18)
         Me.Label10.Name = "Label10"
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "<< Build Order Comment"
         Me.Controls.Add(Me.Label10)
         Me.DropShipAddressTxt.Location = New System.Drawing.Point(390, 1030)
         Me.DropShipAddressTxt.Size = New System.Drawing.Size(220, 60)
@@ -536,7 +536,7 @@ Partial Class BuildOrderFrm
         Me.Label4.Location = New System.Drawing.Point(8, 18)
         Me.Label4.Size = New System.Drawing.Size(150, 18)
         Me.Label4.Name = "Label4"
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "P.O.s Created"
         Me.BuildOrderStatusFrame.Controls.Add(Me.Label4)
         Me.PurchaseOrderCreatedLbl.Location = New System.Drawing.Point(164, 18)
         Me.PurchaseOrderCreatedLbl.Size = New System.Drawing.Size(150, 18)
@@ -546,7 +546,7 @@ Partial Class BuildOrderFrm
         Me.Label5.Location = New System.Drawing.Point(320, 18)
         Me.Label5.Size = New System.Drawing.Size(150, 18)
         Me.Label5.Name = "Label5"
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "Start/Due Date (below)"
         Me.BuildOrderStatusFrame.Controls.Add(Me.Label5)
         Me.PoPrefixTxt.Location = New System.Drawing.Point(8, 42)
         Me.PoPrefixTxt.Size = New System.Drawing.Size(150, 20)
@@ -618,7 +618,7 @@ Partial Class BuildOrderFrm
         Me.Label6.Location = New System.Drawing.Point(8, 1406)
         Me.Label6.Size = New System.Drawing.Size(150, 18)
         Me.Label6.Name = "Label6"
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "Total Shipping Cost"
         Me.Controls.Add(Me.Label6)
         Me.TotalShippingCostLbl.Location = New System.Drawing.Point(164, 1406)
         Me.TotalShippingCostLbl.Size = New System.Drawing.Size(150, 18)
@@ -628,7 +628,7 @@ Partial Class BuildOrderFrm
         Me.Label8.Location = New System.Drawing.Point(320, 1406)
         Me.Label8.Size = New System.Drawing.Size(150, 18)
         Me.Label8.Name = "Label8"
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "Total Sales Tax"
         Me.Controls.Add(Me.Label8)
         Me.ToTalSalesTaxLbl.Location = New System.Drawing.Point(476, 1406)
         Me.ToTalSalesTaxLbl.Size = New System.Drawing.Size(150, 18)
@@ -638,7 +638,7 @@ Partial Class BuildOrderFrm
         Me.Label12.Location = New System.Drawing.Point(632, 1406)
         Me.Label12.Size = New System.Drawing.Size(150, 18)
         Me.Label12.Name = "Label12"
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "Total P.O. Cost"
         Me.Controls.Add(Me.Label12)
         Me.TotalPOCost.Location = New System.Drawing.Point(788, 1406)
         Me.TotalPOCost.Size = New System.Drawing.Size(150, 18)
@@ -648,7 +648,7 @@ Partial Class BuildOrderFrm
         Me.Label13.Location = New System.Drawing.Point(8, 1430)
         Me.Label13.Size = New System.Drawing.Size(150, 18)
         Me.Label13.Name = "Label13"
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "Item Picture"
         Me.Controls.Add(Me.Label13)
         Me.PictureBox2.Location = New System.Drawing.Point(164, 1430)
         Me.PictureBox2.Size = New System.Drawing.Size(80, 60)
@@ -662,7 +662,7 @@ Partial Class BuildOrderFrm
         Me.Label14.Location = New System.Drawing.Point(476, 1430)
         Me.Label14.Size = New System.Drawing.Size(150, 18)
         Me.Label14.Name = "Label14"
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "P.O. E-mailed"
         Me.Controls.Add(Me.Label14)
         Me.EmailedTxt.Location = New System.Drawing.Point(632, 1430)
         Me.EmailedTxt.Size = New System.Drawing.Size(150, 18)
@@ -670,9 +670,9 @@ Partial Class BuildOrderFrm
         Me.EmailedTxt.Text = ""
         Me.Controls.Add(Me.EmailedTxt)
         Me.Label16.Location = New System.Drawing.Point(788, 1430)
-        Me.Label16.Size = New System.Drawing.Size(150, 18)
+        Me.Label16.Size = New System.Drawing.Size(190, 18)
         Me.Label16.Name = "Label16"
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "P.O. Line Stock # (bottom left)"
         Me.Controls.Add(Me.Label16)
         Me.StockNumLbl.Location = New System.Drawing.Point(8, 1531)
         Me.StockNumLbl.Size = New System.Drawing.Size(150, 18)
