@@ -139,12 +139,12 @@ Partial Class EcoFrm
         Me.Label5.Location = New System.Drawing.Point(164, 119)
         Me.Label5.Size = New System.Drawing.Size(150, 18)
         Me.Label5.Name = "Label5"
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "Picture (below)"
         Me.UpperLevelsFrame.Controls.Add(Me.Label5)
         Me.Label16.Location = New System.Drawing.Point(320, 119)
         Me.Label16.Size = New System.Drawing.Size(150, 18)
         Me.Label16.Name = "Label16"
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "Upper Level Rev (next line)"
         Me.UpperLevelsFrame.Controls.Add(Me.Label16)
         Me.CurrentUpperLevelRevLbl.Location = New System.Drawing.Point(8, 143)
         Me.CurrentUpperLevelRevLbl.Size = New System.Drawing.Size(150, 18)
@@ -287,9 +287,9 @@ Partial Class EcoFrm
         Me.BomEditControlsFrame.Text = "Bom Edit Controls"
         Me.Controls.Add(Me.BomEditControlsFrame)
         Me.Label1.Location = New System.Drawing.Point(494, 967)
-        Me.Label1.Size = New System.Drawing.Size(150, 18)
+        Me.Label1.Size = New System.Drawing.Size(200, 18)
         Me.Label1.Name = "Label1"
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "B.O.M. Change Qty (box below left)"
         Me.Controls.Add(Me.Label1)
         Me.BomChangeQtyTxt.Location = New System.Drawing.Point(8, 18)
         Me.BomChangeQtyTxt.Size = New System.Drawing.Size(150, 20)
@@ -308,12 +308,12 @@ Partial Class EcoFrm
         Me.Label4.Location = New System.Drawing.Point(8, 84)
         Me.Label4.Size = New System.Drawing.Size(150, 18)
         Me.Label4.Name = "Label4"
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "Ref Des / Change (below)"
         Me.BomEditDataFrame.Controls.Add(Me.Label4)
         Me.Label8.Location = New System.Drawing.Point(164, 84)
         Me.Label8.Size = New System.Drawing.Size(150, 18)
         Me.Label8.Name = "Label8"
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "Item # (below)"
         Me.BomEditDataFrame.Controls.Add(Me.Label8)
         Me.BomChangeRefDesRtxt.Location = New System.Drawing.Point(8, 108)
         Me.BomChangeRefDesRtxt.Size = New System.Drawing.Size(220, 60)
@@ -326,7 +326,7 @@ Partial Class EcoFrm
         Me.Label18.Location = New System.Drawing.Point(8, 174)
         Me.Label18.Size = New System.Drawing.Size(150, 18)
         Me.Label18.Name = "Label18"
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "Units"
         Me.BomEditDataFrame.Controls.Add(Me.Label18)
         Me.InventoryUnitsLbl.Location = New System.Drawing.Point(164, 174)
         Me.InventoryUnitsLbl.Size = New System.Drawing.Size(150, 18)
@@ -406,9 +406,9 @@ Partial Class EcoFrm
         Me.StopProductionChk.Text = "Stop Production"
         Me.EcoProductionFrame.Controls.Add(Me.StopProductionChk)
         Me.Label21.Location = New System.Drawing.Point(184, 44)
-        Me.Label21.Size = New System.Drawing.Size(150, 18)
+        Me.Label21.Size = New System.Drawing.Size(200, 18)
         Me.Label21.Name = "Label21"
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "What To Do With Parts (above)"
         Me.EcoProductionFrame.Controls.Add(Me.Label21)
         Me.EcoProductionFrame.Location = New System.Drawing.Point(8, 1354)
         Me.EcoProductionFrame.Size = New System.Drawing.Size(484, 72)
@@ -426,7 +426,7 @@ Partial Class EcoFrm
         Me.Label14.Location = New System.Drawing.Point(8, 18)
         Me.Label14.Size = New System.Drawing.Size(150, 18)
         Me.Label14.Name = "Label14"
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "Prepared By"
         Me.EcoControlFrame.Controls.Add(Me.Label14)
         Me.OriginatorLbl.Location = New System.Drawing.Point(164, 18)
         Me.OriginatorLbl.Size = New System.Drawing.Size(150, 18)
@@ -436,7 +436,7 @@ Partial Class EcoFrm
         Me.Label27.Location = New System.Drawing.Point(320, 18)
         Me.Label27.Size = New System.Drawing.Size(150, 18)
         Me.Label27.Name = "Label27"
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "Reason (bottom left)"
         Me.EcoControlFrame.Controls.Add(Me.Label27)
         Me.SignOffCmd.Location = New System.Drawing.Point(8, 42)
         Me.SignOffCmd.Size = New System.Drawing.Size(110, 24)
@@ -466,7 +466,7 @@ Partial Class EcoFrm
         Me.Label25.Location = New System.Drawing.Point(164, 72)
         Me.Label25.Size = New System.Drawing.Size(150, 18)
         Me.Label25.Name = "Label25"
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "Date Closed"
         Me.EcoControlFrame.Controls.Add(Me.Label25)
         Me.EcoDateClosedLbl.Location = New System.Drawing.Point(320, 72)
         Me.EcoDateClosedLbl.Size = New System.Drawing.Size(150, 18)
@@ -476,7 +476,7 @@ Partial Class EcoFrm
         Me.Label23.Location = New System.Drawing.Point(8, 96)
         Me.Label23.Size = New System.Drawing.Size(150, 18)
         Me.Label23.Name = "Label23"
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "Date Created"
         Me.EcoControlFrame.Controls.Add(Me.Label23)
         Me.EcoDateCreatedLbl.Location = New System.Drawing.Point(164, 96)
         Me.EcoDateCreatedLbl.Size = New System.Drawing.Size(150, 18)
@@ -486,7 +486,7 @@ Partial Class EcoFrm
         Me.Label9.Location = New System.Drawing.Point(320, 96)
         Me.Label9.Size = New System.Drawing.Size(150, 18)
         Me.Label9.Name = "Label9"
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = "Effective Date (below)"
         Me.EcoControlFrame.Controls.Add(Me.Label9)
         Me.EcoChangeReasonRTxt.Location = New System.Drawing.Point(8, 120)
         Me.EcoChangeReasonRTxt.Size = New System.Drawing.Size(220, 60)
@@ -523,12 +523,12 @@ Partial Class EcoFrm
         Me.Label15.Location = New System.Drawing.Point(164, 18)
         Me.Label15.Size = New System.Drawing.Size(150, 18)
         Me.Label15.Name = "Label15"
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "<< New Rev"
         Me.Frame8.Controls.Add(Me.Label15)
         Me.Label17.Location = New System.Drawing.Point(320, 18)
         Me.Label17.Size = New System.Drawing.Size(150, 18)
         Me.Label17.Name = "Label17"
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "Previous Rev (next line)"
         Me.Frame8.Controls.Add(Me.Label17)
         Me.PreviousRevLbl.Location = New System.Drawing.Point(8, 44)
         Me.PreviousRevLbl.Size = New System.Drawing.Size(150, 18)
@@ -538,7 +538,7 @@ Partial Class EcoFrm
         Me.Frame8.Location = New System.Drawing.Point(8, 1649)
         Me.Frame8.Size = New System.Drawing.Size(484, 70)
         Me.Frame8.Name = "Frame8"
-        Me.Frame8.Text = "Frame8"
+        Me.Frame8.Text = "Revision"
         Me.Controls.Add(Me.Frame8)
         Me.PartListLst.Location = New System.Drawing.Point(8, 18)
         Me.PartListLst.Size = New System.Drawing.Size(220, 95)
@@ -552,32 +552,32 @@ Partial Class EcoFrm
         Me.Label20.Location = New System.Drawing.Point(8, 119)
         Me.Label20.Size = New System.Drawing.Size(150, 18)
         Me.Label20.Name = "Label20"
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "B.O.M. Items (list above)"
         Me.BomFrame.Controls.Add(Me.Label20)
         Me.Label7.Location = New System.Drawing.Point(164, 119)
         Me.Label7.Size = New System.Drawing.Size(150, 18)
         Me.Label7.Name = "Label7"
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "Qty (above right)"
         Me.BomFrame.Controls.Add(Me.Label7)
         Me.Label6.Location = New System.Drawing.Point(320, 119)
         Me.Label6.Size = New System.Drawing.Size(150, 18)
         Me.Label6.Name = "Label6"
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "Units (bottom)"
         Me.BomFrame.Controls.Add(Me.Label6)
         Me.Label12.Location = New System.Drawing.Point(8, 143)
         Me.Label12.Size = New System.Drawing.Size(150, 18)
         Me.Label12.Name = "Label12"
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "Selected Item (below)"
         Me.BomFrame.Controls.Add(Me.Label12)
         Me.Label11.Location = New System.Drawing.Point(164, 143)
         Me.Label11.Size = New System.Drawing.Size(150, 18)
         Me.Label11.Name = "Label11"
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "Ref Des (bottom left)"
         Me.BomFrame.Controls.Add(Me.Label11)
         Me.Label10.Location = New System.Drawing.Point(320, 143)
         Me.Label10.Size = New System.Drawing.Size(150, 18)
         Me.Label10.Name = "Label10"
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "Part Picture (below)"
         Me.BomFrame.Controls.Add(Me.Label10)
         Me.ManfPartNumLbl.Location = New System.Drawing.Point(8, 167)
         Me.ManfPartNumLbl.Size = New System.Drawing.Size(150, 18)
@@ -587,7 +587,7 @@ Partial Class EcoFrm
         Me.Label2.Location = New System.Drawing.Point(164, 167)
         Me.Label2.Size = New System.Drawing.Size(150, 18)
         Me.Label2.Name = "Label2"
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "<< Manf Part #"
         Me.BomFrame.Controls.Add(Me.Label2)
         Me.Picture2.Location = New System.Drawing.Point(320, 167)
         Me.Picture2.Size = New System.Drawing.Size(80, 60)
@@ -597,7 +597,7 @@ Partial Class EcoFrm
         Me.Label3.Location = New System.Drawing.Point(8, 233)
         Me.Label3.Size = New System.Drawing.Size(150, 18)
         Me.Label3.Name = "Label3"
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "Rev #"
         Me.BomFrame.Controls.Add(Me.Label3)
         Me.RevNumLbl.Location = New System.Drawing.Point(164, 233)
         Me.RevNumLbl.Size = New System.Drawing.Size(150, 18)
@@ -626,17 +626,17 @@ Partial Class EcoFrm
         Me.Label13.Location = New System.Drawing.Point(8, 18)
         Me.Label13.Size = New System.Drawing.Size(150, 18)
         Me.Label13.Name = "Label13"
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "Labor Hours (below)"
         Me.AssyInfoFrame.Controls.Add(Me.Label13)
         Me.Label19.Location = New System.Drawing.Point(164, 18)
         Me.Label19.Size = New System.Drawing.Size(150, 18)
         Me.Label19.Name = "Label19"
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "Current Values (below)"
         Me.AssyInfoFrame.Controls.Add(Me.Label19)
         Me.Label22.Location = New System.Drawing.Point(320, 18)
         Me.Label22.Size = New System.Drawing.Size(150, 18)
         Me.Label22.Name = "Label22"
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "Assembly Type (below)"
         Me.AssyInfoFrame.Controls.Add(Me.Label22)
         Me.LaborHrsTxt.Location = New System.Drawing.Point(8, 42)
         Me.LaborHrsTxt.Size = New System.Drawing.Size(150, 20)
@@ -645,7 +645,7 @@ Partial Class EcoFrm
         Me.Label24.Location = New System.Drawing.Point(164, 42)
         Me.Label24.Size = New System.Drawing.Size(150, 18)
         Me.Label24.Name = "Label24"
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "Offset Days (below)"
         Me.AssyInfoFrame.Controls.Add(Me.Label24)
         Me.AssyType.Location = New System.Drawing.Point(320, 42)
         Me.AssyType.Size = New System.Drawing.Size(150, 21)
@@ -663,7 +663,7 @@ Partial Class EcoFrm
         Me.Label26.Location = New System.Drawing.Point(8, 95)
         Me.Label26.Size = New System.Drawing.Size(150, 18)
         Me.Label26.Name = "Label26"
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "Drop Ship (check above)"
         Me.AssyInfoFrame.Controls.Add(Me.Label26)
         Me.AssyInfoFrame.Location = New System.Drawing.Point(234, 1980)
         Me.AssyInfoFrame.Size = New System.Drawing.Size(484, 121)
