@@ -589,7 +589,7 @@ Partial Class BuildOrderFrm
         Me.Start_DueDateLbl1.Location = New System.Drawing.Point(8, 120)
         Me.Start_DueDateLbl1.Size = New System.Drawing.Size(150, 18)
         Me.Start_DueDateLbl1.Name = "Start_DueDateLbl1"
-        Me.Start_DueDateLbl1.Text = "Start_Due Date Lbl1"
+        Me.Start_DueDateLbl1.Text = ""
         Me.BuildOrderStatusFrame.Controls.Add(Me.Start_DueDateLbl1)
         Me.QtyToBuildLbl.Location = New System.Drawing.Point(164, 120)
         Me.QtyToBuildLbl.Size = New System.Drawing.Size(150, 18)

@@ -1070,25 +1070,25 @@ Partial Class ConfigFrm
         Me.PictureWMFopt.Size = New System.Drawing.Size(290, 20)
         Me.PictureWMFopt.Name = "PictureWMFopt"
         Me.PictureWMFopt.TabIndex = 109
-        Me.PictureWMFopt.Text = "Picture WMFopt"
+        Me.PictureWMFopt.Text = ".WMF"
         Me.Frame3.Controls.Add(Me.PictureWMFopt)
         Me.PictureJPGopt.Location = New System.Drawing.Point(8, 42)
         Me.PictureJPGopt.Size = New System.Drawing.Size(290, 20)
         Me.PictureJPGopt.Name = "PictureJPGopt"
         Me.PictureJPGopt.TabIndex = 110
-        Me.PictureJPGopt.Text = "Picture JPGopt"
+        Me.PictureJPGopt.Text = ".JPG"
         Me.Frame3.Controls.Add(Me.PictureJPGopt)
         Me.PictureGIFPopt.Location = New System.Drawing.Point(8, 66)
         Me.PictureGIFPopt.Size = New System.Drawing.Size(290, 20)
         Me.PictureGIFPopt.Name = "PictureGIFPopt"
         Me.PictureGIFPopt.TabIndex = 111
-        Me.PictureGIFPopt.Text = "Picture GIFPopt"
+        Me.PictureGIFPopt.Text = ".GIF"
         Me.Frame3.Controls.Add(Me.PictureGIFPopt)
         Me.PictureBMPopt.Location = New System.Drawing.Point(8, 90)
         Me.PictureBMPopt.Size = New System.Drawing.Size(290, 20)
         Me.PictureBMPopt.Name = "PictureBMPopt"
         Me.PictureBMPopt.TabIndex = 112
-        Me.PictureBMPopt.Text = "Picture BMPopt"
+        Me.PictureBMPopt.Text = ".BMP"
         Me.Frame3.Controls.Add(Me.PictureBMPopt)
         Me.Frame3.Location = New System.Drawing.Point(322, 318)
         Me.Frame3.Size = New System.Drawing.Size(306, 120)
@@ -1767,31 +1767,31 @@ Partial Class ConfigFrm
         Me.ConnStrLbl5.Size = New System.Drawing.Size(280, 18)
         Me.ConnStrLbl5.Name = "ConnStrLbl5"
         Me.ConnStrLbl5.TabIndex = 227
-        Me.ConnStrLbl5.Text = "Conn Str Lbl5"
+        Me.ConnStrLbl5.Text = "Connection String 5: Pending Orders (<< 4th up)"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl5)
         Me.ConnStrLbl4.Location = New System.Drawing.Point(638, 108)
         Me.ConnStrLbl4.Size = New System.Drawing.Size(280, 18)
         Me.ConnStrLbl4.Name = "ConnStrLbl4"
         Me.ConnStrLbl4.TabIndex = 228
-        Me.ConnStrLbl4.Text = "Conn Str Lbl4"
+        Me.ConnStrLbl4.Text = "Connection String 4: Drawings (<< 3rd box up)"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl4)
         Me.ConnStrLbl3.Location = New System.Drawing.Point(638, 130)
         Me.ConnStrLbl3.Size = New System.Drawing.Size(280, 18)
         Me.ConnStrLbl3.Name = "ConnStrLbl3"
         Me.ConnStrLbl3.TabIndex = 229
-        Me.ConnStrLbl3.Text = "Conn Str Lbl3"
+        Me.ConnStrLbl3.Text = "Connection String 3: Assembly (<< 2nd box up)"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl3)
         Me.ConnStrLbl2.Location = New System.Drawing.Point(638, 152)
         Me.ConnStrLbl2.Size = New System.Drawing.Size(280, 18)
         Me.ConnStrLbl2.Name = "ConnStrLbl2"
         Me.ConnStrLbl2.TabIndex = 230
-        Me.ConnStrLbl2.Text = "Conn Str Lbl2"
+        Me.ConnStrLbl2.Text = "Connection String 2: Requisitions (<< last box)"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl2)
         Me.ConnStrLbl1.Location = New System.Drawing.Point(638, 174)
         Me.ConnStrLbl1.Size = New System.Drawing.Size(280, 18)
         Me.ConnStrLbl1.Name = "ConnStrLbl1"
         Me.ConnStrLbl1.TabIndex = 231
-        Me.ConnStrLbl1.Text = "Conn Str Lbl1"
+        Me.ConnStrLbl1.Text = "Connection String 1: Wholesale (top box)"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl1)
         Me.ProgressBar1.Location = New System.Drawing.Point(638, 196)
         Me.ProgressBar1.Size = New System.Drawing.Size(280, 16)
@@ -2467,37 +2467,37 @@ Partial Class ConfigFrm
         Me.PercentageLbl1.Size = New System.Drawing.Size(280, 18)
         Me.PercentageLbl1.Name = "PercentageLbl1"
         Me.PercentageLbl1.TabIndex = 348
-        Me.PercentageLbl1.Text = "Percentage Lbl1"
+        Me.PercentageLbl1.Text = "Price 1 Percent (next column, 6th box)"
         Me.Custom1.Controls.Add(Me.PercentageLbl1)
         Me.PercentageLbl2.Location = New System.Drawing.Point(1270, 372)
         Me.PercentageLbl2.Size = New System.Drawing.Size(280, 18)
         Me.PercentageLbl2.Name = "PercentageLbl2"
         Me.PercentageLbl2.TabIndex = 349
-        Me.PercentageLbl2.Text = "Percentage Lbl2"
+        Me.PercentageLbl2.Text = "Price 2 Percent (next column, 5th box)"
         Me.Custom1.Controls.Add(Me.PercentageLbl2)
         Me.PercentageLbl3.Location = New System.Drawing.Point(1270, 394)
         Me.PercentageLbl3.Size = New System.Drawing.Size(280, 18)
         Me.PercentageLbl3.Name = "PercentageLbl3"
         Me.PercentageLbl3.TabIndex = 350
-        Me.PercentageLbl3.Text = "Percentage Lbl3"
+        Me.PercentageLbl3.Text = "Price 3 Percent (next column, 4th box)"
         Me.Custom1.Controls.Add(Me.PercentageLbl3)
         Me.PercentageLbl4.Location = New System.Drawing.Point(1270, 416)
         Me.PercentageLbl4.Size = New System.Drawing.Size(280, 18)
         Me.PercentageLbl4.Name = "PercentageLbl4"
         Me.PercentageLbl4.TabIndex = 351
-        Me.PercentageLbl4.Text = "Percentage Lbl4"
+        Me.PercentageLbl4.Text = "Price 4 Percent (next column, 3rd box)"
         Me.Custom1.Controls.Add(Me.PercentageLbl4)
         Me.PercentageLbl5.Location = New System.Drawing.Point(1270, 438)
         Me.PercentageLbl5.Size = New System.Drawing.Size(280, 18)
         Me.PercentageLbl5.Name = "PercentageLbl5"
         Me.PercentageLbl5.TabIndex = 352
-        Me.PercentageLbl5.Text = "Percentage Lbl5"
+        Me.PercentageLbl5.Text = "Price 5 Percent (next column, 2nd box)"
         Me.Custom1.Controls.Add(Me.PercentageLbl5)
         Me.PercentageLbl6.Location = New System.Drawing.Point(1270, 460)
         Me.PercentageLbl6.Size = New System.Drawing.Size(280, 18)
         Me.PercentageLbl6.Name = "PercentageLbl6"
         Me.PercentageLbl6.TabIndex = 353
-        Me.PercentageLbl6.Text = "Percentage Lbl6"
+        Me.PercentageLbl6.Text = "Price 6 Percent (next column, 1st box)"
         Me.Custom1.Controls.Add(Me.PercentageLbl6)
         Me.PrecentagePrice6Txt.Location = New System.Drawing.Point(1586, 6)
         Me.PrecentagePrice6Txt.Size = New System.Drawing.Size(280, 20)
