@@ -283,15 +283,15 @@ Partial Friend Class ItemMasterFrm
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(160, 17)
         Me.Label26.TabIndex = 24
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "<< Marked Up Sell Price"
         '
         'Label34
         '
         Me.Label34.Location = New System.Drawing.Point(232, 169)
         Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(160, 17)
+        Me.Label34.Size = New System.Drawing.Size(168, 17)
         Me.Label34.TabIndex = 25
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "Usage Location (above Marked Up)"
         '
         'Label37
         '
@@ -299,7 +299,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(160, 17)
         Me.Label37.TabIndex = 26
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "<< Sell Price"
         '
         'Label13
         '
@@ -307,7 +307,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(160, 17)
         Me.Label13.TabIndex = 27
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "<< Bin Location"
         '
         'Label24
         '
@@ -315,7 +315,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(160, 17)
         Me.Label24.TabIndex = 28
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "<< Manf Part #"
         '
         'Label27
         '
@@ -323,7 +323,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(160, 17)
         Me.Label27.TabIndex = 29
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "<< Reorder Qty"
         '
         'Label4
         '
@@ -331,7 +331,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(160, 17)
         Me.Label4.TabIndex = 30
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "<< Unit Cost"
         '
         'Label12
         '
@@ -339,23 +339,23 @@ Partial Friend Class ItemMasterFrm
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(160, 17)
         Me.Label12.TabIndex = 31
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "<< Qty In Stock"
         '
         'Label31
         '
         Me.Label31.Location = New System.Drawing.Point(232, 316)
         Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(160, 17)
+        Me.Label31.Size = New System.Drawing.Size(168, 17)
         Me.Label31.TabIndex = 32
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "Sub Category (price column, top)"
         '
         'Label33
         '
         Me.Label33.Location = New System.Drawing.Point(232, 337)
         Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(160, 17)
+        Me.Label33.Size = New System.Drawing.Size(168, 17)
         Me.Label33.TabIndex = 33
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "Manf Name (price column, 2nd)"
         '
         'Label2
         '
@@ -363,7 +363,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(160, 17)
         Me.Label2.TabIndex = 34
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "<< Category"
         '
         'Label18
         '
@@ -371,7 +371,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(160, 17)
         Me.Label18.TabIndex = 35
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "<< Rev #"
         '
         'Label6
         '
@@ -379,7 +379,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(160, 17)
         Me.Label6.TabIndex = 36
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "<< Date Code"
         '
         'Label3
         '
@@ -387,15 +387,15 @@ Partial Friend Class ItemMasterFrm
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(160, 17)
         Me.Label3.TabIndex = 37
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "<< Stock # (3rd last box)"
         '
         'Label15
         '
         Me.Label15.Location = New System.Drawing.Point(232, 442)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(160, 17)
+        Me.Label15.Size = New System.Drawing.Size(168, 17)
         Me.Label15.TabIndex = 38
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "<< Part Description (2nd last)"
         '
         'Label28
         '
@@ -403,15 +403,15 @@ Partial Friend Class ItemMasterFrm
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(160, 17)
         Me.Label28.TabIndex = 39
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "<< Vendor Part # (last box)"
         '
         'Label1
         '
         Me.Label1.Location = New System.Drawing.Point(232, 484)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(160, 17)
+        Me.Label1.Size = New System.Drawing.Size(168, 17)
         Me.Label1.TabIndex = 40
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "Supplier (top): click for contact"
         '
         'Frame1
         '
@@ -499,7 +499,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(160, 17)
         Me.Label5.TabIndex = 51
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "Comments (below)"
         '
         'CommentsRTxt
         '
@@ -522,9 +522,9 @@ Partial Friend Class ItemMasterFrm
         '
         Me.Label7.Location = New System.Drawing.Point(400, 528)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(160, 17)
+        Me.Label7.Size = New System.Drawing.Size(220, 17)
         Me.Label7.TabIndex = 54
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "Parts (above): click one to show it"
         '
         'SubCategoryCmb
         '
@@ -736,7 +736,7 @@ Partial Friend Class ItemMasterFrm
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(160, 17)
         Me.Label40.TabIndex = 82
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "Cycle Count Code (below)"
         '
         'CycleCountCodeTxt
         '

@@ -181,7 +181,7 @@ Partial Friend Class UsageReportFrm
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(160, 17)
         Me.Label4.TabIndex = 12
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "Manf Part Num (3 lines down)"
         '
         'Label1
         '
@@ -269,7 +269,7 @@ Partial Friend Class UsageReportFrm
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(160, 17)
         Me.Label20.TabIndex = 23
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "Date Code (5 lines up)"
         '
         'PartInfoFrame
         '
