@@ -25,6 +25,7 @@ Partial Public Class MainForm
         ' A first start has just written the client file, so it is read again.
         If NeedToCheckForFields Then connStrings.ReadSetup()
         connStrings.ReadConfig()
+        connStrings.CreateMissingFolders()
 
         CompanyDs = CompanyInfo.GetInfo()
         Try

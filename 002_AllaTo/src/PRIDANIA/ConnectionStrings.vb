@@ -186,7 +186,6 @@ Namespace PRIDANIA
             GlobalS.GlobalPurchaseLineItemTextField2Title = ConfigFile.GetValue("CustomFields", "PurchaseLineItemTextField2Title", "")
             GlobalS.GlobalPurchaseLineItemTextField3Title = ConfigFile.GetValue("CustomFields", "PurchaseLineItemTextField3Title", "")
             GlobalS.GlobalPurchaseLineItemTextField4Title = ConfigFile.GetValue("CustomFields", "PurchaseLineItemTextField4Title", "")
-            CreateMissingFolders()
 
         End Sub
         ''' <summary>
