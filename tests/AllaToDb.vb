@@ -132,4 +132,24 @@ Public Module DatabaseFiles
             Next
         End Using
     End Sub
+
+    ''' <summary>The rows of a query on one of the program's database files.</summary>
+    Public Function Query(ByVal file As String, ByVal sql As String) As DataTable
+        Dim t As New DataTable
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
+            Call New Mono.Data.Sqlite.SqliteDataAdapter(sql, c).Fill(t)
+        End Using
+        Return t
+    End Function
+
+    ''' <summary>The first cell of a query on one of the program's database files.</summary>
+    Public Function Scalar(ByVal file As String, ByVal sql As String) As Object
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = sql
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
 End Module

@@ -21,12 +21,7 @@ Public Class AssemblyTests
 
     ''' <summary>The rows of a query, cells joined by "/" and rows by ",".</summary>
     Private Function Rows(ByVal file As String, ByVal sql As String) As String
-        Dim t As New DataTable
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
-            Using a As New Mono.Data.Sqlite.SqliteDataAdapter(sql, c)
-                a.Fill(t)
-            End Using
-        End Using
+        Dim t = Query(file, sql)
         Return String.Join(",", t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("/", r.ItemArray.Select(Function(x) Convert.ToString(x)))))
     End Function
 

@@ -274,10 +274,7 @@ Public Class BarcodeTests
     End Sub
 
     Private Shared Function Requisitions() As String
-        Dim t As New DataTable
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "WholesaleRequisitions.mdb")
-            Call New Mono.Data.Sqlite.SqliteDataAdapter("SELECT StockNum, AccountNumber, UserName, QtyReq FROM RequisitionInfo", c).Fill(t)
-        End Using
+        Dim t = Query("WholesaleRequisitions.mdb", "SELECT StockNum, AccountNumber, UserName, QtyReq FROM RequisitionInfo")
         Return String.Join(";", t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
     End Function
 
@@ -499,26 +496,7 @@ Public Class BarcodeTests
     Public Sub EmployeeLabelGoesToTheZebraPrinterOnTheSerialPort()
         Call New EmployeeInfo().DeleteEmployee("Bob Jones")
         Call New EmployeeInfo().AddEmployee("Bob Jones", "BOB", "")
-        GlobalS.LabelPrinterType = "Zebra Barcode"
-        GlobalS.BarcodeLabelSize = "Size1"
-        GlobalS.ZebraCommPort = "2"
-        Call New ConnectionStrings().SaveSetup()
-        Dim zebra As New Printer(2)
-        Using zebra
-            Dim msgs = Through("EmployeeBarcode_Labelright_ZebraMnu", Function(f)
-                                                                        Dim b = TryCast(f, EmployeeBarcode)
-                                                                        If b Is Nothing Then Return False
-                                                                        Later(f, Sub()
-                                                                                     b.List1.ClearSelected()
-                                                                                     b.List1.SetSelected(b.List1.Items.IndexOf("Bob Jones"), True)
-                                                                                     b.PrintItCmd.PerformClick()
-                                                                                     b.Close()
-                                                                                 End Sub)
-                                                                        Return True
-                                                                    End Function)
-            Assert.Empty(msgs)
-        End Using
-        Dim label = zebra.Received.ToString()
+        Dim label = ZebraLabels("EmployeeBarcode_Labelright_ZebraMnu", "Bob Jones")
         Assert.StartsWith("^XA" & vbCr & "^PR3" & vbCr, label)
         Assert.Contains("^BY2,3.0^FO147,80^BCN,80,N,Y,N^FR^FD>:NABOB^FS" & vbCr & "^FO164,178 ^A0N,48,33^CI13^FR^FDBob Jones^FS" & vbCr & "^PQ1,0,0,N" & vbCr & "^XZ", label)
     End Sub
@@ -534,51 +512,33 @@ Public Class BarcodeTests
     <Fact>
     Public Sub AccountLabelGoesToTheZebraPrinterOnTheSerialPort()
         StockAndPeople()
-        GlobalS.LabelPrinterType = "Zebra Barcode"
-        GlobalS.BarcodeLabelSize = "Size1"
-        GlobalS.ZebraCommPort = "2"
-        Call New ConnectionStrings().SaveSetup()
-        Dim zebra As New Printer(2)
-        Using zebra
-            Dim msgs = Through("AccountLabelsLabelRIGHT", Function(f)
-                                                              Dim b = TryCast(f, AccountBarcode)
-                                                              If b Is Nothing Then Return False
-                                                              Later(f, Sub()
-                                                                           b.List1.ClearSelected()
-                                                                           b.List1.SetSelected(b.List1.Items.IndexOf("Machine Shop"), True)
-                                                                           b.PrintItCmd.PerformClick()
-                                                                           b.Close()
-                                                                       End Sub)
-                                                              Return True
-                                                          End Function)
-            Assert.Empty(msgs)
-        End Using
-        Dim label = zebra.Received.ToString()
+        Dim label = ZebraLabels("AccountLabelsLabelRIGHT", "Machine Shop")
         Assert.StartsWith("^XA" & vbCr & "^PR3" & vbCr, label)
         Assert.Contains("^BY2,3.0^FO147,80^BCN,80,N,Y,N^FR^FD>:AC100^FS" & vbCr & "^FO164,178 ^A0N,48,33^CI13^FR^FDMachine Shop^FS" & vbCr & "^PQ1,0,0,N" & vbCr & "^XZ", label)
     End Sub
 
-    ''' <summary>Prints function labels (Utilities, Print Function Barcodes) to the Zebra printer; returns what it received.</summary>
-    Private Function ZebraFunctionLabels(ByVal ParamArray entries As String()) As String
+    ''' <summary>Labels on the Zebra printer (Size1, serial port 2): the label screen opened from the menu, the entries selected and printed; returns what the printer received.</summary>
+    Private Function ZebraLabels(ByVal item As String, ByVal ParamArray entries As String()) As String
         GlobalS.LabelPrinterType = "Zebra Barcode"
         GlobalS.BarcodeLabelSize = "Size1"
         GlobalS.ZebraCommPort = "2"
         Call New ConnectionStrings().SaveSetup()
         Dim zebra As New Printer(2)
         Using zebra
-            Dim msgs = Through("PrintFunctionBarcodes_LabelRight_Zebra", Function(f)
-                                                                             Dim b = TryCast(f, PrintFunctionBarcodes)
-                                                                             If b Is Nothing Then Return False
-                                                                             Later(f, Sub()
-                                                                                          b.List1.ClearSelected()
-                                                                                          For Each e In entries
-                                                                                              b.List1.SetSelected(b.List1.Items.IndexOf(e), True)
-                                                                                          Next
-                                                                                          b.PrintItCmd.PerformClick()
-                                                                                          b.Close()
-                                                                                      End Sub)
-                                                                             Return True
-                                                                         End Function)
+            Dim msgs = Through(item, Function(f)
+                                         Dim list = f.Controls.Find("List1", True)
+                                         If list.Length = 0 Then Return False
+                                         Later(f, Sub()
+                                                      Dim l = CType(list(0), ListBox)
+                                                      l.ClearSelected()
+                                                      For Each e In entries
+                                                          l.SetSelected(l.Items.IndexOf(e), True)
+                                                      Next
+                                                      CType(f.Controls.Find("PrintItCmd", True).Single(), Button).PerformClick()
+                                                      f.Close()
+                                                  End Sub)
+                                         Return True
+                                     End Function)
             Assert.Empty(msgs)
         End Using
         Return zebra.Received.ToString()
@@ -586,7 +546,7 @@ Public Class BarcodeTests
 
     <Fact>
     Public Sub FunctionLabelsGoToTheZebraPrinterOnTheSerialPort()
-        Dim labels = ZebraFunctionLabels("Requisition Stock", "Place on Order").Split({"^FX End of job"}, StringSplitOptions.None)
+        Dim labels = ZebraLabels("PrintFunctionBarcodes_LabelRight_Zebra", "Requisition Stock", "Place on Order").Split({"^FX End of job"}, StringSplitOptions.None)
         Assert.Equal(3, labels.Length)
         Assert.Contains("^FO150,52^A0N,37,33^CI13^FR^FDRequisition Stock^FS" & vbCr & "^BY2,3.0^FO71,108^B3N,N,100,N,Y^FR^FDREQSTK^FS" & vbCr & "^PQ1,0,0,N" & vbCr & "^XZ", labels(0))
         Assert.Contains("^FDPlace on Order^FS" & vbCr & "^BY2,3.0^FO71,108^B3N,N,100,N,Y^FR^FDPLACEODR^FS", labels(1))
@@ -599,7 +559,7 @@ Public Class BarcodeTests
         Call New ConnectionStrings().SaveConfig()
         Dim label As String
         Try
-            label = ZebraFunctionLabels("Check if Donation Offer/ On order")
+            label = ZebraLabels("PrintFunctionBarcodes_LabelRight_Zebra", "Check if Donation Offer/ On order")
         Finally
             GlobalS.DonationModeFlag = was
             Call New ConnectionStrings().SaveConfig()

@@ -498,13 +498,7 @@ Public Class MainConfigTests
                                                      w.NameTxt.Text = "Dock"
                                                      w.AddCmd.PerformClick()
                                                  End Sub)
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Wholesale.mdb")
-            c.Open()
-            Using cmd = c.CreateCommand()
-                cmd.CommandText = "INSERT INTO Inventory (StockNum, [7QtyInStock], [7BinLocation]) VALUES ('WL-1', 5, 'B7')"
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        Exec("Wholesale.mdb", "INSERT INTO Inventory (StockNum, [7QtyInStock], [7BinLocation]) VALUES ('WL-1', 5, 'B7')")
         Dim shown As New List(Of String)
         ui = ShowWarehouseList(Sub(d)
                                    For Each r As DataRow In CType(d.DBGrid1.DataSource, DataTable).Rows

@@ -100,6 +100,21 @@ Public Class PurchasingTests
         f.NewCmd.PerformClick()
     End Sub
 
+    ''' <summary>A new quotation of one line (6 at 1.25), entered on the quotation screen as on the P.O. screen.</summary>
+    Private Sub EnterQuote(ByVal q As InvQuotationFrm)
+        q.NewCmd.PerformClick()
+        q.PoNumTxt.Text = "Q" & Id
+        q.SupplierNameCmb.Text = "Acme"
+        q.BuyerCmb.Text = "Joe"
+        q.StockNumTxt.Text = Stock
+        q.ManfPartNumCmb.Text = "M" & Id
+        q.PartDescriptionTxt.Text = "Nut"
+        q.QtyTxt.Text = "6"
+        q.UnitCostTxt.Text = "1.25"
+        q.DateShipTxt.Text = Today.AddDays(7).ToShortDateString()
+        q.NewCmd.PerformClick()
+    End Sub
+
     ''' <summary>"All open P.O.s" chosen, this P.O. picked in the list and opened (double click).</summary>
     Private Sub OpenPo(ByVal f As InvPurchaseFrm)
         f.AllOpenPOOpt.Checked = True
@@ -111,28 +126,12 @@ Public Class PurchasingTests
 
     ''' <summary>Rows of a query on the class's Wholesale.mdb, read straight from the file.</summary>
     Private Function Query(ByVal sql As String) As DataTable
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & db.DbDir & "Wholesale.mdb;Version=3")
-            c.Open()
-            Dim t As New DataTable
-            Using cmd = c.CreateCommand()
-                cmd.CommandText = sql
-                t.Load(cmd.ExecuteReader())
-            End Using
-            Return t
-        End Using
+        Return DatabaseFiles.Query("Wholesale.mdb", sql)
     End Function
 
     ''' <summary>Runs SQL on the class's Wholesale.mdb.</summary>
     Private Sub Exec(ByVal ParamArray sql As String())
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & db.DbDir & "Wholesale.mdb;Version=3")
-            c.Open()
-            For Each s In sql
-                Using cmd = c.CreateCommand()
-                    cmd.CommandText = s
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
+        DatabaseFiles.Exec("Wholesale.mdb", sql)
     End Sub
 
     ''' <summary>A P.O. line (and the P.O.'s total row) as the P.O. screen leaves it; received in full when recvMemo is given.</summary>
@@ -332,17 +331,7 @@ Public Class PurchasingTests
         Dim q As New InvQuotationFrm
         Dim messages = Drive(q, {Po}, {"Create a Purchase Order"},
               Sub()
-                  q.NewCmd.PerformClick()
-                  q.PoNumTxt.Text = "Q" & Id
-                  q.SupplierNameCmb.Text = "Acme"
-                  q.BuyerCmb.Text = "Joe"
-                  q.StockNumTxt.Text = Stock
-                  q.ManfPartNumCmb.Text = "M" & Id
-                  q.PartDescriptionTxt.Text = "Nut"
-                  q.QtyTxt.Text = "6"
-                  q.UnitCostTxt.Text = "1.25"
-                  q.DateShipTxt.Text = Today.AddDays(7).ToShortDateString()
-                  q.NewCmd.PerformClick()
+                  EnterQuote(q)
               End Sub,
               Sub() q.CreatePurchaseOrderCmd.PerformClick())
         Assert.Contains("Purchase Order # " & Po & " Created", messages)
@@ -806,17 +795,7 @@ Public Class PurchasingTests
         Using sink As New MailSink
             Dim msgs = OnMenu(Of InvQuotationFrm)(Function(m) m.QuotationMnu,
                 Sub(q)
-                    q.NewCmd.PerformClick()
-                    q.PoNumTxt.Text = "Q" & Id
-                    q.SupplierNameCmb.Text = "Acme"
-                    q.BuyerCmb.Text = "Joe"
-                    q.StockNumTxt.Text = Stock
-                    q.ManfPartNumCmb.Text = "M" & Id
-                    q.PartDescriptionTxt.Text = "Nut"
-                    q.QtyTxt.Text = "6"
-                    q.UnitCostTxt.Text = "1.25"
-                    q.DateShipTxt.Text = Today.AddDays(7).ToShortDateString()
-                    q.NewCmd.PerformClick()
+                    EnterQuote(q)
                     q.PrintPOCmd.PerformClick()
                     printed = GlobalS.PrintDt
                     q.EmailQuoteCmd.PerformClick()

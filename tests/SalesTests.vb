@@ -26,26 +26,11 @@ Public Class SalesTests
 
     ''' <summary>Runs SQL on Wholesale.mdb.</summary>
     Private Sub Exec(ByVal ParamArray sql As String())
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Wholesale.mdb")
-            c.Open()
-            For Each s In sql
-                Using cmd = c.CreateCommand()
-                    cmd.CommandText = s
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
+        DatabaseFiles.Exec("Wholesale.mdb", sql)
     End Sub
 
     Private Function Query(ByVal sql As String) As DataTable
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Wholesale.mdb")
-            c.Open()
-            Dim t As New DataTable
-            Using a As New Mono.Data.Sqlite.SqliteDataAdapter(sql, c)
-                a.Fill(t)
-            End Using
-            Return t
-        End Using
+        Return DatabaseFiles.Query("Wholesale.mdb", sql)
     End Function
 
     ''' <summary>
@@ -504,12 +489,8 @@ Public Class SalesTests
         Assert.Equal({"SO-7|INV-77|True"}, Rows("SELECT SalesOrderNum, InvoiceNum, PaidInFull FROM SalesLastItemNum"))
         ' The purchased part is ordered again from its last supplier; the assembly gets a work order.
         Assert.Equal({"0|Widget Co|S-700|5"}, Rows("SELECT PONum, SupplierName, StockNum, Qty FROM Purchase WHERE PONum NOT LIKE 'P-%'"))
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Assembly.mdb")
-            c.Open()
-            Dim t As New DataTable
-            Call New Mono.Data.Sqlite.SqliteDataAdapter("SELECT w.WorkOrderNum, w.WorkOrderName, i.AssemblyNum, i.ItemQty FROM WorkOrder w JOIN WorkOrderItems i ON i.WorkOrderNum = w.WorkOrderNum", c).Fill(t)
-            Assert.Equal({"C-SO-7-2|Bolt Corp|A-100|2"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
-        End Using
+        Dim t = DatabaseFiles.Query("Assembly.mdb", "SELECT w.WorkOrderNum, w.WorkOrderName, i.AssemblyNum, i.ItemQty FROM WorkOrder w JOIN WorkOrderItems i ON i.WorkOrderNum = w.WorkOrderNum")
+        Assert.Equal({"C-SO-7-2|Bolt Corp|A-100|2"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
     End Sub
 
     ''' <summary>The RMA list's New RMA button opens NewRMAFrm; an RMA with a part from stock is written and listed.</summary>
@@ -542,12 +523,8 @@ Public Class SalesTests
                  Return True
              End Function)
         Assert.Equal(1, listed)
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "Assembly.mdb")
-            c.Open()
-            Dim t As New DataTable
-            Call New Mono.Data.Sqlite.SqliteDataAdapter("SELECT RMANum, CustomerName, CustomerOrderNum, AssemblyNum, ItemQty FROM RMA", c).Fill(t)
-            Assert.Equal({"RMA-1|Bolt Corp|C-SO-8|S-800|2"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
-        End Using
+        Dim t = DatabaseFiles.Query("Assembly.mdb", "SELECT RMANum, CustomerName, CustomerOrderNum, AssemblyNum, ItemQty FROM RMA")
+        Assert.Equal({"RMA-1|Bolt Corp|C-SO-8|S-800|2"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
         Assert.Empty(Msgs)
     End Sub
     ''' <summary>
@@ -871,11 +848,8 @@ Public Class SalesTests
                                     End Sub,
                                     Function(d) InputAnswer(d, "SO-7"))
         Assert.Equal({"W-100/,W-200/", "True|W-100/", "", "W-100/SO-7"}, shown)
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & "WholesaleRequisitions.mdb")
-            Dim t As New DataTable
-            Call New Mono.Data.Sqlite.SqliteDataAdapter("SELECT CustomerOrderNum, ManfPartNum, Pending, SalesOrderNum FROM ShoppingCartOrders ORDER BY CustomerOrderNum, ManfPartNum", c).Fill(t)
-            Assert.Equal({"W-100|RC1|False|SO-7", "W-100|RC2|False|SO-7", "W-200|RC1|True|"}, t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
-        End Using
+        Dim t = DatabaseFiles.Query("WholesaleRequisitions.mdb", "SELECT CustomerOrderNum, ManfPartNum, Pending, SalesOrderNum FROM ShoppingCartOrders ORDER BY CustomerOrderNum, ManfPartNum")
+        Assert.Equal({"W-100|RC1|False|SO-7", "W-100|RC2|False|SO-7", "W-200|RC1|True|"}, t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
     End Sub
 
     ''' <summary>

@@ -13,21 +13,6 @@ Public Class ScreenTests
         db.Use()
     End Sub
 
-    Private Function Scalar(ByVal file As String, ByVal sql As String) As Object
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
-            c.Open()
-            Using cmd = c.CreateCommand()
-                cmd.CommandText = sql
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    Private Sub Exec(ByVal file As String, ByVal ParamArray sql As String())
-        For Each s In sql
-            Scalar(file, s)
-        Next
-    End Sub
 
     Private Shared Sub CloseAll()
         For Each o In Application.OpenForms.Cast(Of Form).ToList()

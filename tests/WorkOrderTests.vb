@@ -24,15 +24,6 @@ Public Class WorkOrderTests
         Call New ConnectionStrings().SaveConfig()
     End Sub
 
-    Private Function Scalar(ByVal file As String, ByVal sql As String) As Object
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GlobalS.SystemBaseDir & file)
-            c.Open()
-            Using cmd = c.CreateCommand()
-                cmd.CommandText = sql
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
 
     Private Function Stock(ByVal num As String) As Integer
         Return CInt(Scalar("Wholesale.mdb", "SELECT QtyInStock FROM Inventory WHERE StockNum = '" & num & "'"))
