@@ -679,9 +679,9 @@ Partial Class WorkOrderFrm
 		'
 		Me.WorkorderIncludeSubLevelsLbl.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.WorkorderIncludeSubLevelsLbl.ForeColor = System.Drawing.Color.MediumOrchid
-		Me.WorkorderIncludeSubLevelsLbl.Location = New System.Drawing.Point(45, 85)
+		Me.WorkorderIncludeSubLevelsLbl.Location = New System.Drawing.Point(45, 83)
 		Me.WorkorderIncludeSubLevelsLbl.Name = "WorkorderIncludeSubLevelsLbl"
-		Me.WorkorderIncludeSubLevelsLbl.Size = New System.Drawing.Size(255, 15)
+		Me.WorkorderIncludeSubLevelsLbl.Size = New System.Drawing.Size(255, 19)
 		Me.WorkorderIncludeSubLevelsLbl.TabIndex = 103
 		Me.WorkorderIncludeSubLevelsLbl.Text = "Include Sub Levels is Turned ON"
 		Me.WorkorderIncludeSubLevelsLbl.Visible = False
@@ -915,7 +915,7 @@ Partial Class WorkOrderFrm
 		Me.CreateNewCmd.Location = New System.Drawing.Point(5, 20)
 		Me.CreateNewCmd.Name = "CreateNewCmd"
 		Me.CreateNewCmd.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.CreateNewCmd.Size = New System.Drawing.Size(89, 29)
+		Me.CreateNewCmd.Size = New System.Drawing.Size(89, 33)
 		Me.CreateNewCmd.TabIndex = 12
 		Me.CreateNewCmd.Text = "Create New Work Order"
 		'
@@ -1392,10 +1392,10 @@ Partial Class WorkOrderFrm
 		Me.Label17.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Label17.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.Label17.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Label17.Location = New System.Drawing.Point(684, 264)
+		Me.Label17.Location = New System.Drawing.Point(675, 264)
 		Me.Label17.Name = "Label17"
 		Me.Label17.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Label17.Size = New System.Drawing.Size(93, 13)
+		Me.Label17.Size = New System.Drawing.Size(95, 13)
 		Me.Label17.TabIndex = 54
 		Me.Label17.Text = "Total Labor Hours"
 		'
@@ -1405,7 +1405,7 @@ Partial Class WorkOrderFrm
 		Me.Label16.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Label16.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.Label16.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Label16.Location = New System.Drawing.Point(808, 256)
+		Me.Label16.Location = New System.Drawing.Point(808, 240)
 		Me.Label16.Name = "Label16"
 		Me.Label16.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.Label16.Size = New System.Drawing.Size(65, 13)
@@ -1431,7 +1431,7 @@ Partial Class WorkOrderFrm
 		Me.Picture3.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Picture3.Location = New System.Drawing.Point(776, 144)
 		Me.Picture3.Name = "Picture3"
-		Me.Picture3.Size = New System.Drawing.Size(129, 109)
+		Me.Picture3.Size = New System.Drawing.Size(129, 95)
 		Me.Picture3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
 		Me.Picture3.TabIndex = 58
 		Me.Picture3.TabStop = False
