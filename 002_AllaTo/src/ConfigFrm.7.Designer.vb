@@ -413,284 +413,284 @@ Partial Class ConfigFrm
         Me.TabPage4 = New System.Windows.Forms.TabPage
         Me.TabPage5 = New System.Windows.Forms.TabPage
         Me.SuspendLayout()
-        Me.QuotationScreenChk.Location = New System.Drawing.Point(8, 18)
+        Me.QuotationScreenChk.Location = New System.Drawing.Point(8, 20)
         Me.QuotationScreenChk.Size = New System.Drawing.Size(290, 20)
         Me.QuotationScreenChk.Name = "QuotationScreenChk"
-        Me.QuotationScreenChk.TabIndex = 1
+        Me.QuotationScreenChk.TabIndex = 0
         Me.QuotationScreenChk.Text = "Quotation Screen"
         Me.Frame31.Controls.Add(Me.QuotationScreenChk)
         Me.Frame31.Location = New System.Drawing.Point(6, 6)
         Me.Frame31.Size = New System.Drawing.Size(306, 48)
         Me.Frame31.Name = "Frame31"
         Me.Frame31.Text = "Quotations"
-        Me.Frame31.TabIndex = 2
+        Me.Frame31.TabIndex = 0
         Me.TabPage1.Controls.Add(Me.Frame31)
-        Me.MarkUpPercentTxt.Location = New System.Drawing.Point(8, 18)
-        Me.MarkUpPercentTxt.Size = New System.Drawing.Size(280, 20)
+        Me.MarkUpPercentTxt.Location = New System.Drawing.Point(116, 20)
+        Me.MarkUpPercentTxt.Size = New System.Drawing.Size(80, 20)
         Me.MarkUpPercentTxt.Name = "MarkUpPercentTxt"
-        Me.MarkUpPercentTxt.TabIndex = 3
+        Me.MarkUpPercentTxt.TabIndex = 1
         Me.Frame30.Controls.Add(Me.MarkUpPercentTxt)
-        Me.UseMarkedUpPriceOpt.Location = New System.Drawing.Point(8, 42)
+        Me.UseMarkedUpPriceOpt.Location = New System.Drawing.Point(8, 46)
         Me.UseMarkedUpPriceOpt.Size = New System.Drawing.Size(290, 20)
         Me.UseMarkedUpPriceOpt.Name = "UseMarkedUpPriceOpt"
-        Me.UseMarkedUpPriceOpt.TabIndex = 4
+        Me.UseMarkedUpPriceOpt.TabIndex = 2
         Me.UseMarkedUpPriceOpt.Text = "Use Marked Up Price"
         Me.Frame30.Controls.Add(Me.UseMarkedUpPriceOpt)
-        Me.UseSellPriceOpt.Location = New System.Drawing.Point(8, 66)
+        Me.UseSellPriceOpt.Location = New System.Drawing.Point(8, 72)
         Me.UseSellPriceOpt.Size = New System.Drawing.Size(290, 20)
         Me.UseSellPriceOpt.Name = "UseSellPriceOpt"
-        Me.UseSellPriceOpt.TabIndex = 5
+        Me.UseSellPriceOpt.TabIndex = 3
         Me.UseSellPriceOpt.Text = "Use Sell Price"
         Me.Frame30.Controls.Add(Me.UseSellPriceOpt)
-        Me.Label15.Location = New System.Drawing.Point(8, 90)
-        Me.Label15.Size = New System.Drawing.Size(280, 18)
+        Me.Label15.Location = New System.Drawing.Point(8, 22)
+        Me.Label15.Size = New System.Drawing.Size(102, 18)
         Me.Label15.Name = "Label15"
-        Me.Label15.TabIndex = 6
-        Me.Label15.Text = "Mark Up Percent (top box)"
+        Me.Label15.TabIndex = 0
+        Me.Label15.Text = "Mark Up Percent"
         Me.Frame30.Controls.Add(Me.Label15)
         Me.Frame30.Location = New System.Drawing.Point(6, 60)
-        Me.Frame30.Size = New System.Drawing.Size(306, 118)
+        Me.Frame30.Size = New System.Drawing.Size(306, 100)
         Me.Frame30.Name = "Frame30"
         Me.Frame30.Text = "Sell Price and Mark Up"
-        Me.Frame30.TabIndex = 7
+        Me.Frame30.TabIndex = 1
         Me.TabPage1.Controls.Add(Me.Frame30)
-        Me.Frame27.Location = New System.Drawing.Point(6, 184)
+        Me.Frame27.Location = New System.Drawing.Point(6, 166)
         Me.Frame27.Size = New System.Drawing.Size(306, 40)
         Me.Frame27.Name = "Frame27"
         Me.Frame27.Text = ""
-        Me.Frame27.TabIndex = 8
+        Me.Frame27.TabIndex = 2
         Me.TabPage1.Controls.Add(Me.Frame27)
-        Me.DonationChk.Location = New System.Drawing.Point(8, 18)
+        Me.DonationChk.Location = New System.Drawing.Point(8, 20)
         Me.DonationChk.Size = New System.Drawing.Size(290, 20)
         Me.DonationChk.Name = "DonationChk"
-        Me.DonationChk.TabIndex = 9
+        Me.DonationChk.TabIndex = 0
         Me.DonationChk.Text = "Donation"
         Me.Frame26.Controls.Add(Me.DonationChk)
-        Me.Frame26.Location = New System.Drawing.Point(6, 230)
+        Me.Frame26.Location = New System.Drawing.Point(6, 212)
         Me.Frame26.Size = New System.Drawing.Size(306, 48)
         Me.Frame26.Name = "Frame26"
         Me.Frame26.Text = "Donation Mode"
-        Me.Frame26.TabIndex = 10
+        Me.Frame26.TabIndex = 3
         Me.TabPage1.Controls.Add(Me.Frame26)
-        Me.BomFormat3Opt.Location = New System.Drawing.Point(8, 18)
+        Me.BomFormat3Opt.Location = New System.Drawing.Point(8, 20)
         Me.BomFormat3Opt.Size = New System.Drawing.Size(290, 20)
         Me.BomFormat3Opt.Name = "BomFormat3Opt"
-        Me.BomFormat3Opt.TabIndex = 11
+        Me.BomFormat3Opt.TabIndex = 0
         Me.BomFormat3Opt.Text = "Bom Format3"
         Me.BomImportFrame.Controls.Add(Me.BomFormat3Opt)
-        Me.BomFormat2Opt.Location = New System.Drawing.Point(8, 42)
+        Me.BomFormat2Opt.Location = New System.Drawing.Point(8, 46)
         Me.BomFormat2Opt.Size = New System.Drawing.Size(290, 20)
         Me.BomFormat2Opt.Name = "BomFormat2Opt"
-        Me.BomFormat2Opt.TabIndex = 12
+        Me.BomFormat2Opt.TabIndex = 1
         Me.BomFormat2Opt.Text = "Bom Format2"
         Me.BomImportFrame.Controls.Add(Me.BomFormat2Opt)
-        Me.BomFormat1Opt.Location = New System.Drawing.Point(8, 66)
+        Me.BomFormat1Opt.Location = New System.Drawing.Point(8, 72)
         Me.BomFormat1Opt.Size = New System.Drawing.Size(290, 20)
         Me.BomFormat1Opt.Name = "BomFormat1Opt"
-        Me.BomFormat1Opt.TabIndex = 13
+        Me.BomFormat1Opt.TabIndex = 2
         Me.BomFormat1Opt.Text = "Bom Format1"
         Me.BomImportFrame.Controls.Add(Me.BomFormat1Opt)
-        Me.BomFormat4Opt.Location = New System.Drawing.Point(8, 90)
+        Me.BomFormat4Opt.Location = New System.Drawing.Point(8, 98)
         Me.BomFormat4Opt.Size = New System.Drawing.Size(290, 20)
         Me.BomFormat4Opt.Name = "BomFormat4Opt"
-        Me.BomFormat4Opt.TabIndex = 14
+        Me.BomFormat4Opt.TabIndex = 3
         Me.BomFormat4Opt.Text = "Bom Format4"
         Me.BomImportFrame.Controls.Add(Me.BomFormat4Opt)
-        Me.BomImportFrame.Location = New System.Drawing.Point(6, 284)
-        Me.BomImportFrame.Size = New System.Drawing.Size(306, 120)
+        Me.BomImportFrame.Location = New System.Drawing.Point(6, 266)
+        Me.BomImportFrame.Size = New System.Drawing.Size(306, 126)
         Me.BomImportFrame.Name = "BomImportFrame"
         Me.BomImportFrame.Text = "Bom Import"
-        Me.BomImportFrame.TabIndex = 15
+        Me.BomImportFrame.TabIndex = 4
         Me.TabPage1.Controls.Add(Me.BomImportFrame)
-        Me.EnableCartChk.Location = New System.Drawing.Point(8, 18)
+        Me.EnableCartChk.Location = New System.Drawing.Point(8, 20)
         Me.EnableCartChk.Size = New System.Drawing.Size(290, 20)
         Me.EnableCartChk.Name = "EnableCartChk"
-        Me.EnableCartChk.TabIndex = 16
+        Me.EnableCartChk.TabIndex = 0
         Me.EnableCartChk.Text = "Enable Cart"
         Me.Frame25.Controls.Add(Me.EnableCartChk)
-        Me.UseSalesTaxChk.Location = New System.Drawing.Point(8, 42)
+        Me.UseSalesTaxChk.Location = New System.Drawing.Point(8, 46)
         Me.UseSalesTaxChk.Size = New System.Drawing.Size(290, 20)
         Me.UseSalesTaxChk.Name = "UseSalesTaxChk"
-        Me.UseSalesTaxChk.TabIndex = 17
+        Me.UseSalesTaxChk.TabIndex = 1
         Me.UseSalesTaxChk.Text = "Use Sales Tax"
         Me.Frame25.Controls.Add(Me.UseSalesTaxChk)
-        Me.Frame25.Location = New System.Drawing.Point(6, 410)
-        Me.Frame25.Size = New System.Drawing.Size(306, 72)
+        Me.Frame25.Location = New System.Drawing.Point(6, 398)
+        Me.Frame25.Size = New System.Drawing.Size(306, 74)
         Me.Frame25.Name = "Frame25"
         Me.Frame25.Text = "Shopping Cart and Sales Tax"
-        Me.Frame25.TabIndex = 18
+        Me.Frame25.TabIndex = 5
         Me.TabPage1.Controls.Add(Me.Frame25)
-        Me.IncludeQtyInstockChk.Location = New System.Drawing.Point(8, 18)
+        Me.IncludeQtyInstockChk.Location = New System.Drawing.Point(8, 20)
         Me.IncludeQtyInstockChk.Size = New System.Drawing.Size(290, 20)
         Me.IncludeQtyInstockChk.Name = "IncludeQtyInstockChk"
-        Me.IncludeQtyInstockChk.TabIndex = 19
+        Me.IncludeQtyInstockChk.TabIndex = 0
         Me.IncludeQtyInstockChk.Text = "Include Qty Instock"
         Me.Frame29.Controls.Add(Me.IncludeQtyInstockChk)
-        Me.ManfPartNumOpt.Location = New System.Drawing.Point(8, 42)
+        Me.ManfPartNumOpt.Location = New System.Drawing.Point(8, 46)
         Me.ManfPartNumOpt.Size = New System.Drawing.Size(290, 20)
         Me.ManfPartNumOpt.Name = "ManfPartNumOpt"
-        Me.ManfPartNumOpt.TabIndex = 20
+        Me.ManfPartNumOpt.TabIndex = 1
         Me.ManfPartNumOpt.Text = "Manf Part Num"
         Me.Frame29.Controls.Add(Me.ManfPartNumOpt)
-        Me.StockNumOpt.Location = New System.Drawing.Point(8, 66)
+        Me.StockNumOpt.Location = New System.Drawing.Point(8, 72)
         Me.StockNumOpt.Size = New System.Drawing.Size(290, 20)
         Me.StockNumOpt.Name = "StockNumOpt"
-        Me.StockNumOpt.TabIndex = 21
+        Me.StockNumOpt.TabIndex = 2
         Me.StockNumOpt.Text = "Stock Num"
         Me.Frame29.Controls.Add(Me.StockNumOpt)
-        Me.Frame29.Location = New System.Drawing.Point(322, 6)
-        Me.Frame29.Size = New System.Drawing.Size(306, 96)
+        Me.Frame29.Location = New System.Drawing.Point(328, 6)
+        Me.Frame29.Size = New System.Drawing.Size(306, 100)
         Me.Frame29.Name = "Frame29"
         Me.Frame29.Text = "Cart Displays"
-        Me.Frame29.TabIndex = 22
+        Me.Frame29.TabIndex = 6
         Me.TabPage1.Controls.Add(Me.Frame29)
-        Me.SalesTaxPercentTxt.Location = New System.Drawing.Point(8, 18)
-        Me.SalesTaxPercentTxt.Size = New System.Drawing.Size(280, 20)
+        Me.SalesTaxPercentTxt.Location = New System.Drawing.Point(124, 46)
+        Me.SalesTaxPercentTxt.Size = New System.Drawing.Size(80, 20)
         Me.SalesTaxPercentTxt.Name = "SalesTaxPercentTxt"
-        Me.SalesTaxPercentTxt.TabIndex = 23
+        Me.SalesTaxPercentTxt.TabIndex = 2
         Me.Frame22.Controls.Add(Me.SalesTaxPercentTxt)
-        Me.CartEnableSalesTax.Location = New System.Drawing.Point(8, 42)
+        Me.CartEnableSalesTax.Location = New System.Drawing.Point(8, 20)
         Me.CartEnableSalesTax.Size = New System.Drawing.Size(290, 20)
         Me.CartEnableSalesTax.Name = "CartEnableSalesTax"
-        Me.CartEnableSalesTax.TabIndex = 24
+        Me.CartEnableSalesTax.TabIndex = 0
         Me.CartEnableSalesTax.Text = "Cart Enable Sales Tax"
         Me.Frame22.Controls.Add(Me.CartEnableSalesTax)
-        Me.SalesTaxPercentLbl.Location = New System.Drawing.Point(8, 66)
-        Me.SalesTaxPercentLbl.Size = New System.Drawing.Size(280, 18)
+        Me.SalesTaxPercentLbl.Location = New System.Drawing.Point(8, 48)
+        Me.SalesTaxPercentLbl.Size = New System.Drawing.Size(110, 18)
         Me.SalesTaxPercentLbl.Name = "SalesTaxPercentLbl"
-        Me.SalesTaxPercentLbl.TabIndex = 25
+        Me.SalesTaxPercentLbl.TabIndex = 1
         Me.SalesTaxPercentLbl.Text = "Sales Tax Percent"
         Me.Frame22.Controls.Add(Me.SalesTaxPercentLbl)
-        Me.Frame22.Location = New System.Drawing.Point(322, 108)
-        Me.Frame22.Size = New System.Drawing.Size(306, 94)
+        Me.Frame22.Location = New System.Drawing.Point(328, 112)
+        Me.Frame22.Size = New System.Drawing.Size(306, 74)
         Me.Frame22.Name = "Frame22"
         Me.Frame22.Text = "Cart Sales Tax Percent"
-        Me.Frame22.TabIndex = 26
+        Me.Frame22.TabIndex = 7
         Me.TabPage1.Controls.Add(Me.Frame22)
-        Me.StartAtLoginScreenChk.Location = New System.Drawing.Point(8, 18)
+        Me.StartAtLoginScreenChk.Location = New System.Drawing.Point(8, 20)
         Me.StartAtLoginScreenChk.Size = New System.Drawing.Size(290, 20)
         Me.StartAtLoginScreenChk.Name = "StartAtLoginScreenChk"
-        Me.StartAtLoginScreenChk.TabIndex = 27
+        Me.StartAtLoginScreenChk.TabIndex = 0
         Me.StartAtLoginScreenChk.Text = "Start At Login Screen"
         Me.Frame24.Controls.Add(Me.StartAtLoginScreenChk)
-        Me.IncludeExtDescription.Location = New System.Drawing.Point(8, 42)
+        Me.IncludeExtDescription.Location = New System.Drawing.Point(8, 46)
         Me.IncludeExtDescription.Size = New System.Drawing.Size(290, 20)
         Me.IncludeExtDescription.Name = "IncludeExtDescription"
-        Me.IncludeExtDescription.TabIndex = 28
+        Me.IncludeExtDescription.TabIndex = 1
         Me.IncludeExtDescription.Text = "Include Ext Description"
         Me.Frame24.Controls.Add(Me.IncludeExtDescription)
-        Me.IncludeSellPrice.Location = New System.Drawing.Point(8, 66)
+        Me.IncludeSellPrice.Location = New System.Drawing.Point(8, 72)
         Me.IncludeSellPrice.Size = New System.Drawing.Size(290, 20)
         Me.IncludeSellPrice.Name = "IncludeSellPrice"
-        Me.IncludeSellPrice.TabIndex = 29
+        Me.IncludeSellPrice.TabIndex = 2
         Me.IncludeSellPrice.Text = "Include Sell Price"
         Me.Frame24.Controls.Add(Me.IncludeSellPrice)
-        Me.IncludeUnitCost.Location = New System.Drawing.Point(8, 90)
+        Me.IncludeUnitCost.Location = New System.Drawing.Point(8, 98)
         Me.IncludeUnitCost.Size = New System.Drawing.Size(290, 20)
         Me.IncludeUnitCost.Name = "IncludeUnitCost"
-        Me.IncludeUnitCost.TabIndex = 30
+        Me.IncludeUnitCost.TabIndex = 3
         Me.IncludeUnitCost.Text = "Include Unit Cost"
         Me.Frame24.Controls.Add(Me.IncludeUnitCost)
-        Me.SearchByProductID.Location = New System.Drawing.Point(8, 114)
+        Me.SearchByProductID.Location = New System.Drawing.Point(8, 124)
         Me.SearchByProductID.Size = New System.Drawing.Size(290, 20)
         Me.SearchByProductID.Name = "SearchByProductID"
-        Me.SearchByProductID.TabIndex = 31
+        Me.SearchByProductID.TabIndex = 4
         Me.SearchByProductID.Text = "Search By Product ID"
         Me.Frame24.Controls.Add(Me.SearchByProductID)
-        Me.SearchSupplierName.Location = New System.Drawing.Point(8, 138)
+        Me.SearchSupplierName.Location = New System.Drawing.Point(8, 150)
         Me.SearchSupplierName.Size = New System.Drawing.Size(290, 20)
         Me.SearchSupplierName.Name = "SearchSupplierName"
-        Me.SearchSupplierName.TabIndex = 32
+        Me.SearchSupplierName.TabIndex = 5
         Me.SearchSupplierName.Text = "Search Supplier Name"
         Me.Frame24.Controls.Add(Me.SearchSupplierName)
-        Me.SearchSupplierPartNum.Location = New System.Drawing.Point(8, 162)
+        Me.SearchSupplierPartNum.Location = New System.Drawing.Point(8, 176)
         Me.SearchSupplierPartNum.Size = New System.Drawing.Size(290, 20)
         Me.SearchSupplierPartNum.Name = "SearchSupplierPartNum"
-        Me.SearchSupplierPartNum.TabIndex = 33
+        Me.SearchSupplierPartNum.TabIndex = 6
         Me.SearchSupplierPartNum.Text = "Search Supplier Part Num"
         Me.Frame24.Controls.Add(Me.SearchSupplierPartNum)
-        Me.SearchCategory.Location = New System.Drawing.Point(8, 186)
+        Me.SearchCategory.Location = New System.Drawing.Point(8, 202)
         Me.SearchCategory.Size = New System.Drawing.Size(290, 20)
         Me.SearchCategory.Name = "SearchCategory"
-        Me.SearchCategory.TabIndex = 34
+        Me.SearchCategory.TabIndex = 7
         Me.SearchCategory.Text = "Search Category"
         Me.Frame24.Controls.Add(Me.SearchCategory)
-        Me.SearchDescription.Location = New System.Drawing.Point(8, 210)
+        Me.SearchDescription.Location = New System.Drawing.Point(8, 228)
         Me.SearchDescription.Size = New System.Drawing.Size(290, 20)
         Me.SearchDescription.Name = "SearchDescription"
-        Me.SearchDescription.TabIndex = 35
+        Me.SearchDescription.TabIndex = 8
         Me.SearchDescription.Text = "Search Description"
         Me.Frame24.Controls.Add(Me.SearchDescription)
-        Me.SearchStockNum.Location = New System.Drawing.Point(8, 234)
+        Me.SearchStockNum.Location = New System.Drawing.Point(8, 254)
         Me.SearchStockNum.Size = New System.Drawing.Size(290, 20)
         Me.SearchStockNum.Name = "SearchStockNum"
-        Me.SearchStockNum.TabIndex = 36
+        Me.SearchStockNum.TabIndex = 9
         Me.SearchStockNum.Text = "Search Stock Num"
         Me.Frame24.Controls.Add(Me.SearchStockNum)
-        Me.SearchManfPartNum.Location = New System.Drawing.Point(8, 258)
+        Me.SearchManfPartNum.Location = New System.Drawing.Point(8, 280)
         Me.SearchManfPartNum.Size = New System.Drawing.Size(290, 20)
         Me.SearchManfPartNum.Name = "SearchManfPartNum"
-        Me.SearchManfPartNum.TabIndex = 37
+        Me.SearchManfPartNum.TabIndex = 10
         Me.SearchManfPartNum.Text = "Search Manf Part Num"
         Me.Frame24.Controls.Add(Me.SearchManfPartNum)
-        Me.Frame24.Location = New System.Drawing.Point(322, 208)
-        Me.Frame24.Size = New System.Drawing.Size(306, 288)
+        Me.Frame24.Location = New System.Drawing.Point(328, 192)
+        Me.Frame24.Size = New System.Drawing.Size(306, 308)
         Me.Frame24.Name = "Frame24"
         Me.Frame24.Text = "Cart Login, Display and Search"
-        Me.Frame24.TabIndex = 38
+        Me.Frame24.TabIndex = 8
         Me.TabPage1.Controls.Add(Me.Frame24)
-        Me.EmailAddressTxt.Location = New System.Drawing.Point(8, 18)
+        Me.EmailAddressTxt.Location = New System.Drawing.Point(8, 20)
         Me.EmailAddressTxt.Size = New System.Drawing.Size(280, 20)
         Me.EmailAddressTxt.Name = "EmailAddressTxt"
-        Me.EmailAddressTxt.TabIndex = 39
+        Me.EmailAddressTxt.TabIndex = 0
         Me.Frame23.Controls.Add(Me.EmailAddressTxt)
-        Me.EmailPendingChk.Location = New System.Drawing.Point(8, 42)
+        Me.EmailPendingChk.Location = New System.Drawing.Point(8, 46)
         Me.EmailPendingChk.Size = New System.Drawing.Size(290, 20)
         Me.EmailPendingChk.Name = "EmailPendingChk"
-        Me.EmailPendingChk.TabIndex = 40
+        Me.EmailPendingChk.TabIndex = 1
         Me.EmailPendingChk.Text = "Email Pending"
         Me.Frame23.Controls.Add(Me.EmailPendingChk)
-        Me.CartHasStyleChk.Location = New System.Drawing.Point(8, 66)
+        Me.CartHasStyleChk.Location = New System.Drawing.Point(8, 72)
         Me.CartHasStyleChk.Size = New System.Drawing.Size(290, 20)
         Me.CartHasStyleChk.Name = "CartHasStyleChk"
-        Me.CartHasStyleChk.TabIndex = 41
+        Me.CartHasStyleChk.TabIndex = 2
         Me.CartHasStyleChk.Text = "Cart Has Style"
         Me.Frame23.Controls.Add(Me.CartHasStyleChk)
-        Me.CartHasColorChk.Location = New System.Drawing.Point(8, 90)
+        Me.CartHasColorChk.Location = New System.Drawing.Point(8, 98)
         Me.CartHasColorChk.Size = New System.Drawing.Size(290, 20)
         Me.CartHasColorChk.Name = "CartHasColorChk"
-        Me.CartHasColorChk.TabIndex = 42
+        Me.CartHasColorChk.TabIndex = 3
         Me.CartHasColorChk.Text = "Cart Has Color"
         Me.Frame23.Controls.Add(Me.CartHasColorChk)
-        Me.CartHasSizeChk.Location = New System.Drawing.Point(8, 114)
+        Me.CartHasSizeChk.Location = New System.Drawing.Point(8, 124)
         Me.CartHasSizeChk.Size = New System.Drawing.Size(290, 20)
         Me.CartHasSizeChk.Name = "CartHasSizeChk"
-        Me.CartHasSizeChk.TabIndex = 43
+        Me.CartHasSizeChk.TabIndex = 4
         Me.CartHasSizeChk.Text = "Cart Has Size"
         Me.Frame23.Controls.Add(Me.CartHasSizeChk)
-        Me.Frame23.Location = New System.Drawing.Point(638, 6)
-        Me.Frame23.Size = New System.Drawing.Size(306, 144)
+        Me.Frame23.Location = New System.Drawing.Point(650, 84)
+        Me.Frame23.Size = New System.Drawing.Size(306, 152)
         Me.Frame23.Name = "Frame23"
         Me.Frame23.Text = "Cart E-mail and Item Options"
-        Me.Frame23.TabIndex = 44
+        Me.Frame23.TabIndex = 10
         Me.TabPage1.Controls.Add(Me.Frame23)
-        Me.UsePasswordChk.Location = New System.Drawing.Point(8, 18)
+        Me.UsePasswordChk.Location = New System.Drawing.Point(8, 20)
         Me.UsePasswordChk.Size = New System.Drawing.Size(290, 20)
         Me.UsePasswordChk.Name = "UsePasswordChk"
-        Me.UsePasswordChk.TabIndex = 45
+        Me.UsePasswordChk.TabIndex = 0
         Me.UsePasswordChk.Text = "Use Password"
         Me.ShoppingcartFrame.Controls.Add(Me.UsePasswordChk)
-        Me.EmailAddrLbl.Location = New System.Drawing.Point(8, 42)
+        Me.EmailAddrLbl.Location = New System.Drawing.Point(8, 46)
         Me.EmailAddrLbl.Size = New System.Drawing.Size(280, 18)
         Me.EmailAddrLbl.Name = "EmailAddrLbl"
-        Me.EmailAddrLbl.TabIndex = 46
+        Me.EmailAddrLbl.TabIndex = 1
         Me.EmailAddrLbl.Text = "Email Addr"
         Me.ShoppingcartFrame.Controls.Add(Me.EmailAddrLbl)
-        Me.ShoppingcartFrame.Location = New System.Drawing.Point(638, 156)
-        Me.ShoppingcartFrame.Size = New System.Drawing.Size(306, 70)
+        Me.ShoppingcartFrame.Location = New System.Drawing.Point(650, 6)
+        Me.ShoppingcartFrame.Size = New System.Drawing.Size(306, 72)
         Me.ShoppingcartFrame.Name = "ShoppingcartFrame"
         Me.ShoppingcartFrame.Text = "Shoppingcart"
-        Me.ShoppingcartFrame.TabIndex = 47
+        Me.ShoppingcartFrame.TabIndex = 9
         Me.TabPage1.Controls.Add(Me.ShoppingcartFrame)
         Me.TabPage1.AutoScroll = True
         Me.TabPage1.Name = "TabPage1"
@@ -1551,371 +1551,371 @@ Partial Class ConfigFrm
         Me.TabPage5.Name = "TabPage5"
         Me.TabPage5.Text = "Sales"
         Me.TabControl1.Controls.Add(Me.TabPage5)
-        Me.GroupBox10.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox10.Location = New System.Drawing.Point(731, 430)
         Me.GroupBox10.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Text = ""
-        Me.GroupBox10.TabIndex = 189
+        Me.GroupBox10.TabIndex = 59
         Me.TabPage6.Controls.Add(Me.GroupBox10)
-        Me.GroupBox14.Location = New System.Drawing.Point(6, 52)
+        Me.GroupBox14.Location = New System.Drawing.Point(731, 476)
         Me.GroupBox14.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Text = ""
-        Me.GroupBox14.TabIndex = 190
+        Me.GroupBox14.TabIndex = 60
         Me.TabPage6.Controls.Add(Me.GroupBox14)
-        Me.GroupBox15.Location = New System.Drawing.Point(6, 98)
+        Me.GroupBox15.Location = New System.Drawing.Point(731, 522)
         Me.GroupBox15.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox15.Name = "GroupBox15"
         Me.GroupBox15.Text = ""
-        Me.GroupBox15.TabIndex = 191
+        Me.GroupBox15.TabIndex = 61
         Me.TabPage6.Controls.Add(Me.GroupBox15)
-        Me.GroupBox17.Location = New System.Drawing.Point(6, 144)
+        Me.GroupBox17.Location = New System.Drawing.Point(731, 568)
         Me.GroupBox17.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox17.Name = "GroupBox17"
         Me.GroupBox17.Text = ""
-        Me.GroupBox17.TabIndex = 192
+        Me.GroupBox17.TabIndex = 62
         Me.TabPage6.Controls.Add(Me.GroupBox17)
-        Me.GroupBox18.Location = New System.Drawing.Point(6, 190)
+        Me.GroupBox18.Location = New System.Drawing.Point(731, 614)
         Me.GroupBox18.Size = New System.Drawing.Size(306, 40)
         Me.GroupBox18.Name = "GroupBox18"
         Me.GroupBox18.Text = ""
-        Me.GroupBox18.TabIndex = 193
+        Me.GroupBox18.TabIndex = 63
         Me.TabPage6.Controls.Add(Me.GroupBox18)
-        Me.Label17.Location = New System.Drawing.Point(6, 236)
-        Me.Label17.Size = New System.Drawing.Size(280, 18)
+        Me.Label17.Location = New System.Drawing.Point(6, 304)
+        Me.Label17.Size = New System.Drawing.Size(233, 18)
         Me.Label17.Name = "Label17"
-        Me.Label17.TabIndex = 194
-        Me.Label17.Text = "Pictures Folder (1st box below)"
+        Me.Label17.TabIndex = 20
+        Me.Label17.Text = "Pictures Folder"
         Me.TabPage6.Controls.Add(Me.Label17)
-        Me.Label16.Location = New System.Drawing.Point(6, 258)
-        Me.Label16.Size = New System.Drawing.Size(280, 18)
+        Me.Label16.Location = New System.Drawing.Point(6, 278)
+        Me.Label16.Size = New System.Drawing.Size(233, 18)
         Me.Label16.Name = "Label16"
-        Me.Label16.TabIndex = 195
-        Me.Label16.Text = "Database Folder (2nd box below)"
+        Me.Label16.TabIndex = 18
+        Me.Label16.Text = "Database Folder"
         Me.TabPage6.Controls.Add(Me.Label16)
-        Me.BitmapDirTxt.Location = New System.Drawing.Point(6, 280)
-        Me.BitmapDirTxt.Size = New System.Drawing.Size(280, 20)
+        Me.BitmapDirTxt.Location = New System.Drawing.Point(245, 302)
+        Me.BitmapDirTxt.Size = New System.Drawing.Size(470, 20)
         Me.BitmapDirTxt.Name = "BitmapDirTxt"
-        Me.BitmapDirTxt.TabIndex = 196
+        Me.BitmapDirTxt.TabIndex = 21
         Me.TabPage6.Controls.Add(Me.BitmapDirTxt)
-        Me.DataBaseDirTxt.Location = New System.Drawing.Point(6, 304)
-        Me.DataBaseDirTxt.Size = New System.Drawing.Size(280, 20)
+        Me.DataBaseDirTxt.Location = New System.Drawing.Point(245, 276)
+        Me.DataBaseDirTxt.Size = New System.Drawing.Size(470, 20)
         Me.DataBaseDirTxt.Name = "DataBaseDirTxt"
-        Me.DataBaseDirTxt.TabIndex = 197
+        Me.DataBaseDirTxt.TabIndex = 19
         Me.TabPage6.Controls.Add(Me.DataBaseDirTxt)
-        Me.Label2.Location = New System.Drawing.Point(6, 328)
-        Me.Label2.Size = New System.Drawing.Size(280, 18)
+        Me.Label2.Location = New System.Drawing.Point(731, 32)
+        Me.Label2.Size = New System.Drawing.Size(82, 18)
         Me.Label2.Name = "Label2"
-        Me.Label2.TabIndex = 198
-        Me.Label2.Text = "DWG Viewer (next column, 1st box)"
+        Me.Label2.TabIndex = 35
+        Me.Label2.Text = "DWG Viewer"
         Me.TabPage6.Controls.Add(Me.Label2)
-        Me.Label1.Location = New System.Drawing.Point(6, 350)
-        Me.Label1.Size = New System.Drawing.Size(280, 18)
+        Me.Label1.Location = New System.Drawing.Point(731, 58)
+        Me.Label1.Size = New System.Drawing.Size(82, 18)
         Me.Label1.Name = "Label1"
-        Me.Label1.TabIndex = 199
-        Me.Label1.Text = "DSN Viewer (next column, 2nd box)"
+        Me.Label1.TabIndex = 37
+        Me.Label1.Text = "DSN Viewer"
         Me.TabPage6.Controls.Add(Me.Label1)
-        Me.Label23.Location = New System.Drawing.Point(6, 372)
-        Me.Label23.Size = New System.Drawing.Size(280, 18)
+        Me.Label23.Location = New System.Drawing.Point(731, 84)
+        Me.Label23.Size = New System.Drawing.Size(82, 18)
         Me.Label23.Name = "Label23"
-        Me.Label23.TabIndex = 200
-        Me.Label23.Text = "DOC Viewer (next column, 3rd box)"
+        Me.Label23.TabIndex = 39
+        Me.Label23.Text = "DOC Viewer"
         Me.TabPage6.Controls.Add(Me.Label23)
-        Me.Label24.Location = New System.Drawing.Point(6, 394)
-        Me.Label24.Size = New System.Drawing.Size(280, 18)
+        Me.Label24.Location = New System.Drawing.Point(731, 110)
+        Me.Label24.Size = New System.Drawing.Size(82, 18)
         Me.Label24.Name = "Label24"
-        Me.Label24.TabIndex = 201
-        Me.Label24.Text = "MAX Viewer (next column, 4th box)"
+        Me.Label24.TabIndex = 41
+        Me.Label24.Text = "MAX Viewer"
         Me.TabPage6.Controls.Add(Me.Label24)
-        Me.Label25.Location = New System.Drawing.Point(6, 416)
-        Me.Label25.Size = New System.Drawing.Size(280, 18)
+        Me.Label25.Location = New System.Drawing.Point(731, 136)
+        Me.Label25.Size = New System.Drawing.Size(82, 18)
         Me.Label25.Name = "Label25"
-        Me.Label25.TabIndex = 202
-        Me.Label25.Text = "JPG Viewer (next column, 5th box)"
+        Me.Label25.TabIndex = 43
+        Me.Label25.Text = "JPG Viewer"
         Me.TabPage6.Controls.Add(Me.Label25)
-        Me.Label26.Location = New System.Drawing.Point(6, 438)
-        Me.Label26.Size = New System.Drawing.Size(280, 18)
+        Me.Label26.Location = New System.Drawing.Point(731, 162)
+        Me.Label26.Size = New System.Drawing.Size(82, 18)
         Me.Label26.Name = "Label26"
-        Me.Label26.TabIndex = 203
-        Me.Label26.Text = "BMP Viewer (next column, 6th box)"
+        Me.Label26.TabIndex = 45
+        Me.Label26.Text = "BMP Viewer"
         Me.TabPage6.Controls.Add(Me.Label26)
-        Me.Label27.Location = New System.Drawing.Point(322, 6)
+        Me.Label27.Location = New System.Drawing.Point(731, 6)
         Me.Label27.Size = New System.Drawing.Size(280, 18)
         Me.Label27.Name = "Label27"
-        Me.Label27.TabIndex = 204
-        Me.Label27.Text = "Viewer Programs by File Type (boxes below)"
+        Me.Label27.TabIndex = 34
+        Me.Label27.Text = "Viewer Programs by File Type"
         Me.TabPage6.Controls.Add(Me.Label27)
-        Me.DWGFileViewerTxt.Location = New System.Drawing.Point(322, 28)
+        Me.DWGFileViewerTxt.Location = New System.Drawing.Point(819, 30)
         Me.DWGFileViewerTxt.Size = New System.Drawing.Size(280, 20)
         Me.DWGFileViewerTxt.Name = "DWGFileViewerTxt"
-        Me.DWGFileViewerTxt.TabIndex = 205
+        Me.DWGFileViewerTxt.TabIndex = 36
         Me.TabPage6.Controls.Add(Me.DWGFileViewerTxt)
-        Me.DSNFileViewerTxt.Location = New System.Drawing.Point(322, 52)
+        Me.DSNFileViewerTxt.Location = New System.Drawing.Point(819, 56)
         Me.DSNFileViewerTxt.Size = New System.Drawing.Size(280, 20)
         Me.DSNFileViewerTxt.Name = "DSNFileViewerTxt"
-        Me.DSNFileViewerTxt.TabIndex = 206
+        Me.DSNFileViewerTxt.TabIndex = 38
         Me.TabPage6.Controls.Add(Me.DSNFileViewerTxt)
-        Me.DocFileViewerTxt.Location = New System.Drawing.Point(322, 76)
+        Me.DocFileViewerTxt.Location = New System.Drawing.Point(819, 82)
         Me.DocFileViewerTxt.Size = New System.Drawing.Size(280, 20)
         Me.DocFileViewerTxt.Name = "DocFileViewerTxt"
-        Me.DocFileViewerTxt.TabIndex = 207
+        Me.DocFileViewerTxt.TabIndex = 40
         Me.TabPage6.Controls.Add(Me.DocFileViewerTxt)
-        Me.MAXFileViewerTxt.Location = New System.Drawing.Point(322, 100)
+        Me.MAXFileViewerTxt.Location = New System.Drawing.Point(819, 108)
         Me.MAXFileViewerTxt.Size = New System.Drawing.Size(280, 20)
         Me.MAXFileViewerTxt.Name = "MAXFileViewerTxt"
-        Me.MAXFileViewerTxt.TabIndex = 208
+        Me.MAXFileViewerTxt.TabIndex = 42
         Me.TabPage6.Controls.Add(Me.MAXFileViewerTxt)
-        Me.JPGFileViewerTxt.Location = New System.Drawing.Point(322, 124)
+        Me.JPGFileViewerTxt.Location = New System.Drawing.Point(819, 134)
         Me.JPGFileViewerTxt.Size = New System.Drawing.Size(280, 20)
         Me.JPGFileViewerTxt.Name = "JPGFileViewerTxt"
-        Me.JPGFileViewerTxt.TabIndex = 209
+        Me.JPGFileViewerTxt.TabIndex = 44
         Me.TabPage6.Controls.Add(Me.JPGFileViewerTxt)
-        Me.BMPFileViewerTxt.Location = New System.Drawing.Point(322, 148)
+        Me.BMPFileViewerTxt.Location = New System.Drawing.Point(819, 160)
         Me.BMPFileViewerTxt.Size = New System.Drawing.Size(280, 20)
         Me.BMPFileViewerTxt.Name = "BMPFileViewerTxt"
-        Me.BMPFileViewerTxt.TabIndex = 210
+        Me.BMPFileViewerTxt.TabIndex = 46
         Me.TabPage6.Controls.Add(Me.BMPFileViewerTxt)
-        Me.Label28.Location = New System.Drawing.Point(322, 172)
-        Me.Label28.Size = New System.Drawing.Size(280, 18)
+        Me.Label28.Location = New System.Drawing.Point(731, 212)
+        Me.Label28.Size = New System.Drawing.Size(82, 18)
         Me.Label28.Name = "Label28"
-        Me.Label28.TabIndex = 211
-        Me.Label28.Text = "XLS Viewer (1st box below)"
+        Me.Label28.TabIndex = 48
+        Me.Label28.Text = "XLS Viewer"
         Me.TabPage6.Controls.Add(Me.Label28)
-        Me.Label29.Location = New System.Drawing.Point(322, 194)
-        Me.Label29.Size = New System.Drawing.Size(280, 18)
+        Me.Label29.Location = New System.Drawing.Point(731, 238)
+        Me.Label29.Size = New System.Drawing.Size(82, 18)
         Me.Label29.Name = "Label29"
-        Me.Label29.TabIndex = 212
-        Me.Label29.Text = "PDF Viewer (2nd box below)"
+        Me.Label29.TabIndex = 50
+        Me.Label29.Text = "PDF Viewer"
         Me.TabPage6.Controls.Add(Me.Label29)
-        Me.Label30.Location = New System.Drawing.Point(322, 216)
-        Me.Label30.Size = New System.Drawing.Size(280, 18)
+        Me.Label30.Location = New System.Drawing.Point(731, 264)
+        Me.Label30.Size = New System.Drawing.Size(82, 18)
         Me.Label30.Name = "Label30"
-        Me.Label30.TabIndex = 213
-        Me.Label30.Text = "DXF Viewer (3rd box below)"
+        Me.Label30.TabIndex = 52
+        Me.Label30.Text = "DXF Viewer"
         Me.TabPage6.Controls.Add(Me.Label30)
-        Me.Label31.Location = New System.Drawing.Point(322, 244)
+        Me.Label31.Location = New System.Drawing.Point(731, 186)
         Me.Label31.Size = New System.Drawing.Size(280, 18)
         Me.Label31.Name = "Label31"
-        Me.Label31.TabIndex = 214
-        Me.Label31.Text = "XLS, PDF, DXF Viewers below; Edit saves all"
+        Me.Label31.TabIndex = 47
+        Me.Label31.Text = "XLS, PDF, DXF Viewers; Edit saves all"
         Me.TabPage6.Controls.Add(Me.Label31)
-        Me.XLSFileViewerTxt.Location = New System.Drawing.Point(322, 266)
+        Me.XLSFileViewerTxt.Location = New System.Drawing.Point(819, 210)
         Me.XLSFileViewerTxt.Size = New System.Drawing.Size(280, 20)
         Me.XLSFileViewerTxt.Name = "XLSFileViewerTxt"
-        Me.XLSFileViewerTxt.TabIndex = 215
+        Me.XLSFileViewerTxt.TabIndex = 49
         Me.TabPage6.Controls.Add(Me.XLSFileViewerTxt)
-        Me.PDFFileViewerTxt.Location = New System.Drawing.Point(322, 290)
+        Me.PDFFileViewerTxt.Location = New System.Drawing.Point(819, 236)
         Me.PDFFileViewerTxt.Size = New System.Drawing.Size(280, 20)
         Me.PDFFileViewerTxt.Name = "PDFFileViewerTxt"
-        Me.PDFFileViewerTxt.TabIndex = 216
+        Me.PDFFileViewerTxt.TabIndex = 51
         Me.TabPage6.Controls.Add(Me.PDFFileViewerTxt)
-        Me.DXFFileViewerTxt.Location = New System.Drawing.Point(322, 314)
+        Me.DXFFileViewerTxt.Location = New System.Drawing.Point(819, 262)
         Me.DXFFileViewerTxt.Size = New System.Drawing.Size(280, 20)
         Me.DXFFileViewerTxt.Name = "DXFFileViewerTxt"
-        Me.DXFFileViewerTxt.TabIndex = 217
+        Me.DXFFileViewerTxt.TabIndex = 53
         Me.TabPage6.Controls.Add(Me.DXFFileViewerTxt)
-        Me.EditDocViewers.Location = New System.Drawing.Point(322, 338)
+        Me.EditDocViewers.Location = New System.Drawing.Point(731, 288)
         Me.EditDocViewers.Size = New System.Drawing.Size(160, 24)
         Me.EditDocViewers.Name = "EditDocViewers"
-        Me.EditDocViewers.TabIndex = 218
+        Me.EditDocViewers.TabIndex = 54
         Me.EditDocViewers.Text = "Edit"
         Me.TabPage6.Controls.Add(Me.EditDocViewers)
-        Me.TestAndSaveCmd.Location = New System.Drawing.Point(322, 366)
+        Me.TestAndSaveCmd.Location = New System.Drawing.Point(6, 206)
         Me.TestAndSaveCmd.Size = New System.Drawing.Size(160, 24)
         Me.TestAndSaveCmd.Name = "TestAndSaveCmd"
-        Me.TestAndSaveCmd.TabIndex = 219
+        Me.TestAndSaveCmd.TabIndex = 13
         Me.TestAndSaveCmd.Text = "Test And Save"
         Me.TabPage6.Controls.Add(Me.TestAndSaveCmd)
-        Me.ConnStr5.Location = New System.Drawing.Point(322, 394)
-        Me.ConnStr5.Size = New System.Drawing.Size(280, 20)
+        Me.ConnStr5.Location = New System.Drawing.Point(226, 134)
+        Me.ConnStr5.Size = New System.Drawing.Size(470, 20)
         Me.ConnStr5.Name = "ConnStr5"
-        Me.ConnStr5.TabIndex = 220
+        Me.ConnStr5.TabIndex = 10
         Me.TabPage6.Controls.Add(Me.ConnStr5)
-        Me.ConnStr4.Location = New System.Drawing.Point(322, 418)
-        Me.ConnStr4.Size = New System.Drawing.Size(280, 20)
+        Me.ConnStr4.Location = New System.Drawing.Point(226, 108)
+        Me.ConnStr4.Size = New System.Drawing.Size(470, 20)
         Me.ConnStr4.Name = "ConnStr4"
-        Me.ConnStr4.TabIndex = 221
+        Me.ConnStr4.TabIndex = 8
         Me.TabPage6.Controls.Add(Me.ConnStr4)
-        Me.ConnStr3.Location = New System.Drawing.Point(322, 442)
-        Me.ConnStr3.Size = New System.Drawing.Size(280, 20)
+        Me.ConnStr3.Location = New System.Drawing.Point(226, 82)
+        Me.ConnStr3.Size = New System.Drawing.Size(470, 20)
         Me.ConnStr3.Name = "ConnStr3"
-        Me.ConnStr3.TabIndex = 222
+        Me.ConnStr3.TabIndex = 6
         Me.TabPage6.Controls.Add(Me.ConnStr3)
-        Me.ConnStr2.Location = New System.Drawing.Point(322, 466)
-        Me.ConnStr2.Size = New System.Drawing.Size(280, 20)
+        Me.ConnStr2.Location = New System.Drawing.Point(226, 56)
+        Me.ConnStr2.Size = New System.Drawing.Size(470, 20)
         Me.ConnStr2.Name = "ConnStr2"
-        Me.ConnStr2.TabIndex = 223
+        Me.ConnStr2.TabIndex = 4
         Me.TabPage6.Controls.Add(Me.ConnStr2)
-        Me.ConnStr1.Location = New System.Drawing.Point(638, 6)
-        Me.ConnStr1.Size = New System.Drawing.Size(280, 20)
+        Me.ConnStr1.Location = New System.Drawing.Point(226, 30)
+        Me.ConnStr1.Size = New System.Drawing.Size(470, 20)
         Me.ConnStr1.Name = "ConnStr1"
-        Me.ConnStr1.TabIndex = 224
+        Me.ConnStr1.TabIndex = 2
         Me.TabPage6.Controls.Add(Me.ConnStr1)
-        Me.CheckForTablesAndFieldsCmd.Location = New System.Drawing.Point(638, 30)
-        Me.CheckForTablesAndFieldsCmd.Size = New System.Drawing.Size(280, 24)
+        Me.CheckForTablesAndFieldsCmd.Location = New System.Drawing.Point(6, 236)
+        Me.CheckForTablesAndFieldsCmd.Size = New System.Drawing.Size(200, 24)
         Me.CheckForTablesAndFieldsCmd.Name = "CheckForTablesAndFieldsCmd"
-        Me.CheckForTablesAndFieldsCmd.TabIndex = 225
+        Me.CheckForTablesAndFieldsCmd.TabIndex = 16
         Me.CheckForTablesAndFieldsCmd.Text = "Check For Tables And Fields"
         Me.TabPage6.Controls.Add(Me.CheckForTablesAndFieldsCmd)
-        Me.RestoreDefaulsConnectionStringsCmd.Location = New System.Drawing.Point(638, 58)
-        Me.RestoreDefaulsConnectionStringsCmd.Size = New System.Drawing.Size(280, 24)
+        Me.RestoreDefaulsConnectionStringsCmd.Location = New System.Drawing.Point(172, 206)
+        Me.RestoreDefaulsConnectionStringsCmd.Size = New System.Drawing.Size(220, 24)
         Me.RestoreDefaulsConnectionStringsCmd.Name = "RestoreDefaulsConnectionStringsCmd"
-        Me.RestoreDefaulsConnectionStringsCmd.TabIndex = 226
+        Me.RestoreDefaulsConnectionStringsCmd.TabIndex = 14
         Me.RestoreDefaulsConnectionStringsCmd.Text = "Restore Defauls Connection Strings"
         Me.TabPage6.Controls.Add(Me.RestoreDefaulsConnectionStringsCmd)
-        Me.ConnStrLbl5.Location = New System.Drawing.Point(638, 86)
-        Me.ConnStrLbl5.Size = New System.Drawing.Size(280, 18)
+        Me.ConnStrLbl5.Location = New System.Drawing.Point(6, 136)
+        Me.ConnStrLbl5.Size = New System.Drawing.Size(214, 18)
         Me.ConnStrLbl5.Name = "ConnStrLbl5"
-        Me.ConnStrLbl5.TabIndex = 227
-        Me.ConnStrLbl5.Text = "Connection String 5: Pending Orders (<< 4th up)"
+        Me.ConnStrLbl5.TabIndex = 9
+        Me.ConnStrLbl5.Text = "Connection String 5: Pending Orders"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl5)
-        Me.ConnStrLbl4.Location = New System.Drawing.Point(638, 108)
-        Me.ConnStrLbl4.Size = New System.Drawing.Size(280, 18)
+        Me.ConnStrLbl4.Location = New System.Drawing.Point(6, 110)
+        Me.ConnStrLbl4.Size = New System.Drawing.Size(214, 18)
         Me.ConnStrLbl4.Name = "ConnStrLbl4"
-        Me.ConnStrLbl4.TabIndex = 228
-        Me.ConnStrLbl4.Text = "Connection String 4: Drawings (<< 3rd box up)"
+        Me.ConnStrLbl4.TabIndex = 7
+        Me.ConnStrLbl4.Text = "Connection String 4: Drawings"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl4)
-        Me.ConnStrLbl3.Location = New System.Drawing.Point(638, 130)
-        Me.ConnStrLbl3.Size = New System.Drawing.Size(280, 18)
+        Me.ConnStrLbl3.Location = New System.Drawing.Point(6, 84)
+        Me.ConnStrLbl3.Size = New System.Drawing.Size(214, 18)
         Me.ConnStrLbl3.Name = "ConnStrLbl3"
-        Me.ConnStrLbl3.TabIndex = 229
-        Me.ConnStrLbl3.Text = "Connection String 3: Assembly (<< 2nd box up)"
+        Me.ConnStrLbl3.TabIndex = 5
+        Me.ConnStrLbl3.Text = "Connection String 3: Assembly"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl3)
-        Me.ConnStrLbl2.Location = New System.Drawing.Point(638, 152)
-        Me.ConnStrLbl2.Size = New System.Drawing.Size(280, 18)
+        Me.ConnStrLbl2.Location = New System.Drawing.Point(6, 58)
+        Me.ConnStrLbl2.Size = New System.Drawing.Size(214, 18)
         Me.ConnStrLbl2.Name = "ConnStrLbl2"
-        Me.ConnStrLbl2.TabIndex = 230
-        Me.ConnStrLbl2.Text = "Connection String 2: Requisitions (<< last box)"
+        Me.ConnStrLbl2.TabIndex = 3
+        Me.ConnStrLbl2.Text = "Connection String 2: Requisitions"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl2)
-        Me.ConnStrLbl1.Location = New System.Drawing.Point(638, 174)
-        Me.ConnStrLbl1.Size = New System.Drawing.Size(280, 18)
+        Me.ConnStrLbl1.Location = New System.Drawing.Point(6, 32)
+        Me.ConnStrLbl1.Size = New System.Drawing.Size(214, 18)
         Me.ConnStrLbl1.Name = "ConnStrLbl1"
-        Me.ConnStrLbl1.TabIndex = 231
-        Me.ConnStrLbl1.Text = "Connection String 1: Wholesale (top box)"
+        Me.ConnStrLbl1.TabIndex = 1
+        Me.ConnStrLbl1.Text = "Connection String 1: Wholesale"
         Me.TabPage6.Controls.Add(Me.ConnStrLbl1)
-        Me.ProgressBar1.Location = New System.Drawing.Point(638, 196)
-        Me.ProgressBar1.Size = New System.Drawing.Size(280, 16)
+        Me.ProgressBar1.Location = New System.Drawing.Point(226, 161)
+        Me.ProgressBar1.Size = New System.Drawing.Size(470, 16)
         Me.ProgressBar1.Name = "ProgressBar1"
-        Me.ProgressBar1.TabIndex = 232
+        Me.ProgressBar1.TabIndex = 12
         Me.TabPage6.Controls.Add(Me.ProgressBar1)
-        Me.EditSystemFoldersCmd.Location = New System.Drawing.Point(638, 216)
+        Me.EditSystemFoldersCmd.Location = New System.Drawing.Point(6, 380)
         Me.EditSystemFoldersCmd.Size = New System.Drawing.Size(160, 24)
         Me.EditSystemFoldersCmd.Name = "EditSystemFoldersCmd"
-        Me.EditSystemFoldersCmd.TabIndex = 233
+        Me.EditSystemFoldersCmd.TabIndex = 28
         Me.EditSystemFoldersCmd.Text = "Edit"
         Me.TabPage6.Controls.Add(Me.EditSystemFoldersCmd)
-        Me.Label5.Location = New System.Drawing.Point(638, 250)
-        Me.Label5.Size = New System.Drawing.Size(280, 18)
+        Me.Label5.Location = New System.Drawing.Point(6, 330)
+        Me.Label5.Size = New System.Drawing.Size(233, 18)
         Me.Label5.Name = "Label5"
-        Me.Label5.TabIndex = 234
-        Me.Label5.Text = "Closed W.O. and Barcode Image Folders (below)"
+        Me.Label5.TabIndex = 22
+        Me.Label5.Text = "Closed W.O. and Barcode Image Folders"
         Me.TabPage6.Controls.Add(Me.Label5)
-        Me.ClosedWorkOrdersDirTxt.Location = New System.Drawing.Point(638, 272)
-        Me.ClosedWorkOrdersDirTxt.Size = New System.Drawing.Size(280, 20)
+        Me.ClosedWorkOrdersDirTxt.Location = New System.Drawing.Point(245, 328)
+        Me.ClosedWorkOrdersDirTxt.Size = New System.Drawing.Size(232, 20)
         Me.ClosedWorkOrdersDirTxt.Name = "ClosedWorkOrdersDirTxt"
-        Me.ClosedWorkOrdersDirTxt.TabIndex = 235
+        Me.ClosedWorkOrdersDirTxt.TabIndex = 23
         Me.TabPage6.Controls.Add(Me.ClosedWorkOrdersDirTxt)
-        Me.BarcodeLabelDirTxt.Location = New System.Drawing.Point(638, 296)
-        Me.BarcodeLabelDirTxt.Size = New System.Drawing.Size(280, 20)
+        Me.BarcodeLabelDirTxt.Location = New System.Drawing.Point(483, 328)
+        Me.BarcodeLabelDirTxt.Size = New System.Drawing.Size(232, 20)
         Me.BarcodeLabelDirTxt.Name = "BarcodeLabelDirTxt"
-        Me.BarcodeLabelDirTxt.TabIndex = 236
+        Me.BarcodeLabelDirTxt.TabIndex = 24
         Me.TabPage6.Controls.Add(Me.BarcodeLabelDirTxt)
-        Me.ReportsDirTxt.Location = New System.Drawing.Point(638, 320)
-        Me.ReportsDirTxt.Size = New System.Drawing.Size(280, 20)
+        Me.ReportsDirTxt.Location = New System.Drawing.Point(245, 354)
+        Me.ReportsDirTxt.Size = New System.Drawing.Size(232, 20)
         Me.ReportsDirTxt.Name = "ReportsDirTxt"
-        Me.ReportsDirTxt.TabIndex = 237
+        Me.ReportsDirTxt.TabIndex = 26
         Me.TabPage6.Controls.Add(Me.ReportsDirTxt)
-        Me.LabelsDirTxt.Location = New System.Drawing.Point(638, 344)
-        Me.LabelsDirTxt.Size = New System.Drawing.Size(280, 20)
+        Me.LabelsDirTxt.Location = New System.Drawing.Point(483, 354)
+        Me.LabelsDirTxt.Size = New System.Drawing.Size(232, 20)
         Me.LabelsDirTxt.Name = "LabelsDirTxt"
-        Me.LabelsDirTxt.TabIndex = 238
+        Me.LabelsDirTxt.TabIndex = 27
         Me.TabPage6.Controls.Add(Me.LabelsDirTxt)
-        Me.Label3.Location = New System.Drawing.Point(638, 368)
-        Me.Label3.Size = New System.Drawing.Size(280, 18)
+        Me.Label3.Location = New System.Drawing.Point(6, 356)
+        Me.Label3.Size = New System.Drawing.Size(233, 18)
         Me.Label3.Name = "Label3"
-        Me.Label3.TabIndex = 239
-        Me.Label3.Text = "Report and Label Folders (above)"
+        Me.Label3.TabIndex = 25
+        Me.Label3.Text = "Report and Label Folders"
         Me.TabPage6.Controls.Add(Me.Label3)
-        Me.SaveSystemSetupCmd.Location = New System.Drawing.Point(638, 390)
+        Me.SaveSystemSetupCmd.Location = New System.Drawing.Point(172, 380)
         Me.SaveSystemSetupCmd.Size = New System.Drawing.Size(160, 24)
         Me.SaveSystemSetupCmd.Name = "SaveSystemSetupCmd"
-        Me.SaveSystemSetupCmd.TabIndex = 240
+        Me.SaveSystemSetupCmd.TabIndex = 29
         Me.SaveSystemSetupCmd.Text = "Save System Setup"
         Me.TabPage6.Controls.Add(Me.SaveSystemSetupCmd)
-        Me.EnableMMAChk.Location = New System.Drawing.Point(638, 418)
-        Me.EnableMMAChk.Size = New System.Drawing.Size(290, 20)
+        Me.EnableMMAChk.Location = New System.Drawing.Point(6, 420)
+        Me.EnableMMAChk.Size = New System.Drawing.Size(120, 20)
         Me.EnableMMAChk.Name = "EnableMMAChk"
-        Me.EnableMMAChk.TabIndex = 241
+        Me.EnableMMAChk.TabIndex = 30
         Me.EnableMMAChk.Text = "Enable MMA"
         Me.TabPage6.Controls.Add(Me.EnableMMAChk)
-        Me.ScanWebChk.Location = New System.Drawing.Point(638, 442)
-        Me.ScanWebChk.Size = New System.Drawing.Size(290, 20)
+        Me.ScanWebChk.Location = New System.Drawing.Point(132, 420)
+        Me.ScanWebChk.Size = New System.Drawing.Size(120, 20)
         Me.ScanWebChk.Name = "ScanWebChk"
-        Me.ScanWebChk.TabIndex = 242
+        Me.ScanWebChk.TabIndex = 31
         Me.ScanWebChk.Text = "Scan Web"
         Me.TabPage6.Controls.Add(Me.ScanWebChk)
-        Me.DbOwnerConnectionStringsCmd.Location = New System.Drawing.Point(638, 466)
-        Me.DbOwnerConnectionStringsCmd.Size = New System.Drawing.Size(280, 24)
+        Me.DbOwnerConnectionStringsCmd.Location = New System.Drawing.Point(398, 206)
+        Me.DbOwnerConnectionStringsCmd.Size = New System.Drawing.Size(200, 24)
         Me.DbOwnerConnectionStringsCmd.Name = "DbOwnerConnectionStringsCmd"
-        Me.DbOwnerConnectionStringsCmd.TabIndex = 243
+        Me.DbOwnerConnectionStringsCmd.TabIndex = 15
         Me.DbOwnerConnectionStringsCmd.Text = "Db Owner Connection Strings"
         Me.TabPage6.Controls.Add(Me.DbOwnerConnectionStringsCmd)
-        Me.DatabaseTypeLbl.Location = New System.Drawing.Point(954, 6)
+        Me.DatabaseTypeLbl.Location = New System.Drawing.Point(6, 6)
         Me.DatabaseTypeLbl.Size = New System.Drawing.Size(280, 18)
         Me.DatabaseTypeLbl.Name = "DatabaseTypeLbl"
-        Me.DatabaseTypeLbl.TabIndex = 244
+        Me.DatabaseTypeLbl.TabIndex = 0
         Me.DatabaseTypeLbl.Text = "Database Type"
         Me.TabPage6.Controls.Add(Me.DatabaseTypeLbl)
-        Me.ProgressBar2.Location = New System.Drawing.Point(954, 28)
-        Me.ProgressBar2.Size = New System.Drawing.Size(280, 16)
+        Me.ProgressBar2.Location = New System.Drawing.Point(226, 182)
+        Me.ProgressBar2.Size = New System.Drawing.Size(470, 16)
         Me.ProgressBar2.Name = "ProgressBar2"
-        Me.ProgressBar2.TabIndex = 245
+        Me.ProgressBar2.TabIndex = 64
         Me.TabPage6.Controls.Add(Me.ProgressBar2)
-        Me.DisplaySchemaCmd.Location = New System.Drawing.Point(954, 48)
+        Me.DisplaySchemaCmd.Location = New System.Drawing.Point(212, 236)
         Me.DisplaySchemaCmd.Size = New System.Drawing.Size(160, 24)
         Me.DisplaySchemaCmd.Name = "DisplaySchemaCmd"
-        Me.DisplaySchemaCmd.TabIndex = 246
+        Me.DisplaySchemaCmd.TabIndex = 17
         Me.DisplaySchemaCmd.Text = "Display Schema"
         Me.TabPage6.Controls.Add(Me.DisplaySchemaCmd)
-        Me.CheckingWhatLbl.Location = New System.Drawing.Point(954, 76)
-        Me.CheckingWhatLbl.Size = New System.Drawing.Size(280, 18)
+        Me.CheckingWhatLbl.Location = New System.Drawing.Point(6, 160)
+        Me.CheckingWhatLbl.Size = New System.Drawing.Size(214, 18)
         Me.CheckingWhatLbl.Name = "CheckingWhatLbl"
-        Me.CheckingWhatLbl.TabIndex = 247
+        Me.CheckingWhatLbl.TabIndex = 11
         Me.CheckingWhatLbl.Text = "Checking What"
         Me.TabPage6.Controls.Add(Me.CheckingWhatLbl)
-        Me.ItemMasterChk.Location = New System.Drawing.Point(954, 98)
-        Me.ItemMasterChk.Size = New System.Drawing.Size(290, 20)
+        Me.ItemMasterChk.Location = New System.Drawing.Point(258, 420)
+        Me.ItemMasterChk.Size = New System.Drawing.Size(120, 20)
         Me.ItemMasterChk.Name = "ItemMasterChk"
-        Me.ItemMasterChk.TabIndex = 248
+        Me.ItemMasterChk.TabIndex = 32
         Me.ItemMasterChk.Text = "Item Master"
         Me.TabPage6.Controls.Add(Me.ItemMasterChk)
-        Me.CloseWorkorderWithoutTransferChk.Location = New System.Drawing.Point(954, 122)
-        Me.CloseWorkorderWithoutTransferChk.Size = New System.Drawing.Size(290, 20)
+        Me.CloseWorkorderWithoutTransferChk.Location = New System.Drawing.Point(384, 420)
+        Me.CloseWorkorderWithoutTransferChk.Size = New System.Drawing.Size(240, 20)
         Me.CloseWorkorderWithoutTransferChk.Name = "CloseWorkorderWithoutTransferChk"
-        Me.CloseWorkorderWithoutTransferChk.TabIndex = 249
+        Me.CloseWorkorderWithoutTransferChk.TabIndex = 33
         Me.CloseWorkorderWithoutTransferChk.Text = "Close Workorder Without Transfer"
         Me.TabPage6.Controls.Add(Me.CloseWorkorderWithoutTransferChk)
-        Me.Label21.Location = New System.Drawing.Point(954, 146)
-        Me.Label21.Size = New System.Drawing.Size(280, 18)
+        Me.Label21.Location = New System.Drawing.Point(731, 330)
+        Me.Label21.Size = New System.Drawing.Size(100, 18)
         Me.Label21.Name = "Label21"
-        Me.Label21.TabIndex = 250
-        Me.Label21.Text = "E-mail Subject (1st box below)"
+        Me.Label21.TabIndex = 55
+        Me.Label21.Text = "E-mail Subject"
         Me.TabPage6.Controls.Add(Me.Label21)
-        Me.Label20.Location = New System.Drawing.Point(954, 168)
-        Me.Label20.Size = New System.Drawing.Size(280, 18)
+        Me.Label20.Location = New System.Drawing.Point(731, 357)
+        Me.Label20.Size = New System.Drawing.Size(100, 18)
         Me.Label20.Name = "Label20"
-        Me.Label20.TabIndex = 251
-        Me.Label20.Text = "E-mail Message (2nd box below)"
+        Me.Label20.TabIndex = 57
+        Me.Label20.Text = "E-mail Message"
         Me.TabPage6.Controls.Add(Me.Label20)
-        Me.EmailSubjectTxt.Location = New System.Drawing.Point(954, 190)
+        Me.EmailSubjectTxt.Location = New System.Drawing.Point(837, 328)
         Me.EmailSubjectTxt.Size = New System.Drawing.Size(280, 20)
         Me.EmailSubjectTxt.Name = "EmailSubjectTxt"
-        Me.EmailSubjectTxt.TabIndex = 252
+        Me.EmailSubjectTxt.TabIndex = 56
         Me.TabPage6.Controls.Add(Me.EmailSubjectTxt)
-        Me.EmailBodyTxt.Location = New System.Drawing.Point(954, 214)
+        Me.EmailBodyTxt.Location = New System.Drawing.Point(837, 354)
         Me.EmailBodyTxt.Size = New System.Drawing.Size(280, 60)
         Me.EmailBodyTxt.Name = "EmailBodyTxt"
-        Me.EmailBodyTxt.TabIndex = 253
+        Me.EmailBodyTxt.TabIndex = 58
         Me.EmailBodyTxt.Multiline = True
         Me.EmailBodyTxt.Size = New System.Drawing.Size(280, 60)
         Me.TabPage6.Controls.Add(Me.EmailBodyTxt)
@@ -1923,785 +1923,786 @@ Partial Class ConfigFrm
         Me.TabPage6.Name = "TabPage6"
         Me.TabPage6.Text = "Purchase"
         Me.TabControl1.Controls.Add(Me.TabPage6)
-        Me.Label19.Location = New System.Drawing.Point(6, 6)
-        Me.Label19.Size = New System.Drawing.Size(280, 18)
+        Me.Label19.Location = New System.Drawing.Point(6, 216)
+        Me.Label19.Size = New System.Drawing.Size(103, 18)
         Me.Label19.Name = "Label19"
-        Me.Label19.TabIndex = 254
+        Me.Label19.TabIndex = 16
         Me.Label19.Text = "E-mail Server"
         Me.Custom1.Controls.Add(Me.Label19)
-        Me.EmailServerTxt.Location = New System.Drawing.Point(6, 28)
+        Me.EmailServerTxt.Location = New System.Drawing.Point(115, 214)
         Me.EmailServerTxt.Size = New System.Drawing.Size(280, 20)
         Me.EmailServerTxt.Name = "EmailServerTxt"
-        Me.EmailServerTxt.TabIndex = 255
+        Me.EmailServerTxt.TabIndex = 17
         Me.Custom1.Controls.Add(Me.EmailServerTxt)
-        Me.EditCompanyInfoCmd.Location = New System.Drawing.Point(6, 52)
+        Me.EditCompanyInfoCmd.Location = New System.Drawing.Point(6, 240)
         Me.EditCompanyInfoCmd.Size = New System.Drawing.Size(160, 24)
         Me.EditCompanyInfoCmd.Name = "EditCompanyInfoCmd"
-        Me.EditCompanyInfoCmd.TabIndex = 256
+        Me.EditCompanyInfoCmd.TabIndex = 18
         Me.EditCompanyInfoCmd.Text = "Edit"
         Me.Custom1.Controls.Add(Me.EditCompanyInfoCmd)
-        Me.PictureBox1.Location = New System.Drawing.Point(6, 80)
+        Me.PictureBox1.Location = New System.Drawing.Point(172, 240)
         Me.PictureBox1.Size = New System.Drawing.Size(100, 60)
         Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.TabIndex = 257
+        Me.PictureBox1.TabIndex = 19
         Me.Custom1.Controls.Add(Me.PictureBox1)
-        Me.LogoTxt.Location = New System.Drawing.Point(6, 144)
+        Me.LogoTxt.Location = New System.Drawing.Point(115, 188)
         Me.LogoTxt.Size = New System.Drawing.Size(280, 20)
         Me.LogoTxt.Name = "LogoTxt"
-        Me.LogoTxt.TabIndex = 258
+        Me.LogoTxt.TabIndex = 15
         Me.Custom1.Controls.Add(Me.LogoTxt)
-        Me.FaxTxt.Location = New System.Drawing.Point(6, 168)
+        Me.FaxTxt.Location = New System.Drawing.Point(115, 162)
         Me.FaxTxt.Size = New System.Drawing.Size(280, 20)
         Me.FaxTxt.Name = "FaxTxt"
-        Me.FaxTxt.TabIndex = 259
+        Me.FaxTxt.TabIndex = 13
         Me.Custom1.Controls.Add(Me.FaxTxt)
-        Me.PhoneTxt.Location = New System.Drawing.Point(6, 192)
+        Me.PhoneTxt.Location = New System.Drawing.Point(115, 136)
         Me.PhoneTxt.Size = New System.Drawing.Size(280, 20)
         Me.PhoneTxt.Name = "PhoneTxt"
-        Me.PhoneTxt.TabIndex = 260
+        Me.PhoneTxt.TabIndex = 11
         Me.Custom1.Controls.Add(Me.PhoneTxt)
-        Me.ZipTxt.Location = New System.Drawing.Point(6, 216)
+        Me.ZipTxt.Location = New System.Drawing.Point(115, 110)
         Me.ZipTxt.Size = New System.Drawing.Size(280, 20)
         Me.ZipTxt.Name = "ZipTxt"
-        Me.ZipTxt.TabIndex = 261
+        Me.ZipTxt.TabIndex = 9
         Me.Custom1.Controls.Add(Me.ZipTxt)
-        Me.StateTxt.Location = New System.Drawing.Point(6, 240)
+        Me.StateTxt.Location = New System.Drawing.Point(115, 84)
         Me.StateTxt.Size = New System.Drawing.Size(280, 20)
         Me.StateTxt.Name = "StateTxt"
-        Me.StateTxt.TabIndex = 262
+        Me.StateTxt.TabIndex = 7
         Me.Custom1.Controls.Add(Me.StateTxt)
-        Me.CityTxt.Location = New System.Drawing.Point(6, 264)
+        Me.CityTxt.Location = New System.Drawing.Point(115, 58)
         Me.CityTxt.Size = New System.Drawing.Size(280, 20)
         Me.CityTxt.Name = "CityTxt"
-        Me.CityTxt.TabIndex = 263
+        Me.CityTxt.TabIndex = 5
         Me.Custom1.Controls.Add(Me.CityTxt)
-        Me.StreetAddressTxt.Location = New System.Drawing.Point(6, 294)
+        Me.StreetAddressTxt.Location = New System.Drawing.Point(115, 32)
         Me.StreetAddressTxt.Size = New System.Drawing.Size(280, 20)
         Me.StreetAddressTxt.Name = "StreetAddressTxt"
-        Me.StreetAddressTxt.TabIndex = 264
+        Me.StreetAddressTxt.TabIndex = 3
         Me.Custom1.Controls.Add(Me.StreetAddressTxt)
-        Me.CompanyNameTxt.Location = New System.Drawing.Point(6, 318)
+        Me.CompanyNameTxt.Location = New System.Drawing.Point(115, 6)
         Me.CompanyNameTxt.Size = New System.Drawing.Size(280, 20)
         Me.CompanyNameTxt.Name = "CompanyNameTxt"
-        Me.CompanyNameTxt.TabIndex = 265
+        Me.CompanyNameTxt.TabIndex = 1
         Me.Custom1.Controls.Add(Me.CompanyNameTxt)
-        Me.Label12.Location = New System.Drawing.Point(6, 342)
-        Me.Label12.Size = New System.Drawing.Size(280, 18)
+        Me.Label12.Location = New System.Drawing.Point(6, 8)
+        Me.Label12.Size = New System.Drawing.Size(103, 18)
         Me.Label12.Name = "Label12"
-        Me.Label12.TabIndex = 266
-        Me.Label12.Text = "Company Name (box just above)"
+        Me.Label12.TabIndex = 0
+        Me.Label12.Text = "Company Name"
         Me.Custom1.Controls.Add(Me.Label12)
-        Me.Label11.Location = New System.Drawing.Point(6, 364)
-        Me.Label11.Size = New System.Drawing.Size(280, 18)
+        Me.Label11.Location = New System.Drawing.Point(6, 34)
+        Me.Label11.Size = New System.Drawing.Size(103, 18)
         Me.Label11.Name = "Label11"
-        Me.Label11.TabIndex = 267
-        Me.Label11.Text = "Street Address (2nd box up)"
+        Me.Label11.TabIndex = 2
+        Me.Label11.Text = "Street Address"
         Me.Custom1.Controls.Add(Me.Label11)
-        Me.Label10.Location = New System.Drawing.Point(6, 386)
-        Me.Label10.Size = New System.Drawing.Size(280, 18)
+        Me.Label10.Location = New System.Drawing.Point(6, 60)
+        Me.Label10.Size = New System.Drawing.Size(103, 18)
         Me.Label10.Name = "Label10"
-        Me.Label10.TabIndex = 268
-        Me.Label10.Text = "City (3rd box up)"
+        Me.Label10.TabIndex = 4
+        Me.Label10.Text = "City"
         Me.Custom1.Controls.Add(Me.Label10)
-        Me.Label9.Location = New System.Drawing.Point(6, 408)
-        Me.Label9.Size = New System.Drawing.Size(280, 18)
+        Me.Label9.Location = New System.Drawing.Point(6, 86)
+        Me.Label9.Size = New System.Drawing.Size(103, 18)
         Me.Label9.Name = "Label9"
-        Me.Label9.TabIndex = 269
-        Me.Label9.Text = "State (4th box up)"
+        Me.Label9.TabIndex = 6
+        Me.Label9.Text = "State"
         Me.Custom1.Controls.Add(Me.Label9)
-        Me.Label8.Location = New System.Drawing.Point(6, 430)
-        Me.Label8.Size = New System.Drawing.Size(280, 18)
+        Me.Label8.Location = New System.Drawing.Point(6, 112)
+        Me.Label8.Size = New System.Drawing.Size(103, 18)
         Me.Label8.Name = "Label8"
-        Me.Label8.TabIndex = 270
-        Me.Label8.Text = "Zip (5th box up)"
+        Me.Label8.TabIndex = 8
+        Me.Label8.Text = "Zip"
         Me.Custom1.Controls.Add(Me.Label8)
-        Me.Label7.Location = New System.Drawing.Point(6, 452)
-        Me.Label7.Size = New System.Drawing.Size(280, 18)
+        Me.Label7.Location = New System.Drawing.Point(6, 138)
+        Me.Label7.Size = New System.Drawing.Size(103, 18)
         Me.Label7.Name = "Label7"
-        Me.Label7.TabIndex = 271
-        Me.Label7.Text = "Phone (6th box up)"
+        Me.Label7.TabIndex = 10
+        Me.Label7.Text = "Phone"
         Me.Custom1.Controls.Add(Me.Label7)
-        Me.Label6.Location = New System.Drawing.Point(6, 474)
-        Me.Label6.Size = New System.Drawing.Size(280, 18)
+        Me.Label6.Location = New System.Drawing.Point(6, 164)
+        Me.Label6.Size = New System.Drawing.Size(103, 18)
         Me.Label6.Name = "Label6"
-        Me.Label6.TabIndex = 272
-        Me.Label6.Text = "Fax (7th box up)"
+        Me.Label6.TabIndex = 12
+        Me.Label6.Text = "Fax"
         Me.Custom1.Controls.Add(Me.Label6)
-        Me.Label4.Location = New System.Drawing.Point(6, 496)
-        Me.Label4.Size = New System.Drawing.Size(280, 18)
+        Me.Label4.Location = New System.Drawing.Point(6, 190)
+        Me.Label4.Size = New System.Drawing.Size(103, 18)
         Me.Label4.Name = "Label4"
-        Me.Label4.TabIndex = 273
-        Me.Label4.Text = "Logo File (8th box up)"
+        Me.Label4.TabIndex = 14
+        Me.Label4.Text = "Logo File"
         Me.Custom1.Controls.Add(Me.Label4)
-        Me.PrintCommentsChk.Location = New System.Drawing.Point(322, 6)
+        Me.PrintCommentsChk.Location = New System.Drawing.Point(814, 6)
         Me.PrintCommentsChk.Size = New System.Drawing.Size(290, 20)
         Me.PrintCommentsChk.Name = "PrintCommentsChk"
-        Me.PrintCommentsChk.TabIndex = 274
+        Me.PrintCommentsChk.TabIndex = 83
         Me.PrintCommentsChk.Text = "Print Comments"
         Me.Custom1.Controls.Add(Me.PrintCommentsChk)
-        Me.WorkOrderTravelerChk.Location = New System.Drawing.Point(322, 30)
+        Me.WorkOrderTravelerChk.Location = New System.Drawing.Point(814, 32)
         Me.WorkOrderTravelerChk.Size = New System.Drawing.Size(290, 20)
         Me.WorkOrderTravelerChk.Name = "WorkOrderTravelerChk"
-        Me.WorkOrderTravelerChk.TabIndex = 275
+        Me.WorkOrderTravelerChk.TabIndex = 84
         Me.WorkOrderTravelerChk.Text = "Work Order Traveler"
         Me.Custom1.Controls.Add(Me.WorkOrderTravelerChk)
-        Me.BuildOrderIncludeNonInventoryChk.Location = New System.Drawing.Point(322, 54)
+        Me.BuildOrderIncludeNonInventoryChk.Location = New System.Drawing.Point(814, 58)
         Me.BuildOrderIncludeNonInventoryChk.Size = New System.Drawing.Size(290, 20)
         Me.BuildOrderIncludeNonInventoryChk.Name = "BuildOrderIncludeNonInventoryChk"
-        Me.BuildOrderIncludeNonInventoryChk.TabIndex = 276
+        Me.BuildOrderIncludeNonInventoryChk.TabIndex = 85
         Me.BuildOrderIncludeNonInventoryChk.Text = "Build Order Include Non Inventory"
         Me.Custom1.Controls.Add(Me.BuildOrderIncludeNonInventoryChk)
-        Me.AddSublevelOffsetdaysChk.Location = New System.Drawing.Point(322, 78)
+        Me.AddSublevelOffsetdaysChk.Location = New System.Drawing.Point(814, 84)
         Me.AddSublevelOffsetdaysChk.Size = New System.Drawing.Size(290, 20)
         Me.AddSublevelOffsetdaysChk.Name = "AddSublevelOffsetdaysChk"
-        Me.AddSublevelOffsetdaysChk.TabIndex = 277
+        Me.AddSublevelOffsetdaysChk.TabIndex = 86
         Me.AddSublevelOffsetdaysChk.Text = "Add Sublevel Offsetdays"
         Me.Custom1.Controls.Add(Me.AddSublevelOffsetdaysChk)
-        Me.CheckInvQtyChk.Location = New System.Drawing.Point(322, 102)
+        Me.CheckInvQtyChk.Location = New System.Drawing.Point(814, 110)
         Me.CheckInvQtyChk.Size = New System.Drawing.Size(290, 20)
         Me.CheckInvQtyChk.Name = "CheckInvQtyChk"
-        Me.CheckInvQtyChk.TabIndex = 278
+        Me.CheckInvQtyChk.TabIndex = 87
         Me.CheckInvQtyChk.Text = "Check Inv Qty"
         Me.Custom1.Controls.Add(Me.CheckInvQtyChk)
-        Me.WorkOrderPromptForCostCodeChk.Location = New System.Drawing.Point(322, 126)
+        Me.WorkOrderPromptForCostCodeChk.Location = New System.Drawing.Point(6, 366)
         Me.WorkOrderPromptForCostCodeChk.Size = New System.Drawing.Size(290, 20)
         Me.WorkOrderPromptForCostCodeChk.Name = "WorkOrderPromptForCostCodeChk"
-        Me.WorkOrderPromptForCostCodeChk.TabIndex = 279
+        Me.WorkOrderPromptForCostCodeChk.TabIndex = 22
         Me.WorkOrderPromptForCostCodeChk.Text = "Work Order Prompt For Cost Code"
         Me.Custom1.Controls.Add(Me.WorkOrderPromptForCostCodeChk)
-        Me.Label33.Location = New System.Drawing.Point(322, 150)
-        Me.Label33.Size = New System.Drawing.Size(280, 18)
+        Me.Label33.Location = New System.Drawing.Point(411, 9)
+        Me.Label33.Size = New System.Drawing.Size(221, 18)
         Me.Label33.Name = "Label33"
-        Me.Label33.TabIndex = 280
+        Me.Label33.TabIndex = 29
         Me.Label33.Text = "Custom Field Titles and Percent Prices"
         Me.Custom1.Controls.Add(Me.Label33)
-        Me.EditCustomFields.Location = New System.Drawing.Point(322, 172)
+        Me.EditCustomFields.Location = New System.Drawing.Point(638, 6)
         Me.EditCustomFields.Size = New System.Drawing.Size(160, 24)
         Me.EditCustomFields.Name = "EditCustomFields"
-        Me.EditCustomFields.TabIndex = 281
+        Me.EditCustomFields.TabIndex = 30
         Me.EditCustomFields.Text = "Edit"
         Me.Custom1.Controls.Add(Me.EditCustomFields)
-        Me.Label34.Location = New System.Drawing.Point(322, 200)
-        Me.Label34.Size = New System.Drawing.Size(280, 18)
+        Me.Label34.Location = New System.Drawing.Point(411, 38)
+        Me.Label34.Size = New System.Drawing.Size(146, 18)
         Me.Label34.Name = "Label34"
-        Me.Label34.TabIndex = 282
-        Me.Label34.Text = "Price 1 and Price 2 Titles (boxes below)"
+        Me.Label34.TabIndex = 31
+        Me.Label34.Text = "Price 1 and Price 2 Titles"
         Me.Custom1.Controls.Add(Me.Label34)
-        Me.PriceField1Txt.Location = New System.Drawing.Point(322, 222)
-        Me.PriceField1Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PriceField1Txt.Location = New System.Drawing.Point(563, 36)
+        Me.PriceField1Txt.Size = New System.Drawing.Size(100, 20)
         Me.PriceField1Txt.Name = "PriceField1Txt"
-        Me.PriceField1Txt.TabIndex = 283
+        Me.PriceField1Txt.TabIndex = 32
         Me.Custom1.Controls.Add(Me.PriceField1Txt)
-        Me.PriceField2Txt.Location = New System.Drawing.Point(322, 252)
-        Me.PriceField2Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PriceField2Txt.Location = New System.Drawing.Point(669, 36)
+        Me.PriceField2Txt.Size = New System.Drawing.Size(100, 20)
         Me.PriceField2Txt.Name = "PriceField2Txt"
-        Me.PriceField2Txt.TabIndex = 284
+        Me.PriceField2Txt.TabIndex = 33
         Me.Custom1.Controls.Add(Me.PriceField2Txt)
-        Me.Label35.Location = New System.Drawing.Point(322, 276)
-        Me.Label35.Size = New System.Drawing.Size(280, 18)
+        Me.Label35.Location = New System.Drawing.Point(411, 64)
+        Me.Label35.Size = New System.Drawing.Size(146, 18)
         Me.Label35.Name = "Label35"
-        Me.Label35.TabIndex = 285
+        Me.Label35.TabIndex = 34
         Me.Label35.Text = "Price 3 Title"
         Me.Custom1.Controls.Add(Me.Label35)
-        Me.PriceField3Txt.Location = New System.Drawing.Point(322, 298)
-        Me.PriceField3Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PriceField3Txt.Location = New System.Drawing.Point(563, 62)
+        Me.PriceField3Txt.Size = New System.Drawing.Size(100, 20)
         Me.PriceField3Txt.Name = "PriceField3Txt"
-        Me.PriceField3Txt.TabIndex = 286
+        Me.PriceField3Txt.TabIndex = 35
         Me.Custom1.Controls.Add(Me.PriceField3Txt)
-        Me.Label36.Location = New System.Drawing.Point(322, 322)
-        Me.Label36.Size = New System.Drawing.Size(280, 18)
+        Me.Label36.Location = New System.Drawing.Point(6, 456)
+        Me.Label36.Size = New System.Drawing.Size(85, 18)
         Me.Label36.Name = "Label36"
-        Me.Label36.TabIndex = 287
+        Me.Label36.TabIndex = 25
         Me.Label36.Text = "Upgrade Info"
         Me.Custom1.Controls.Add(Me.Label36)
-        Me.UpgradeInfoTxt.Location = New System.Drawing.Point(322, 344)
+        Me.UpgradeInfoTxt.Location = New System.Drawing.Point(97, 454)
         Me.UpgradeInfoTxt.Size = New System.Drawing.Size(280, 20)
         Me.UpgradeInfoTxt.Name = "UpgradeInfoTxt"
-        Me.UpgradeInfoTxt.TabIndex = 288
+        Me.UpgradeInfoTxt.TabIndex = 26
         Me.Custom1.Controls.Add(Me.UpgradeInfoTxt)
-        Me.Label37.Location = New System.Drawing.Point(322, 368)
-        Me.Label37.Size = New System.Drawing.Size(280, 18)
+        Me.Label37.Location = New System.Drawing.Point(411, 142)
+        Me.Label37.Size = New System.Drawing.Size(146, 18)
         Me.Label37.Name = "Label37"
-        Me.Label37.TabIndex = 289
-        Me.Label37.Text = "Price 6 Title (box under the three checks)"
+        Me.Label37.TabIndex = 40
+        Me.Label37.Text = "Price 6 Title"
         Me.Custom1.Controls.Add(Me.Label37)
-        Me.PromptForTransferAllChk.Location = New System.Drawing.Point(322, 390)
+        Me.PromptForTransferAllChk.Location = New System.Drawing.Point(814, 136)
         Me.PromptForTransferAllChk.Size = New System.Drawing.Size(290, 20)
         Me.PromptForTransferAllChk.Name = "PromptForTransferAllChk"
-        Me.PromptForTransferAllChk.TabIndex = 290
+        Me.PromptForTransferAllChk.TabIndex = 88
         Me.PromptForTransferAllChk.Text = "Prompt For Transfer All"
         Me.Custom1.Controls.Add(Me.PromptForTransferAllChk)
-        Me.SalesOrderAutoItemNumChk.Location = New System.Drawing.Point(322, 414)
+        Me.SalesOrderAutoItemNumChk.Location = New System.Drawing.Point(814, 162)
         Me.SalesOrderAutoItemNumChk.Size = New System.Drawing.Size(290, 20)
         Me.SalesOrderAutoItemNumChk.Name = "SalesOrderAutoItemNumChk"
-        Me.SalesOrderAutoItemNumChk.TabIndex = 291
+        Me.SalesOrderAutoItemNumChk.TabIndex = 89
         Me.SalesOrderAutoItemNumChk.Text = "Sales Order Auto Item Num"
         Me.Custom1.Controls.Add(Me.SalesOrderAutoItemNumChk)
-        Me.SalesOrderDecreaseInvQtyChk.Location = New System.Drawing.Point(322, 438)
+        Me.SalesOrderDecreaseInvQtyChk.Location = New System.Drawing.Point(814, 188)
         Me.SalesOrderDecreaseInvQtyChk.Size = New System.Drawing.Size(290, 20)
         Me.SalesOrderDecreaseInvQtyChk.Name = "SalesOrderDecreaseInvQtyChk"
-        Me.SalesOrderDecreaseInvQtyChk.TabIndex = 292
+        Me.SalesOrderDecreaseInvQtyChk.TabIndex = 90
         Me.SalesOrderDecreaseInvQtyChk.Text = "Sales Order Decrease Inv Qty"
         Me.Custom1.Controls.Add(Me.SalesOrderDecreaseInvQtyChk)
-        Me.PriceField6Txt.Location = New System.Drawing.Point(322, 462)
-        Me.PriceField6Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PriceField6Txt.Location = New System.Drawing.Point(563, 140)
+        Me.PriceField6Txt.Size = New System.Drawing.Size(100, 20)
         Me.PriceField6Txt.Name = "PriceField6Txt"
-        Me.PriceField6Txt.TabIndex = 293
+        Me.PriceField6Txt.TabIndex = 41
         Me.Custom1.Controls.Add(Me.PriceField6Txt)
-        Me.Label13.Location = New System.Drawing.Point(638, 6)
-        Me.Label13.Size = New System.Drawing.Size(280, 18)
+        Me.Label13.Location = New System.Drawing.Point(411, 116)
+        Me.Label13.Size = New System.Drawing.Size(146, 18)
         Me.Label13.Name = "Label13"
-        Me.Label13.TabIndex = 294
+        Me.Label13.TabIndex = 38
         Me.Label13.Text = "Price 5 Title"
         Me.Custom1.Controls.Add(Me.Label13)
-        Me.PriceField5Txt.Location = New System.Drawing.Point(638, 28)
-        Me.PriceField5Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PriceField5Txt.Location = New System.Drawing.Point(563, 114)
+        Me.PriceField5Txt.Size = New System.Drawing.Size(100, 20)
         Me.PriceField5Txt.Name = "PriceField5Txt"
-        Me.PriceField5Txt.TabIndex = 295
+        Me.PriceField5Txt.TabIndex = 39
         Me.Custom1.Controls.Add(Me.PriceField5Txt)
-        Me.Label14.Location = New System.Drawing.Point(638, 52)
-        Me.Label14.Size = New System.Drawing.Size(280, 18)
+        Me.Label14.Location = New System.Drawing.Point(411, 90)
+        Me.Label14.Size = New System.Drawing.Size(146, 18)
         Me.Label14.Name = "Label14"
-        Me.Label14.TabIndex = 296
+        Me.Label14.TabIndex = 36
         Me.Label14.Text = "Price 4 Title"
         Me.Custom1.Controls.Add(Me.Label14)
-        Me.PriceField4Txt.Location = New System.Drawing.Point(638, 74)
-        Me.PriceField4Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PriceField4Txt.Location = New System.Drawing.Point(563, 88)
+        Me.PriceField4Txt.Size = New System.Drawing.Size(100, 20)
         Me.PriceField4Txt.Name = "PriceField4Txt"
-        Me.PriceField4Txt.TabIndex = 297
+        Me.PriceField4Txt.TabIndex = 37
         Me.Custom1.Controls.Add(Me.PriceField4Txt)
-        Me.Label38.Location = New System.Drawing.Point(638, 98)
+        Me.Label38.Location = New System.Drawing.Point(6, 316)
         Me.Label38.Size = New System.Drawing.Size(280, 18)
         Me.Label38.Name = "Label38"
-        Me.Label38.TabIndex = 298
+        Me.Label38.TabIndex = 20
         Me.Label38.Text = "Account # and Cost Code Prompts"
         Me.Custom1.Controls.Add(Me.Label38)
-        Me.WorkOrderPromptForAccountNumChk.Location = New System.Drawing.Point(638, 120)
+        Me.WorkOrderPromptForAccountNumChk.Location = New System.Drawing.Point(6, 340)
         Me.WorkOrderPromptForAccountNumChk.Size = New System.Drawing.Size(290, 20)
         Me.WorkOrderPromptForAccountNumChk.Name = "WorkOrderPromptForAccountNumChk"
-        Me.WorkOrderPromptForAccountNumChk.TabIndex = 299
+        Me.WorkOrderPromptForAccountNumChk.TabIndex = 21
         Me.WorkOrderPromptForAccountNumChk.Text = "Work Order Prompt For Account Num"
         Me.Custom1.Controls.Add(Me.WorkOrderPromptForAccountNumChk)
-        Me.AssyTemplatePromptForAccountNumChk.Location = New System.Drawing.Point(638, 144)
+        Me.AssyTemplatePromptForAccountNumChk.Location = New System.Drawing.Point(6, 392)
         Me.AssyTemplatePromptForAccountNumChk.Size = New System.Drawing.Size(290, 20)
         Me.AssyTemplatePromptForAccountNumChk.Name = "AssyTemplatePromptForAccountNumChk"
-        Me.AssyTemplatePromptForAccountNumChk.TabIndex = 300
+        Me.AssyTemplatePromptForAccountNumChk.TabIndex = 23
         Me.AssyTemplatePromptForAccountNumChk.Text = "Assy Template Prompt For Account Num"
         Me.Custom1.Controls.Add(Me.AssyTemplatePromptForAccountNumChk)
-        Me.AssyTemplatePromptForCostCodeChk.Location = New System.Drawing.Point(638, 168)
+        Me.AssyTemplatePromptForCostCodeChk.Location = New System.Drawing.Point(6, 418)
         Me.AssyTemplatePromptForCostCodeChk.Size = New System.Drawing.Size(290, 20)
         Me.AssyTemplatePromptForCostCodeChk.Name = "AssyTemplatePromptForCostCodeChk"
-        Me.AssyTemplatePromptForCostCodeChk.TabIndex = 301
+        Me.AssyTemplatePromptForCostCodeChk.TabIndex = 24
         Me.AssyTemplatePromptForCostCodeChk.Text = "Assy Template Prompt For Cost Code"
         Me.Custom1.Controls.Add(Me.AssyTemplatePromptForCostCodeChk)
-        Me.OperationStartStopEnableChk.Location = New System.Drawing.Point(638, 192)
+        Me.OperationStartStopEnableChk.Location = New System.Drawing.Point(814, 214)
         Me.OperationStartStopEnableChk.Size = New System.Drawing.Size(290, 20)
         Me.OperationStartStopEnableChk.Name = "OperationStartStopEnableChk"
-        Me.OperationStartStopEnableChk.TabIndex = 302
+        Me.OperationStartStopEnableChk.TabIndex = 91
         Me.OperationStartStopEnableChk.Text = "Operation Start Stop Enable"
         Me.Custom1.Controls.Add(Me.OperationStartStopEnableChk)
-        Me.EnableFAA8130Chk.Location = New System.Drawing.Point(638, 216)
+        Me.EnableFAA8130Chk.Location = New System.Drawing.Point(814, 240)
         Me.EnableFAA8130Chk.Size = New System.Drawing.Size(290, 20)
         Me.EnableFAA8130Chk.Name = "EnableFAA8130Chk"
-        Me.EnableFAA8130Chk.TabIndex = 303
+        Me.EnableFAA8130Chk.TabIndex = 92
         Me.EnableFAA8130Chk.Text = "Enable FAA8130"
         Me.Custom1.Controls.Add(Me.EnableFAA8130Chk)
-        Me.EnableLeadDaysChk.Location = New System.Drawing.Point(638, 246)
+        Me.EnableLeadDaysChk.Location = New System.Drawing.Point(814, 266)
         Me.EnableLeadDaysChk.Size = New System.Drawing.Size(290, 20)
         Me.EnableLeadDaysChk.Name = "EnableLeadDaysChk"
-        Me.EnableLeadDaysChk.TabIndex = 304
+        Me.EnableLeadDaysChk.TabIndex = 93
         Me.EnableLeadDaysChk.Text = "Enable Lead Days"
         Me.Custom1.Controls.Add(Me.EnableLeadDaysChk)
-        Me.Label18.Location = New System.Drawing.Point(638, 270)
+        Me.Label18.Location = New System.Drawing.Point(411, 366)
         Me.Label18.Size = New System.Drawing.Size(280, 18)
         Me.Label18.Name = "Label18"
-        Me.Label18.TabIndex = 305
-        Me.Label18.Text = "Item Master Text Field Titles (boxes below)"
+        Me.Label18.TabIndex = 61
+        Me.Label18.Text = "Item Master Text Field Titles"
         Me.Custom1.Controls.Add(Me.Label18)
-        Me.Label39.Location = New System.Drawing.Point(638, 292)
-        Me.Label39.Size = New System.Drawing.Size(280, 18)
+        Me.Label39.Location = New System.Drawing.Point(411, 392)
+        Me.Label39.Size = New System.Drawing.Size(102, 18)
         Me.Label39.Name = "Label39"
-        Me.Label39.TabIndex = 306
-        Me.Label39.Text = "Text Field 1 Title (1st box below)"
+        Me.Label39.TabIndex = 62
+        Me.Label39.Text = "Text Field 1 Title"
         Me.Custom1.Controls.Add(Me.Label39)
-        Me.Label40.Location = New System.Drawing.Point(638, 314)
-        Me.Label40.Size = New System.Drawing.Size(280, 18)
+        Me.Label40.Location = New System.Drawing.Point(411, 418)
+        Me.Label40.Size = New System.Drawing.Size(102, 18)
         Me.Label40.Name = "Label40"
-        Me.Label40.TabIndex = 307
-        Me.Label40.Text = "Text Field 2 Title (2nd box below)"
+        Me.Label40.TabIndex = 65
+        Me.Label40.Text = "Text Field 2 Title"
         Me.Custom1.Controls.Add(Me.Label40)
-        Me.Label41.Location = New System.Drawing.Point(638, 336)
-        Me.Label41.Size = New System.Drawing.Size(280, 18)
+        Me.Label41.Location = New System.Drawing.Point(411, 444)
+        Me.Label41.Size = New System.Drawing.Size(102, 18)
         Me.Label41.Name = "Label41"
-        Me.Label41.TabIndex = 308
-        Me.Label41.Text = "Text Field 3 Title (3rd box below)"
+        Me.Label41.TabIndex = 68
+        Me.Label41.Text = "Text Field 3 Title"
         Me.Custom1.Controls.Add(Me.Label41)
-        Me.Label42.Location = New System.Drawing.Point(638, 358)
-        Me.Label42.Size = New System.Drawing.Size(280, 18)
+        Me.Label42.Location = New System.Drawing.Point(411, 470)
+        Me.Label42.Size = New System.Drawing.Size(102, 18)
         Me.Label42.Name = "Label42"
-        Me.Label42.TabIndex = 309
-        Me.Label42.Text = "Text Field 4 Title (next column, 1st box)"
+        Me.Label42.TabIndex = 71
+        Me.Label42.Text = "Text Field 4 Title"
         Me.Custom1.Controls.Add(Me.Label42)
-        Me.Label43.Location = New System.Drawing.Point(638, 380)
-        Me.Label43.Size = New System.Drawing.Size(280, 18)
+        Me.Label43.Location = New System.Drawing.Point(411, 496)
+        Me.Label43.Size = New System.Drawing.Size(102, 18)
         Me.Label43.Name = "Label43"
-        Me.Label43.TabIndex = 310
-        Me.Label43.Text = "Text Field 5 Title (next column, 2nd box)"
+        Me.Label43.TabIndex = 74
+        Me.Label43.Text = "Text Field 5 Title"
         Me.Custom1.Controls.Add(Me.Label43)
-        Me.TxtField1LabelTxt.Location = New System.Drawing.Point(638, 402)
-        Me.TxtField1LabelTxt.Size = New System.Drawing.Size(280, 20)
+        Me.TxtField1LabelTxt.Location = New System.Drawing.Point(519, 390)
+        Me.TxtField1LabelTxt.Size = New System.Drawing.Size(150, 20)
         Me.TxtField1LabelTxt.Name = "TxtField1LabelTxt"
-        Me.TxtField1LabelTxt.TabIndex = 311
+        Me.TxtField1LabelTxt.TabIndex = 63
         Me.Custom1.Controls.Add(Me.TxtField1LabelTxt)
-        Me.TxtField2LabelTxt.Location = New System.Drawing.Point(638, 426)
-        Me.TxtField2LabelTxt.Size = New System.Drawing.Size(280, 20)
+        Me.TxtField2LabelTxt.Location = New System.Drawing.Point(519, 416)
+        Me.TxtField2LabelTxt.Size = New System.Drawing.Size(150, 20)
         Me.TxtField2LabelTxt.Name = "TxtField2LabelTxt"
-        Me.TxtField2LabelTxt.TabIndex = 312
+        Me.TxtField2LabelTxt.TabIndex = 66
         Me.Custom1.Controls.Add(Me.TxtField2LabelTxt)
-        Me.TxtField3LabelTxt.Location = New System.Drawing.Point(638, 450)
-        Me.TxtField3LabelTxt.Size = New System.Drawing.Size(280, 20)
+        Me.TxtField3LabelTxt.Location = New System.Drawing.Point(519, 442)
+        Me.TxtField3LabelTxt.Size = New System.Drawing.Size(150, 20)
         Me.TxtField3LabelTxt.Name = "TxtField3LabelTxt"
-        Me.TxtField3LabelTxt.TabIndex = 313
+        Me.TxtField3LabelTxt.TabIndex = 69
         Me.Custom1.Controls.Add(Me.TxtField3LabelTxt)
-        Me.TxtField4LabelTxt.Location = New System.Drawing.Point(954, 6)
-        Me.TxtField4LabelTxt.Size = New System.Drawing.Size(280, 20)
+        Me.TxtField4LabelTxt.Location = New System.Drawing.Point(519, 468)
+        Me.TxtField4LabelTxt.Size = New System.Drawing.Size(150, 20)
         Me.TxtField4LabelTxt.Name = "TxtField4LabelTxt"
-        Me.TxtField4LabelTxt.TabIndex = 314
+        Me.TxtField4LabelTxt.TabIndex = 72
         Me.Custom1.Controls.Add(Me.TxtField4LabelTxt)
-        Me.TxtField5LabelTxt.Location = New System.Drawing.Point(954, 30)
-        Me.TxtField5LabelTxt.Size = New System.Drawing.Size(280, 20)
+        Me.TxtField5LabelTxt.Location = New System.Drawing.Point(519, 494)
+        Me.TxtField5LabelTxt.Size = New System.Drawing.Size(150, 20)
         Me.TxtField5LabelTxt.Name = "TxtField5LabelTxt"
-        Me.TxtField5LabelTxt.TabIndex = 315
+        Me.TxtField5LabelTxt.TabIndex = 75
         Me.Custom1.Controls.Add(Me.TxtField5LabelTxt)
-        Me.TxtField5UseChk.Location = New System.Drawing.Point(954, 54)
-        Me.TxtField5UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.TxtField5UseChk.Location = New System.Drawing.Point(675, 494)
+        Me.TxtField5UseChk.Size = New System.Drawing.Size(110, 20)
         Me.TxtField5UseChk.Name = "TxtField5UseChk"
-        Me.TxtField5UseChk.TabIndex = 316
+        Me.TxtField5UseChk.TabIndex = 76
         Me.TxtField5UseChk.Text = "Txt Field5 Use"
         Me.Custom1.Controls.Add(Me.TxtField5UseChk)
-        Me.TxtField4UseChk.Location = New System.Drawing.Point(954, 78)
-        Me.TxtField4UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.TxtField4UseChk.Location = New System.Drawing.Point(675, 468)
+        Me.TxtField4UseChk.Size = New System.Drawing.Size(110, 20)
         Me.TxtField4UseChk.Name = "TxtField4UseChk"
-        Me.TxtField4UseChk.TabIndex = 317
+        Me.TxtField4UseChk.TabIndex = 73
         Me.TxtField4UseChk.Text = "Txt Field4 Use"
         Me.Custom1.Controls.Add(Me.TxtField4UseChk)
-        Me.TxtField3UseChk.Location = New System.Drawing.Point(954, 102)
-        Me.TxtField3UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.TxtField3UseChk.Location = New System.Drawing.Point(675, 442)
+        Me.TxtField3UseChk.Size = New System.Drawing.Size(110, 20)
         Me.TxtField3UseChk.Name = "TxtField3UseChk"
-        Me.TxtField3UseChk.TabIndex = 318
+        Me.TxtField3UseChk.TabIndex = 70
         Me.TxtField3UseChk.Text = "Txt Field3 Use"
         Me.Custom1.Controls.Add(Me.TxtField3UseChk)
-        Me.TxtField1UseChk.Location = New System.Drawing.Point(954, 126)
-        Me.TxtField1UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.TxtField1UseChk.Location = New System.Drawing.Point(675, 390)
+        Me.TxtField1UseChk.Size = New System.Drawing.Size(110, 20)
         Me.TxtField1UseChk.Name = "TxtField1UseChk"
-        Me.TxtField1UseChk.TabIndex = 319
+        Me.TxtField1UseChk.TabIndex = 64
         Me.TxtField1UseChk.Text = "Txt Field1 Use"
         Me.Custom1.Controls.Add(Me.TxtField1UseChk)
-        Me.TxtField2UseChk.Location = New System.Drawing.Point(954, 150)
-        Me.TxtField2UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.TxtField2UseChk.Location = New System.Drawing.Point(675, 416)
+        Me.TxtField2UseChk.Size = New System.Drawing.Size(110, 20)
         Me.TxtField2UseChk.Name = "TxtField2UseChk"
-        Me.TxtField2UseChk.TabIndex = 320
+        Me.TxtField2UseChk.TabIndex = 67
         Me.TxtField2UseChk.Text = "Txt Field2 Use"
         Me.Custom1.Controls.Add(Me.TxtField2UseChk)
-        Me.Label44.Location = New System.Drawing.Point(954, 174)
+        Me.Label44.Location = New System.Drawing.Point(411, 530)
         Me.Label44.Size = New System.Drawing.Size(280, 18)
         Me.Label44.Name = "Label44"
-        Me.Label44.TabIndex = 321
+        Me.Label44.TabIndex = 77
         Me.Label44.Text = "Searchable Text Fields"
         Me.Custom1.Controls.Add(Me.Label44)
-        Me.SearchableTextField1Chk.Location = New System.Drawing.Point(954, 196)
-        Me.SearchableTextField1Chk.Size = New System.Drawing.Size(290, 20)
+        Me.SearchableTextField1Chk.Location = New System.Drawing.Point(411, 554)
+        Me.SearchableTextField1Chk.Size = New System.Drawing.Size(170, 20)
         Me.SearchableTextField1Chk.Name = "SearchableTextField1Chk"
-        Me.SearchableTextField1Chk.TabIndex = 322
+        Me.SearchableTextField1Chk.TabIndex = 78
         Me.SearchableTextField1Chk.Text = "Searchable Text Field1"
         Me.Custom1.Controls.Add(Me.SearchableTextField1Chk)
-        Me.SearchableTextField2Chk.Location = New System.Drawing.Point(954, 220)
-        Me.SearchableTextField2Chk.Size = New System.Drawing.Size(290, 20)
+        Me.SearchableTextField2Chk.Location = New System.Drawing.Point(597, 554)
+        Me.SearchableTextField2Chk.Size = New System.Drawing.Size(170, 20)
         Me.SearchableTextField2Chk.Name = "SearchableTextField2Chk"
-        Me.SearchableTextField2Chk.TabIndex = 323
+        Me.SearchableTextField2Chk.TabIndex = 79
         Me.SearchableTextField2Chk.Text = "Searchable Text Field2"
         Me.Custom1.Controls.Add(Me.SearchableTextField2Chk)
-        Me.SearchableTextField3Chk.Location = New System.Drawing.Point(954, 250)
-        Me.SearchableTextField3Chk.Size = New System.Drawing.Size(290, 20)
+        Me.SearchableTextField3Chk.Location = New System.Drawing.Point(411, 580)
+        Me.SearchableTextField3Chk.Size = New System.Drawing.Size(170, 20)
         Me.SearchableTextField3Chk.Name = "SearchableTextField3Chk"
-        Me.SearchableTextField3Chk.TabIndex = 324
+        Me.SearchableTextField3Chk.TabIndex = 80
         Me.SearchableTextField3Chk.Text = "Searchable Text Field3"
         Me.Custom1.Controls.Add(Me.SearchableTextField3Chk)
-        Me.SearchableTextField4Chk.Location = New System.Drawing.Point(954, 274)
-        Me.SearchableTextField4Chk.Size = New System.Drawing.Size(290, 20)
+        Me.SearchableTextField4Chk.Location = New System.Drawing.Point(597, 580)
+        Me.SearchableTextField4Chk.Size = New System.Drawing.Size(170, 20)
         Me.SearchableTextField4Chk.Name = "SearchableTextField4Chk"
-        Me.SearchableTextField4Chk.TabIndex = 325
+        Me.SearchableTextField4Chk.TabIndex = 81
         Me.SearchableTextField4Chk.Text = "Searchable Text Field4"
         Me.Custom1.Controls.Add(Me.SearchableTextField4Chk)
-        Me.SearchableTextField5Chk.Location = New System.Drawing.Point(954, 298)
-        Me.SearchableTextField5Chk.Size = New System.Drawing.Size(290, 20)
+        Me.SearchableTextField5Chk.Location = New System.Drawing.Point(411, 606)
+        Me.SearchableTextField5Chk.Size = New System.Drawing.Size(170, 20)
         Me.SearchableTextField5Chk.Name = "SearchableTextField5Chk"
-        Me.SearchableTextField5Chk.TabIndex = 326
+        Me.SearchableTextField5Chk.TabIndex = 82
         Me.SearchableTextField5Chk.Text = "Searchable Text Field5"
         Me.Custom1.Controls.Add(Me.SearchableTextField5Chk)
-        Me.ProgressBar3.Location = New System.Drawing.Point(954, 322)
+        Me.ProgressBar3.Location = New System.Drawing.Point(97, 478)
         Me.ProgressBar3.Size = New System.Drawing.Size(280, 16)
         Me.ProgressBar3.Name = "ProgressBar3"
-        Me.ProgressBar3.TabIndex = 327
+        Me.ProgressBar3.TabIndex = 109
         Me.Custom1.Controls.Add(Me.ProgressBar3)
-        Me.TravelerCreateSalesOrderChk.Location = New System.Drawing.Point(954, 342)
+        Me.TravelerCreateSalesOrderChk.Location = New System.Drawing.Point(814, 292)
         Me.TravelerCreateSalesOrderChk.Size = New System.Drawing.Size(290, 20)
         Me.TravelerCreateSalesOrderChk.Name = "TravelerCreateSalesOrderChk"
-        Me.TravelerCreateSalesOrderChk.TabIndex = 328
+        Me.TravelerCreateSalesOrderChk.TabIndex = 94
         Me.TravelerCreateSalesOrderChk.Text = "Traveler Create Sales Order"
         Me.Custom1.Controls.Add(Me.TravelerCreateSalesOrderChk)
-        Me.ProposalScreenChk.Location = New System.Drawing.Point(954, 366)
+        Me.ProposalScreenChk.Location = New System.Drawing.Point(814, 318)
         Me.ProposalScreenChk.Size = New System.Drawing.Size(290, 20)
         Me.ProposalScreenChk.Name = "ProposalScreenChk"
-        Me.ProposalScreenChk.TabIndex = 329
+        Me.ProposalScreenChk.TabIndex = 95
         Me.ProposalScreenChk.Text = "Proposal Screen"
         Me.Custom1.Controls.Add(Me.ProposalScreenChk)
-        Me.AutoProposalChk.Location = New System.Drawing.Point(954, 390)
+        Me.AutoProposalChk.Location = New System.Drawing.Point(814, 344)
         Me.AutoProposalChk.Size = New System.Drawing.Size(290, 20)
         Me.AutoProposalChk.Name = "AutoProposalChk"
-        Me.AutoProposalChk.TabIndex = 330
+        Me.AutoProposalChk.TabIndex = 96
         Me.AutoProposalChk.Text = "Auto Proposal"
         Me.Custom1.Controls.Add(Me.AutoProposalChk)
-        Me.QuickBooksChk.Location = New System.Drawing.Point(954, 414)
+        Me.QuickBooksChk.Location = New System.Drawing.Point(814, 370)
         Me.QuickBooksChk.Size = New System.Drawing.Size(290, 20)
         Me.QuickBooksChk.Name = "QuickBooksChk"
-        Me.QuickBooksChk.TabIndex = 331
+        Me.QuickBooksChk.TabIndex = 97
         Me.QuickBooksChk.Text = "Quick Books"
         Me.Custom1.Controls.Add(Me.QuickBooksChk)
-        Me.EnableTravelerPasswordsChk.Location = New System.Drawing.Point(954, 438)
+        Me.EnableTravelerPasswordsChk.Location = New System.Drawing.Point(814, 396)
         Me.EnableTravelerPasswordsChk.Size = New System.Drawing.Size(290, 20)
         Me.EnableTravelerPasswordsChk.Name = "EnableTravelerPasswordsChk"
-        Me.EnableTravelerPasswordsChk.TabIndex = 332
+        Me.EnableTravelerPasswordsChk.TabIndex = 98
         Me.EnableTravelerPasswordsChk.Text = "Enable Traveler Passwords"
         Me.Custom1.Controls.Add(Me.EnableTravelerPasswordsChk)
-        Me.PromptReturnToServiceChk.Location = New System.Drawing.Point(954, 462)
+        Me.PromptReturnToServiceChk.Location = New System.Drawing.Point(814, 422)
         Me.PromptReturnToServiceChk.Size = New System.Drawing.Size(290, 20)
         Me.PromptReturnToServiceChk.Name = "PromptReturnToServiceChk"
-        Me.PromptReturnToServiceChk.TabIndex = 333
+        Me.PromptReturnToServiceChk.TabIndex = 99
         Me.PromptReturnToServiceChk.Text = "Prompt Return To Service"
         Me.Custom1.Controls.Add(Me.PromptReturnToServiceChk)
-        Me.AutoRMAChk.Location = New System.Drawing.Point(1270, 6)
+        Me.AutoRMAChk.Location = New System.Drawing.Point(814, 448)
         Me.AutoRMAChk.Size = New System.Drawing.Size(290, 20)
         Me.AutoRMAChk.Name = "AutoRMAChk"
-        Me.AutoRMAChk.TabIndex = 334
+        Me.AutoRMAChk.TabIndex = 100
         Me.AutoRMAChk.Text = "Auto RMA"
         Me.Custom1.Controls.Add(Me.AutoRMAChk)
-        Me.RMAScreenChk.Location = New System.Drawing.Point(1270, 30)
+        Me.RMAScreenChk.Location = New System.Drawing.Point(814, 474)
         Me.RMAScreenChk.Size = New System.Drawing.Size(290, 20)
         Me.RMAScreenChk.Name = "RMAScreenChk"
-        Me.RMAScreenChk.TabIndex = 335
+        Me.RMAScreenChk.TabIndex = 101
         Me.RMAScreenChk.Text = "RMAScreen"
         Me.Custom1.Controls.Add(Me.RMAScreenChk)
-        Me.EmailAddressTxt2.Location = New System.Drawing.Point(1270, 54)
+        Me.EmailAddressTxt2.Location = New System.Drawing.Point(6, 512)
         Me.EmailAddressTxt2.Size = New System.Drawing.Size(280, 20)
         Me.EmailAddressTxt2.Name = "EmailAddressTxt2"
-        Me.EmailAddressTxt2.TabIndex = 336
+        Me.EmailAddressTxt2.TabIndex = 27
         Me.Custom1.Controls.Add(Me.EmailAddressTxt2)
-        Me.ReceivingAndInspectionLogOpt.Location = New System.Drawing.Point(1270, 78)
+        Me.ReceivingAndInspectionLogOpt.Location = New System.Drawing.Point(814, 500)
         Me.ReceivingAndInspectionLogOpt.Size = New System.Drawing.Size(290, 20)
         Me.ReceivingAndInspectionLogOpt.Name = "ReceivingAndInspectionLogOpt"
-        Me.ReceivingAndInspectionLogOpt.TabIndex = 337
+        Me.ReceivingAndInspectionLogOpt.TabIndex = 102
         Me.ReceivingAndInspectionLogOpt.Text = "Receiving And Inspection Log"
         Me.Custom1.Controls.Add(Me.ReceivingAndInspectionLogOpt)
-        Me.PackingListCountryCodesChk.Location = New System.Drawing.Point(1270, 102)
+        Me.PackingListCountryCodesChk.Location = New System.Drawing.Point(814, 526)
         Me.PackingListCountryCodesChk.Size = New System.Drawing.Size(290, 20)
         Me.PackingListCountryCodesChk.Name = "PackingListCountryCodesChk"
-        Me.PackingListCountryCodesChk.TabIndex = 338
+        Me.PackingListCountryCodesChk.TabIndex = 103
         Me.PackingListCountryCodesChk.Text = "Packing List Country Codes"
         Me.Custom1.Controls.Add(Me.PackingListCountryCodesChk)
-        Me.CheckBackOrderQtyChk.Location = New System.Drawing.Point(1270, 126)
+        Me.CheckBackOrderQtyChk.Location = New System.Drawing.Point(814, 552)
         Me.CheckBackOrderQtyChk.Size = New System.Drawing.Size(290, 20)
         Me.CheckBackOrderQtyChk.Name = "CheckBackOrderQtyChk"
-        Me.CheckBackOrderQtyChk.TabIndex = 339
+        Me.CheckBackOrderQtyChk.TabIndex = 104
         Me.CheckBackOrderQtyChk.Text = "Check Back Order Qty"
         Me.Custom1.Controls.Add(Me.CheckBackOrderQtyChk)
-        Me.Button1.Location = New System.Drawing.Point(1270, 150)
+        Me.Button1.Location = New System.Drawing.Point(6, 538)
         Me.Button1.Size = New System.Drawing.Size(160, 24)
         Me.Button1.Name = "Button1"
-        Me.Button1.TabIndex = 340
+        Me.Button1.TabIndex = 28
         Me.Button1.Text = "(not used)"
         Me.Custom1.Controls.Add(Me.Button1)
-        Me.Label45.Location = New System.Drawing.Point(1270, 178)
+        Me.Label45.Location = New System.Drawing.Point(411, 176)
         Me.Label45.Size = New System.Drawing.Size(280, 18)
         Me.Label45.Name = "Label45"
-        Me.Label45.TabIndex = 341
-        Me.Label45.Text = "Prices Set as a Percent (boxes next column)"
+        Me.Label45.TabIndex = 42
+        Me.Label45.Text = "Prices Set as a Percent"
         Me.Custom1.Controls.Add(Me.Label45)
-        Me.UsePercentagePrice1Chk.Location = New System.Drawing.Point(1270, 200)
-        Me.UsePercentagePrice1Chk.Size = New System.Drawing.Size(290, 20)
+        Me.UsePercentagePrice1Chk.Location = New System.Drawing.Point(411, 200)
+        Me.UsePercentagePrice1Chk.Size = New System.Drawing.Size(160, 20)
         Me.UsePercentagePrice1Chk.Name = "UsePercentagePrice1Chk"
-        Me.UsePercentagePrice1Chk.TabIndex = 342
+        Me.UsePercentagePrice1Chk.TabIndex = 43
         Me.UsePercentagePrice1Chk.Text = "Use Percentage Price1"
         Me.Custom1.Controls.Add(Me.UsePercentagePrice1Chk)
-        Me.UsePercentagePrice2Chk.Location = New System.Drawing.Point(1270, 224)
-        Me.UsePercentagePrice2Chk.Size = New System.Drawing.Size(290, 20)
+        Me.UsePercentagePrice2Chk.Location = New System.Drawing.Point(411, 226)
+        Me.UsePercentagePrice2Chk.Size = New System.Drawing.Size(160, 20)
         Me.UsePercentagePrice2Chk.Name = "UsePercentagePrice2Chk"
-        Me.UsePercentagePrice2Chk.TabIndex = 343
+        Me.UsePercentagePrice2Chk.TabIndex = 46
         Me.UsePercentagePrice2Chk.Text = "Use Percentage Price2"
         Me.Custom1.Controls.Add(Me.UsePercentagePrice2Chk)
-        Me.UsePercentagePrice3Chk.Location = New System.Drawing.Point(1270, 254)
-        Me.UsePercentagePrice3Chk.Size = New System.Drawing.Size(290, 20)
+        Me.UsePercentagePrice3Chk.Location = New System.Drawing.Point(411, 252)
+        Me.UsePercentagePrice3Chk.Size = New System.Drawing.Size(160, 20)
         Me.UsePercentagePrice3Chk.Name = "UsePercentagePrice3Chk"
-        Me.UsePercentagePrice3Chk.TabIndex = 344
+        Me.UsePercentagePrice3Chk.TabIndex = 49
         Me.UsePercentagePrice3Chk.Text = "Use Percentage Price3"
         Me.Custom1.Controls.Add(Me.UsePercentagePrice3Chk)
-        Me.UsePercentagePrice4Chk.Location = New System.Drawing.Point(1270, 278)
-        Me.UsePercentagePrice4Chk.Size = New System.Drawing.Size(290, 20)
+        Me.UsePercentagePrice4Chk.Location = New System.Drawing.Point(411, 278)
+        Me.UsePercentagePrice4Chk.Size = New System.Drawing.Size(160, 20)
         Me.UsePercentagePrice4Chk.Name = "UsePercentagePrice4Chk"
-        Me.UsePercentagePrice4Chk.TabIndex = 345
+        Me.UsePercentagePrice4Chk.TabIndex = 52
         Me.UsePercentagePrice4Chk.Text = "Use Percentage Price4"
         Me.Custom1.Controls.Add(Me.UsePercentagePrice4Chk)
-        Me.UsePercentagePrice5Chk.Location = New System.Drawing.Point(1270, 302)
-        Me.UsePercentagePrice5Chk.Size = New System.Drawing.Size(290, 20)
+        Me.UsePercentagePrice5Chk.Location = New System.Drawing.Point(411, 304)
+        Me.UsePercentagePrice5Chk.Size = New System.Drawing.Size(160, 20)
         Me.UsePercentagePrice5Chk.Name = "UsePercentagePrice5Chk"
-        Me.UsePercentagePrice5Chk.TabIndex = 346
+        Me.UsePercentagePrice5Chk.TabIndex = 55
         Me.UsePercentagePrice5Chk.Text = "Use Percentage Price5"
         Me.Custom1.Controls.Add(Me.UsePercentagePrice5Chk)
-        Me.UsePercentagePrice6Chk.Location = New System.Drawing.Point(1270, 326)
-        Me.UsePercentagePrice6Chk.Size = New System.Drawing.Size(290, 20)
+        Me.UsePercentagePrice6Chk.Location = New System.Drawing.Point(411, 330)
+        Me.UsePercentagePrice6Chk.Size = New System.Drawing.Size(160, 20)
         Me.UsePercentagePrice6Chk.Name = "UsePercentagePrice6Chk"
-        Me.UsePercentagePrice6Chk.TabIndex = 347
+        Me.UsePercentagePrice6Chk.TabIndex = 58
         Me.UsePercentagePrice6Chk.Text = "Use Percentage Price6"
         Me.Custom1.Controls.Add(Me.UsePercentagePrice6Chk)
-        Me.PercentageLbl1.Location = New System.Drawing.Point(1270, 350)
-        Me.PercentageLbl1.Size = New System.Drawing.Size(280, 18)
+        Me.PercentageLbl1.Location = New System.Drawing.Point(587, 202)
+        Me.PercentageLbl1.Size = New System.Drawing.Size(94, 18)
         Me.PercentageLbl1.Name = "PercentageLbl1"
-        Me.PercentageLbl1.TabIndex = 348
-        Me.PercentageLbl1.Text = "Price 1 Percent (next column, 6th box)"
+        Me.PercentageLbl1.TabIndex = 44
+        Me.PercentageLbl1.Text = "Price 1 Percent"
         Me.Custom1.Controls.Add(Me.PercentageLbl1)
-        Me.PercentageLbl2.Location = New System.Drawing.Point(1270, 372)
-        Me.PercentageLbl2.Size = New System.Drawing.Size(280, 18)
+        Me.PercentageLbl2.Location = New System.Drawing.Point(587, 228)
+        Me.PercentageLbl2.Size = New System.Drawing.Size(94, 18)
         Me.PercentageLbl2.Name = "PercentageLbl2"
-        Me.PercentageLbl2.TabIndex = 349
-        Me.PercentageLbl2.Text = "Price 2 Percent (next column, 5th box)"
+        Me.PercentageLbl2.TabIndex = 47
+        Me.PercentageLbl2.Text = "Price 2 Percent"
         Me.Custom1.Controls.Add(Me.PercentageLbl2)
-        Me.PercentageLbl3.Location = New System.Drawing.Point(1270, 394)
-        Me.PercentageLbl3.Size = New System.Drawing.Size(280, 18)
+        Me.PercentageLbl3.Location = New System.Drawing.Point(587, 254)
+        Me.PercentageLbl3.Size = New System.Drawing.Size(94, 18)
         Me.PercentageLbl3.Name = "PercentageLbl3"
-        Me.PercentageLbl3.TabIndex = 350
-        Me.PercentageLbl3.Text = "Price 3 Percent (next column, 4th box)"
+        Me.PercentageLbl3.TabIndex = 50
+        Me.PercentageLbl3.Text = "Price 3 Percent"
         Me.Custom1.Controls.Add(Me.PercentageLbl3)
-        Me.PercentageLbl4.Location = New System.Drawing.Point(1270, 416)
-        Me.PercentageLbl4.Size = New System.Drawing.Size(280, 18)
+        Me.PercentageLbl4.Location = New System.Drawing.Point(587, 280)
+        Me.PercentageLbl4.Size = New System.Drawing.Size(94, 18)
         Me.PercentageLbl4.Name = "PercentageLbl4"
-        Me.PercentageLbl4.TabIndex = 351
-        Me.PercentageLbl4.Text = "Price 4 Percent (next column, 3rd box)"
+        Me.PercentageLbl4.TabIndex = 53
+        Me.PercentageLbl4.Text = "Price 4 Percent"
         Me.Custom1.Controls.Add(Me.PercentageLbl4)
-        Me.PercentageLbl5.Location = New System.Drawing.Point(1270, 438)
-        Me.PercentageLbl5.Size = New System.Drawing.Size(280, 18)
+        Me.PercentageLbl5.Location = New System.Drawing.Point(587, 306)
+        Me.PercentageLbl5.Size = New System.Drawing.Size(94, 18)
         Me.PercentageLbl5.Name = "PercentageLbl5"
-        Me.PercentageLbl5.TabIndex = 352
-        Me.PercentageLbl5.Text = "Price 5 Percent (next column, 2nd box)"
+        Me.PercentageLbl5.TabIndex = 56
+        Me.PercentageLbl5.Text = "Price 5 Percent"
         Me.Custom1.Controls.Add(Me.PercentageLbl5)
-        Me.PercentageLbl6.Location = New System.Drawing.Point(1270, 460)
-        Me.PercentageLbl6.Size = New System.Drawing.Size(280, 18)
+        Me.PercentageLbl6.Location = New System.Drawing.Point(587, 332)
+        Me.PercentageLbl6.Size = New System.Drawing.Size(94, 18)
         Me.PercentageLbl6.Name = "PercentageLbl6"
-        Me.PercentageLbl6.TabIndex = 353
-        Me.PercentageLbl6.Text = "Price 6 Percent (next column, 1st box)"
+        Me.PercentageLbl6.TabIndex = 59
+        Me.PercentageLbl6.Text = "Price 6 Percent"
         Me.Custom1.Controls.Add(Me.PercentageLbl6)
-        Me.PrecentagePrice6Txt.Location = New System.Drawing.Point(1586, 6)
-        Me.PrecentagePrice6Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PrecentagePrice6Txt.Location = New System.Drawing.Point(687, 330)
+        Me.PrecentagePrice6Txt.Size = New System.Drawing.Size(80, 20)
         Me.PrecentagePrice6Txt.Name = "PrecentagePrice6Txt"
-        Me.PrecentagePrice6Txt.TabIndex = 354
+        Me.PrecentagePrice6Txt.TabIndex = 60
         Me.Custom1.Controls.Add(Me.PrecentagePrice6Txt)
-        Me.PrecentagePrice5Txt.Location = New System.Drawing.Point(1586, 30)
-        Me.PrecentagePrice5Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PrecentagePrice5Txt.Location = New System.Drawing.Point(687, 304)
+        Me.PrecentagePrice5Txt.Size = New System.Drawing.Size(80, 20)
         Me.PrecentagePrice5Txt.Name = "PrecentagePrice5Txt"
-        Me.PrecentagePrice5Txt.TabIndex = 355
+        Me.PrecentagePrice5Txt.TabIndex = 57
         Me.Custom1.Controls.Add(Me.PrecentagePrice5Txt)
-        Me.PrecentagePrice4Txt.Location = New System.Drawing.Point(1586, 54)
-        Me.PrecentagePrice4Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PrecentagePrice4Txt.Location = New System.Drawing.Point(687, 278)
+        Me.PrecentagePrice4Txt.Size = New System.Drawing.Size(80, 20)
         Me.PrecentagePrice4Txt.Name = "PrecentagePrice4Txt"
-        Me.PrecentagePrice4Txt.TabIndex = 356
+        Me.PrecentagePrice4Txt.TabIndex = 54
         Me.Custom1.Controls.Add(Me.PrecentagePrice4Txt)
-        Me.PrecentagePrice3Txt.Location = New System.Drawing.Point(1586, 78)
-        Me.PrecentagePrice3Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PrecentagePrice3Txt.Location = New System.Drawing.Point(687, 252)
+        Me.PrecentagePrice3Txt.Size = New System.Drawing.Size(80, 20)
         Me.PrecentagePrice3Txt.Name = "PrecentagePrice3Txt"
-        Me.PrecentagePrice3Txt.TabIndex = 357
+        Me.PrecentagePrice3Txt.TabIndex = 51
         Me.Custom1.Controls.Add(Me.PrecentagePrice3Txt)
-        Me.PrecentagePrice2Txt.Location = New System.Drawing.Point(1586, 102)
-        Me.PrecentagePrice2Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PrecentagePrice2Txt.Location = New System.Drawing.Point(687, 226)
+        Me.PrecentagePrice2Txt.Size = New System.Drawing.Size(80, 20)
         Me.PrecentagePrice2Txt.Name = "PrecentagePrice2Txt"
-        Me.PrecentagePrice2Txt.TabIndex = 358
+        Me.PrecentagePrice2Txt.TabIndex = 48
         Me.Custom1.Controls.Add(Me.PrecentagePrice2Txt)
-        Me.PrecentagePrice1Txt.Location = New System.Drawing.Point(1586, 126)
-        Me.PrecentagePrice1Txt.Size = New System.Drawing.Size(280, 20)
+        Me.PrecentagePrice1Txt.Location = New System.Drawing.Point(687, 200)
+        Me.PrecentagePrice1Txt.Size = New System.Drawing.Size(80, 20)
         Me.PrecentagePrice1Txt.Name = "PrecentagePrice1Txt"
-        Me.PrecentagePrice1Txt.TabIndex = 359
+        Me.PrecentagePrice1Txt.TabIndex = 45
         Me.Custom1.Controls.Add(Me.PrecentagePrice1Txt)
-        Me.Label48.Location = New System.Drawing.Point(1586, 150)
-        Me.Label48.Size = New System.Drawing.Size(280, 18)
+        Me.Label48.Location = New System.Drawing.Point(814, 590)
+        Me.Label48.Size = New System.Drawing.Size(97, 18)
         Me.Label48.Name = "Label48"
-        Me.Label48.TabIndex = 360
+        Me.Label48.TabIndex = 105
         Me.Label48.Text = "P.O. Text Field 4"
         Me.Custom1.Controls.Add(Me.Label48)
-        Me.PurchaseTxtField4UseChk.Location = New System.Drawing.Point(1586, 172)
-        Me.PurchaseTxtField4UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.PurchaseTxtField4UseChk.Location = New System.Drawing.Point(917, 588)
+        Me.PurchaseTxtField4UseChk.Size = New System.Drawing.Size(170, 20)
         Me.PurchaseTxtField4UseChk.Name = "PurchaseTxtField4UseChk"
-        Me.PurchaseTxtField4UseChk.TabIndex = 361
+        Me.PurchaseTxtField4UseChk.TabIndex = 106
         Me.PurchaseTxtField4UseChk.Text = "Purchase Txt Field4 Use"
         Me.Custom1.Controls.Add(Me.PurchaseTxtField4UseChk)
-        Me.Label49.Location = New System.Drawing.Point(1586, 196)
-        Me.Label49.Size = New System.Drawing.Size(280, 18)
+        Me.Label49.Location = New System.Drawing.Point(814, 616)
+        Me.Label49.Size = New System.Drawing.Size(97, 18)
         Me.Label49.Name = "Label49"
-        Me.Label49.TabIndex = 362
+        Me.Label49.TabIndex = 107
         Me.Label49.Text = "P.O. Text Field 3"
         Me.Custom1.Controls.Add(Me.Label49)
-        Me.PurchaseTxtField3UseChk.Location = New System.Drawing.Point(1586, 218)
-        Me.PurchaseTxtField3UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.PurchaseTxtField3UseChk.Location = New System.Drawing.Point(917, 614)
+        Me.PurchaseTxtField3UseChk.Size = New System.Drawing.Size(170, 20)
         Me.PurchaseTxtField3UseChk.Name = "PurchaseTxtField3UseChk"
-        Me.PurchaseTxtField3UseChk.TabIndex = 363
+        Me.PurchaseTxtField3UseChk.TabIndex = 108
         Me.PurchaseTxtField3UseChk.Text = "Purchase Txt Field3 Use"
         Me.Custom1.Controls.Add(Me.PurchaseTxtField3UseChk)
         Me.Custom1.AutoScroll = True
         Me.Custom1.Name = "Custom1"
         Me.Custom1.Text = "Custom 1"
         Me.TabControl1.Controls.Add(Me.Custom1)
-        Me.Label50.Location = New System.Drawing.Point(6, 6)
-        Me.Label50.Size = New System.Drawing.Size(280, 18)
+        Me.Label50.Location = New System.Drawing.Point(6, 216)
+        Me.Label50.Size = New System.Drawing.Size(97, 18)
         Me.Label50.Name = "Label50"
-        Me.Label50.TabIndex = 364
+        Me.Label50.TabIndex = 19
         Me.Label50.Text = "P.O. Text Field 2"
         Me.Custom2.Controls.Add(Me.Label50)
-        Me.PurchaseTxtField2UseChk.Location = New System.Drawing.Point(6, 28)
-        Me.PurchaseTxtField2UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.PurchaseTxtField2UseChk.Location = New System.Drawing.Point(109, 214)
+        Me.PurchaseTxtField2UseChk.Size = New System.Drawing.Size(170, 20)
         Me.PurchaseTxtField2UseChk.Name = "PurchaseTxtField2UseChk"
-        Me.PurchaseTxtField2UseChk.TabIndex = 365
+        Me.PurchaseTxtField2UseChk.TabIndex = 20
         Me.PurchaseTxtField2UseChk.Text = "Purchase Txt Field2 Use"
         Me.Custom2.Controls.Add(Me.PurchaseTxtField2UseChk)
-        Me.Label51.Location = New System.Drawing.Point(6, 52)
-        Me.Label51.Size = New System.Drawing.Size(280, 18)
+        Me.Label51.Location = New System.Drawing.Point(6, 8)
+        Me.Label51.Size = New System.Drawing.Size(170, 18)
         Me.Label51.Name = "Label51"
-        Me.Label51.TabIndex = 366
-        Me.Label51.Text = "P.O. Field 4 Title (1st box below)"
+        Me.Label51.TabIndex = 0
+        Me.Label51.Text = "P.O. Field 4 Title"
         Me.Custom2.Controls.Add(Me.Label51)
-        Me.Label52.Location = New System.Drawing.Point(6, 74)
-        Me.Label52.Size = New System.Drawing.Size(280, 18)
+        Me.Label52.Location = New System.Drawing.Point(6, 34)
+        Me.Label52.Size = New System.Drawing.Size(170, 18)
         Me.Label52.Name = "Label52"
-        Me.Label52.TabIndex = 367
-        Me.Label52.Text = "P.O. Field 3 Title (2nd box below)"
+        Me.Label52.TabIndex = 2
+        Me.Label52.Text = "P.O. Field 3 Title"
         Me.Custom2.Controls.Add(Me.Label52)
-        Me.Label46.Location = New System.Drawing.Point(6, 96)
-        Me.Label46.Size = New System.Drawing.Size(280, 18)
+        Me.Label46.Location = New System.Drawing.Point(6, 60)
+        Me.Label46.Size = New System.Drawing.Size(170, 18)
         Me.Label46.Name = "Label46"
-        Me.Label46.TabIndex = 368
-        Me.Label46.Text = "P.O. Field 2 Title (3rd box below)"
+        Me.Label46.TabIndex = 4
+        Me.Label46.Text = "P.O. Field 2 Title"
         Me.Custom2.Controls.Add(Me.Label46)
-        Me.Label47.Location = New System.Drawing.Point(6, 118)
-        Me.Label47.Size = New System.Drawing.Size(280, 18)
+        Me.Label47.Location = New System.Drawing.Point(6, 86)
+        Me.Label47.Size = New System.Drawing.Size(170, 18)
         Me.Label47.Name = "Label47"
-        Me.Label47.TabIndex = 369
-        Me.Label47.Text = "P.O. Field 1 Title (4th box below)"
+        Me.Label47.TabIndex = 6
+        Me.Label47.Text = "P.O. Field 1 Title"
         Me.Custom2.Controls.Add(Me.Label47)
-        Me.Label53.Location = New System.Drawing.Point(6, 140)
-        Me.Label53.Size = New System.Drawing.Size(280, 18)
+        Me.Label53.Location = New System.Drawing.Point(6, 112)
+        Me.Label53.Size = New System.Drawing.Size(170, 18)
         Me.Label53.Name = "Label53"
-        Me.Label53.TabIndex = 370
-        Me.Label53.Text = "P.O. Line Item Field 4 Title (5th box below)"
+        Me.Label53.TabIndex = 8
+        Me.Label53.Text = "P.O. Line Item Field 4 Title"
         Me.Custom2.Controls.Add(Me.Label53)
-        Me.Label54.Location = New System.Drawing.Point(6, 162)
-        Me.Label54.Size = New System.Drawing.Size(280, 18)
+        Me.Label54.Location = New System.Drawing.Point(6, 138)
+        Me.Label54.Size = New System.Drawing.Size(170, 18)
         Me.Label54.Name = "Label54"
-        Me.Label54.TabIndex = 371
-        Me.Label54.Text = "P.O. Line Item Field 3 Title (6th box below)"
+        Me.Label54.TabIndex = 11
+        Me.Label54.Text = "P.O. Line Item Field 3 Title"
         Me.Custom2.Controls.Add(Me.Label54)
-        Me.Label55.Location = New System.Drawing.Point(6, 184)
-        Me.Label55.Size = New System.Drawing.Size(280, 18)
+        Me.Label55.Location = New System.Drawing.Point(6, 164)
+        Me.Label55.Size = New System.Drawing.Size(170, 18)
         Me.Label55.Name = "Label55"
-        Me.Label55.TabIndex = 372
-        Me.Label55.Text = "P.O. Line Item Field 2, 1 Titles (7th, 8th box)"
+        Me.Label55.TabIndex = 14
+        Me.Label55.Text = "P.O. Line Item Field 2, 1 Titles"
         Me.Custom2.Controls.Add(Me.Label55)
-        Me.PurchaseTxtField4Txt.Location = New System.Drawing.Point(6, 206)
+        Me.PurchaseTxtField4Txt.Location = New System.Drawing.Point(182, 6)
         Me.PurchaseTxtField4Txt.Size = New System.Drawing.Size(280, 20)
         Me.PurchaseTxtField4Txt.Name = "PurchaseTxtField4Txt"
-        Me.PurchaseTxtField4Txt.TabIndex = 373
+        Me.PurchaseTxtField4Txt.TabIndex = 1
         Me.Custom2.Controls.Add(Me.PurchaseTxtField4Txt)
-        Me.PurchaseTxtField3Txt.Location = New System.Drawing.Point(6, 236)
+        Me.PurchaseTxtField3Txt.Location = New System.Drawing.Point(182, 32)
         Me.PurchaseTxtField3Txt.Size = New System.Drawing.Size(280, 20)
         Me.PurchaseTxtField3Txt.Name = "PurchaseTxtField3Txt"
-        Me.PurchaseTxtField3Txt.TabIndex = 374
+        Me.PurchaseTxtField3Txt.TabIndex = 3
         Me.Custom2.Controls.Add(Me.PurchaseTxtField3Txt)
-        Me.PurchaseTxtField2Txt.Location = New System.Drawing.Point(6, 260)
+        Me.PurchaseTxtField2Txt.Location = New System.Drawing.Point(182, 58)
         Me.PurchaseTxtField2Txt.Size = New System.Drawing.Size(280, 20)
         Me.PurchaseTxtField2Txt.Name = "PurchaseTxtField2Txt"
-        Me.PurchaseTxtField2Txt.TabIndex = 375
+        Me.PurchaseTxtField2Txt.TabIndex = 5
         Me.Custom2.Controls.Add(Me.PurchaseTxtField2Txt)
-        Me.PurchaseTxtField1Txt.Location = New System.Drawing.Point(6, 284)
+        Me.PurchaseTxtField1Txt.Location = New System.Drawing.Point(182, 84)
         Me.PurchaseTxtField1Txt.Size = New System.Drawing.Size(280, 20)
         Me.PurchaseTxtField1Txt.Name = "PurchaseTxtField1Txt"
-        Me.PurchaseTxtField1Txt.TabIndex = 376
+        Me.PurchaseTxtField1Txt.TabIndex = 7
         Me.Custom2.Controls.Add(Me.PurchaseTxtField1Txt)
-        Me.PurchaseLineItemTxtField4Txt.Location = New System.Drawing.Point(6, 308)
+        Me.PurchaseLineItemTxtField4Txt.Location = New System.Drawing.Point(182, 110)
         Me.PurchaseLineItemTxtField4Txt.Size = New System.Drawing.Size(280, 20)
         Me.PurchaseLineItemTxtField4Txt.Name = "PurchaseLineItemTxtField4Txt"
-        Me.PurchaseLineItemTxtField4Txt.TabIndex = 377
+        Me.PurchaseLineItemTxtField4Txt.TabIndex = 9
         Me.Custom2.Controls.Add(Me.PurchaseLineItemTxtField4Txt)
-        Me.PurchaseLineItemTxtField4UseChk.Location = New System.Drawing.Point(6, 332)
-        Me.PurchaseLineItemTxtField4UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.PurchaseLineItemTxtField4UseChk.Location = New System.Drawing.Point(468, 110)
+        Me.PurchaseLineItemTxtField4UseChk.Size = New System.Drawing.Size(220, 20)
         Me.PurchaseLineItemTxtField4UseChk.Name = "PurchaseLineItemTxtField4UseChk"
-        Me.PurchaseLineItemTxtField4UseChk.TabIndex = 378
+        Me.PurchaseLineItemTxtField4UseChk.TabIndex = 10
         Me.PurchaseLineItemTxtField4UseChk.Text = "Purchase Line Item Txt Field4 Use"
         Me.Custom2.Controls.Add(Me.PurchaseLineItemTxtField4UseChk)
-        Me.PurchaseLineItemTxtField3Txt.Location = New System.Drawing.Point(6, 356)
+        Me.PurchaseLineItemTxtField3Txt.Location = New System.Drawing.Point(182, 136)
         Me.PurchaseLineItemTxtField3Txt.Size = New System.Drawing.Size(280, 20)
         Me.PurchaseLineItemTxtField3Txt.Name = "PurchaseLineItemTxtField3Txt"
-        Me.PurchaseLineItemTxtField3Txt.TabIndex = 379
+        Me.PurchaseLineItemTxtField3Txt.TabIndex = 12
         Me.Custom2.Controls.Add(Me.PurchaseLineItemTxtField3Txt)
-        Me.PurchaseLineItemTxtField3UseChk.Location = New System.Drawing.Point(6, 380)
-        Me.PurchaseLineItemTxtField3UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.PurchaseLineItemTxtField3UseChk.Location = New System.Drawing.Point(468, 136)
+        Me.PurchaseLineItemTxtField3UseChk.Size = New System.Drawing.Size(220, 20)
         Me.PurchaseLineItemTxtField3UseChk.Name = "PurchaseLineItemTxtField3UseChk"
-        Me.PurchaseLineItemTxtField3UseChk.TabIndex = 380
+        Me.PurchaseLineItemTxtField3UseChk.TabIndex = 13
         Me.PurchaseLineItemTxtField3UseChk.Text = "Purchase Line Item Txt Field3 Use"
         Me.Custom2.Controls.Add(Me.PurchaseLineItemTxtField3UseChk)
-        Me.PurchaseLineItemTxtField2Txt.Location = New System.Drawing.Point(6, 404)
+        Me.PurchaseLineItemTxtField2Txt.Location = New System.Drawing.Point(182, 162)
         Me.PurchaseLineItemTxtField2Txt.Size = New System.Drawing.Size(280, 20)
         Me.PurchaseLineItemTxtField2Txt.Name = "PurchaseLineItemTxtField2Txt"
-        Me.PurchaseLineItemTxtField2Txt.TabIndex = 381
+        Me.PurchaseLineItemTxtField2Txt.TabIndex = 15
         Me.Custom2.Controls.Add(Me.PurchaseLineItemTxtField2Txt)
-        Me.PurchaseLineItemTxtField2UseChk.Location = New System.Drawing.Point(6, 428)
-        Me.PurchaseLineItemTxtField2UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.PurchaseLineItemTxtField2UseChk.Location = New System.Drawing.Point(468, 162)
+        Me.PurchaseLineItemTxtField2UseChk.Size = New System.Drawing.Size(220, 20)
         Me.PurchaseLineItemTxtField2UseChk.Name = "PurchaseLineItemTxtField2UseChk"
-        Me.PurchaseLineItemTxtField2UseChk.TabIndex = 382
+        Me.PurchaseLineItemTxtField2UseChk.TabIndex = 16
         Me.PurchaseLineItemTxtField2UseChk.Text = "Purchase Line Item Txt Field2 Use"
         Me.Custom2.Controls.Add(Me.PurchaseLineItemTxtField2UseChk)
-        Me.PurchaseLineItemTxtField1Txt.Location = New System.Drawing.Point(6, 452)
+        Me.PurchaseLineItemTxtField1Txt.Location = New System.Drawing.Point(182, 188)
         Me.PurchaseLineItemTxtField1Txt.Size = New System.Drawing.Size(280, 20)
         Me.PurchaseLineItemTxtField1Txt.Name = "PurchaseLineItemTxtField1Txt"
-        Me.PurchaseLineItemTxtField1Txt.TabIndex = 383
+        Me.PurchaseLineItemTxtField1Txt.TabIndex = 17
         Me.Custom2.Controls.Add(Me.PurchaseLineItemTxtField1Txt)
-        Me.PurchaseLineItemTxtField1UseChk.Location = New System.Drawing.Point(322, 6)
-        Me.PurchaseLineItemTxtField1UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.PurchaseLineItemTxtField1UseChk.Location = New System.Drawing.Point(468, 188)
+        Me.PurchaseLineItemTxtField1UseChk.Size = New System.Drawing.Size(220, 20)
         Me.PurchaseLineItemTxtField1UseChk.Name = "PurchaseLineItemTxtField1UseChk"
-        Me.PurchaseLineItemTxtField1UseChk.TabIndex = 384
+        Me.PurchaseLineItemTxtField1UseChk.TabIndex = 18
         Me.PurchaseLineItemTxtField1UseChk.Text = "Purchase Line Item Txt Field1 Use"
         Me.Custom2.Controls.Add(Me.PurchaseLineItemTxtField1UseChk)
-        Me.EditPurchaseTxtFields.Location = New System.Drawing.Point(322, 30)
+        Me.EditPurchaseTxtFields.Location = New System.Drawing.Point(6, 266)
         Me.EditPurchaseTxtFields.Size = New System.Drawing.Size(160, 24)
         Me.EditPurchaseTxtFields.Name = "EditPurchaseTxtFields"
-        Me.EditPurchaseTxtFields.TabIndex = 385
+        Me.EditPurchaseTxtFields.TabIndex = 22
         Me.EditPurchaseTxtFields.Text = "Edit"
         Me.Custom2.Controls.Add(Me.EditPurchaseTxtFields)
-        Me.PurchaseTxtField1UseChk.Location = New System.Drawing.Point(322, 58)
-        Me.PurchaseTxtField1UseChk.Size = New System.Drawing.Size(290, 20)
+        Me.PurchaseTxtField1UseChk.Location = New System.Drawing.Point(109, 240)
+        Me.PurchaseTxtField1UseChk.Size = New System.Drawing.Size(170, 20)
         Me.PurchaseTxtField1UseChk.Name = "PurchaseTxtField1UseChk"
-        Me.PurchaseTxtField1UseChk.TabIndex = 386
+        Me.PurchaseTxtField1UseChk.TabIndex = 21
         Me.PurchaseTxtField1UseChk.Text = "Purchase Txt Field1 Use"
         Me.Custom2.Controls.Add(Me.PurchaseTxtField1UseChk)
-        Me.SerialNumberConditionChk.Location = New System.Drawing.Point(322, 82)
+        Me.SerialNumberConditionChk.Location = New System.Drawing.Point(704, 6)
         Me.SerialNumberConditionChk.Size = New System.Drawing.Size(290, 20)
         Me.SerialNumberConditionChk.Name = "SerialNumberConditionChk"
-        Me.SerialNumberConditionChk.TabIndex = 387
+        Me.SerialNumberConditionChk.TabIndex = 23
         Me.SerialNumberConditionChk.Text = "Serial Number Condition"
         Me.Custom2.Controls.Add(Me.SerialNumberConditionChk)
-        Me.ForceRevChangeChk.Location = New System.Drawing.Point(322, 106)
+        Me.ForceRevChangeChk.Location = New System.Drawing.Point(704, 32)
         Me.ForceRevChangeChk.Size = New System.Drawing.Size(290, 20)
         Me.ForceRevChangeChk.Name = "ForceRevChangeChk"
-        Me.ForceRevChangeChk.TabIndex = 388
+        Me.ForceRevChangeChk.TabIndex = 24
         Me.ForceRevChangeChk.Text = "Force Rev Change"
         Me.Custom2.Controls.Add(Me.ForceRevChangeChk)
-        Me.TabControl2.Location = New System.Drawing.Point(322, 136)
+        Me.TabControl2.Location = New System.Drawing.Point(704, 58)
         Me.TabControl2.Size = New System.Drawing.Size(306, 130)
         Me.TabControl2.Name = "TabControl2"
+        Me.TabControl2.TabIndex = 25
         Me.POFooterRichTxt.Location = New System.Drawing.Point(4, 4)
         Me.POFooterRichTxt.Size = New System.Drawing.Size(280, 20)
         Me.POFooterRichTxt.Name = "POFooterRichTxt"
@@ -2752,7 +2753,7 @@ Partial Class ConfigFrm
         Me.Panel1.Name = "Panel1"
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.Panel1)
-        Me.ClientSize = New System.Drawing.Size(1264, 640)
+        Me.ClientSize = New System.Drawing.Size(1130, 724)
         Me.Name = "ConfigFrm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Configuration"
