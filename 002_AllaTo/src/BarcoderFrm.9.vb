@@ -189,7 +189,7 @@ Partial Class BarcoderFrm
             Dim d As New SetTextCallback1(AddressOf SetQtyOnOrderLbl1Visible)
             Me.Invoke(d, New Object() {[Visible]})
         Else
-            QtyOnOrderLbl2.Visible = [Visible]
+            QtyOnOrderLbl1.Visible = [Visible]
         End If
     End Sub
 
