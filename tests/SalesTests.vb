@@ -820,7 +820,7 @@ Public Class SalesTests
         Assert.Equal({"True|True|SO-1"}, shown)
     End Sub
 
-    ''' <summary>Pending Orders: a pending web order within dates is closed with the sales order number it became.</summary>
+    ''' <summary>Pending Orders: a pending web order within dates is closed with the sales order number it became; marked pending again, each of its lines is reopened.</summary>
     <Fact>
     Public Sub PendingWebOrderIsClosedWithItsSalesOrderNumber()
         Dim day = Function(n As Integer) "'" & Today.AddDays(n).ToString("yyyy-MM-dd") & " 10:00:00'"
@@ -845,11 +845,13 @@ Public Class SalesTests
                                         f.NotPendingOpt.Checked = True
                                         f.SearchCmd.PerformClick()
                                         shown.Add(orders(f))
+                                        f.MarkPendingCmd.PerformClick()
+                                        shown.Add(orders(f))
                                     End Sub,
                                     Function(d) InputAnswer(d, "SO-7"))
-        Assert.Equal({"W-100/,W-200/", "True|W-100/", "", "W-100/SO-7"}, shown)
+        Assert.Equal({"W-100/,W-200/", "True|W-100/", "", "W-100/SO-7", ""}, shown)
         Dim t = DatabaseFiles.Query("WholesaleRequisitions.mdb", "SELECT CustomerOrderNum, ManfPartNum, Pending, SalesOrderNum FROM ShoppingCartOrders ORDER BY CustomerOrderNum, ManfPartNum")
-        Assert.Equal({"W-100|RC1|False|SO-7", "W-100|RC2|False|SO-7", "W-200|RC1|True|"}, t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+        Assert.Equal({"W-100|RC1|True|SO-7", "W-100|RC2|True|SO-7", "W-200|RC1|True|"}, t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
     End Sub
 
     ''' <summary>

@@ -31,7 +31,9 @@ Public Class PendingOrdersFrm
     Private Sub MarkPendingCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkPendingCmd.Click
         Dim Cart As New VIC.ShoppingCartInfo
         If OrdersDs.Tables(0).Rows.Count = 0 Or DBGrid1.CurrentRowIndex = -1 Then Exit Sub
-        Cart.MarkAsPending(OrdersDs.Tables(0).Rows(DBGrid1.CurrentRowIndex)("AutoNumber"))
+        For Each Row As DataRow In Cart.GetInfo(OrdersDs.Tables(0).Rows(DBGrid1.CurrentRowIndex)("CustomerOrderNum")).Tables("ShoppingCartOrders").Rows
+            Cart.MarkAsPending(Row("AutoNumber"))
+        Next
         DisplayGrid()
     End Sub
 
