@@ -385,7 +385,7 @@ Public Class ScreenTests
              "INSERT INTO Customer (CustomerName, ContactName, BillingAddressMemo) VALUES ('Cust', 'Bob', '1 Main St')",
              "INSERT INTO Purchase (PONum, SupplierName, PoDate, StockNum, ManfName, PartDescription, ManfPartNum, Qty, UnitCost, TotalCost, Terms, ShipVia, QBImportFlag) VALUES ('PO1', 'Acme', " & today & ", 'R-1', 'Acme', 'Resistor', 'RC1', 5, 2, 10, 'Net 30', 'UPS', 0)",
              "INSERT INTO PoLastItemNum (PoNum, LastItemNum, PoTotalCost, QBImportFlag1) VALUES ('PO1', 1, 10, 0)",
-             "INSERT INTO Sales (SalesOrderNum, CustomerName, SODate, StockNum, PartDescription, ManfPartNum, Qty, UnitPrice, TotalPrice, PurchaseUnitCost, Terms, ShipVia, QBImportFlag) VALUES ('SO1', 'Cust', " & today & ", 'R-1', 'Resistor', 'RC1', 1, 10, 10, 2, 'Net 30', 'UPS', 0)",
+             "INSERT INTO Sales (SalesOrderNum, CustomerName, SODate, StockNum, PartDescription, ManfPartNum, Qty, UnitPrice, TotalPrice, PurchaseUnitCost, Terms, ShipVia, SalesPerson, QBImportFlag) VALUES ('SO1', 'Cust', " & today & ", 'R-1', 'Resistor', 'RC1', 1, 10, 10, 2, 'Net 30', 'UPS', 'Pat Lee', 0)",
              "INSERT INTO SalesLastItemNum (SalesOrderNum, LastItemNum, SalesOrderTotalCost, QBImportFlag1) VALUES ('SO1', 1, 10, 0)")
         Dim shown As New List(Of String)
         OnMenu(Of QuickBooksPurchaseExportFrm)(Function(m) m.QuickBooksExportPurchaseMnu, Sub(f)
@@ -393,11 +393,12 @@ Public Class ScreenTests
                                                                                               f.ExportCmd.PerformClick()
                                                                                               shown.Add(Items(f.StatusLst) & "|" & f.InfoLbl.Text)
                                                                                           End Sub)
-        OnMenu(Of QuickBooksSalesExportFrm)(Function(m) m.QuickBooksExportSalesMnu, Sub(f)
-                                                                                        shown.Add(Items(f.OrderLst))
-                                                                                        f.ExportCmd.PerformClick()
-                                                                                        shown.Add(Items(f.StatusLst) & "|" & f.InfoLbl.Text)
-                                                                                    End Sub)
+        Dim exportSales = Sub() OnMenu(Of QuickBooksSalesExportFrm)(Function(m) m.QuickBooksExportSalesMnu, Sub(f)
+                                                                                                    shown.Add(Items(f.OrderLst))
+                                                                                                    f.ExportCmd.PerformClick()
+                                                                                                    shown.Add(Items(f.StatusLst) & "|" & f.InfoLbl.Text)
+                                                                                                End Sub)
+        exportSales()
         ' Each Quick Books session reads the company file afresh, as a later run does: the synchronize finds what the
         ' export wrote there.
         OnMenu(Of QuickBooksSynchronizeVICPOFrm)(Function(m) m.SynchronizeVicPOMnu, Sub(f)
@@ -410,7 +411,15 @@ Public Class ScreenTests
                                                                                         f.SynchronizeCmd.PerformClick()
                                                                                         shown.Add(Items(f.StatusLst))
                                                                                     End Sub)
-        Assert.Equal({"PO1", "P.O. # PO1 Exported|0 Purchase Order(s) to Export", "SO1", "S.O. # SO1 Exported|0 Sales Order(s) to Export", "P.O. # PO1 Synchronized", "S.O. # SO1 Synchronized"}, shown)
+        ' A later export of the same salesperson's order finds them in Quick Books: one employee and one sales rep.
+        Exec("Wholesale.mdb", "INSERT INTO Sales (SalesOrderNum, CustomerName, SODate, StockNum, PartDescription, ManfPartNum, Qty, UnitPrice, TotalPrice, Terms, ShipVia, SalesPerson) SELECT 'SO2', CustomerName, SODate, StockNum, PartDescription, ManfPartNum, Qty, UnitPrice, TotalPrice, Terms, ShipVia, SalesPerson FROM Sales",
+             "INSERT INTO SalesLastItemNum (SalesOrderNum, LastItemNum, SalesOrderTotalCost) VALUES ('SO2', 1, 10)")
+        exportSales()
+        Assert.Equal({"PO1", "P.O. # PO1 Exported|0 Purchase Order(s) to Export", "SO1", "S.O. # SO1 Exported|0 Sales Order(s) to Export", "P.O. # PO1 Synchronized", "S.O. # SO1 Synchronized",
+                      "SO2", "S.O. # SO2 Exported|0 Sales Order(s) to Export"}, shown)
+        Dim company As New Xml.XmlDocument
+        company.Load(Environment.GetEnvironmentVariable("ALLATO_QBFILE"))
+        Assert.Equal({1, 1}, {company.SelectNodes("/*/EmployeeRet[Name='Pat Lee']").Count, company.SelectNodes("/*/SalesRepRet").Count})
         Dim requests = File.ReadAllText(log)
         Assert.Contains("<PurchaseOrderAddRq", requests)
         Assert.Contains("<VendorAddRq", requests)

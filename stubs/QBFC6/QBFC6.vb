@@ -814,6 +814,8 @@ Namespace Global.Interop.QBFC6
                     ret.AppendChild(Store.ImportNode(f, True))
                 End If
             Next
+            ' An employee is named by QuickBooks from its first and last name.
+            If baseName = "Employee" AndAlso ret.Item("Name") Is Nothing Then SetField(ret, "Name", CStr(ret.CreateNavigator().Evaluate("normalize-space(concat(FirstName, ' ', LastName))")))
             If ret.Item("Name") IsNot Nothing AndAlso ret.Item("FullName") Is Nothing Then SetField(ret, "FullName", ret.Item("Name").InnerText)
             Store.DocumentElement.AppendChild(ret)
             Return ret
