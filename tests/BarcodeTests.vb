@@ -764,23 +764,24 @@ Public Class BarcodeTests
                                                               sent = True
                                                               Later(f, Sub()
                                                                            d.DownloadCmd.PerformClick()
-                                                                           scanner.Send("*NABOB" & vbCr & vbLf & "*AC100" & vbCr & vbLf & "R-100" & vbCr & vbLf & "3" & vbCr & vbLf)
+                                                                           scanner.Send("*NABOB" & vbCr & vbLf & "*AC100" & vbCr & vbLf & "R-100" & vbCr & vbLf & "9" & vbCr & vbLf & "3" & vbCr & vbLf)
                                                                        End Sub)
                                                               Return False
                                                           End If
-                                                          If d.ScanLst.Items.Count < 4 Then Return False
+                                                          If d.ScanLst.Items.Count < 5 Then Return False
                                                           listed = String.Join(",", d.ScanLst.Items.Cast(Of Object)) & "|" & d.InfoLbl.Text
                                                           Later(f, Sub()
                                                                        d.ApplyCmd.PerformClick()
-                                                                       applied = d.InfoLbl.Text & "|" & d.ScanLst.Items.Count
+                                                                       applied = d.InfoLbl.Text & "|" & String.Join(",", d.ScanLst.Items.Cast(Of Object))
                                                                        d.CloseCmd.PerformClick()
                                                                    End Sub)
                                                           Return True
                                                       End Function)
             Assert.Empty(msgs)
         End Using
-        Assert.Equal("NABOB,AC100,R-100,3|4 Scan(s) Received", listed)
-        Assert.Equal("4 Scan(s) Applied, Last: Bob Jones | Machine Shop | R-100 Qty 3 | In Stock 4|0", applied)
+        Assert.Equal("NABOB,AC100,R-100,9,3|5 Scan(s) Received", listed)
+        ' 9 of the 7 in stock is refused, with the prompt the scanner would show; the list keeps the refused scans.
+        Assert.Equal("4 Scan(s) Applied, 1 Refused, Last: Bob Jones | Machine Shop | R-100 Qty 3 | In Stock 4|9: Insufficient Quantity in Stock | Current Stock Qty = 7", applied)
         Assert.Equal(4, New InventoryInfo().GetQtyInStock("R-100", ""))
         Assert.Equal("R-100|100|Bob Jones|3", Requisitions())
     End Sub

@@ -113,16 +113,21 @@ Partial Friend Class BarcoderFrm
 
     ''' <summary>
     ''' Applies the scans a batch scanner stored (the Symbol P360, through Upload Remote Data) as a
-    ''' scanner session that connects, sends each scan in turn and leaves; prompts go nowhere.
+    ''' scanner session that connects, sends each scan in turn and leaves; prompts go nowhere, so
+    ''' the scans refused are returned, each with the prompt the scanner would show (lines 2 to 4).
     ''' </summary>
-    Friend Sub ProcessScans(ByVal Scans As IEnumerable)
+    Friend Function ProcessScans(ByVal Scans As IEnumerable) As List(Of String)
+        Dim Refused As New List(Of String)
         BarcoderConfigFrm.SetBarcoderPrompts(CurrentVoiceName)
         ProcessSocketCommand(NotifyCommand.Connected, BarcoderType)
         For Each Scan As String In Scans
+            ScanRefused = False
             ProcessData(Scan)
+            If ScanRefused Then Refused.Add(Scan & ": " & String.Join(" | ", New String() {Prompt2, Prompt3, Prompt4}.Select(Function(p) Trim(p)).Where(Function(p) p <> "")))
         Next
         ProcessSocketCommand(NotifyCommand.Disconnected, Nothing)
-    End Sub
+        Return Refused
+    End Function
 
     Private Function BuildPrompt() As String
 

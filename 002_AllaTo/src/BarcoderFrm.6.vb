@@ -943,6 +943,7 @@ UpdateInv:
 ' all three are satisfied, as after a rejected quantity, nothing more is sent here.
 SkipNext:
         If Flag = 0 Then
+            ScanRefused = True
             'User could not be found try again
             If GlobalS.NameOKFlag = False Then
                 If GlobalS.RequisitionFlag Then

@@ -153,6 +153,7 @@ Partial Friend Class BarcoderFrm
     Private Prompt6 As String 'to display what is in the moment in the buffer
     Private Prompt7 As String 'to display what is in the moment in the buffer
     Private Prompt8 As String 'to display what is in the moment in the buffer
+    Private ScanRefused As Boolean 'the scan was not taken (SkipNext with Flag 0)
 
     Private Employee As New AllaTo.PRIDANIA.EmployeeInfo
     Private VicImage As New AllaTo.PRIDANIA.ViewImage

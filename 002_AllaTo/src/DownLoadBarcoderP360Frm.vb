@@ -48,18 +48,21 @@ Public Class DownLoadBarcoderP360Frm
 
     ''' <summary>
     ''' Hands the listed scans to the requisition screen's own processing, shows the last item it
-    ''' took, and clears the list so that no scan is applied twice.
+    ''' took, and clears the list so that no scan is applied twice; the scans it refused are then
+    ''' listed with its prompt.
     ''' </summary>
     Private Sub ApplyCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplyCmd.Click
         Dim Barcoder As BarcoderFrm
+        Dim Refused As List(Of String)
         If ScanLst.Items.Count = 0 Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         Barcoder = New BarcoderFrm
-        Barcoder.ProcessScans(ScanLst.Items)
-        InfoLbl.Text = ScanLst.Items.Count & " Scan(s) Applied, Last: " & Barcoder.UserNameLbl.Text & " | " & Barcoder.AccountNameLbl.Text & " | " & _
+        Refused = Barcoder.ProcessScans(ScanLst.Items)
+        InfoLbl.Text = ScanLst.Items.Count - Refused.Count & " Scan(s) Applied, " & Refused.Count & " Refused, Last: " & Barcoder.UserNameLbl.Text & " | " & Barcoder.AccountNameLbl.Text & " | " & _
             Barcoder.StockNumLbl.Text & " Qty " & Barcoder.QtyEnteredLbl.Text & " | In Stock " & Barcoder.QtyInstkLbl.Text
         Barcoder.Dispose()
         ScanLst.Items.Clear()
+        ScanLst.Items.AddRange(Refused.ToArray)
         Me.Cursor = Cursors.Default
     End Sub
 
