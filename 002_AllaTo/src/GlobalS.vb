@@ -904,6 +904,27 @@ End Sub
         Next
     End Sub
 
+    ''' <summary>
+    ''' Gives Grid a table style, as OperationTemplateFrm's grid has, for the table named TableName
+    ''' (the style applies only to a table of that name): Columns holds the name, header text and
+    ''' width of each column shown; the table's other columns are not shown.
+    ''' </summary>
+    Sub AddGridStyle(ByVal Grid As DataGrid, ByVal TableName As String, ByVal ParamArray Columns() As Object)
+        Dim ts As New DataGridTableStyle
+        ts.MappingName = TableName
+        ts.AlternatingBackColor = Color.FromName(CurrentAlternatingBackColor)
+        For i As Integer = 0 To Columns.Length - 3 Step 3
+            Dim ColumnStyle As New DataGridTextBoxColumn
+            ColumnStyle.MappingName = Columns(i)
+            ColumnStyle.HeaderText = Columns(i + 1)
+            ColumnStyle.Width = Columns(i + 2)
+            ColumnStyle.NullText = ""
+            ColumnStyle.TextBox.Enabled = False
+            ts.GridColumnStyles.Add(ColumnStyle)
+        Next
+        Grid.TableStyles.Add(ts)
+    End Sub
+
     Function FindIfWindowOpen(ByVal Name As String) As Boolean
         Dim hwnd As Integer
         hwnd = FindWindow(vbNullString, Name)

@@ -7,6 +7,9 @@ Public Class PackingListReportFrm
     Private Sub PackingListReportFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         StartDateTxt.Value = Today.AddMonths(-1)
         EndDateTxt.Value = Today
+        ' One row a sales order (its first line's columns are not shown).
+        AddGridStyle(DBGrid1, "Sales", "SalesOrderNum", "Sales Order #", 90, "CustomerName", "Customer Name", 170, "CustomerOrderNum", "Customer Order #", 110, _
+            "SODate", "Order Date", 125, "DateShipped", "Date Shipped", 125, "ShipVia", "Ship Via", 70, "TrackingNum", "Tracking #", 115)
     End Sub
     Private Sub PackingListReportFrm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()

@@ -10,6 +10,9 @@ Public Class PendingOrdersFrm
     Private Sub PendingOrdersFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         StartDateTxt.Value = Today.AddMonths(-1)
         EndDateTxt.Value = Today
+        ' One row a web order (its first line's columns are not shown).
+        AddGridStyle(DBGrid1, "ShoppingCartOrders", "CustomerOrderNum", "Order #", 100, "CustomerName", "Customer Name", 190, "ContactName", "Contact", 140, _
+            "DateOrdered", "Date Ordered", 130, "EmailAddress", "E-Mail Address", 150, "SalesOrderNum", "Sales Order #", 100)
         DisplayGrid()
     End Sub
     Private Sub PendingOrdersFrm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

@@ -7,6 +7,9 @@ Public Class WorkOrderReportFrm
     Private Sub WorkOrderReportFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         StartDateTxt.Value = Today.AddMonths(-1)
         EndDateTxt.Value = Today
+        ' One row a work order (its first item's columns are not shown).
+        AddGridStyle(DBGrid1, "WorkOrder", "WorkOrderNum", "Work Order #", 85, "WorkOrderName", "Work Order Name", 175, "WODateCreated", "Date Created", 125, _
+            "WOClosed", "Closed", 50, "WODateClosed", "Date Closed", 125, "WOTotalHours", "Total Hours", 75, "WOTotalCost", "Total Cost", 75, "WarehouseNum", "Warehouse", 85)
     End Sub
     Private Sub WorkOrderReportFrm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()

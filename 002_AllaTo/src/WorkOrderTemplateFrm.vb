@@ -12,6 +12,12 @@ Public Class WorkOrderTemplateFrm
     Dim GlobalTemplateName As String
 
     Private Sub WorkOrderTemplateFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AddGridStyle(DBGrid1, "WorkOrderTemplate", "AssemblyNumber", "Assembly / Stock #", 120, "AssemblyName", "Name / Description", 215, "Qty", "Qty", 50, _
+            "OffsetDays", "Offset Days", 70, "DropShip", "Drop Ship", 65, "IsPiecePart", "Piece Part", 65)
+        ' The search grid shows parts (Inventory) or assemblies (AssemblyName).
+        AddGridStyle(SearchGrid, "Inventory", "StockNum", "Stock #", 110, "PartDescription", "Description", 215, "ManfPartNum", "Manf Part #", 130, "QtyInStock", "Qty In Stock", 85)
+        AddGridStyle(SearchGrid, "AssemblyName", "AssemblyNumber", "Assembly #", 120, "AssemblyName", "Assembly Name", 250, "RevNum", "Rev #", 50, _
+            "OffsetDays", "Offset Days", 75, "DropShip", "Drop Ship", 65)
         FillTemplates()
     End Sub
     Private Sub WorkOrderTemplateFrm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
