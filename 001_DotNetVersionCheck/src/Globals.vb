@@ -21,7 +21,7 @@ Module Globals
         Dim RegistryKeyString As String
 
         Try
-            RegistryKeyCurrentUser = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\AllaTo", True)
+            RegistryKeyCurrentUser = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\AllaTo", False)
         Catch ex As Exception
             GetRegKey = "Not Found"
             Exit Function
@@ -50,7 +50,7 @@ Module Globals
     Public Sub SetRegKey(ByVal Path As String)
         Dim key As Microsoft.Win32.RegistryKey
         key = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software", True)
-        key.CreateSubKey("AllaTo")
+        key.CreateSubKey("AllaTo").Close()
         key.Close()
         key = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\AllaTo", True)
         key.SetValue("InstallPath", Path)
