@@ -113,8 +113,15 @@ Public Class MainFrm
                 RetVal = MsgBox("File AllaTo.exe  Not Found @ " & SystemBaseDir & "Update  Folder" & Chr(13) & "The Database Drive Mapping May be Incorrect", MsgBoxStyle.Critical, "Cannot Run at this Time")
                 End
             End If
-            ' File.Copy below does not overwrite, so the installed copy must be deleted first or
-            ' the copy would throw.
+            ' The update is first copied beside the installed copy, so the installed copy is only
+            ' deleted once the new file is in place; File.Move does not overwrite.
+            Try
+                File.Copy(SystemBaseDir & "Update\AllaTo.exe", SystemFilePath & ".new", True)
+            Catch ex As Exception
+                RetVal = MsgBox("Copy File Error", MsgBoxStyle.Critical, "Please Check that the Application is Closed")
+                Me.Close()
+                Exit Sub
+            End Try
             Try
                 File.Delete(SystemFilePath)
             Catch ex As Exception
@@ -123,7 +130,7 @@ Public Class MainFrm
                 Exit Sub
             End Try
             Try
-                File.Copy(SystemBaseDir & "Update\AllaTo.exe", SystemFilePath)
+                File.Move(SystemFilePath & ".new", SystemFilePath)
             Catch ex As Exception
                 RetVal = MsgBox("Copy File Error", MsgBoxStyle.Critical, "Please Check that the Application is Closed")
                 Me.Close()
