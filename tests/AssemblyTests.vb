@@ -515,4 +515,17 @@ Public Class AssemblyTests
             End Sub)
         Assert.Equal({"1|wipShortagerpt1.rpt:C-2/4", "AssemblyBurdenDataTable"}, prints)
     End Sub
+
+    <Fact>
+    Public Sub AssemblyBurdenRefreshShowsNoRowsOnceNoAssemblyIsLeft()
+        AddBoard()
+        Dim shown As New List(Of String)
+        OnMenu(Of AssemblyBurdenFrm)(Function(m) m.DisplayBurdenCostMnu,
+            Sub(b)
+                Exec("Assembly.mdb", "DELETE FROM AssemblyName")
+                b.RefreshCmd.PerformClick()
+                shown.Add(CStr(CType(b.DBGrid1.DataSource, DataTable).Rows.Count))
+            End Sub)
+        Assert.Equal({"0"}, shown)
+    End Sub
 End Class

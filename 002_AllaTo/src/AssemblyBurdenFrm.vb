@@ -87,8 +87,7 @@ Partial Friend Class AssemblyBurdenFrm
             System.Windows.Forms.Application.DoEvents()
         Next i
         AssemblyBurdenDT.AcceptChanges()
-        ' Only the load path adds the table style. Refresh rebinds through DisplayGrid and relies
-        ' on the style added here.
+        ' Load and Refresh both go through SetupGrid, which adds the table style once.
         SetupGrid()
         ProgressBar1.Visible = False
         Me.Cursor = Cursors.Default
@@ -111,9 +110,9 @@ Partial Friend Class AssemblyBurdenFrm
 
         DNum = AssyClass.GetAllAssemblyNameInfo
 
-        ' With no assemblies, the grid keeps its old rows while AssemblyBurdenDT is already the
-        ' new empty table.
+        ' With no assemblies, the grid is bound to the new empty AssemblyBurdenDT.
         If DNum.Tables("AssemblyName").Rows.Count = 0 Then
+            DBGrid1.DataSource = AssemblyBurdenDT
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
@@ -140,7 +139,7 @@ Partial Friend Class AssemblyBurdenFrm
             System.Windows.Forms.Application.DoEvents()
         Next i
         AssemblyBurdenDT.AcceptChanges()
-        DisplayGrid()
+        SetupGrid()
         ProgressBar1.Visible = False
         Me.Cursor = Cursors.Default
 
@@ -301,7 +300,7 @@ Partial Friend Class AssemblyBurdenFrm
             ' node. If the tree has no nodes, or any step throws, only the selected assembly is
             ' recalculated.
             tmpnode = AssyTree.TopNode.LastNode
-            Total = tmpnode.GetNodeCount(True)
+            Total = tmpnode.GetNodeCount(False)
             ProgressBar1.Visible = True
             For i = 0 To Total - 1
                 ' Maximum is set again on every pass because the same bar is handed to
