@@ -283,6 +283,7 @@ Friend Class BarcoderConfigFrm
             ' The set is saved under the name typed on the first click, not under the list
             ' selection.
             BarcoderVoice.AddBarcoderNamePrompts(NewBarcoderPromptSetName, InfoAry)
+            DisableTxt()
 
             If LanguageFlag = 0 Then
                 AddCmd.Text = "Add"
