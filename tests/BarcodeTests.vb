@@ -307,6 +307,33 @@ Public Class BarcodeTests
         Assert.Equal("R-100|100|Bob Jones|3", Requisitions())
     End Sub
 
+    ' Prompts suppressed and the logged-in user has no employee row: name, account and part scans still take a part out.
+    <Fact>
+    Public Sub WithPromptsSuppressedAUserWithoutAnEmployeeRowScansTheirName()
+        StockAndPeople()
+        GlobalS.BarcoderType = "KBD Wedge"
+        GlobalS.SupressBarcodePromptsFlag = 1
+        Call New ConnectionStrings().SaveSetup()
+        Try
+            Through("StkRoomReqMnu", Function(f)
+                                         Dim b = TryCast(f, BarcoderFrm)
+                                         If b Is Nothing Then Return False
+                                         Later(f, Sub()
+                                                      For Each scan In {"*NABOB", "*AC100", "r-100"}
+                                                          Type(b.EnterTxt, scan & vbCr)
+                                                      Next
+                                                      b.Close()
+                                                  End Sub)
+                                         Return True
+                                     End Function)
+        Finally
+            GlobalS.SupressBarcodePromptsFlag = 0
+            Call New ConnectionStrings().SaveSetup()
+        End Try
+        Assert.Equal("R-100|100|Bob Jones|1", Requisitions())
+        Assert.Equal(6, New InventoryInfo().GetQtyInStock("R-100", ""))
+    End Sub
+
     ''' <summary>
     ''' A wireless scanner on the TCP port: acknowledges each message the program sends (ending in &lt;data_end&gt;) with one byte,
     ''' and sends each scan once the program has answered the previous one with a message that contains the awaited text.

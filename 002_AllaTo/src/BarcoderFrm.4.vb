@@ -28,7 +28,7 @@ Partial Class BarcoderFrm
         Dim SalesOrderObj As New VIC.SalesInfo
         Dim i As Integer
         Dim j As Integer
-		Dim TempOnOrderStr As Integer
+		Dim TempOnOrderStr As String
 		Dim TempTotalOnOrderQty As Integer
 
 
@@ -57,12 +57,10 @@ Partial Class BarcoderFrm
 
                 'Resets the Account and Name Labels when turned on or off.
                 FullName = Employee.GetSingleFullNameInfo(GlobalS.CurrentUser)                   'Name and Badge Number
-                ' No employee row leaves NameOKFlag False and jumps to SkipToPrompt, which asks
-                ' for the name.
+                ' No employee row leaves NameOKFlag as the name scans set it; the scan is still
+                ' handled, and SkipToPrompt asks for the name when nothing else matches.
                 If FullName.Tables("Employee").Rows.Count = 0 Then
                     RequisitionCode = 0
-                    GlobalS.NameOKFlag = False
-                    GoTo SkipToPrompt
                 Else
                     If Not GlobalS.CheckNull(FullName.Tables("Employee").Rows(0).Item("Name")) Then
                         If Not GlobalS.CheckNull(FullName.Tables("Employee").Rows(0).Item("Name")) Then
@@ -75,7 +73,6 @@ Partial Class BarcoderFrm
                         TmpFullName = " "
                         TmpBarName = " "
                     End If
-                End If
                 ' The name counts as accepted even when its Name column is null; the labels then
                 ' show a single space.
                 GlobalS.NameOKFlag = True
@@ -83,6 +80,7 @@ Partial Class BarcoderFrm
                 Me.UserNameLbl.Text = TmpFullName
                 TmpAccntName = "No Account"
                 GlobalS.AccountOKFlag = True
+                End If
             End If
 
             ' Upper-casing makes the prefix tests case-insensitive. Stock numbers and barcode
@@ -379,12 +377,11 @@ Partial Class BarcoderFrm
                                     TmpAccntName = " "
                                 End If
                             Else
-                                ' Unlike the other failed lookups this goes to skip, not
-                                ' SkipToPrompt. The stock-number prompt is still shown and
-                                ' RequisitionCode becomes 1, while AccountOKFlag False keeps the
-                                ' stock-number branch from accepting scans.
+                                ' As with the other failed lookups, SkipToPrompt asks for the
+                                ' account again.
+                                RequisitionCode = 0
                                 GlobalS.AccountOKFlag = False
-                                GoTo skip
+                                GoTo SkipToPrompt
                             End If
 
                             GlobalS.AccountOKFlag = True
@@ -428,7 +425,7 @@ Partial Class BarcoderFrm
                     AccountNameLbl.Text = TmpAccntName
                 End If
 skip:
-                ' On the skip path this shows whatever TmpAccntName held from an earlier scan.
+                ' This shows the account name accepted above.
                 AccountNameLbl.Text = TmpAccntName
 
                 If GlobalS.RequisitionFlag = True Then
@@ -703,9 +700,9 @@ SkipToPrompt:
 SkipToEnd:
         End If
 
-        ' Only a NUL character is marked handled. Other keys, Enter included, still reach the
-        ' TextBox.
-        If n = 0 Then
+        ' NUL and Enter are marked handled, so Enter does not reach the TextBox and beep.
+        ' Other keys still reach the TextBox.
+        If n = 0 Or n = System.Windows.Forms.Keys.Enter Then
             eventArgs.Handled = True
         End If
 
