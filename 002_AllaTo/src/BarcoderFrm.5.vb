@@ -195,8 +195,8 @@ Partial Friend Class BarcoderFrm
             SerialPort1.ReceivedBytesThreshold = 1
             SerialPort1.RtsEnable = True
             SerialPort1.Handshake = IO.Ports.Handshake.None
-            SerialPort2.ReadTimeout = -1
-            SerialPort2.WriteTimeout = -1
+            SerialPort1.ReadTimeout = -1
+            SerialPort1.WriteTimeout = -1
 
             Try
                 'open comm port
@@ -496,6 +496,7 @@ Partial Friend Class BarcoderFrm
                 End If
                 ActionLbl.Text = "Requisition Stock"
             End If
+            Infotxt.Text = GlobalS.BarcoderPrompt.NamePrompt
         End If
     End Sub
 End Class
