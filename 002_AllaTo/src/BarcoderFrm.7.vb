@@ -11,7 +11,9 @@ Partial Friend Class BarcoderFrm
     Private Sub ReduceImage(ByVal factor As Single)
         ' STRETCHES TO A FIXED 320 BY 240 WHATEVER THE SOURCE SIZE, SO THE ASPECT RATIO IS NOT
         ' KEPT.
-        img = New Bitmap(img, New Size(320, 240))
+        Dim oldImg As Image = img
+        img = New Bitmap(oldImg, New Size(320, 240))
+        oldImg.Dispose()
     End Sub
 
 
