@@ -320,6 +320,29 @@ Public Class AssemblyTests
     End Sub
 
     <Fact>
+    Public Sub BuildOrderOpenedByNameKeepsItsEditsWhenSaved()
+        AddBoard()
+        Exec("Assembly.mdb", "DELETE FROM BuildOrder", "DELETE FROM BuildOrderItems")
+        OnMenu(Of BuildOrderFrm)(Function(m) m.BuildOrdersMnu,
+            Sub(b)
+                b.CreateNewCmd.PerformClick()
+                b.EditCmd.PerformClick()
+                b.BONameOpt.Checked = True
+                Type(b.EnterBOTxt, "First" & vbCr)
+                b.BOSearchLst.SelectedIndex = 0
+                DoubleClick(b.BOSearchLst)
+                b.EditCmd.PerformClick()
+                b.BOCommentTxt.Text = "Rush"
+                b.EditCmd.PerformClick()
+            End Sub, Answer(Of NewBuildOrderFrm)(Sub(n)
+                                                     n.BuildOrderNumTxt.Text = "bo2"
+                                                     n.BuildOrderNameTxt.Text = "First"
+                                                     n.CreateCmd.PerformClick()
+                                                 End Sub))
+        Assert.Equal("BO2/Rush", Rows("Assembly.mdb", "SELECT BuildOrderNum, BuildComment FROM BuildOrder"))
+    End Sub
+
+    <Fact>
     Public Sub PlanShortageCountsOpenPurchaseOrders()
         AddBoard()
         Exec("Wholesale.mdb", "INSERT INTO Purchase (PONum, SupplierName, PoDate, StockNum, Qty, UnitCost, LeadTime, DateShip) VALUES ('P1', 'Parts Co', '2026-02-01 00:00:00', 'C-2', 1, 0.25, 14, '2026-03-01 00:00:00')")

@@ -116,7 +116,6 @@ Partial Public Class BuildOrderFrm
                 WOSearchByFrame.Visible = True
                 ItemModifyFrame.Visible = False
                 Picture1.Visible = False
-                BONumOpt.Checked = True
                 Start_DueDateTxt.ReadOnly = True
                 Start_DueDateTxt.BackColor = System.Drawing.Color.White
                 CheckQtyInStockChk.Enabled = False
@@ -156,6 +155,7 @@ Partial Public Class BuildOrderFrm
                 GlobalBOWarehouseNum = WarehouseCmb.Text
                 'Code to Edit the Build Order here
                 BuildOrder.EditBuildOrder(GlobalBuildOrderNum, StringDate, CheckQtyInStockChk.Checked, BOCommentTxt.Text, DropShipAddressTxt.Text, WarehouseCmb.Text, GlobalBOName, "", False)
+                BONumOpt.Checked = True
 
                 ' Users whose uppercased password equals SP get every button. Everyone else gets
                 ' the rights in the first row of the Passwords table, which must therefore hold at
@@ -264,7 +264,7 @@ Partial Public Class BuildOrderFrm
     ''' </summary>
     Private Sub BOSearchAssyLst_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles BOSearchAssyLst.DoubleClick
         Dim BuildOrder As New BuildOrderInfo
-        If BOSearchAssyLst.Items.Count < 1 Then Exit Sub
+        If BOSearchAssyLst.Items.Count < 1 Or BOSearchAssyLst.SelectedIndex = -1 Then Exit Sub
         Dim BuildOrderNumber As Integer
         Dim AssyNum As String = SearchBODS.Tables("BuildOrderItems").Rows(BOSearchAssyLst.SelectedIndex).Item("AssemblyNum")
         Cursor = System.Windows.Forms.Cursors.WaitCursor
