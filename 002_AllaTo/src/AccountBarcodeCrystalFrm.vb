@@ -129,8 +129,8 @@ Friend Class AccountBarcodeCrystalFrm
                 ' OpenOrCreate makes a missing image file as an empty file instead of raising an
                 ' error.
                 fs = New IO.FileStream(barcodeimagefilepath, IO.FileMode.OpenOrCreate, IO.FileAccess.Read)
-                ' A VB array bound is the upper index, so the buffer holds fs.Length + 1 bytes.
-                Dim Imagebuffer(fs.Length) As Byte
+                ' A VB array bound is the upper index, so the buffer holds fs.Length bytes.
+                Dim Imagebuffer(fs.Length - 1) As Byte
                 fs.Read(Imagebuffer, 0, fs.Length)
                 fs.Close()
                 'accountnum

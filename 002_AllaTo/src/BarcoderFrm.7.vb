@@ -20,7 +20,7 @@ Partial Friend Class BarcoderFrm
     Private Sub GetImageFromFile(ByVal filename As String)
         Dim fs As New IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
         Dim imgbytes As Byte()
-        ReDim imgbytes(fs.Length)
+        ReDim imgbytes(fs.Length - 1)
         fs.Read(imgbytes, 0, fs.Length)
         fs.Close()
         Try

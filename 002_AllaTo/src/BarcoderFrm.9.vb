@@ -291,9 +291,9 @@ Partial Class BarcoderFrm
             ' The file is only checked, not locked. If it is removed or locked after the check,
             ' this constructor throws out of the method.
             Dim fs As FileStream = New FileStream(PicName, FileMode.Open, FileAccess.Read)
-            ' VB array bounds are upper indexes, so the buffer is one byte longer than the file.
+            ' VB array bounds are upper indexes, so Length - 1 makes the buffer the file's size.
             ' CInt throws OverflowException for files over Int32.MaxValue bytes.
-            Dim Picary(CInt(fs.Length)) As Byte
+            Dim Picary(CInt(fs.Length) - 1) As Byte
 
             fs.Read(Picary, 0, CInt(fs.Length))
             ' The bytes are copied first so the file can be closed at once. Image.FromStream needs
@@ -325,7 +325,7 @@ Partial Class BarcoderFrm
         If FExists = True Then
 
             Dim fs As FileStream = New FileStream(PicName, FileMode.Open, FileAccess.Read)
-            Dim Picary(CInt(fs.Length)) As Byte
+            Dim Picary(CInt(fs.Length) - 1) As Byte
 
             fs.Read(Picary, 0, CInt(fs.Length))
             fs.Close()

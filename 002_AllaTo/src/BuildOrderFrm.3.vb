@@ -113,7 +113,7 @@ Partial Public Class BuildOrderFrm
         ' The image is read once, and the same byte array is stored in every row's CompanyLogo
         ' column.
         FS = New System.IO.FileStream(ImageFile, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Read)
-        ReDim BLOB(FS.Length)
+        ReDim BLOB(FS.Length - 1)
         FS.Read(BLOB, 0, FS.Length)
         FS.Close()
         RowColl = PrintPoDt.Rows

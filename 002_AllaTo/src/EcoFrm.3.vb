@@ -71,9 +71,8 @@ Partial Friend Class EcoFrm
 		
 		K = FreeFile
 		Dim fs As New FileStream(PictureFilename, FileMode.OpenOrCreate, FileAccess.Read)
-		' A VB array bound is the top index, so the buffer holds fs.Length + 1 bytes. A 2,048-byte
-		' file gives 2,049 bytes, and the last one stays zero.
-		Dim NoPictureByte(fs.Length) As Byte
+		' A VB array bound is the top index, so the buffer holds fs.Length bytes.
+		Dim NoPictureByte(fs.Length - 1) As Byte
 		fs.Read(NoPictureByte, 0, fs.Length)
 		fs.Close()
 		
@@ -205,7 +204,7 @@ Partial Friend Class EcoFrm
 					
 					K = FreeFile
 					Dim fs2 As New FileStream(PictureFilename, FileMode.OpenOrCreate, FileAccess.Read)
-					Dim NoPictureByte2(fs2.Length) As Byte
+					Dim NoPictureByte2(fs2.Length - 1) As Byte
 					fs2.Read(NoPictureByte2, 0, fs2.Length)
 					fs2.Close()
 					
@@ -223,7 +222,7 @@ Partial Friend Class EcoFrm
 					
 					K = FreeFile
 					Dim fs1 As New FileStream(PictureFilename, FileMode.OpenOrCreate, FileAccess.Read)
-					Dim NoPictureByte1(fs1.Length) As Byte
+					Dim NoPictureByte1(fs1.Length - 1) As Byte
 					fs1.Read(NoPictureByte1, 0, fs1.Length)
 					fs1.Close()
 					

@@ -131,9 +131,8 @@ Friend Class EmployeeBarcodeCrystal
                         Dim b() As Byte
                         FileNum = FreeFile()
                         Dim fs As New IO.FileStream(efile, IO.FileMode.OpenOrCreate, IO.FileAccess.Read)
-                        ' ReDim takes an upper bound, so a 100-byte file gives a 101-byte array
-                        ' with a trailing zero.
-                        ReDim b(CInt(fs.Length))
+                        ' ReDim takes an upper bound, so Length - 1 gives an array of the file's size.
+                        ReDim b(CInt(fs.Length) - 1)
                         fs.Read(b, 0, CInt(fs.Length))
                         fs.Close()
 
@@ -152,7 +151,7 @@ Friend Class EmployeeBarcodeCrystal
                         Dim fs1 As New IO.FileStream(reportfile, IO.FileMode.OpenOrCreate, IO.FileAccess.Read)
                         Dim b1() As Byte
 
-                        ReDim b1(CInt(fs1.Length))
+                        ReDim b1(CInt(fs1.Length) - 1)
                         fs1.Read(b1, 0, CInt(fs1.Length))
                         fs1.Close()
                         row("BarcodeImage") = b1

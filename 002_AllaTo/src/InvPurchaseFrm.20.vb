@@ -480,7 +480,7 @@ Partial Friend Class InvPurchaseFrm
         ' The image is read once, and the same byte array is stored in every row's CompanyLogo
         ' column.
         FS = New System.IO.FileStream(ImageFile, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Read)
-        ReDim BLOB(FS.Length)
+        ReDim BLOB(FS.Length - 1)
         FS.Read(BLOB, 0, FS.Length)
         FS.Close()
         RowColl = PrintPoDt.Rows

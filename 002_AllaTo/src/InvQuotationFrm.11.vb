@@ -1356,7 +1356,7 @@ Partial Friend Class InvQuotationFrm
         ' The image is read once, and the same byte array is stored in every row's CompanyLogo
         ' column.
         FS = New System.IO.FileStream(ImageFile, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Read)
-        ReDim BLOB(FS.Length)
+        ReDim BLOB(FS.Length - 1)
         FS.Read(BLOB, 0, FS.Length)
         FS.Close()
         RowColl = PrintPoDt.Rows

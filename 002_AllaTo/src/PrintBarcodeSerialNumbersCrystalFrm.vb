@@ -236,7 +236,7 @@ Partial Friend Class PrintBarcodeSerialNumbersCrystalFrm
             ImageFile = SystemImageDir & "SCRATCH1" + PictureType
             ' > Reading a file into a byte array.
             Dim FileStream As FileStream = New FileStream(ImageFile, FileMode.OpenOrCreate, FileAccess.Read)
-            Dim Data(FileStream.Length) As Byte
+            Dim Data(FileStream.Length - 1) As Byte
             FileStream.Read(Data, 0, CInt(FileStream.Length))
             FileStream.Close()
 
@@ -270,7 +270,7 @@ Partial Friend Class PrintBarcodeSerialNumbersCrystalFrm
                     BackgroundFile = FreeFile()
                     ' > Reading a file into a byte array.
                     Dim FileStream2 As FileStream = New FileStream(ImageFile, FileMode.OpenOrCreate, FileAccess.Read)
-                    Dim Data2(FileStream2.Length) As Byte
+                    Dim Data2(FileStream2.Length - 1) As Byte
                     FileStream2.Read(Data2, 0, CInt(FileStream2.Length))
                     FileStream2.Close()
 

@@ -455,15 +455,15 @@ Friend Class ResizeAndUploadPictureFrm
     
     ''' <summary>
     ''' Reads the whole file into memory and decodes from a MemoryStream, so the source file is
-    ''' closed before the image is used. ReDim takes an upper bound, so the array is one byte longer
-    ''' than the file and that last byte stays zero.
+    ''' closed before the image is used. ReDim takes an upper bound, so Length - 1 sizes the array
+    ''' to the file.
     ''' </summary>
     Private Sub FromFile(ByVal filename As String)
         Dim fstream As New System.IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
         Dim ms As System.IO.MemoryStream
         Dim imgByte() As Byte
 
-        ReDim imgByte(fstream.Length)
+        ReDim imgByte(fstream.Length - 1)
         fstream.Read(imgByte, 0, fstream.Length)
         fstream.Close()
         ms = New System.IO.MemoryStream(imgByte)

@@ -100,9 +100,8 @@ Partial Friend Class SalesReportFrm
         End If
         FileNum = FreeFile()
         Dim Fs As New FileStream(FilePath, FileMode.OpenOrCreate, FileAccess.Read)
-        ' VB array bounds are upper indexes, so the buffer is one byte longer than the file and
-        ' its last byte stays zero.
-        Dim Logo(CInt(Fs.Length)) As Byte
+        ' VB array bounds are upper indexes, so Length - 1 makes the buffer the file's size.
+        Dim Logo(CInt(Fs.Length) - 1) As Byte
         Fs.Read(Logo, 0, CInt(Fs.Length))
         Fs.Close()
         ' In cart mode the order barcode must be generated before its file is checked and read. If
@@ -118,7 +117,7 @@ Partial Friend Class SalesReportFrm
                 FilePath = GlobalS.SystemImageDir & "SCRATCH1" & GlobalS.PictureType
             End If
             Dim FsB As New FileStream(FilePath, FileMode.OpenOrCreate, FileAccess.Read)
-            ReDim BarcodeImageB(CInt(FsB.Length))
+            ReDim BarcodeImageB(CInt(FsB.Length) - 1)
             FsB.Read(BarcodeImageB, 0, CInt(FsB.Length))
             FsB.Close()
             ' When required, an account keyed by the customer order number is added once. The
@@ -199,7 +198,7 @@ Partial Friend Class SalesReportFrm
                     End If
                     FileNum = FreeFile()
                     Dim FsA As New FileStream(FilePathA, FileMode.OpenOrCreate, FileAccess.Read)
-                    Dim PictureImageA(CInt(FsA.Length)) As Byte
+                    Dim PictureImageA(CInt(FsA.Length) - 1) As Byte
                     FsA.Read(PictureImageA, 0, CInt(FsA.Length))
                     FsA.Close()
                     Row("Picture") = PictureImageA
@@ -209,7 +208,7 @@ Partial Friend Class SalesReportFrm
                     FilePathA = GlobalS.SystemBarcodeImageDir + "StockBarcode" + SalesDs.Tables("Sales").Rows(Cur1 - 1).Item("StockNum") + ".jpg"
                     FileNum = FreeFile()
                     Dim FsC As New FileStream(FilePathA, FileMode.OpenOrCreate, FileAccess.Read)
-                    Dim BarcodeImage(CInt(FsC.Length)) As Byte
+                    Dim BarcodeImage(CInt(FsC.Length) - 1) As Byte
                     FsC.Read(BarcodeImage, 0, CInt(FsC.Length))
                     FsC.Close()
                     Row("BarcodeImage") = BarcodeImage

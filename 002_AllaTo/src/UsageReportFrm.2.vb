@@ -295,7 +295,7 @@ Partial Friend Class UsageReportFrm
 			End If
 			FileNumber = FreeFile()
 			fs = New System.IO.FileStream(ImagetoUse, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Read)
-			ReDim ImageData(CInt(fs.Length))
+			ReDim ImageData(CInt(fs.Length) - 1)
 			fs.Read(ImageData, 0, CInt(fs.Length))
 			fs.Close()
 			

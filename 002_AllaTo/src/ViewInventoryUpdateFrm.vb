@@ -278,7 +278,7 @@ Partial Friend Class ViewInventoryUpdateFrm
                 End If
                 FileNum = FreeFile()
                 fs = New System.IO.FileStream(PictureName, IO.FileMode.OpenOrCreate, IO.FileAccess.Read)
-                ReDim data(CInt(fs.Length))
+                ReDim data(CInt(fs.Length) - 1)
                 fs.Read(data, 0, CInt(fs.Length))
                 fs.Close()
 

@@ -78,7 +78,7 @@ Partial Public Class WorkOrderTravelerFrm
         ' The file is read in full into memory and closed at once, so the same bytes can be shared
         ' by every row of every assembly.
         StampFS = New System.IO.FileStream(stampfilepath, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Read)
-        ReDim stampimagedata(StampFS.Length)
+        ReDim stampimagedata(StampFS.Length - 1)
         StampFS.Read(stampimagedata, 0, StampFS.Length)
         StampFS.Close()
 
@@ -96,7 +96,7 @@ Partial Public Class WorkOrderTravelerFrm
         fileNumber = FreeFile()
 
         BlankStampFS = New System.IO.FileStream(stampfilepath, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Read)
-        ReDim BlankStampImageData(BlankStampFS.Length)
+        ReDim BlankStampImageData(BlankStampFS.Length - 1)
         BlankStampFS.Read(BlankStampImageData, 0, BlankStampFS.Length)
         BlankStampFS.Close()
 
@@ -261,7 +261,7 @@ Partial Public Class WorkOrderTravelerFrm
             fileNumber = FreeFile()
 
             LogoFS = New System.IO.FileStream(stampfilepath, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Read)
-            ReDim LogoImageData(LogoFS.Length)
+            ReDim LogoImageData(LogoFS.Length - 1)
             LogoFS.Read(LogoImageData, 0, LogoFS.Length)
             LogoFS.Close()
 

@@ -90,7 +90,7 @@ Namespace PRIDANIA
                 End If
                 FilePos = FreeFile()
                 CStream = New FileStream(PictureName, FileMode.OpenOrCreate, FileAccess.Read)
-                ReDim PictureBlank(CInt(CStream.Length))
+                ReDim PictureBlank(CInt(CStream.Length) - 1)
                 CStream.Read(PictureBlank, 0, CInt(CStream.Length))
                 CStream.Close()
                 FR.Item("Logo") = PictureBlank
@@ -165,7 +165,7 @@ Namespace PRIDANIA
                         Dim SignatureImage() As Byte
                         FilePos = FreeFile()
                         Stream = New FileStream(PictureName, FileMode.OpenOrCreate, FileAccess.Read)
-                        ReDim SignatureImage(CInt(Stream.Length))
+                        ReDim SignatureImage(CInt(Stream.Length) - 1)
                         Stream.Read(SignatureImage, 0, CInt(Stream.Length))
                         Stream.Close()
                         FR.Item("InspectionNameImage") = SignatureImage

@@ -1693,7 +1693,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
                 If TempBool = True Then
                     TempFileNum = FreeFile()
                     Dim filestream1 As New FileStream(GlobalS.SystemImageDir & TempString & FileType, FileMode.OpenOrCreate, FileAccess.Read)
-                    Dim Buffer1(filestream1.Length) As Byte
+                    Dim Buffer1(filestream1.Length - 1) As Byte
 
                     ' The whole file is read into a byte array, which is stored in the row as the
                     ' image data.
@@ -1728,7 +1728,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
                 If TempBool = True Then
                     TempFileNum = FreeFile()
                     Dim filestream1 As New FileStream(GlobalS.SystemImageDir & TempString & FileType, FileMode.OpenOrCreate, FileAccess.Read)
-                    Dim Buffer1(filestream1.Length) As Byte
+                    Dim Buffer1(filestream1.Length - 1) As Byte
 
                     filestream1.Read(Buffer1, 0, filestream1.Length)
                     filestream1.Close()
@@ -1837,7 +1837,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
             End If
             TempFileNum = FreeFile()
             Dim filestream1 As New FileStream(filename1, FileMode.OpenOrCreate, FileAccess.Read)
-            Dim Buffer1(filestream1.Length) As Byte
+            Dim Buffer1(filestream1.Length - 1) As Byte
 
             filestream1.Read(Buffer1, 0, filestream1.Length)
             filestream1.Close()
@@ -1882,7 +1882,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
             End If
             TempFileNum = FreeFile()
             Dim filestream2 As New FileStream(filename1, FileMode.OpenOrCreate, FileAccess.Read)
-            Dim Buffer2(filestream2.Length) As Byte
+            Dim Buffer2(filestream2.Length - 1) As Byte
 
             filestream2.Read(Buffer2, 0, filestream2.Length)
             filestream2.Close()
@@ -1972,7 +1972,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
             If TempBool = True Then
                 TempFileNum = FreeFile()
                 Dim filestream1 As New FileStream(GlobalS.SystemImageDir & TempString & FileType, FileMode.OpenOrCreate, FileAccess.Read)
-                Dim Buffer1(filestream1.Length) As Byte
+                Dim Buffer1(filestream1.Length - 1) As Byte
 
                 filestream1.Read(Buffer1, 0, filestream1.Length)
                 filestream1.Close()
@@ -1991,7 +1991,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
                 'open the image file
                 TempFileNum = FreeFile()
                 Dim filestream1 As New FileStream(filename1, FileMode.OpenOrCreate, FileAccess.Read)
-                Dim Buffer1(filestream1.Length) As Byte
+                Dim Buffer1(filestream1.Length - 1) As Byte
 
                 filestream1.Read(Buffer1, 0, filestream1.Length)
                 filestream1.Close()
@@ -2013,7 +2013,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
             If TempBool = True Then
                 TempFileNum = FreeFile()
                 Dim filestream1 As New FileStream(GlobalS.SystemImageDir & TempString & FileType, FileMode.OpenOrCreate, FileAccess.Read)
-                Dim Buffer1(filestream1.Length) As Byte
+                Dim Buffer1(filestream1.Length - 1) As Byte
 
                 filestream1.Read(Buffer1, 0, filestream1.Length)
                 filestream1.Close()
@@ -2029,7 +2029,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
                 'open the image file
                 TempFileNum = FreeFile()
                 Dim filestream1 As New FileStream(filename1, FileMode.OpenOrCreate, FileAccess.Read)
-                Dim Buffer1(filestream1.Length) As Byte
+                Dim Buffer1(filestream1.Length - 1) As Byte
 
                 filestream1.Read(Buffer1, 0, filestream1.Length)
                 filestream1.Close()
@@ -2049,7 +2049,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
             If TempBool = True Then
                 TempFileNum = FreeFile()
                 Dim filestream1 As New FileStream(GlobalS.SystemImageDir & TempString & FileType, FileMode.OpenOrCreate, FileAccess.Read)
-                Dim Buffer1(filestream1.Length) As Byte
+                Dim Buffer1(filestream1.Length - 1) As Byte
 
                 filestream1.Read(Buffer1, 0, filestream1.Length)
                 filestream1.Close()
@@ -2065,7 +2065,7 @@ ByVal UserDef1 As String, ByVal UserDef2 As String, ByVal UserDef3 As String, By
                 'open the image file
                 TempFileNum = FreeFile()
                 Dim filestream1 As New FileStream(filename1, FileMode.OpenOrCreate, FileAccess.Read)
-                Dim Buffer1(filestream1.Length) As Byte
+                Dim Buffer1(filestream1.Length - 1) As Byte
 
                 filestream1.Read(Buffer1, 0, filestream1.Length)
                 filestream1.Close()
