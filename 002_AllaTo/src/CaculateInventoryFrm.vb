@@ -61,7 +61,7 @@ Friend Class CaculateInventoryFrm
         Dim InvDR As DataRow
         Dim InvDS As DataSet
         Dim PurchaseCostsClass As New PurchaseInfo
-        Dim InvVal As Single
+        Dim InvVal As Decimal
         Dim temp As String
         Dim WareHouse As String
         Dim Status As String
@@ -72,7 +72,7 @@ Friend Class CaculateInventoryFrm
         Dim tmpQty As Integer
 
         'If lbl is not cleared then equals old total
-        Dim MyTotalCost As Single = 0.0
+        Dim MyTotalCost As Decimal = 0D
 
         'Get Cost and Inventory Movement Values
         PurchaseCostsClass.GetALLPurchaseCostInfo()
