@@ -107,7 +107,8 @@ Partial Friend Class ChangeInventoryInformation
             ' From here to the end of the handler, any runtime error is skipped rather than
             ' raised.
             On Error Resume Next
-            ' The list is not reloaded here. It holds whatever LoadSubCategoryCmb last filled.
+            ' The list is reloaded for the part's current category before its text is set.
+            LoadSubCategoryCmb(CategoryLbl.Text)
             SubCategoryCmb.Text = SubCategoryLbl.Text
             CategoryCmb.Visible = False
         End If
