@@ -13,6 +13,7 @@ Partial Friend Class ChangeInventoryInformation
         Select Case KeyAscii
             Case 97 To 122 'convert ALL a-z to upper automatically
                 KeyAscii = KeyAscii - 32
+                eventArgs.KeyChar = Chr(KeyAscii)
             Case 39, 124, 91, 93 '' "|[] no no chars
                 KeyAscii = 32
                 eventArgs.Handled = True
