@@ -18,8 +18,8 @@ Partial Friend Class ChangeInventoryInformation
         Dim x As Integer
         Dim SearchPurchase As New AllaTo.PRIDANIA.PurchaseInfo
 
-        Me.Cursor = Cursors.WaitCursor
         If SearchLst.Items.Count < 1 Then Exit Sub
+        Me.Cursor = Cursors.WaitCursor
 
         If ManfNameOpt.Checked Then
             SearchBy = "'" & Replace(SearchLst.Text, "'", "''") & "';"
@@ -203,6 +203,7 @@ Partial Friend Class ChangeInventoryInformation
         If PartNameOpt.Checked And DataHasBeenRefined Then
             SearchDs = SearchInventory.GetInventoryStockNumInfo(SearchLst.Text)
             DisplayStockScreen(SearchDs)
+            Me.Cursor = System.Windows.Forms.Cursors.Default 'Change the cursor back
             Exit Sub
         End If
 

@@ -14,9 +14,9 @@ Partial Friend Class MultiWarehouseTransferFrm
 		Dim InvInfo As New VIC.InventoryInfo
 		Dim purchase As New VIC.PurchaseInfo
 		
-		Cursor = System.Windows.Forms.Cursors.WaitCursor
-		
 		If SearchLst.Items.Count < 1 Then Exit Sub
+		
+		Cursor = System.Windows.Forms.Cursors.WaitCursor
 		
 		If ManfNameOpt.Checked = True Then
 			' Quote the picked value with apostrophes doubled, then drop the trailing semicolon

@@ -917,8 +917,8 @@ Partial Friend Class RequisitionFrm
         Dim Pic As String
         Dim I As AllaTo.PRIDANIA.InventoryInfo = New AllaTo.PRIDANIA.InventoryInfo
         Dim Y As AllaTo.PRIDANIA.PurchaseInfo = New AllaTo.PRIDANIA.PurchaseInfo
-        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         If SearchLst.Items.Count < 1 Then Exit Sub
+        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         If ManfNameOpt.Checked = True Then
             ' Drill-down uses an exact match with no %. A chosen value ACME becomes 'ACME' ORDER

@@ -16,10 +16,10 @@ Partial Friend Class UsageReportFrm
     Dim strStockNum As String
     Dim Purchase As New VIC.PurchaseInfo
 
-		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-
-
 		If SearchLst.Items.Count < 1 Then Exit Sub
+
+
+		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 		If ManfNameOpt.Checked = True Then
 			strSQL = "'" & Replace(SearchLst.Text, "'", "''") & "';"
 			' The value is quoted and its quotes doubled, then the trailing semicolon is cut so
