@@ -77,6 +77,12 @@ Friend Class ChangeLstSOFrm
                 valmsg = MsgBox("Debe ser un valor numérico", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Sin cambios guardados")
                 Exit Sub
             End If
+        ElseIf Math.Round(CDbl(SoNumTxt.Text)) < Integer.MinValue OrElse Math.Round(CDbl(SoNumTxt.Text)) >= Integer.MaxValue Then
+            If LanguageFlag = 1 Then
+                valmsg = MsgBox("Número fuera de rango", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Sin cambios guardados")
+            Else
+                valmsg = MsgBox("Number is out of range", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Information Needed")
+            End If
         Else
             SalesInfoDs = SalesInfo.GetSalesInfo(SoNumTxt.Text, "SoNum", "")
             ' The next order takes last number + 1, so that number is checked: entering 500 looks
