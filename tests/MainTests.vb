@@ -330,6 +330,25 @@ Public Class MainTests
         Assert.Equal(expected, CInt(CallByName(New LastNumInfo, nextNum, CallType.Method)))
     End Sub
 
+    <Theory>
+    <InlineData("ChangeLstPOFrm", "PoNumTxt")>
+    <InlineData("ChangeLstSOFrm", "SoNumTxt")>
+    <InlineData("ChangeLstQuoteFrm", "QuoteNumTxt")>
+    <InlineData("ChangeLstProposalFrm", "SoNumTxt")>
+    <InlineData("ChangeLstWOFrm", "LastWONumberTxt")>
+    <InlineData("ChangeLstECOFrm", "EcoNumTxt")>
+    <InlineData("ChangeLstRMAFrm", "RMANumTxt")>
+    <InlineData("ChangeLstSNFrm", "StockNumTxt")>
+    <InlineData("ChangeLstCartOrderFrm", "CartOrderNumTxt")>
+    Public Sub LastNumberPastTheIntegerRangeIsRefused(ByVal formName As String, ByVal box As String)
+        Dim form = CType(Activator.CreateInstance(GetType(MainForm).Assembly.GetType("AllaTo." & formName), True), Form)
+        Dim ui = RunForm(form, Sub(f)
+                                   CType(CallByName(f, box, CallType.Get), TextBox).Text = "3000000000"
+                                   CType(CallByName(f, "SaveCmd", CallType.Get), Button).PerformClick()
+                               End Sub)
+        Assert.Single(ui.Messages)
+    End Sub
+
     <Fact>
     Public Sub OwnerConnectionStringsAreEditedTestedSavedAndReadBack()
         Dim owner = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & db.DbDir & "Wholesale.mdb;User ID=Admin;Password="

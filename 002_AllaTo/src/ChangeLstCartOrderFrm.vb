@@ -44,7 +44,7 @@ Friend Class ChangeLstCartOrderFrm
         Dim LastNum As New VIC.LastNumInfo
         Dim cartinfo As New VIC.ShoppingCartInfo
         Dim Response As MsgBoxResult
-        If IsNumeric(CartOrderNumTxt.Text) = False Then
+        If IsNumeric(CartOrderNumTxt.Text) = False OrElse Math.Round(CDbl(CartOrderNumTxt.Text)) >= Integer.MaxValue OrElse Math.Round(CDbl(CartOrderNumTxt.Text)) < Integer.MinValue Then
             If LanguageFlag = 0 Then
                 Response = MsgBox("Please Enter a Numeric Number", MsgBoxStyle.Critical, "NO Change Made")
             End If

@@ -36,7 +36,7 @@ Friend Class ChangeLstECOFrm
             Exit Sub
         End If
 
-        If Not IsNumeric(EcoNumTxt.Text) Then
+        If Not IsNumeric(EcoNumTxt.Text) OrElse Math.Round(CDbl(EcoNumTxt.Text)) >= Integer.MaxValue OrElse Math.Round(CDbl(EcoNumTxt.Text)) < Integer.MinValue Then
             If LanguageFlag = 0 Then
                 Answer = MsgBox("Please Enter Numeric", MsgBoxStyle.Critical, "Information Needed")
             End If

@@ -56,7 +56,7 @@ Friend Class ChangeLstPOFrm
 		Dim PurchaseInfoObject As New PurchaseInfo
 		Dim NewLastPONumber As Integer
 		
-		If IsNumeric(PoNumTxt.Text) = False Then
+		If IsNumeric(PoNumTxt.Text) = False OrElse Math.Round(CDbl(PoNumTxt.Text)) >= Integer.MaxValue OrElse Math.Round(CDbl(PoNumTxt.Text)) < Integer.MinValue Then
 			If LanguageFlag = 0 Then NextPoResponse = MsgBox("Please Enter Numeric", MsgBoxStyle.Critical, "Information Needed")
 			If LanguageFlag = 1 Then NextPoResponse = MsgBox("Debe ser un valor numérico", MsgBoxStyle.Critical, "Sin cambios guardados")
 			Exit Sub

@@ -75,7 +75,7 @@ Friend Class ChangeLstProposalFrm
 		
 		' Non-numeric input is rejected before any lookup; for a LanguageFlag other than 0 or 1 it
 		' exits without a message.
-		If Not IsNumeric(SoNumTxt.Text) Then
+		If Not IsNumeric(SoNumTxt.Text) OrElse Math.Round(CDbl(SoNumTxt.Text)) >= Integer.MaxValue OrElse Math.Round(CDbl(SoNumTxt.Text)) < Integer.MinValue Then
 			If LanguageFlag = 0 Then Response = MsgBox("Please Enter Numeric", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Information Needed")
 			If LanguageFlag = 1 Then Response = MsgBox("Debe ser un valor numérico", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Sin cambios guardados")
 			

@@ -57,7 +57,7 @@ Friend Class ChangeLstQuoteFrm
         Dim ds As DataSet
         Dim HoldNextOrderNumber As Integer
         Dim Result As MsgBoxResult
-        If IsNumeric(QuoteNumTxt.Text) = False Then
+        If IsNumeric(QuoteNumTxt.Text) = False OrElse Math.Round(CDbl(QuoteNumTxt.Text)) >= Integer.MaxValue OrElse Math.Round(CDbl(QuoteNumTxt.Text)) < Integer.MinValue Then
 
             If GlobalS.LanguageFlag = 0 Then
                 Result = MsgBox("Please Enter Numeric", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, "Information Needed")

@@ -77,7 +77,7 @@ Friend Class ChangeLstRMAFrm
         
         LastNum = New LastNumInfo
 		DupCstSNum = New RMAInfo
-        If IsNumeric(RMANumTxt.Text) = False Then
+        If IsNumeric(RMANumTxt.Text) = False OrElse Math.Round(CDbl(RMANumTxt.Text)) >= Integer.MaxValue OrElse Math.Round(CDbl(RMANumTxt.Text)) < Integer.MinValue Then
             If LanguageFlag = 0 Then
                 msg = MsgBox("Please Enter Numeric", MsgBoxStyle.Critical, "Information Needed")
             End If

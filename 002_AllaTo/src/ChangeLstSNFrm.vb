@@ -80,7 +80,7 @@ Friend Class ChangeLstSNFrm
         If Len(Trim(StockNumTxt.Text)) < 1 Then
             Exit Sub
         End If
-        If IsNumeric(StockNumTxt.Text) = False Then
+        If IsNumeric(StockNumTxt.Text) = False OrElse Math.Round(CDbl(StockNumTxt.Text)) >= Integer.MaxValue OrElse Math.Round(CDbl(StockNumTxt.Text)) < Integer.MinValue Then
             If LanguageFlag = 0 Then
                 msg = MsgBox("Please Enter Numeric", MsgBoxStyle.Critical, "Information Needed")
             End If

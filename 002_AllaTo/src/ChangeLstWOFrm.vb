@@ -64,7 +64,7 @@ Friend Class ChangeLstWOFrm
 			Exit Sub
 		End If
 
-		If Not IsNumeric(LastWONumberTxt.Text) Then
+		If Not IsNumeric(LastWONumberTxt.Text) OrElse Math.Round(CDbl(LastWONumberTxt.Text)) >= Integer.MaxValue OrElse Math.Round(CDbl(LastWONumberTxt.Text)) < Integer.MinValue Then
 			If LanguageFlag = 0 Then
 				MsgBoxAns = MsgBox("Please Enter Numeric", MsgBoxStyle.Critical, "Information Needed")
 			End If
