@@ -276,6 +276,32 @@ Public Class MainTests
         Assert.Equal(0, New EmployeeInfo().GetRights1("%").Tables("Passwords").Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub SpanishAddOfAUserWithRightsIsRefused()
+        Call New EmployeeInfo().AddEmployee("bea", "BEA", "")
+        Dim shown As String = ""
+        GlobalS.LanguageFlag = 1
+        Try
+            Dim pui = RunForm(New ChangePasswordFrm, Sub(f)
+                                                         Dim p = CType(f, ChangePasswordFrm)
+                                                         p.AddCmd.PerformClick()
+                                                         p.UserNameCmb.SelectedItem = "bea"
+                                                         p.UserPasswordTxt.Text = "pw1"
+                                                         p.AddCmd.PerformClick()
+                                                         p.AddCmd.PerformClick()
+                                                         p.UserNameCmb.SelectedIndex = -1
+                                                         p.UserNameCmb.SelectedItem = "bea"
+                                                         shown = p.AddCmd.Text & "|" & p.UtilityFrame.Enabled
+                                                     End Sub)
+            Assert.Equal("Añadir|False|Este usuario ya tiene derechos", shown & "|" & String.Join(";", pui.Messages))
+        Finally
+            GlobalS.LanguageFlag = 0
+            Call New EmployeeInfo().DeleteRights("bea")
+            Call New EmployeeInfo().DeleteEmployee("bea")
+            GlobalS.GlobalPassword = GlobalS.SP
+        End Try
+    End Sub
+
     Private Sub AskedAtStart()
         Dim rights = New EmployeeInfo().GetRights("ann", "pw1").Tables("Passwords")
         Assert.Equal(1, rights.Rows.Count)

@@ -427,11 +427,14 @@ Friend Class ChangePasswordFrm
         PasswordDs = VIC.GetRights1(UserNameCmb.Text)
 
         Dim msg As MsgBoxResult
-        If AddCmd.Text = "Done" Then
+        If AddCmd.Text = "Done" Or AddCmd.Text = "Completo" Then
             If PasswordDs.Tables("Passwords").Rows.Count = 0 Then 
                 Exit Sub 
             End If
             AddCmd.Text = "Add"
+            If LanguageFlag = 1 Then
+                AddCmd.Text = "Añadir"
+            End If
             If LanguageFlag = 0 Then
                 msg = MsgBox("This User Already Has Rights", MsgBoxStyle.Information, UserNameCmb.Text)
             End If
@@ -440,6 +443,14 @@ Friend Class ChangePasswordFrm
             End If
             EditCmd.Enabled = True
             DelCmd.Enabled = True
+            UserPasswordTxt.ReadOnly = True
+            ECOSignOffPasswordTxt.ReadOnly = True
+            UserPasswordTxt.BackColor = System.Drawing.Color.White
+            UserNameCmb.BackColor = System.Drawing.Color.White
+            ECOSignOffPasswordTxt.BackColor = System.Drawing.Color.White
+            ClearAllCmd.Enabled = False
+            SelectAllCmd.Enabled = False
+            DisableFrames()
         End If
         If PasswordDs.Tables("Passwords").Rows.Count = 0 And (EditCmd.Text = "Done" Or EditCmd.Text = "Completo") Then 
             If LanguageFlag = 0 Then
