@@ -191,6 +191,24 @@ Public Class InventoryTests
         GlobalS.GlobalUseTextField1 = 0
     End Sub
 
+    <Fact>
+    Public Sub StockScreenSavesABinTypedAfterSpacesAndTheNewLongCategoryAsAdded()
+        Dim s1 = AddPart("CL" & Tag, "Latch " & Tag, 3)
+        Dim cat = "Category " & Tag & " with a longer name" ' over the 30 characters a category holds
+        Dim f As New CheckStockFrm
+        Drive(f, Sub()
+                     Search(f, "StockNumOpt", s1)
+                     f.EditQtyCmd.PerformClick()
+                     f.BinLocationTxt.Text = "  D" & Tag
+                     f.CategoryCmb.Text = cat
+                     f.EditQtyCmd.PerformClick()
+                 End Sub, AddressOf AnswerInput)
+        Dim r = Part(s1)
+        Assert.Equal("D" & Tag, CStr(r("BinLocation")))
+        Assert.Equal(Left(cat, 30), CStr(r("Category")))
+        Assert.Equal(1, New CategoryInfo().GetSingleCategoryInfo(Left(cat, 30)).Tables("Category").Rows.Count)
+    End Sub
+
 
     <Fact>
     Public Sub StockScreenOpensThePartsDrawingsAndOneIsAdded()

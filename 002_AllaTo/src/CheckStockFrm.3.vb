@@ -138,7 +138,8 @@ Partial Friend Class CheckStockFrm
                         If GlobalS.LanguageFlag = 1 Then Response = MsgBox("Añadir a la categoría base de datos?", MsgBoxStyle.YesNo, "Categoría no encontrada")
                         If Response = MsgBoxResult.Yes Then
                             ' Only the first 30 characters are stored as the new category name.
-                            Cat.AddNewCategory(Microsoft.VisualBasic.Left(CategoryCmb.Text, 30))
+                            CategoryCmb.Text = Microsoft.VisualBasic.Left(CategoryCmb.Text, 30)
+                            Cat.AddNewCategory(CategoryCmb.Text)
                             TempCategoryRs = Cat.GetAllInfo()
                             ' DoNotExecFlag stays True only while the list is cleared and
                             ' refilled, and is reset straight after.
@@ -169,7 +170,8 @@ Partial Friend Class CheckStockFrm
                         If GlobalS.LanguageFlag = 1 Then Response = MsgBox("Añadir a la Sub-categoría base de datos?", MsgBoxStyle.YesNo, "Sub-Categoría no encontrada")
                         If Response = MsgBoxResult.Yes Then
 
-                            Cat.AddNewSubCategory(CategoryCmb.Text, Microsoft.VisualBasic.Left(SubCategoryCmb.Text, 30))
+                            SubCategoryCmb.Text = Microsoft.VisualBasic.Left(SubCategoryCmb.Text, 30)
+                            Cat.AddNewSubCategory(CategoryCmb.Text, SubCategoryCmb.Text)
                             TempCategoryRs = Cat.GetSubCategoryInfo(CategoryCmb.Text)
                             GlobalS.DoNotExecFlag = True
                             SubCategoryCmb.Items.Clear()
@@ -263,7 +265,7 @@ Partial Friend Class CheckStockFrm
             End If
 
             For i = 1 To VB.Len(Trim(Me.BinLocationTxt.Text))
-                X = X & GlobalS.CheckAndFixSQLChar4(VB.Mid(Me.BinLocationTxt.Text, i, 1)) 'The 4 prevents both single quote and double quote'
+                X = X & GlobalS.CheckAndFixSQLChar4(VB.Mid(Trim(Me.BinLocationTxt.Text), i, 1)) 'The 4 prevents both single quote and double quote'
             Next i
             Me.BinLocationTxt.Text = X
             ' A blank combo leaves the earlier display text in place.
