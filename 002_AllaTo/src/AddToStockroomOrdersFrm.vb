@@ -431,11 +431,12 @@ Friend Class AddToStockroomOrdersFrm
         Select Case KeyAscii
             ' Only the character used in the search pattern is upper-cased; eventArgs.KeyChar is
             ' unchanged, so the box still shows what was typed. Quote, pipe and square brackets
-            ' are swallowed and stand in the pattern as a space.
+            ' are swallowed and kept out of the pattern.
             Case 97 To 122 : KeyAscii -= 32
             Case 39, 124, 91, 93
                 KeyAscii = 32
                 eventArgs.Handled = True
+                Exit Sub
         End Select
         ' Esc is swallowed and Enter falls through. Any other code below 25, such as Backspace,
         ' leaves without searching, so deleting text never runs a query.

@@ -156,6 +156,7 @@ Partial Friend Class BackorderFrm
 			Case 39, 124, 91, 93
 				KeyPressed = 32
 				eventArgs.Handled = True
+				Exit Sub
 		End Select
 		
 		If KeyAscii = 27 Then

@@ -17,6 +17,7 @@ Partial Friend Class ChangeInventoryInformation
             Case 39, 124, 91, 93 '' "|[] no no chars
                 KeyAscii = 32
                 eventArgs.Handled = True
+                Exit Sub
             Case 27
                 Me.Cursor = Cursors.Default
                 eventArgs.Handled = True

@@ -18,6 +18,7 @@ Partial Friend Class CheckStockFrm
 			Case 39, 124, 91, 93
 				KeyPressed = 32
 				eventArgs.Handled = True
+				Exit Sub
 		End Select
 		
 		If KeyAscii = 27 Then

@@ -762,6 +762,7 @@ STARTSHOWLOGIN:
             Case 39, 124, 91, 93
                 KeyAscii = 32
                 eventArgs.Handled = True
+                Exit Sub
         End Select
         If KeyAscii = 27 Then
             Me.Cursor = System.Windows.Forms.Cursors.Default

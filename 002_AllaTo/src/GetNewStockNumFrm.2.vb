@@ -24,11 +24,12 @@ Partial Friend Class GetNewStockNumFrm
 		If KeyCode >= Asc("a") And KeyCode <= Asc("z") Then
 			KeyAscii = KeyCode - 32
 		End If
-		' The apostrophe, the pipe and both square brackets are kept out of the text box. The
-		' search goes on with a space in place of the key.
+		' The apostrophe, the pipe and both square brackets are kept out of the text box and
+		' out of the search.
 		If KeyCode = 39 Or KeyCode = 124 Or KeyCode = 91 Or KeyCode = 93 Then ' '39  '93 ] ''124 | '91 [
 			KeyAscii = 32
 			eventArgs.Handled = True
+			Exit Sub
 		End If
 		' Escape is swallowed and no search runs.
 		If KeyCode = 27 Then ' ESC Exit

@@ -20,6 +20,8 @@ Partial Friend Class InvProposalOrderFrm
         If KeyCode = 39 Or KeyCode = 124 Or KeyCode = 91 Or KeyCode = 93 Then
             KeyAscii = 32
             eventArgs.Handled = True
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End If
         If KeyCode = 27 Then
             eventArgs.Handled = True

@@ -21,6 +21,8 @@ Partial Friend Class InvQuotationFrm
         If KeyValue = 39 Or KeyValue = 124 Or KeyValue = 91 Or KeyValue = 93 Then 'look for and throw out and quotataion accent marks
             KeyAscii = 32
             eventArgs.Handled = True
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            Exit Sub
         End If
         If KeyValue = 27 Then 'Test for ESC key
             Me.Cursor = System.Windows.Forms.Cursors.Default

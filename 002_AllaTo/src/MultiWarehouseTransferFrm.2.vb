@@ -19,12 +19,12 @@ Partial Friend Class MultiWarehouseTransferFrm
         ' "A". Only the search pattern gets the shifted value; the text box still receives the key
         ' as typed.
         If KeyAscii > 96 And KeyAscii < 123 Then KeyStroke = KeyAscii - 32
-        ' Quote, pipe and square brackets become a space in the pattern and are kept out of the
-        ' text box.
+        ' Quote, pipe and square brackets are kept out of the text box and out of the pattern.
         If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then
             KeyStroke = 32
             'Must also block ' from being inserted into the text box
             eventArgs.Handled = True
+            Exit Sub
         End If
         If KeyAscii = 27 Then
             'Block out escape key

@@ -189,11 +189,11 @@ Friend Class NewECOFrm
 			' changed, so the box still shows what was typed.
 			Case 97 To 122 'Upper Case the Character
 				KeyAsciiX = KeyAsciiX - 32
-			' These keys are swallowed from the box, but KeyAsciiX becomes 32, so the search below
-			' still runs with a space in their place.
+			' These keys are swallowed from the box, and no search runs.
 			Case 39, 124, 91, 93  ' ', |, [ and ]
 				KeyAsciiX = 32
                 eventArgs.Handled = True
+                Exit Sub
 		End Select
 		
 		If KeyAsciiX = 27 Then

@@ -44,6 +44,7 @@ Partial Public Class NewRMAFrm
             Case 39, 124, 91, 93 'This is the single quote. This character messes up the db comparisons.
                 KeyAscii = 32
                 eventArgs.Handled = True 'Don't display the character
+                Exit Sub
 			Case 27
                 Cursor = System.Windows.Forms.Cursors.Default
                 eventArgs.Handled = True

@@ -15,10 +15,11 @@ Partial Public Class NewWorkOrderTravelerFrm
 
         If SearchIndex > 96 And SearchIndex < 123 Then Keyascii = SearchIndex - 32 'change search string to uppercase
         If SearchIndex = 39 Or SearchIndex = 124 Or SearchIndex = 91 Or SearchIndex = 93 Then
-            'change search string to blank and check for malicious characters - paranoia check probably need to add more
+            'leave without a search and check for malicious characters - paranoia check probably need to add more
             'dont want to ignore empty searches for category location usage and supplier
             Keyascii = 32
             e.Handled = True
+            Exit Sub
         End If
         If SearchIndex = 27 Then 'ESCAPE KEY PRESSED
             Cursor = Cursors.Default

@@ -208,11 +208,11 @@ Partial Friend Class PackingListFrm
 		Select Case KeyCode
 			Case 97 To 122 '' a - z  change to A-Z
 				KeyAscii = KeyCode - 32
-			' Marking the key handled keeps it out of the text box. In smart mode a blank is
-			' appended to the search text in its place.
+			' Marking the key handled keeps it out of the text box and out of the search.
 			Case 39, 124, 91, 93 '' Single quote, pipe, [ or ]
 				KeyAscii = 32 '' Change to blank
 				eventArgs.Handled = True 'kill keystrokes
+				Exit Sub
 			Case 27 'if escape pressed then get out
 				Cursor = System.Windows.Forms.Cursors.Default
 				eventArgs.Handled = True

@@ -43,6 +43,7 @@ Partial Friend Class PartsListFrm
 		If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then
 			KeyAscii = 32
 			eventArgs.Handled = True
+			Exit Sub
 		End If
 		If KeyAscii <> 13 And KeyAscii < 32 Then Exit Sub
 		If AssyNameOpt.Checked And KeyAscii <> 13 Then Exit Sub

@@ -300,11 +300,12 @@ Partial Friend Class PlanningFrm
         ' Letters a to z (97 to 122) are shifted to upper case for the search string only; KeyChar
         ' is not changed, so the box still shows what was typed.
         If KeyAscii > 96 And KeyAscii < 123 Then KeyAscii = KeyAscii - 32
-        ' Apostrophe, pipe and square brackets are swallowed and become a space in the search
-        ' string, keeping them out of the quoted LIKE pattern.
+        ' Apostrophe, pipe and square brackets are swallowed and no search runs, keeping them out
+        ' of the quoted LIKE pattern.
         If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then
             KeyAscii = 32
             eventArgs.Handled = True
+            Exit Sub
         End If
         If KeyAscii = 27 Then
             Cursor = Cursors.Default

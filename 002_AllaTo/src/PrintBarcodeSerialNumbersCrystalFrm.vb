@@ -79,6 +79,7 @@ Partial Friend Class PrintBarcodeSerialNumbersCrystalFrm
         If KeyAsc = 39 Or KeyAsc = 124 Or KeyAsc = 91 Or KeyAsc = 93 Then
             KeyAscii = 32
             eventArgs.Handled = True
+            Exit Sub
         End If
 
         If KeyAsc = 27 Then

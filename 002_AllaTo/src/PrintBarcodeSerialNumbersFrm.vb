@@ -88,9 +88,9 @@ Friend Class PrintBarcodeSerialNumbersFrm
 		
 		If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then
 			KeyAscii = 32
-			' Quote, pipe and brackets are swallowed so they never reach the box. In the per-key
-			' mode a space is appended to the search in their place.
+			' Quote, pipe and brackets are swallowed so they never reach the box or the search.
 			eventArgs.Handled = True
+			Exit Sub
 		End If
 		
 		If KeyAscii = 27 Then

@@ -403,11 +403,12 @@ Public Class ProposalReportCriteria
                 ' (66). This matches NumTxt's upper CharacterCasing.
                 Case 97 To 122
                     KeyAscii = KeyAscii - 32
-                ' Apostrophe, pipe and square brackets are swallowed and never reach the box; the
-                ' lookup sees a space in their place.
+                ' Apostrophe, pipe and square brackets are swallowed and never reach the box or the
+                ' lookup.
                 Case 39, 124, 91, 93
                     KeyAscii = 32
                     e.Handled = True
+                    Exit Sub
             End Select
 
             ' Escape is swallowed and skips the lookup.

@@ -882,19 +882,23 @@ Friend Class ResizeAndUploadPictureFrm
             Case 97 To 122
                 keyascii = keyascii - 32
             ' A quote (39), pipe (124) and the brackets (91, 93) are swallowed through Handled and
-            ' searched as a space, so they never reach the box or the pattern.
+            ' never reach the box or the pattern.
             Case Is = 39
                 keyascii = 32
                 eventArgs.Handled = True
+                Exit Sub
             Case Is = 124
                 keyascii = 32
                 eventArgs.Handled = True
+                Exit Sub
             Case Is = 91
                 keyascii = 32
                 eventArgs.Handled = True
+                Exit Sub
             Case Is = 93
                 keyascii = 32
                 eventArgs.Handled = True
+                Exit Sub
         End Select
 
         If keyascii = 27 Then

@@ -192,6 +192,7 @@ Public Class SalesReportCriteria
                 Case 39, 124, 91, 93
                     KeyAscii = 32
                     e.Handled = True
+                    Exit Sub
             End Select
             If KeyAscii = 27 Then
                 e.Handled = True

@@ -216,8 +216,9 @@ Partial Friend Class UsageReportFrm
         If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then 'Replace an Apostrophe with a space
             'look for alt 0124 (pipe) because it causes sortstring to fail
             KeyAscii = 32
-            ' Handled keeps the key out of the box, so only the search text receives the space.
+            ' Handled keeps the key out of the box and out of the search.
             eventArgs.Handled = True
+            Exit Sub
         End If
 
         If KeyAscii = 27 Then 'look for ESC

@@ -37,12 +37,12 @@ Partial Public Class WorkOrderTravelerFrm
             Case 97 To 122
                 'If lowercase, make it uppercase
                 KeyAscii = CShort(KeyAscii - 32)
-            ' These characters are swallowed by setting e.Handled, so they never reach the box.
-            ' KeyAscii becomes 32, which is above 31, so a search still runs with a trailing space
-            ' appended.
+            ' These characters are swallowed by setting e.Handled, so they never reach the box,
+            ' and no search runs.
             Case 39, 124, 91, 93 'does not allow quote, split bar, open brackets, close brackets
                 KeyAscii = 32
                 e.Handled = True
+                Exit Sub
         End Select
         If KeyAscii = 27 Then
             ' ESC
