@@ -31,6 +31,7 @@ Partial Friend Class ConfigFrm
         End Try
 
         Try
+            PasswordForm.Dispose()
             PasswordForm = Nothing
         Catch excep As Exception
 
@@ -189,6 +190,7 @@ Partial Friend Class ConfigFrm
             End Try
 
             Try
+                PasswordForm.Dispose()
                 PasswordForm = Nothing
             Catch excep As Exception
 

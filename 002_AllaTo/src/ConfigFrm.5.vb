@@ -30,6 +30,7 @@ Partial Friend Class ConfigFrm
 				SPT.ShowDialog()
 			End Try
 			Try
+				SPT.Dispose()
 				SPT = Nothing
 			Catch ex As Exception
 			End Try
@@ -101,6 +102,7 @@ Partial Friend Class ConfigFrm
 				SPT.ShowDialog()
 			End Try
 			Try
+				SPT.Dispose()
 				SPT = Nothing
 			Catch ex As Exception
 			End Try
@@ -155,6 +157,7 @@ Partial Friend Class ConfigFrm
 				SPT.ShowDialog()
 			End Try
 			Try
+				SPT.Dispose()
 				SPT = Nothing
 			Catch ex As Exception
 			End Try
@@ -369,6 +372,7 @@ Partial Friend Class ConfigFrm
 				SPT.ShowDialog()
 			End Try
 			Try
+				SPT.Dispose()
 				SPT = Nothing
 			Catch ex As Exception
 			End Try
@@ -444,6 +448,7 @@ Partial Friend Class ConfigFrm
 				SPT.ShowDialog()
 			End Try
 			Try
+				SPT.Dispose()
 				SPT = Nothing
 			Catch ex As Exception
 			End Try
@@ -515,6 +520,7 @@ Partial Friend Class ConfigFrm
 				SPT.ShowDialog()
 			End Try
 			Try
+				SPT.Dispose()
 				SPT = Nothing
 			Catch ex As Exception
 			End Try

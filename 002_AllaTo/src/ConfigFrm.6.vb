@@ -35,6 +35,7 @@ Partial Friend Class ConfigFrm
             End Try
 
             Try
+                SystemPasswordForm.Dispose()
                 SystemPasswordForm = Nothing
             Catch ex As Exception
 
@@ -101,6 +102,7 @@ Partial Friend Class ConfigFrm
         End Try
 
         Try
+            SystemPasswordForm.Dispose()
             SystemPasswordForm = Nothing
         Catch ex As Exception
 
@@ -175,6 +177,7 @@ Partial Friend Class ConfigFrm
             End Try
 
             Try
+                SystemPasswordForm.Dispose()
                 SystemPasswordForm = Nothing
             Catch ex As Exception
 
@@ -365,6 +368,7 @@ Partial Friend Class ConfigFrm
             End Try
 
             Try
+                SystemPasswordForm.Dispose()
                 SystemPasswordForm = Nothing
             Catch ex As Exception
 

@@ -20,6 +20,7 @@ Partial Friend Class ConfigFrm
             PasswordForm = New SystemPasswordFrm
             PasswordForm.ShowDialog()
         End Try
+        PasswordForm.Dispose()
         PasswordForm = Nothing
         Cursor = Cursors.Default
         If UCase(SystemPasswordEntered) = UCase(SP) Then Return True

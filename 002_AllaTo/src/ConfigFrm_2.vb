@@ -33,6 +33,7 @@ Public Class ConfigFrm_2
         End Try
 
         Try
+            Pw.Dispose()
             Pw = Nothing
         Catch ex As Exception
         End Try
