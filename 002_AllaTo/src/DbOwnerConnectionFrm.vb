@@ -248,8 +248,8 @@ Public Class DbOwnerConnectionFrm
                     ProgressBar1.Visible = False
                     Exit Sub
                 End Try
+                ProgressBar1.Value = 5
             End If
-            ProgressBar1.Value = 5
 
             If SelectedDatabaseType = "SQL" Then
 
