@@ -437,6 +437,18 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub TrackingNumberShowsAgainAfterPickUp()
+        Dim shown As Boolean
+        RunForm(New DefaultShippingInfoFrm, Sub(f)
+                                                Dim d = CType(f, DefaultShippingInfoFrm)
+                                                d.ShipViaCmb.SelectedItem = "Pick-up"
+                                                d.ShipViaCmb.SelectedItem = "UPS"
+                                                shown = d.TrackingNumTxt.Visible
+                                            End Sub)
+        Assert.True(shown)
+    End Sub
+
+    <Fact>
     Public Sub AlternatingBackColorIsSavedAndReadBack()
         Dim chosen As String = Nothing
         RunForm(New AlternatingBackColorFrm, Sub(f)

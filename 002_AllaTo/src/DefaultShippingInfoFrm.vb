@@ -239,6 +239,7 @@ Friend Class DefaultShippingInfoFrm
     ''' </summary>
     Private Sub ShipViaCmb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ShipViaCmb.SelectedIndexChanged
         If DefInstance.IsInitializing Then Exit Sub
+        TrackingNumTxt.Visible = True
         If ShipViaCmb.Text = "Fedex" Then
             ShippingCompanyLbl.Visible = False
             ShippingCompanyTxt.Visible = False
