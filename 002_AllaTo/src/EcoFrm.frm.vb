@@ -146,7 +146,7 @@ Partial Friend Class EcoFrm
 						End If
 					Next 
 					DestList.Items.Add("------------")
-				Loop Until LevelList(0).Items.Count = 0
+				Loop Until LevelListsEmpty()
 				WhatTypeOfLevelsLbl.Text = "Upper Level Assemblies"
 				
 			End If
@@ -192,6 +192,16 @@ Partial Friend Class EcoFrm
 		
 		Cursor = System.Windows.Forms.Cursors.Default
 	End Sub
+	
+	Private Function LevelListsEmpty() As Boolean
+		Dim LevelIndex As Integer
+		For LevelIndex = 0 To 14
+			If LevelList(LevelIndex).Items.Count > 0 Then
+				Return False
+			End If
+		Next LevelIndex
+		Return True
+	End Function
 	
 	Private Sub AddBomItemCmd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddBomItemCmd.Click
 		Dim StockNumSearchFrmInst As New StockNumSearchFrm
@@ -367,6 +377,7 @@ Partial Friend Class EcoFrm
 			' A part may appear only once per order, whether listed to "Add" or to "Delete", and
 			' an item number may be used by only one "Add" row. A match on either jumps to
 			' ResetControls without saving.
+			ChangeItemFlag = False
 			For ListIndex = 1 To ECOChangeItemsDS.Tables("ECOChangeItems").Rows.Count
 				If (ECOChangeItemsDS.Tables("ECOChangeItems").Rows(ListIndex - 1).Item("StockNum") = BomEditDataFrame.Text) And (ECOChangeItemsDS.Tables("ECOChangeItems").Rows(ListIndex - 1).Item("Function") = "Add") Then
 					If GlobalS.LanguageFlag = 0 Then
@@ -399,8 +410,6 @@ Partial Friend Class EcoFrm
 					' When set, the B.O.M. item-number check below is skipped, so an item number
 					' that is listed in this order with "Delete" can be reused.
 					ChangeItemFlag = True
-				Else
-					ChangeItemFlag = False
 				End If
 				
 			Next ListIndex

@@ -186,8 +186,7 @@ Friend Class SignOffEcoFrm
         If EcoControlRevUpperLevelsFlag = 1 Then
             DestList.Items.Clear()
             ' Each pass takes the first entry of every non-empty level, highest level first, and
-            ' then writes a separator line. Passes stop once level 0 is empty, so there is one
-            ' group per direct parent.
+            ' then writes a separator line. Passes stop once every level is empty.
             Do While 1 = 1
                 ' moves the Entry from LevelList to DestList.
                 For LvlCount = 14 To 0 Step -1
@@ -199,7 +198,10 @@ Friend Class SignOffEcoFrm
                 ' The separator lines stay in DestList, so the loops below and ProcessCmd_Click
                 ' look them up like stock numbers.
                 DestList.Items.Add("------------")
-                If LevelList(0).Items.Count = 0 Then Exit Do
+                For LvlCount = 0 To 14
+                    If LevelList(LvlCount).Items.Count > 0 Then Continue Do
+                Next LvlCount
+                Exit Do
             Loop
             WhatTypeOfLevelsLbl.Text = "Upper Level Assemblies"
         End If
