@@ -76,13 +76,15 @@ Partial Friend Class EmployeeBarcode
 
         EmployeeDS = EmployeeObj.GetInfo()
         List1.Items.Clear()
-        ' Rows with a null Name are not listed.
+        ' Rows with a null Name are listed as blank entries so list positions match row indexes.
         For i = 1 To EmployeeDS.Tables("Employee").Rows.Count
             If Not GlobalS.CheckNull(EmployeeDS.Tables("Employee").Rows(i - 1).Item("Name")) Then
                 List1.Items.Add((EmployeeDS.Tables("Employee").Rows(i - 1).Item("Name")))
+            Else
+                List1.Items.Add("")
             End If
         Next i
-        List1.SelectedIndex = 0
+        If List1.Items.Count > 0 Then List1.SelectedIndex = 0
         If EmployeeDS.Tables("Employee").Rows.Count > 0 Then
             Bar$ = EmployeeDS.Tables("Employee").Rows(0).Item("BarcodeName")
         Else
@@ -119,6 +121,9 @@ UhOh:
             If LanguageFlag = 1 Then Msg = MsgBox("Por favor, cambie la impresora de puerto serie", MsgBoxStyle.Critical, "Puerto serie ya abierto")
 
             Me.Close()
+        Else
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            DefInstance.IsInitializing = False
         End If
     End Sub
 
@@ -194,6 +199,7 @@ UhOh:
             File1 = "Employee.Dat"
             ' File number 1 in Output mode overwrites Employee.Dat on every print. It gets one
             ' line per selected person.
+            Try
             FileOpen(1, GlobalS.ClientLabelImportDir & File1, OpenMode.Output)
             For i = 1 To List1.Items.Count
                 If List1.GetSelected(i - 1) Then
@@ -212,7 +218,9 @@ UhOh:
 
                 End If
             Next i
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
             Me.Cursor = Cursors.Default
 
             ' The data file is already written at this point. Both install folders are checked
@@ -282,6 +290,8 @@ UhOh:
                         ' The same "NA" prefix is used as in the LabelRIGHT data file, so both
                         ' routes encode the same value.
                         Barcode1 = "NA" & Trim(EmployeeDS.Tables("Employee").Rows(i - 1).Item("BarcodeName"))
+                    Else
+                        Barcode1 = ""
                     End If
                     ' Each label is one ZPL format from ^XA to ^XZ. Size1 sets the label length to
                     ' 508 dots.
@@ -315,6 +325,8 @@ UhOh:
                     InStr = List1.GetItemText(List1.Items(i - 1))
                     If GlobalS.CheckNull(EmployeeDS.Tables("Employee").Rows(i - 1).Item("BarcodeName")) = False Then
                         Barcode1 = "NA" & Trim(EmployeeDS.Tables("Employee").Rows(i - 1).Item("BarcodeName"))
+                    Else
+                        Barcode1 = ""
                     End If
                     ' Size2 is a short label of 101 dots, with smaller fonts and a 41-dot bar
                     ' height.

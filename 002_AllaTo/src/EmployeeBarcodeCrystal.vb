@@ -52,6 +52,8 @@ Friend Class EmployeeBarcodeCrystal
         For i = 1 To EmployeeDS.Tables("Employee").Rows.Count 'move all the records to the listview control
             If Not CheckNull(EmployeeDS.Tables("Employee").Rows(i - 1).Item("Name")) Then
                 List1.Items.Add(EmployeeDS.Tables("Employee").Rows(i - 1).Item("Name"))
+            Else
+                List1.Items.Add("")
             End If
         Next i
         If EmployeeDS.Tables("Employee").Rows.Count > 0 Then
