@@ -564,6 +564,35 @@ Public Class WorkOrderTests
     End Sub
 
     <Fact>
+    Public Sub FAA8130FormWithAnEmptyBox10IsSavedAgain()
+        AddAssembly()
+        Dim shown As New List(Of String)
+        OnTraveler("wo16", Sub(t)
+                               t.CreateEdit8130Cmd.PerformClick()
+                               ' A saved box 10 of 0 opens empty.
+                               Exec("Assembly.mdb", "UPDATE FAA8130 SET Field10 = 0")
+                               t.CreateEdit8130Cmd.PerformClick()
+                               shown.Add(Print(t.Print8130Cmd, "Field3", "Field10"))
+                           End Sub,
+                   Answer(Of GetNewFAA8130Frm)(Sub(g)
+                                                   Try
+                                                       If g.Field1Txt.Text = "FAA" Then
+                                                           g.Field3Txt.Text = "F-2"
+                                                       Else
+                                                           g.Field1Txt.Text = "FAA"
+                                                           g.Field3Txt.Text = "F-1"
+                                                           g.Field6Txt.Text = "1"
+                                                       End If
+                                                       g.SaveAndCloseCmd.PerformClick()
+                                                   Catch ex As Exception
+                                                       shown.Add(ex.GetType().Name)
+                                                       g.Close()
+                                                   End Try
+                                               End Sub), AddressOf CloseViewer)
+        Assert.Equal({"FAA8130_3.rpt:F-2/0"}, shown)
+    End Sub
+
+    <Fact>
     Public Sub TravelerListViewOpensATraveler()
         AddAssembly()
         Dim shown As New List(Of String)

@@ -358,7 +358,7 @@ Public Class GetNewFAA8130Frm
             Field6Txt.Focus()
             Exit Sub
         End If
-        Traveler.Create_EditFAA8130(GlobalBuildOrderNum, GlobalStockNum, Field1Txt.Text, Field3Txt.Text, CompanyNameLbl.Text, CompanyAddressLbl.Text, Field5Txt.Text, CInt(Field6Txt.Text), Field7Lbl.Text, Field8Lbl.Text, Field9Txt.Text, CInt(Field10Lbl.Text), Field11Lbl.Text, Field12Lbl.Text, Field13Txt.Text, Field14AChk.Checked, Field14BChk.Checked, Field16Txt.Text, Field17Cmb.Text, Field18Txt.Text, Field19AChk.Checked, Field19bChk.Checked, Field21Txt.Text, Field22Cmb.Text, Field23Txt.Text)
+        Traveler.Create_EditFAA8130(GlobalBuildOrderNum, GlobalStockNum, Field1Txt.Text, Field3Txt.Text, CompanyNameLbl.Text, CompanyAddressLbl.Text, Field5Txt.Text, CInt(Field6Txt.Text), Field7Lbl.Text, Field8Lbl.Text, Field9Txt.Text, If(Len(Trim(Field10Lbl.Text)) = 0, 0, CInt(Field10Lbl.Text)), Field11Lbl.Text, Field12Lbl.Text, Field13Txt.Text, Field14AChk.Checked, Field14BChk.Checked, Field16Txt.Text, Field17Cmb.Text, Field18Txt.Text, Field19AChk.Checked, Field19bChk.Checked, Field21Txt.Text, Field22Cmb.Text, Field23Txt.Text)
         ' The form closes only after Create_EditFAA8130 returns.
         Me.Close()
     End Sub
