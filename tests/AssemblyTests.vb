@@ -28,6 +28,7 @@ Public Class AssemblyTests
     ''' <summary>Types text as the user does: the keys before the last, then the last key's KeyPress.</summary>
     Private Shared Sub Type(ByVal box As TextBoxBase, ByVal text As String)
         box.Text = text.Substring(0, text.Length - 1)
+        box.SelectionStart = box.TextLength
         Dim e As New KeyPressEventArgs(text.Last())
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {e})
         If Not e.Handled AndAlso text.Last() <> vbCr Then box.Text = text

@@ -42,6 +42,7 @@ Public Class BarcodeTests
         Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         For Each ch In text
             Dim e As New KeyPressEventArgs(ch)
+            If TypeOf box Is TextBoxBase Then CType(box, TextBoxBase).SelectionStart = box.Text.Length
             onKeyPress.Invoke(box, {e})
             If Not e.Handled AndAlso ch >= " "c AndAlso Not box.IsDisposed Then box.Text &= ch
         Next

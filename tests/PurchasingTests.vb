@@ -838,6 +838,7 @@ Public Class PurchasingTests
                 For Each s In {(f.StockNumOpt, Stock), (f.PoNumOpt, Po)}
                     s.Item1.Checked = True
                     f.EnterTxt.Text = If(GlobalS.SmartCMBFlag, s.Item2.Substring(0, s.Item2.Length - 1), s.Item2)
+                    f.EnterTxt.SelectionStart = f.EnterTxt.TextLength
                     Raise(f.EnterTxt, "OnKeyPress", New KeyPressEventArgs(If(GlobalS.SmartCMBFlag, s.Item2.Last(), ChrW(13))))
                     shown.Add(String.Join(" ", f.SearchLst.Items.Cast(Of Object).Select(AddressOf f.SearchLst.GetItemText)))
                     If f.SearchLst.Items.Count = 0 Then Continue For

@@ -464,10 +464,11 @@ Friend Class AddToStockroomOrdersFrm
         Else
             KeyAscii = KeyAscii
 
-            ' KeyPress fires before the key reaches EnterTxt.Text, so the typed character is added
-            ' by hand. With "AB" in the box and "c" typed, the pattern is 'ABC%'; because the key
-            ' code was already raised to upper case.
-            WildCard = "'" & Replace(EnterTxt.Text, "'", "''") & Chr(KeyAscii) & "%';"
+            ' KeyPress fires before the key reaches EnterTxt.Text, so the typed character is put in
+            ' by hand at the caret, in place of any selected text. With "AB" in the box, the caret
+            ' at the end and "c" typed, the pattern is 'ABC%'; because the key code was already
+            ' raised to upper case.
+            WildCard = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
 
 
             ' In smart mode the search runs as each key is typed, so Enter adds nothing except in

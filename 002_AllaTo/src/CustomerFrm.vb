@@ -579,6 +579,7 @@ STARTSHOWLOGIN:
             CustomerObj.DeleteCustomer(CInt(SearchDs.Tables("Customer").Rows(SearchLst.SelectedIndex).Item("AutoNumber")))
             ClearForm()
             EnterTxt.Text = Microsoft.VisualBasic.Left(EnterTxt.Text, 1)
+            EnterTxt.SelectionStart = Len(EnterTxt.Text)
             Try
                 EnterTxt_KeyPress(EnterTxt, New System.Windows.Forms.KeyPressEventArgs("-"c))
                 SearchLst_DoubleClick(SearchLst, New System.EventArgs())
@@ -779,7 +780,7 @@ STARTSHOWLOGIN:
         End If
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         If KeyAscii <> 13 And KeyAscii > 31 Then
-            SearchDs = CustomerObj.GetSearchInfo(EnterTxt.Text & Chr(KeyAscii))
+            SearchDs = CustomerObj.GetSearchInfo(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength))
             Dim RowCntr As Integer = SearchDs.Tables("Customer").Rows.Count
             If RowCntr = 0 Then
                 SearchLst.DataSource = Nothing

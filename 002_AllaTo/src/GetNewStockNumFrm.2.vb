@@ -61,10 +61,10 @@ Partial Friend Class GetNewStockNumFrm
 			
 			
 			KeyCode = KeyAscii
-			' The typed key is not yet part of EnterTxt.Text while KeyPress runs, so it is added
-			' by hand, in its uppercased form. Example: text "AB" and the key "c" give 'AB' & "C"
-			' & "%';", that is "'ABC%';".
-			SearchStr = "'" & Replace(EnterTxt.Text, "'", "''") & Chr(KeyCode) & "%'" & ";"
+			' The typed key is not yet part of EnterTxt.Text while KeyPress runs, so it is put in
+			' by hand at the caret, in place of any selected text, in its uppercased form. Example:
+			' text "AB", caret at the end and the key "c" give "'ABC%';".
+			SearchStr = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyCode) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%'" & ";"
 			' Enter with part name checked matches the text anywhere in the field. Example: "AB"
 			' gives "'%AB%';".
 			If KeyCode = 13 Then SearchStr = "'%" & Replace(EnterTxt.Text, "'", "''") & "%'" & ";" ' If Enter is pressed

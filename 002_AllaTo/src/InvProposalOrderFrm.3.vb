@@ -45,7 +45,7 @@ Partial Friend Class InvProposalOrderFrm
             Exit Sub
         Else
             KeyCode = KeyAscii
-            Cmd = "'" & EnterTxt.Text.Replace("'", "''") & Chr(KeyCode) & "%';"
+            Cmd = "'" & (EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyCode) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength)).Replace("'", "''") & "%';"
             If KeyCode = 13 Then
                 Cmd = "'%" & EnterTxt.Text.Replace("'", "''") & "%';"
             End If

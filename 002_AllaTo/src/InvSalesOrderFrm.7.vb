@@ -52,9 +52,9 @@ Partial Friend Class InvSalesOrderFrm
             End If
             Temp = KeyAscii
             ' KeyPress fires before the key reaches EnterTxt.Text, so the typed character is
-            ' appended by hand, upper-cased if it was a-z. Typing "b" after "A" gives "'AB%';", a
-            ' starts-with match.
-            SearchStr = "'" & EnterTxt.Text.Replace("'", "''") & Chr(Temp) & "%';"
+            ' put in by hand at the caret, in place of any selected text, upper-cased if it was
+            ' a-z. Typing "b" after "A" gives "'AB%';", a starts-with match.
+            SearchStr = "'" & (EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(Temp) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength)).Replace("'", "''") & "%';"
             If Temp = Keys.Return Then
                 ' Part name searches only on Enter and matches anywhere in the text. "bolt" gives
                 ' "'%bolt%';".

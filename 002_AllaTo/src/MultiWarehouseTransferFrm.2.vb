@@ -59,9 +59,10 @@ Partial Friend Class MultiWarehouseTransferFrm
             Else
                 KeyAscii = KeyStroke
                 ' KeyPress fires before the key reaches the text box, so the pattern is the
-                ' current text plus the key being typed. Typing "c" after "AB" gives 'ABC%'; which
-                ' is a prefix match with the letter in uppercase.
-                SQLString = "'" & Replace(EnterTxt.Text, "'", "''") & Chr(KeyAscii) & "%';"
+                ' current text with the key being typed put in at the caret, in place of any
+                ' selected text. Typing "c" after "AB" gives 'ABC%'; which is a prefix match with
+                ' the letter in uppercase.
+                SQLString = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
                 If KeyAscii = 13 Then
                     ' Enter in part-name mode matches the text anywhere in the description, so
                     ' "PUMP" gives '%PUMP%';.

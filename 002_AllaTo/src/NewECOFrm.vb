@@ -210,9 +210,10 @@ Friend Class NewECOFrm
 		
 		KeyAscii = KeyAsciiX
 		
-		' During KeyPress the new key is not yet in Text, so it is appended. Quotes are doubled,
-		' and the trailing % makes a prefix match: text "AB" plus 'c' gives 'ABC%';.
-		TempStr = "'" & Replace(Me.EnterAsyTxt.Text, "'", "''") & Chr(KeyAscii) & "%';"
+		' During KeyPress the new key is not yet in Text, so it is put in at the caret, in place
+		' of any selected text. Quotes are doubled, and the trailing % makes a prefix match: text
+		' "AB" plus 'c' at the end gives 'ABC%';.
+		TempStr = "'" & Replace(Me.EnterAsyTxt.Text.Substring(0, Me.EnterAsyTxt.SelectionStart) & Chr(KeyAscii) & Me.EnterAsyTxt.Text.Substring(Me.EnterAsyTxt.SelectionStart + Me.EnterAsyTxt.SelectionLength), "'", "''") & "%';"
 		'Check if we need to Search for all Assemblies Like
 		If KeyAscii = 13 Then
 			' Enter searches for the text anywhere in the field: "AB" gives '%AB%';.

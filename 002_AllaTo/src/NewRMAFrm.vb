@@ -67,7 +67,7 @@ Partial Public Class NewRMAFrm
                 Exit Sub
             Else
                 Lkup = CInt(KeyAscii)
-                TempStr = "'" & Replace(EnterTxt.Text, "'", "''") & Chr(Lkup) & "%';"
+                TempStr = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(Lkup) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
                 If KeyAscii = 13 Then
                     TempStr = "'%" & Replace(EnterTxt.Text, "'", "''") & "%';"
                 End If

@@ -231,9 +231,10 @@ Partial Friend Class PackingListFrm
 			KeyCode = 32
 		Else
 			KeyCode = KeyAscii
-			' KeyPress fires before the text box takes the key, so the typed character is appended
-			' by hand. In that case it is the uppercased form from above.
-			SQLStr = "'" & Replace(EnterTxt.Text, "'", "''") & Chr(KeyCode) & "%';"
+			' KeyPress fires before the text box takes the key, so the typed character is put in
+			' by hand at the caret, in place of any selected text. In that case it is the
+			' uppercased form from above.
+			SQLStr = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyCode) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
 			If KeyCode = 13 Then
 				SQLStr = "'%" & Replace(EnterTxt.Text, "'", "''") & "%';"
 			End If

@@ -505,6 +505,7 @@ Partial Friend Class PartsListFrm
             ' one through the keypress handler, then opening the search result. For example,
             ' "A100" becomes "A10" plus a '0' key press.
             EnterAsyTxt.Text = VB.Left(GlobalS.GlobalAssemblyStockNum, Len(GlobalS.GlobalAssemblyStockNum) - 1)
+            EnterAsyTxt.SelectionStart = Len(EnterAsyTxt.Text)
             EnterAsyTxt_KeyPress(EnterAsyTxt, New System.Windows.Forms.KeyPressEventArgs(Chr(Asc(VB.Right(GlobalS.GlobalAssemblyStockNum, 1)))))
             SearchAsyLst_DoubleClick(SearchAsyLst, New System.EventArgs())
         End With

@@ -69,7 +69,7 @@ Partial Friend Class PartsListFrm
 			SearchString = "'" & Replace(EnterTxt.Text, "'", "''") & "%'"
 			eventArgs.Handled = True
 		Else
-			SearchString = "'" & Replace(EnterTxt.Text, "'", "''") & Chr(KeyAscii) & "%'"
+			SearchString = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%'"
 		End If
 
 		Cursor = System.Windows.Forms.Cursors.WaitCursor

@@ -318,10 +318,10 @@ Partial Friend Class PlanningFrm
             Cursor = Cursors.Default
             Exit Sub
         End If
-        ' KeyPress fires before the key reaches Text, so the new character is appended by hand.
-        ' Typing "c" after "AB" gives 'ABC%'; as a prefix match, while Enter instead gives '%AB%';
-        ' as a contains match.
-        SearchStr = "'" & Replace(EnterAsyTxt.Text, "'", "''") & Chr(KeyAscii) & "%';"
+        ' KeyPress fires before the key reaches Text, so the new character is put in by hand at
+        ' the caret, in place of any selected text. Typing "c" after "AB" gives 'ABC%'; as a
+        ' prefix match, while Enter instead gives '%AB%'; as a contains match.
+        SearchStr = "'" & Replace(EnterAsyTxt.Text.Substring(0, EnterAsyTxt.SelectionStart) & Chr(KeyAscii) & EnterAsyTxt.Text.Substring(EnterAsyTxt.SelectionStart + EnterAsyTxt.SelectionLength), "'", "''") & "%';"
         If KeyAscii = 13 Then SearchStr = "'%" & Replace(EnterAsyTxt.Text, "'", "''") & "%';"
 
         If AssyNumOpt.Checked = True Then

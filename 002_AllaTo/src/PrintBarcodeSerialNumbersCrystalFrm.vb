@@ -105,9 +105,10 @@ Partial Friend Class PrintBarcodeSerialNumbersCrystalFrm
             KeyAsc = 32
         Else
             KeyAsc = KeyAscii
-            ' KeyPress fires before the text box takes the key, so the pending character is
-            ' appended. For example, text "AB" plus key "c" gives 'ABC%';.
-            Search = "'" + Replace(EnterTxt.Text, "'", "''") & Chr(KeyAsc) + "%';"
+            ' KeyPress fires before the text box takes the key, so the pending character is put
+            ' in at the caret, in place of any selected text. For example, text "AB", caret at
+            ' the end, plus key "c" gives 'ABC%';.
+            Search = "'" + Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAsc) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") + "%';"
             If KeyAsc = 13 Then
                 ' With the smart setting, Enter searches for the text anywhere in the field rather
                 ' than as a prefix.

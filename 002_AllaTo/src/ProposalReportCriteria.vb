@@ -392,7 +392,7 @@ Public Class ProposalReportCriteria
 
     ''' <summary>
     ''' Runs only when filtering by stock number. KeyPress fires before the text box takes the key,
-    ''' so the lookup below is built from the current text plus the typed character.
+    ''' so the lookup below is built from the current text with the typed character at the caret.
     ''' </summary>
     Private Sub NumTxt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NumTxt.KeyPress
         Dim KeyAscii As Short
@@ -424,7 +424,7 @@ Public Class ProposalReportCriteria
                 Exit Sub
             End If
             Dim Ch As String
-            Ch = NumTxt.Text + Chr(KeyAscii)
+            Ch = NumTxt.Text.Substring(0, NumTxt.SelectionStart) + Chr(KeyAscii) + NumTxt.Text.Substring(NumTxt.SelectionStart + NumTxt.SelectionLength)
 
             Image.FindImage(Picture1, Ch)
 

@@ -862,7 +862,8 @@ Friend Class ResizeAndUploadPictureFrm
 
     ''' <summary>
     ''' Runs before the typed character reaches EnterTxt, so the search text is the box's current
-    ''' text plus the character from this key press. For example, text "AB" and key "c" give the
+    ''' text with the character from this key press put in at the caret, in place of any selected
+    ''' text. For example, text "AB", caret at the end and key "c" give the
     ''' pattern 'ABC%'. Only keyascii is upper-cased; the character that lands in the box keeps the
     ''' case it was typed in.
     ''' </summary>
@@ -944,7 +945,7 @@ Friend Class ResizeAndUploadPictureFrm
         ' Typed keys give a prefix match ('ABC%'). Enter replaces this with a contains match
         ' ('%ABC%'). Quotes are doubled so the text stays inside the SQL literal: O'NEIL becomes
         ' 'O''NEIL%'.
-        SearchText = "'" & Replace(EnterTxt.Text, "'", "''") & Chr(keyascii) & "%';"
+        SearchText = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(keyascii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
 
         If keyascii = 13 Then
             SearchText = "'%" & Replace(EnterTxt.Text, "'", "''") & "%';"

@@ -63,10 +63,11 @@ Partial Public Class WorkOrderTravelerFrm
 
         Me.Cursor = Cursors.WaitCursor
         ' KeyPress fires before the typed character reaches EnterTxt.Text, so the pending
-        ' character is appended by hand. For example, Text "AB" plus a typed "c" searches for
-        ' "ABC", because the character was uppercased above.
+        ' character is put in by hand at the caret, in place of any selected text. For example,
+        ' Text "AB", caret at the end, plus a typed "c" searches for "ABC", because the character
+        ' was uppercased above.
         If KeyAscii <> 13 And KeyAscii > 31 Then
-            SearchDs = MyTraveler.GetSearchInfo(EnterTxt.Text & VB.Chr(KeyAscii))
+            SearchDs = MyTraveler.GetSearchInfo(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & VB.Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength))
             TravelerCnt = SearchDs.Tables("WorkOrderTraveler").Rows.Count
             If TravelerCnt = 0 Then
                 ' DataSource has to be released before Items.Clear, because a ListBox refuses
