@@ -478,7 +478,7 @@ End Sub
         For i As Integer = 0 To fieldNames.Length - 1
             ' lastValues starts as Nothing, so the first row is always kept. Values are compared
             ' as uppercase strings, so "abc" and "ABC" count as the same key.
-            If lastValues(i) Is Nothing OrElse Not lastValues(i).Equals(UCase(currentRow(fieldNames(i)))) Then
+            If lastValues(i) Is Nothing OrElse Not lastValues(i).Equals(keyValue(currentRow(fieldNames(i)))) Then
                 areEqual = False
                 Exit For
             End If
@@ -503,11 +503,18 @@ End Sub
         For i As Integer = 0 To fieldNames.Length - 1
             ' A value that UCase cannot take leaves the previous key in place for that field.
             Try
-                lastValues(i) = UCase(sourceRow(fieldNames(i)))
+                lastValues(i) = keyValue(sourceRow(fieldNames(i)))
             Catch ex As Exception
             End Try
         Next
     End Sub
+
+    Private Function keyValue(ByVal value As Object) As Object
+        If IsDBNull(value) Then
+            Return value
+        End If
+        Return UCase(value)
+    End Function
     ''' <summary>
     ''' Same rules as the String CheckAndFixSQLChar4 but keeps commas. CharRead is ByRef, so the
     ''' caller's string is replaced as well.
@@ -1073,11 +1080,12 @@ End Sub
         'Update the database from the dataSet.
         Try
 
-            ' Failures to save are swallowed, so the caller is never told that a movement went
-            ' unrecorded.
+            ' Failures to save are passed on to the caller, so an unrecorded movement is not
+            ' silent.
             Adapter.Update(InvDs, "InventoryTracking")
 
         Catch MyException As Exception
+            Throw
         End Try
 
     End Sub
