@@ -429,10 +429,9 @@ Friend Class AddToStockroomOrdersFrm
         Dim WildCard As String
         Dim Y As AllaTo.PRIDANIA.PurchaseInfo = New AllaTo.PRIDANIA.PurchaseInfo
         Select Case KeyAscii
-            ' Only the character used in the search pattern is upper-cased; eventArgs.KeyChar is
-            ' unchanged, so the box still shows what was typed. Quote, pipe and square brackets
-            ' are swallowed and kept out of the pattern.
-            Case 97 To 122 : KeyAscii -= 32
+            ' Lower case is upper-cased in the box and in the search pattern. Quote, pipe and
+            ' square brackets are swallowed and kept out of the pattern.
+            Case 97 To 122 : KeyAscii -= 32 : eventArgs.KeyChar = Chr(KeyAscii)
             Case 39, 124, 91, 93
                 KeyAscii = 32
                 eventArgs.Handled = True

@@ -220,7 +220,7 @@ Partial Public Class BuildOrderFrm
         Dim AsyInfo As New AssemblyInfo
         Dim SearchStr As String
 
-        If KeyAscii > 96 And KeyAscii < 123 Then KeyAscii = KeyAscii - 32
+        If KeyAscii > 96 And KeyAscii < 123 Then KeyAscii = KeyAscii - 32 : e.KeyChar = Chr(KeyAscii)
         If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then
             e.Handled = True
             Exit Sub

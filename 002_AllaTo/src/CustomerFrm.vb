@@ -758,6 +758,7 @@ STARTSHOWLOGIN:
         Select Case KeyAscii
             Case 97 To 122
                 KeyAscii = KeyAscii - 32
+                eventArgs.KeyChar = Chr(KeyAscii)
         End Select
         Select Case KeyAscii
             Case 39, 124, 91, 93

@@ -7,8 +7,8 @@ Partial Friend Class GetNewStockNumFrm
 	''' match's label and picture. Escape and most control keys end it early.
 	''' </summary>
 	Private Sub EnterTxt_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles EnterTxt.KeyPress
-		' KeyAscii is never written back to eventArgs.KeyChar, so the text box gets the key as
-		' typed. The uppercase form from below only goes into the search pattern.
+		' The uppercase form from below is written back to eventArgs.KeyChar, so the text box
+		' and the search pattern both get it.
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Dim InvDB As New VIC.InventoryInfo
 		
@@ -23,6 +23,7 @@ Partial Friend Class GetNewStockNumFrm
 		'   equivalent.
 		If KeyCode >= Asc("a") And KeyCode <= Asc("z") Then
 			KeyAscii = KeyCode - 32
+			eventArgs.KeyChar = Chr(KeyAscii)
 		End If
 		' The apostrophe, the pipe and both square brackets are kept out of the text box and
 		' out of the search.

@@ -16,6 +16,7 @@ Partial Friend Class InvProposalOrderFrm
         KeyCode = KeyAscii
         If KeyCode > 96 And KeyCode < 123 Then
             KeyAscii = KeyCode - 32
+            eventArgs.KeyChar = Chr(KeyAscii)
         End If
         If KeyCode = 39 Or KeyCode = 124 Or KeyCode = 91 Or KeyCode = 93 Then
             KeyAscii = 32

@@ -205,7 +205,7 @@ Partial Friend Class InvPurchaseFrm
         Dim WildCardTemp As String
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         KeyValue = KeyAscii
-        If KeyValue >= 97 And KeyValue <= 122 Then KeyAscii = CShort(KeyValue - 32) 'convert lower case to upper case
+        If KeyValue >= 97 And KeyValue <= 122 Then KeyAscii = CShort(KeyValue - 32) : eventArgs.KeyChar = Chr(KeyAscii) 'convert lower case to upper case
         If KeyValue = 39 Or KeyValue = 124 Or KeyValue = 91 Or KeyValue = 93 Then 'look for and throw out and quotataion accent marks
             KeyAscii = 32
             eventArgs.Handled = True

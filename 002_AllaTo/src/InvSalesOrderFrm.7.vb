@@ -13,10 +13,11 @@ Partial Friend Class InvSalesOrderFrm
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Temp = KeyAscii
-        ' Lower-case a-z (97-122) map to upper case by subtracting 32. Only KeyAscii changes, and
-        ' it is used only when the character is appended to the pattern.
+        ' Lower-case a-z (97-122) map to upper case by subtracting 32, in the text box and in the
+        ' pattern.
         If Temp > 96 And Temp < 123 Then
             KeyAscii = Temp - 32
+            eventArgs.KeyChar = Chr(KeyAscii)
         End If
         ' Quote, pipe and square brackets would end the quoted pattern or change what the LIKE
         ' match means, so the key is swallowed and never reaches the text box or the search.

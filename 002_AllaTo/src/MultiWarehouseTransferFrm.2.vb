@@ -16,9 +16,8 @@ Partial Friend Class MultiWarehouseTransferFrm
 
         KeyAscii = KeyStroke
         ' Lowercase a to z (97 to 122) are shifted down by 32 to uppercase, so 97 "a" becomes 65
-        ' "A". Only the search pattern gets the shifted value; the text box still receives the key
-        ' as typed.
-        If KeyAscii > 96 And KeyAscii < 123 Then KeyStroke = KeyAscii - 32
+        ' "A". The text box and the search pattern both get the shifted value.
+        If KeyAscii > 96 And KeyAscii < 123 Then KeyStroke = KeyAscii - 32 : eventArgs.KeyChar = Chr(KeyStroke)
         ' Quote, pipe and square brackets are kept out of the text box and out of the pattern.
         If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then
             KeyStroke = 32

@@ -185,10 +185,10 @@ Friend Class NewECOFrm
         KeyAscii = KeyAsciiX
 
 		Select Case KeyAscii
-			' Only the search text is upper-cased here: 'a' (97) becomes 'A' (65). KeyChar is not
-			' changed, so the box still shows what was typed.
+			' The letter is upper-cased in the box and in the search text: 'a' (97) becomes 'A' (65).
 			Case 97 To 122 'Upper Case the Character
 				KeyAsciiX = KeyAsciiX - 32
+				eventArgs.KeyChar = Chr(KeyAsciiX)
 			' These keys are swallowed from the box, and no search runs.
 			Case 39, 124, 91, 93  ' ', |, [ and ]
 				KeyAsciiX = 32

@@ -41,6 +41,7 @@ Partial Public Class NewRMAFrm
 		Select Case KeyAscii
             Case 97 To 122
                 KeyAscii = KeyAscii - 32
+                eventArgs.KeyChar = Chr(KeyAscii)
             Case 39, 124, 91, 93 'This is the single quote. This character messes up the db comparisons.
                 KeyAscii = 32
                 eventArgs.Handled = True 'Don't display the character

@@ -13,7 +13,7 @@ Partial Public Class NewWorkOrderTravelerFrm
         Dim Purchase As New PurchaseInfo
         SearchIndex = Keyascii
 
-        If SearchIndex > 96 And SearchIndex < 123 Then Keyascii = SearchIndex - 32 'change search string to uppercase
+        If SearchIndex > 96 And SearchIndex < 123 Then Keyascii = SearchIndex - 32 : e.KeyChar = Chr(Keyascii) 'change search string to uppercase
         If SearchIndex = 39 Or SearchIndex = 124 Or SearchIndex = 91 Or SearchIndex = 93 Then
             'leave without a search and check for malicious characters - paranoia check probably need to add more
             'dont want to ignore empty searches for category location usage and supplier

@@ -208,6 +208,7 @@ Partial Friend Class PackingListFrm
 		Select Case KeyCode
 			Case 97 To 122 '' a - z  change to A-Z
 				KeyAscii = KeyCode - 32
+				eventArgs.KeyChar = Chr(KeyAscii)
 			' Marking the key handled keeps it out of the text box and out of the search.
 			Case 39, 124, 91, 93 '' Single quote, pipe, [ or ]
 				KeyAscii = 32 '' Change to blank

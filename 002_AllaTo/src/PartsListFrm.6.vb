@@ -39,7 +39,7 @@ Partial Friend Class PartsListFrm
 		Dim AsyInfo As New AssemblyInfo
 		Dim SearchStr As String
 
-		If KeyAscii > 96 And KeyAscii < 123 Then KeyAscii = KeyAscii - 32
+		If KeyAscii > 96 And KeyAscii < 123 Then KeyAscii = KeyAscii - 32 : eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then
 			KeyAscii = 32
 			eventArgs.Handled = True

@@ -297,9 +297,9 @@ Partial Friend Class PlanningFrm
         Dim SearchStr As String
 
 
-        ' Letters a to z (97 to 122) are shifted to upper case for the search string only; KeyChar
-        ' is not changed, so the box still shows what was typed.
-        If KeyAscii > 96 And KeyAscii < 123 Then KeyAscii = KeyAscii - 32
+        ' Letters a to z (97 to 122) are shifted to upper case, in the box and in the search
+        ' string.
+        If KeyAscii > 96 And KeyAscii < 123 Then KeyAscii = KeyAscii - 32 : eventArgs.KeyChar = Chr(KeyAscii)
         ' Apostrophe, pipe and square brackets are swallowed and no search runs, keeping them out
         ' of the quoted LIKE pattern.
         If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then

@@ -71,9 +71,10 @@ Partial Friend Class PrintBarcodeSerialNumbersCrystalFrm
 
         KeyAsc = KeyAscii
         ' Lowercase a-z (97-122) are shifted down by 32 to uppercase for the search, e.g. 97 "a"
-        ' becomes 65 "A". The text box itself still receives the typed key.
+        ' becomes 65 "A". The text box gets the uppercase key too.
         If KeyAsc > 96 And KeyAsc < 123 Then
             KeyAscii = KeyAsc - 32
+            eventArgs.KeyChar = Chr(KeyAscii)
         End If
         ' The quote, "|", "[" and "]" characters are kept out of the text box.
         If KeyAsc = 39 Or KeyAsc = 124 Or KeyAsc = 91 Or KeyAsc = 93 Then

@@ -77,10 +77,10 @@ Friend Class PrintBarcodeSerialNumbersFrm
 		
 		Select Case KeyAscii
 			Case 97 To 122
-				' Lower case a to z moves to upper case, for example 97 becomes 65. Only the
-				' search string gets the new code; the character shown in the box is left as
-				' typed.
+				' Lower case a to z moves to upper case, for example 97 becomes 65, in the box
+				' and in the search string.
 				KeyAscii = KeyAscii - 32
+				eventArgs.KeyChar = Chr(KeyAscii)
 		End Select
 		
 		'   This Converts every keystoke character to a space if a single Quote,

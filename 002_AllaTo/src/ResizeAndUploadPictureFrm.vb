@@ -864,8 +864,7 @@ Friend Class ResizeAndUploadPictureFrm
     ''' Runs before the typed character reaches EnterTxt, so the search text is the box's current
     ''' text with the character from this key press put in at the caret, in place of any selected
     ''' text. For example, text "AB", caret at the end and key "c" give the
-    ''' pattern 'ABC%'. Only keyascii is upper-cased; the character that lands in the box keeps the
-    ''' case it was typed in.
+    ''' pattern 'ABC%'. The character that lands in the box is upper-cased too.
     ''' </summary>
     Private Sub EnterTxt_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles EnterTxt.KeyPress
 
@@ -882,6 +881,7 @@ Friend Class ResizeAndUploadPictureFrm
             ' becomes "C" (67).
             Case 97 To 122
                 keyascii = keyascii - 32
+                eventArgs.KeyChar = Chr(keyascii)
             ' A quote (39), pipe (124) and the brackets (91, 93) are swallowed through Handled and
             ' never reach the box or the pattern.
             Case Is = 39

@@ -206,10 +206,10 @@ Partial Friend Class UsageReportFrm
         Dim Count As Integer
 
         Select Case KeyAscii
-            ' Only KeyAscii is uppercased and eventArgs.KeyChar is untouched, so the box keeps the
-            ' key as typed while the search text gets the capital.
+            ' The key is uppercased in the box and in the search text.
             Case 97 To 122
                 KeyAscii -= 32
+                eventArgs.KeyChar = Chr(KeyAscii)
         End Select
 
         'change Apostrophes, brackets and pipes to spaces

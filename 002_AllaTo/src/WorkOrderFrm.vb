@@ -765,7 +765,7 @@ Partial Class WorkOrderFrm
 		Dim AsyInfo As New VIC.AssemblyInfo
 		Dim SearchStr As String
 
-		If KeyAscii > 96 And KeyAscii < 123 Then KeyAscii = KeyAscii - 32
+		If KeyAscii > 96 And KeyAscii < 123 Then KeyAscii = KeyAscii - 32 : eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 39 Or KeyAscii = 124 Or KeyAscii = 91 Or KeyAscii = 93 Then
 			eventArgs.Handled = True
 			Exit Sub

@@ -32,11 +32,11 @@ Partial Public Class WorkOrderTravelerFrm
         Dim MyTraveler As New VIC.WorkOrderTravelerInfo
         Dim TravelerCnt As Integer
         Select Case KeyAscii
-            ' Only the search string is uppercased. e.KeyChar is left alone, so the box still
-            ' shows the lowercase letter.
+            ' The letter is uppercased in the box and in the search string.
             Case 97 To 122
                 'If lowercase, make it uppercase
                 KeyAscii = CShort(KeyAscii - 32)
+                e.KeyChar = VB.Chr(KeyAscii)
             ' These characters are swallowed by setting e.Handled, so they never reach the box,
             ' and no search runs.
             Case 39, 124, 91, 93 'does not allow quote, split bar, open brackets, close brackets
