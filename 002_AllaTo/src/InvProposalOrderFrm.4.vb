@@ -109,7 +109,7 @@ Partial Friend Class InvProposalOrderFrm
                     ' Each prefix character goes through CheckAndFixSQLChar1 one at a time, and
                     ' the result is upper-cased.
                     For Ind = 1 To Len(Trim(ProposalPrefix))
-                        TmpPrefix = TmpPrefix & GlobalS.CheckAndFixSQLChar1(Mid(ProposalPrefix, Ind, 1))
+                        TmpPrefix = TmpPrefix & GlobalS.CheckAndFixSQLChar1(Mid(Trim(ProposalPrefix), Ind, 1))
                     Next Ind
                     TmpPrefix = UCase(TmpPrefix)
                 End If
@@ -335,7 +335,7 @@ Partial Friend Class InvProposalOrderFrm
         If QtyTxt.Text = "0" Then Exit Sub
 
         ' The total is recalculated only while a proposal or line item is being entered or edited.
-        If NewCmd.Text = "Done" Or AddCmd.Text = "Done" Or EditCmd.Text = "Done" Then
+        If NewCmd.Text = "Done" Or AddCmd.Text = "Done" Or EditCmd.Text = "Done" Or NewCmd.Text = "Completo" Or AddCmd.Text = "Completo" Or EditCmd.Text = "Completo" Then
 
             ' CInt rounds a fractional quantity to the nearest even integer, so 2.5 becomes 2. A
             ' quantity outside the Integer range throws OverflowException.

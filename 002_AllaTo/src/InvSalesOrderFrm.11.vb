@@ -38,7 +38,7 @@ Partial Friend Class InvSalesOrderFrm
         If QtyTxt.Text = "0" Then Exit Sub
 
         ' The total is recalculated only while a sales order or line item is being entered or edited.
-        If NewCmd.Text = "Done" Or AddCmd.Text = "Done" Or EditCmd.Text = "Done" Then
+        If NewCmd.Text = "Done" Or AddCmd.Text = "Done" Or EditCmd.Text = "Done" Or NewCmd.Text = "Completo" Or AddCmd.Text = "Completo" Or EditCmd.Text = "Completo" Then
 
             ' CInt rounds a fractional quantity to the nearest even integer, so 2.5 becomes 2. A
             ' quantity outside the Integer range throws OverflowException.
