@@ -1454,6 +1454,7 @@ STARTSHOWLOGIN:
             ServiceCmb.Items.Add("")
             ServiceCmb.Visible = False
             ShippingCompanyLbl.Visible = False
+            ShippingCompanyTxt.Visible = False
             ShippingCompanyTxt.Text = ""
         End If
         If Trim(ShipViaCmb.Text) = "Best Way" Then

@@ -181,6 +181,8 @@ Partial Friend Class InvProposalOrderFrm
             ServiceCmb.Items.Add("")
             ServiceCmb.Visible = False
             ShippingCompanyLbl.Visible = False
+            ShippingCompanyTxt.Visible = False
+            TrackingNumTxt.Visible = False
             ShippingCompanyTxt.Text = ""
         End If
 

@@ -162,6 +162,8 @@ Partial Friend Class InvPurchaseFrm
             ServiceCmb.Items.Add("")
             ServiceCmb.Visible = False
             ShippingCompanyLbl.Visible = False
+            ShippingCompanyTxt.Visible = False
+            TrackingNumTxt.Visible = False
             ShippingCompanyTxt.Text = ""
         End If
 

@@ -123,6 +123,8 @@ Partial Friend Class InvQuotationFrm
             ServiceCmb.Items.Add("")
             ServiceCmb.Visible = False
             ShippingCompanyLbl.Visible = False
+            ShippingCompanyTxt.Visible = False
+            TrackingNumTxt.Visible = False
             ShippingCompanyTxt.Text = ""
         End If
 

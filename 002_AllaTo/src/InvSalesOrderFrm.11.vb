@@ -750,6 +750,8 @@ Partial Friend Class InvSalesOrderFrm
             ServiceCmb.Items.Add("")
             ServiceCmb.Visible = False
             ShippingCompanyLbl.Visible = False
+            ShippingCompanyTxt.Visible = False
+            TrackingNumTxt.Visible = False
             ShippingCompanyTxt.Text = ""
         End If
 
