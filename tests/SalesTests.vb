@@ -417,6 +417,41 @@ Public Class SalesTests
         Assert.Equal({"0|36|12"}, Rows("SELECT SalesOrderNum, SalesOrderTotalCost, TotalGrossProfit FROM SalesLastItemNum"))
     End Sub
 
+    ''' <summary>Proposal printed: a line whose part has no bin location prints none, not the bin of the line before.</summary>
+    <Fact>
+    Public Sub ProposalPrintShowsNoBinForAPartWithoutOne()
+        Setup()
+        AddPart("S-150", "MS-150", "Part S-150", 5, 1)
+        AddPart("S-160", "MS-160", "Part S-160", 5, 1)
+        Exec("UPDATE Inventory SET BinLocation = 'BIN-150' WHERE StockNum = 'S-150'", "UPDATE Inventory SET BinLocation = NULL WHERE StockNum = 'S-160'")
+        Dim f As New InvProposalOrderFrm
+        GlobalS.InvProposalOrderForm = f
+        Play(f, Sub()
+                f.NewCmd.PerformClick()
+                f.SalesOrderTxt.Text = "PR-3"
+                f.CustomerNameCmb.SelectedItem = "Bolt Corp"
+                f.CustomerOrderTxt.Text = "C-PR3"
+                f.SalesPersonCmb.SelectedItem = "Ann"
+                f.DateDueTxt.Text = Format(Today.AddDays(7), GlobalS.ComputerDateFormat)
+                f.TermsCmb.Text = "Net 30"
+                f.ShipViaCmb.Text = "UPS"
+                f.FobPointCmb.Text = "Origin"
+                For Each l In {"S-150", "S-160"}
+                    If l = "S-160" Then f.AddCmd.PerformClick()
+                    pick = l
+                    f.SearchAndSelectPartNumsCmd.PerformClick()
+                    f.QtyTxt.Text = "1"
+                    f.UnitPriceTxt.Text = "3.00"
+                    Leave(f.UnitPriceTxt)
+                    If l = "S-150" Then f.NewCmd.PerformClick() Else f.AddCmd.PerformClick()
+                Next
+                f.PrintSOCmd.PerformClick()
+                WaitFor(Function() Printed.Count > 0)
+            End Sub, AddressOf Dialogs)
+        Assert.Contains(Printed, Function(r) r.Contains("|S-150|") AndAlso r.Contains("BIN-150"))
+        Assert.Contains(Printed, Function(r) r.Contains("|S-160|") AndAlso Not r.Contains("BIN-150"))
+    End Sub
+
     ''' <summary>Proposal (its menu): a new proposal's second line, entered where "Done" asks for another line item, is saved with the next item number.</summary>
     <Fact>
     Public Sub ProposalTakesAnotherLineWithItsNumber()

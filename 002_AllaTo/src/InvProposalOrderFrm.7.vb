@@ -85,13 +85,21 @@ Partial Friend Class InvProposalOrderFrm
 
         ds = GenericInfo.GetProposalInfo(SalesOrderNum, "SoNum1", "")
 
+        If ds.Tables("Proposal").Rows.Count = 0 Then
+
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            PrintSOCmd.Enabled = True
+            ButtonFrame.Enabled = True
+            Exit Sub
+        End If
+
         If GlobalS.UseSalesTaxFlag = 1 Then
 
             SalesTax = GenericInfo.GetProposalTotalSalesTax(SalesOrderNum)
         End If
 
-        ' Rows(0) requires at least one proposal line; an order number with no rows raises an
-        ' exception here.
+        ' Rows(0) requires at least one proposal line; an order number with no rows has already
+        ' left above.
         If CheckNull(ds.Tables("Proposal").Rows(0).Item("CustomerName")) = False Then
             CustomerName = CStr(ds.Tables("Proposal").Rows(0).Item("CustomerName"))
         End If
@@ -148,7 +156,9 @@ Partial Friend Class InvProposalOrderFrm
 
         GP = GenericInfo.GetProposalTotalGP(SalesOrderNum)
 
-        SalesTax = GenericInfo.GetProposalTotalSalesTax(SalesOrderNum)
+        If GlobalS.UseSalesTaxFlag = 1 Then
+            SalesTax = GenericInfo.GetProposalTotalSalesTax(SalesOrderNum)
+        End If
 
 
         LogoFile = GlobalS.CompanyLogo
@@ -181,6 +191,7 @@ Partial Friend Class InvProposalOrderFrm
         For x As Integer = 1 To ds.Tables("Proposal").Rows.Count
 
             NewRow = DetailDt.NewRow()
+            BinLocation = ""
 
             NewRow.Item("SalesOrderNum") = ds.Tables("Proposal").Rows(x - 1).Item("SalesOrderNum")
             NewRow.Item("CustomerName") = ds.Tables("Proposal").Rows(x - 1).Item("CustomerName")

@@ -334,6 +334,10 @@ Partial Friend Class InvSalesOrderFrm
         ' Column 0 of the selected grid row holds the sales order number that keys every lookup
         ' below.
         SalesDs = SalesInfo.GetSalesInfo(SalesOrderNum, "SoNum1", "")
+        If SalesDs.Tables("Sales").Rows.Count = 0 Then
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         LastItemNumDs = SalesInfo.GetSOLastItemNumInfo(SalesOrderNum)
         ' Invoice number, paid status and footer come from this one row. When the query returns no
         ' rows, these variables keep their defaults.
@@ -385,7 +389,9 @@ Partial Friend Class InvSalesOrderFrm
         ' These order totals are computed once here and then stamped onto every report row.
         Total = SalesInfo.GetSOTotal(SalesOrderNum)
         TotalGP = SalesInfo.GetSOTotalGP(SalesOrderNum)
-        SalesTax = SalesInfo.GetSOTotalSalesTax(SalesOrderNum)
+        If GlobalS.UseSalesTaxFlag = 1 Then
+            SalesTax = SalesInfo.GetSOTotalSalesTax(SalesOrderNum)
+        End If
         Dim LogoImage As String = GlobalS.CompanyLogo
         Dim FileNum As Integer = FreeFile()
         ' Logo path is image folder + logo name + picture extension. For example, "C:\Img\" +
@@ -435,6 +441,7 @@ Partial Friend Class InvSalesOrderFrm
         ' Cur1 - 1.
         For Cur1 As Integer = 1 To SalesDs.Tables("Sales").Rows.Count()
             Row = MyDt.NewRow()
+            BinLocation = ""
             Row("SalesOrderNum") = SalesDs.Tables("Sales").Rows(Cur1 - 1).Item("SalesOrderNum")
             Row("CustomerName") = SalesDs.Tables("Sales").Rows(Cur1 - 1).Item("CustomerName")
             If GlobalS.CheckNull(SalesDs.Tables("Sales").Rows(Cur1 - 1).Item("CustomerOrderNum")) = False Then
@@ -476,8 +483,8 @@ Partial Friend Class InvSalesOrderFrm
                 ' warehouse text. For example, "East" reads column "EastBinLocation".
                 If GlobalS.MultiWarehouseFlag = 1 Then
                     If GlobalS.CheckNull(Ds.Tables("Inventory").Rows(0).Item(WarehouseCmb.Text() & "BinLocation")) = False Then
-                        ' BinLocation is declared outside the loop. A line with no stock record or
-                        ' a null bin keeps the value set for an earlier line.
+                        ' BinLocation is reset at the top of the loop, so a line with no stock
+                        ' record or a null bin prints no bin.
                         BinLocation = Ds.Tables("Inventory").Rows(0).Item(WarehouseCmb.Text() & "BinLocation")
                     End If
                 Else

@@ -86,7 +86,9 @@ Partial Friend Class SalesReportFrm
         ' These order totals are computed once here and then stamped onto every report row.
         Total = SalesInfo.GetSOTotal(SalesOrderNum)
         TotalGP = SalesInfo.GetSOTotalGP(SalesOrderNum)
-        SalesTax = SalesInfo.GetSOTotalSalesTax(SalesOrderNum)
+        If GlobalS.UseSalesTaxFlag = 1 Then
+            SalesTax = SalesInfo.GetSOTotalSalesTax(SalesOrderNum)
+        End If
         Dim LogoImage As String = GlobalS.CompanyLogo
         Dim FileNum As Integer = FreeFile()
         ' Logo path is image folder + logo name + picture extension. For example, "C:\Img\" +
@@ -136,6 +138,7 @@ Partial Friend Class SalesReportFrm
         ' Cur1 - 1.
         For Cur1 As Integer = 1 To SalesDs.Tables("Sales").Rows.Count()
             Row = MyDt.NewRow()
+            BinLocation = ""
             Row("SalesOrderNum") = SalesDs.Tables("Sales").Rows(Cur1 - 1).Item("SalesOrderNum")
             Row("CustomerName") = SalesDs.Tables("Sales").Rows(Cur1 - 1).Item("CustomerName")
             If GlobalS.CheckNull(SalesDs.Tables("Sales").Rows(Cur1 - 1).Item("CustomerOrderNum")) = False Then
@@ -177,8 +180,8 @@ Partial Friend Class SalesReportFrm
                 ' warehouse text. For example, "East" reads column "EastBinLocation".
                 If GlobalS.MultiWarehouseFlag = 1 Then
                     If GlobalS.CheckNull(Ds.Tables("Inventory").Rows(0).Item(WarehouseCmb.Text() & "BinLocation")) = False Then
-                        ' BinLocation is declared outside the loop. A line with no stock record or
-                        ' a null bin keeps the value set for an earlier line.
+                        ' BinLocation is reset at the top of the loop, so a line with no stock
+                        ' record or a null bin prints no bin.
                         BinLocation = Ds.Tables("Inventory").Rows(0).Item(WarehouseCmb.Text() & "BinLocation")
                     End If
                 Else
