@@ -163,6 +163,7 @@ Partial Friend Class InvProposalOrderFrm
             Try
                 OFSF.ShowDialog()
             Catch ex As Exception
+                OFSF.Dispose()
                 OFSF = Nothing
                 OFSF = New SalesSelectShipToOtherFrm
                 OFSF.ShowDialog()
