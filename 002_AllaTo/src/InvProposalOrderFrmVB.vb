@@ -226,6 +226,8 @@ Partial Friend Class InvProposalOrderFrm
                         If GlobalS.LanguageFlag = 1 Then
                             Response = MsgBox("Este Tema es Serializada Y Usted no puede vender más de lo que es en el Inventario" & vbCr & "Número del Inventario " & ProposalRS.Tables("Proposal").Rows(z - 1).Item("StockNum"), MsgBoxStyle.Critical, "Inventario Cantidad = " & Format((AvailableInStock), "##########0"))
                         End If
+                        ProgressBar1.Visible = False
+                        Me.Cursor = Cursors.Default
                         Exit Sub
                     Else
                         ' DoneFlag is reset before the dialog, so a value left over from an
@@ -255,6 +257,7 @@ Partial Friend Class InvProposalOrderFrm
                             If GlobalS.LanguageFlag = 1 Then
                                 Response = MsgBox("Este Tema es Serializada Y Usted Cancelada la selección" & vbCr & "Por favor, selecciona un tema diferente", MsgBoxStyle.Critical, "Este proceso no puede Tema")
                             End If
+                            ProgressBar1.Visible = False
                             Exit Sub
                         Else
                             ProposalRS.Tables("Proposal").Rows(z - 1).BeginEdit()
