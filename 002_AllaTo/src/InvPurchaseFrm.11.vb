@@ -682,7 +682,6 @@ Partial Friend Class InvPurchaseFrm
                     EnterTxt.Enabled = True
 
                     PrintPOCmd.Enabled = True
-                    EmailPoCmd.Enabled = True
                     PrintPoRecvCmd.Enabled = True
                     Call DisableTxt()
                     Call SetupTextBoxColors()

@@ -63,7 +63,7 @@ Partial Friend Class InvPurchaseFrm
             PrintPOCmd.Enabled = False
             PrintPoRecvCmd.Enabled = False
             EmailPoCmd.Enabled = False
-            ReturnToVendorCmd.Enabled = True
+            ReturnToVendorCmd.Enabled = False
             ReceiveCmd.Enabled = False
             AddCmd.Enabled = False
             DelCmd.Enabled = False
@@ -346,16 +346,15 @@ Partial Friend Class InvPurchaseFrm
 
                 End Try
                 Me.Cursor = Cursors.Default
-                ' A cancel or a zero total leaves the line item added but not received. These
-                ' exits also skip re-enabling NewCmd.
-                If CancelFlag = True Then Exit Sub
-                If GlobalTotalQtyToRecieve = 0 Then
-                    Exit Sub
+                ' A cancel or a zero total leaves the line item added but not received, and the
+                ' order goes on as after any other line item.
+                If CancelFlag = False And GlobalTotalQtyToRecieve <> 0 Then
+                    ' QtyToRecv becomes the total chosen across all warehouses, not the ordered
+                    ' quantity.
+                    QtyToRecv = GlobalTotalQtyToRecieve
+                    PurchaseInfo.ReceiveLineItem1(GlobalAutoNum, QtyToRecv)
                 End If
-                ' QtyToRecv becomes the total chosen across all warehouses, not the ordered
-                ' quantity.
-                QtyToRecv = GlobalTotalQtyToRecieve
-                PurchaseInfo.ReceiveLineItem1(GlobalAutoNum, QtyToRecv)
+                CancelFlag = False
 
             End If
             NewCmd.Enabled = True
@@ -526,7 +525,6 @@ L1:
             EnterTxt.Enabled = True
             SearchByFrame.Enabled = True
             PrintPOCmd.Enabled = True
-            EmailPoCmd.Enabled = True
             PrintPoRecvCmd.Enabled = True
             ReceiveFrame.Visible = True
             DisableTxt()

@@ -328,7 +328,6 @@ NoAutoReceive:
 					SearchByFrame.Enabled = True
 					ReceiveFrame.Visible = True
 					PrintPOCmd.Enabled = True
-					EmailPoCmd.Enabled = True
 					PrintPoRecvCmd.Enabled = True
 					DisableTxt()
 					If PoNumOpt.Checked = True Then
@@ -432,7 +431,6 @@ NoAutoReceive:
 		EnterTxt.Enabled = True
 		SearchByFrame.Enabled = True
 		PrintPOCmd.Enabled = True
-		EmailPoCmd.Enabled = True
 		PrintPoRecvCmd.Enabled = True
         ReceiveFrame.Visible = True
 		DisableTxt()
