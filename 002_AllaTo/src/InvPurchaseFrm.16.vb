@@ -49,7 +49,7 @@ Partial Friend Class InvPurchaseFrm
         If rsTemp15.Tables("SecondSource").Rows.Count > 0 And (NewCmd.Text = "Done" Or NewCmd.Text = "Completo" Or AddCmd.Text = "Done" Or AddCmd.Text = "Completo" Or EditCmd.Text = "Done" Or EditCmd.Text = "Completo") Then
             ' Nothing is refilled when the supplier row has no manufacturer part number, or when
             ' it already matches the shown one, ignoring case.
-            If Not GlobalS.CheckNull(rsTemp15.Tables("SecondSource").Rows(0).Item("ManfPartNum")) And UCase(ManfPartNumCmb.Text) <> UCase(rsTemp15.Tables("SecondSource").Rows(0).Item("ManfPartNum")) Then
+            If Not GlobalS.CheckNull(rsTemp15.Tables("SecondSource").Rows(0).Item("ManfPartNum")) AndAlso UCase(ManfPartNumCmb.Text) <> UCase(rsTemp15.Tables("SecondSource").Rows(0).Item("ManfPartNum")) Then
 
                 ' LanguageFlag 0 shows English and 1 shows Spanish. Any other value shows no
                 ' message.
