@@ -201,12 +201,19 @@ Partial Friend Class InvPurchaseFrm
 Start:
         Client.Headers.Add("user-agent", "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.2; .NET CLR 1.0.3705;)")
         Me.Cursor = Cursors.WaitCursor
-        Buffer = Client.OpenRead("http://www.upcdatabase.com/item.pl?upc=" & UpcCode & "")
-        ClientReader = New StreamReader(Buffer)
-        WebPageString = ClientReader.ReadToEnd()
+        Try
+            Buffer = Client.OpenRead("http://www.upcdatabase.com/item.pl?upc=" & UpcCode & "")
+            ClientReader = New StreamReader(Buffer)
+            WebPageString = ClientReader.ReadToEnd()
+        Catch ex As Exception
+            Client.Dispose()
+            Me.Cursor = Cursors.Default
+            Return "(UNKNOWN)"
+        Finally
+            If Buffer IsNot Nothing Then Buffer.Close()
+            If ClientReader IsNot Nothing Then ClientReader.Close()
+        End Try
         Console.WriteLine(WebPageString)
-        Buffer.Close()
-        ClientReader.Close()
         WebPageStringBuilder = New StringBuilder(WebPageString)
 
         UPCTempDescription = WebPageStringBuilder.ToString
@@ -231,6 +238,7 @@ Start:
         If Delimited = LastUPCDescription And LastUPC <> UpcCode Then
             CheckCount += 1
             If CheckCount = 10 Then
+                Client.Dispose()
                 Me.Cursor = Cursors.Default
                 Return "(UNKNOWN)"
             End If
@@ -240,6 +248,7 @@ Start:
         ' Remembered so the next call can detect a repeated page.
         LastUPCDescription = Delimited
         LastUPC = UpcCode
+        Client.Dispose()
         Me.Cursor = Cursors.Default
         Return (Delimited)
 

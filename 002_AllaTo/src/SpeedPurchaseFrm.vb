@@ -161,12 +161,21 @@ again:
         microsoft = Nothing
         wc.Headers.Add("user-agent", "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.2; .NET CLR 1.0.3705;)")
 
-        microsoft = wc.OpenRead("http://www.upcdatabase.com/item.pl?upc=" & UpcCode)
-        Dim sr As New IO.StreamReader(microsoft)
-        Dim pageHtml As String = sr.ReadToEnd()
+        Dim sr As IO.StreamReader = Nothing
+        Dim pageHtml As String
+        Try
+            microsoft = wc.OpenRead("http://www.upcdatabase.com/item.pl?upc=" & UpcCode)
+            sr = New IO.StreamReader(microsoft)
+            pageHtml = sr.ReadToEnd()
+        Catch ex As Exception
+            wc.Dispose()
+            Cursor = System.Windows.Forms.Cursors.Default
+            Return "(UNKNOWN)"
+        Finally
+            If microsoft IsNot Nothing Then microsoft.Close()
+            If sr IsNot Nothing Then sr.Close()
+        End Try
         Console.WriteLine(pageHtml)
-        microsoft.Close()
-        sr.Close()
         TextToSearch = pageHtml
         ' The description starts 29 characters past the first "Description" in the page and runs
         ' to the next "</td>" within 500 characters. If no "</td>" is found, Left gets a length of
@@ -192,6 +201,7 @@ again:
         If value = LastUPCDescription And LastUPC <> UpcCode Then
             RetryCount = RetryCount + 1
             If RetryCount = 10 Then
+                wc.Dispose()
                 Cursor = System.Windows.Forms.Cursors.Default
                 GetWebUpcCode = "(UNKNOWN)"
                 Exit Function
@@ -202,6 +212,7 @@ again:
         GetWebUpcCode = value
         LastUPCDescription = value
         LastUPC = UpcCode
+        wc.Dispose()
         Cursor = System.Windows.Forms.Cursors.Default
     End Function
 
