@@ -129,9 +129,9 @@ Partial Friend Class InvPurchaseFrm
             ' lookup uses both the stock number and the supplier name.
             SupplierNameDs = SecondSourceObj.GetSingleSourceStockNum_SupplierName(StockNumTxt.Text, SupplierNameCmb.Text)
             If SupplierNameDs.Tables("SecondSource").Rows.Count > 0 Then
-                ' The comparison uses CSng of the text box, so it needs a number in UnitCostTxt;
-                ' the prompt only shows when the stored cost differs.
-                If SupplierNameDs.Tables("SecondSource").Rows(0)("UnitCost") <> CSng(UnitCostTxt.Text) Then
+                ' The comparison uses CSng of the text box when UnitCostTxt holds a number; the
+                ' prompt shows when the stored cost differs or the box holds no number.
+                If IsNumeric(UnitCostTxt.Text) = False OrElse SupplierNameDs.Tables("SecondSource").Rows(0)("UnitCost") <> CSng(UnitCostTxt.Text) Then
                     If GlobalS.LanguageFlag = 0 Then
                         Reply = MsgBox("Current Unit Cost = " & UnitCostTxt.Text & Chr(13) & "2nd Source Unit Cost = " & Format(SupplierNameDs.Tables("SecondSource").Rows(0)("UnitCost"), "######0.0000"), MsgBoxStyle.YesNo, "Do you want to Change the Unit Cost to What was found in the 2nd Source")
                     End If
