@@ -308,6 +308,20 @@ Public Class PurchasingTests
         Assert.Contains("3 Returned", CStr(r("DateRecvMemo")))
     End Sub
 
+    ' A negative quantity typed at the return prompt is refused, so the stock stays as received.
+    <Fact>
+    Public Sub NegativeReturnIsRefused()
+        Dim f As New InvPurchaseFrm
+        Drive(f, {"4", "-2"}, {}, Sub() EnterPo(f, "10", "2.50"),
+              Sub()
+                  OpenPo(f)
+                  f.ReceiveCmd.PerformClick()
+              End Sub,
+              Sub() f.ReturnToVendorCmd.PerformClick())
+        Assert.Equal(4, InStock())
+        Assert.Equal(4, CInt(Line()("QtyRecv1")))
+    End Sub
+
     ' Printing hands the report its lines; deleting the whole P.O. (confirmed) removes them.
     <Fact>
     Public Sub OrderIsPrintedThenDeleted()

@@ -129,8 +129,8 @@ Partial Friend Class InvPurchaseFrm
             Exit Sub
         End If
 
-        ' A zero entry is rejected only after the over-receipt check has passed.
-        If QtyReceived = 0 Then
+        ' A zero or negative entry is rejected only after the over-receipt check has passed.
+        If QtyReceived <= 0 Then
             If LanguageFlag = 0 Then Msg = MsgBox("Zero Quantity Entered", MsgBoxStyle.Critical, "Cannot Process this Command")
             If LanguageFlag = 1 Then Msg = MsgBox("Zero cantidad entrado", MsgBoxStyle.Critical, "Este proceso no puede Comando")
             Exit Sub
