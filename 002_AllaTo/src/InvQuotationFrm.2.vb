@@ -268,10 +268,10 @@ SkipDateCheck:
             End If
         End If
         Dim DateE As Long
-        ' The ship date is checked even when the shipping checks above were skipped. Both fields
-        ' must convert with CDate. A ship date one day before the PO date gives -1 and is
-        ' rejected; the same day gives 0 and passes.
-        DateE = DateDiff(VB.DateInterval.Day, CDate(PoDateTxt.Text), CDate(DateShipTxt.Text))
+        ' The ship date is checked even when the shipping checks above were skipped. The
+        ' comparison is made only when both fields are valid dates. A ship date one day before
+        ' the PO date gives -1 and is rejected; the same day gives 0 and passes.
+        If IsDate(PoDateTxt.Text) And IsDate(DateShipTxt.Text) Then DateE = DateDiff(VB.DateInterval.Day, CDate(PoDateTxt.Text), CDate(DateShipTxt.Text))
         If DateE < 0 Then
             If LanguageFlag = 0 Then MsgAnswer = MsgBox("Can NOT Ship Before Purchase Date", MsgBoxStyle.Critical, "Ship Date Error")
             If LanguageFlag = 1 Then MsgAnswer = MsgBox("No se puede buque antes de la fecha de compra", MsgBoxStyle.Critical, "Error en la fecha de la protección de los buques")
@@ -287,7 +287,7 @@ DateError3:
         If LanguageFlag = 0 Then MsgAnswer = MsgBox("Please Enter a Valid Date", MsgBoxStyle.Critical, "DATE TYPE ERROR")
         If LanguageFlag = 1 Then MsgAnswer = MsgBox("Por favor, introduzca una fecha válida", MsgBoxStyle.Critical, "FECHA tipo de error")
         On Error GoTo 0
-        DateShipTxt.ReadOnly = False
+        PoDateTxt.ReadOnly = False
         PoDateTxt.Focus()
         CheckForAllGoodData = False
         Exit Function
