@@ -36,10 +36,9 @@ Partial Friend Class InvPurchaseFrm
         If DateShipTxt.ReadOnly = True Then Exit Sub
         If Not DateShipPick.Visible Then
             If Len(Trim$(DateShipTxt.Text)) > 0 Then
-                ' WeekOfYear counts week starts crossed rather than whole weeks, so typed dates
-                ' can give a value that differs by one from a picked date. An unparsable date
+                ' Weekday counts whole weeks, the same as for a picked date. An unparsable date
                 ' makes CDate fail, and Resume Next then leaves the old lead time in place.
-                LeadTimeTxt.Text = CStr(DateDiff(VB.DateInterval.WeekOfYear, CDate(PoDateTxt.Value), CDate(DateShipTxt.Text)))
+                LeadTimeTxt.Text = CStr(DateDiff(VB.DateInterval.Weekday, CDate(PoDateTxt.Value), CDate(DateShipTxt.Text)))
             End If
         End If
         On Error GoTo 0
@@ -186,7 +185,7 @@ Partial Friend Class InvPurchaseFrm
                 ' This is the stock number's last purchase row, so the inventory item and, for
                 ' serialized stock, its serial number table go with it.
                 If DDS.Tables("Purchase").Rows.Count = 1 Then
-                    If DDS2.Tables("Purchase").Rows.Count = 0 Then
+                    If DDS2.Tables("Purchase").Rows.Count = 1 Then
                         VicPurchaseInfoObj.DeleteLastPoItemNumInfo(TmpPONum)
                     End If
                     VicInventoryInfoObj.DeleteInventoryItem(TmpStockNum)

@@ -384,9 +384,9 @@ Partial Friend Class InvQuotationFrm
         On Error Resume Next
         If DateShipTxt.ReadOnly = False Then
             If DateShipPick.Visible = False And Len(Trim(DateShipTxt.Text)) > 0 Then
-                ' WeekOfYear counts week boundaries crossed, not 7-day spans, so a Friday to the
-                ' next Monday gives 1 here but 0 from the picker handlers.
-                LeadTimeTxt.Text = CStr(DateDiff(Microsoft.VisualBasic.DateInterval.WeekOfYear, CDate(PoDateTxt.Text), CDate(DateShipTxt.Text)))
+                ' Weekday counts whole 7-day spans, the same as the picker handlers, so a Friday
+                ' to the next Monday gives 0 here as well.
+                LeadTimeTxt.Text = CStr(DateDiff(Microsoft.VisualBasic.DateInterval.Weekday, CDate(PoDateTxt.Text), CDate(DateShipTxt.Text)))
             End If
         End If
         On Error GoTo 0
@@ -481,9 +481,9 @@ Partial Friend Class InvQuotationFrm
                 ' was.
                 TmpInfoDs = QuoteInfoObj.GetQuotationInfo(TmpPONum, "QuoteNum", "") 'Get the line items of this quote
                 If GetInfoDs.Tables("Quotation").Rows.Count = 1 Then 'The user wants to delete the last (assembly) item in this purchase order.  This will void out the entire order
-                    ' The last-number record is removed only when the quote lookup returned no
-                    ' rows.
-                    If TmpInfoDs.Tables("Quotation").Rows.Count = 0 Then
+                    ' The last-number record is removed only when the quote lookup returned just
+                    ' the line being deleted.
+                    If TmpInfoDs.Tables("Quotation").Rows.Count = 1 Then
                         QuoteInfoObj.DeleteLastQuoteItemNumInfo(TmpPONum)
                     End If
                     QuoteInfoObj.DeleteQuoteLineItem(TmpPONum, TmpStockNum, NextItemNum)
