@@ -449,6 +449,7 @@ EndSearch:
     Private Sub LeadTimeTxt_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LeadTimeTxt.Leave
         Dim Days As Date
         If Not IsNumeric(LeadTimeTxt.Text) Then LeadTimeTxt.Text = "0"
+        If Not IsDate(PoDateTxt.Text) Then Exit Sub
         Days = DateAdd(Microsoft.VisualBasic.DateInterval.WeekOfYear, CType(LeadTimeTxt.Text, Single), (CDate(PoDateTxt.Text)))
         DateShipTxt.Text = Format(Days, GlobalS.ComputerDateFormat)
     End Sub
