@@ -155,13 +155,13 @@ Partial Friend Class InvPurchaseFrm
                 If SmartCMBFlag = True Then
                     MyKeyAscii = KeyAscii
                     ' During KeyPress the new character is not yet in Text, so the lookup uses the
-                    ' text typed so far. When Text still equals ManfNameAsciiCheck, only the new
-                    ' character is looked up.
+                    ' text before the caret plus the new character. When Text still equals
+                    ' ManfNameAsciiCheck, only the new character is looked up.
                     If ManfNameCmb.Text = ManfNameAsciiCheck Then
                         LookStr = Chr(MyKeyAscii)
                     Else
                         If ManfNameCmb.SelectionStart > -1 Then
-                            LookStr = ManfNameCmb.Text
+                            LookStr = VB.Left(ManfNameCmb.Text, ManfNameCmb.SelectionStart) & Chr(MyKeyAscii)
                         Else
                             LookStr = ManfNameCmb.Text & Chr(MyKeyAscii)
 
@@ -179,10 +179,10 @@ Partial Friend Class InvPurchaseFrm
                             ' old suggestions stay.
                             ManfNameCmb.Items.Clear()
                             For N = 1 To rs.Tables("Inventory").Rows.Count 'dump them into the control
-                                ' FindString is a case-insensitive prefix match, so a name is
-                                ' skipped if an item already starts with it. Stored items are
+                                ' FindStringExact is a case-insensitive whole-item match, so a
+                                ' name is skipped if an item already equals it. Stored items are
                                 ' upper-cased.
-                                If ManfNameCmb.FindString(rs.Tables("Inventory").Rows(N - 1).Item("ManfName")) = -1 Then
+                                If ManfNameCmb.FindStringExact(rs.Tables("Inventory").Rows(N - 1).Item("ManfName")) = -1 Then
                                     ManfNameCmb.Items.Add(UCase(rs.Tables("Inventory").Rows(N - 1).Item("ManfName"))) 'this added to smart it up
                                 End If
                             Next N 'sweep controls to fill in array to populate list
@@ -295,7 +295,7 @@ Partial Friend Class InvPurchaseFrm
                         LookStr = Chr(MyKeyAscii)
                     Else
                         If ManfPartNumCmb.SelectionStart > -1 Then
-                            LookStr = ManfPartNumCmb.Text
+                            LookStr = VB.Left(ManfPartNumCmb.Text, ManfPartNumCmb.SelectionStart) & Chr(MyKeyAscii)
                         Else
                             LookStr = ManfPartNumCmb.Text & Chr(MyKeyAscii)
 
@@ -315,7 +315,7 @@ Partial Friend Class InvPurchaseFrm
                         If rs.Tables("Inventory").Rows.Count > 0 Then
                             ManfPartNumCmb.Items.Clear()
                             For N = 1 To rs.Tables("Inventory").Rows.Count 'dump them into the control
-                                If ManfPartNumCmb.FindString(rs.Tables("Inventory").Rows(N - 1).Item("ManfPartNum")) = -1 Then
+                                If ManfPartNumCmb.FindStringExact(rs.Tables("Inventory").Rows(N - 1).Item("ManfPartNum")) = -1 Then
                                     ManfPartNumCmb.Items.Add(UCase(rs.Tables("Inventory").Rows(N - 1).Item("ManfPartNum"))) 'this added to smart it up
                                 End If
                             Next N 'sweep controls to fill in array to populate list

@@ -41,7 +41,7 @@ Partial Friend Class InvQuotationFrm
 						' KeyPress fires before the character is inserted, so this text does not
 						' yet hold the typed key.
 						If ManfNameCmb.SelectionStart > -1 Then
-							Tempstring = ManfNameCmb.Text
+							Tempstring = VB.Left(ManfNameCmb.Text, ManfNameCmb.SelectionStart) & Chr(TempAsc)
 						Else
 							Tempstring = ManfNameCmb.Text & Chr(TempAsc)
 						End If
@@ -58,10 +58,10 @@ Partial Friend Class InvQuotationFrm
 						If tempinv.Tables("Inventory").Rows.Count > 0 Then
 							ManfNameCmb.Items.Clear()
 							For X As Integer = 1 To tempinv.Tables("Inventory").Rows.Count
-								' FindString is a case-insensitive prefix search, so a name is
-								' skipped when an added item already starts with it. For example,
-								' after "ACME CORP" is added, "Acme" is not added.
-								If ManfNameCmb.FindString(tempinv.Tables("Inventory").Rows(X - 1).Item("ManfName")) = -1 Then ManfNameCmb.Items.Add(UCase(tempinv.Tables("Inventory").Rows(X - 1).Item("ManfName")))
+								' FindStringExact is a case-insensitive whole-item search, so a name is
+								' skipped when an added item already equals it. For example,
+								' after "ACME" is added, "Acme" is not added.
+								If ManfNameCmb.FindStringExact(tempinv.Tables("Inventory").Rows(X - 1).Item("ManfName")) = -1 Then ManfNameCmb.Items.Add(UCase(tempinv.Tables("Inventory").Rows(X - 1).Item("ManfName")))
 							Next 
 						End If
 					End If
@@ -145,7 +145,7 @@ Partial Friend Class InvQuotationFrm
 						Tempstring = Chr(TempAsc)
 					Else
 						If ManfPartNumCmb.SelectionStart > -1 Then
-							Tempstring = ManfPartNumCmb.Text
+							Tempstring = VB.Left(ManfPartNumCmb.Text, ManfPartNumCmb.SelectionStart) & Chr(TempAsc)
 						Else
 							Tempstring = ManfPartNumCmb.Text & Chr(TempAsc)
 						End If
@@ -164,7 +164,7 @@ Partial Friend Class InvQuotationFrm
 							ManfPartNumCmb.Items.Clear()
 							
 							For X As Integer = 1 To tempinv.Tables("Inventory").Rows.Count
-								If ManfPartNumCmb.FindString(tempinv.Tables("Inventory").Rows(X - 1).Item("ManfPartNum")) = -1 Then ManfPartNumCmb.Items.Add(UCase(tempinv.Tables("Inventory").Rows(X - 1).Item("ManfPartNum")))
+								If ManfPartNumCmb.FindStringExact(tempinv.Tables("Inventory").Rows(X - 1).Item("ManfPartNum")) = -1 Then ManfPartNumCmb.Items.Add(UCase(tempinv.Tables("Inventory").Rows(X - 1).Item("ManfPartNum")))
 							Next 
 						End If
 					End If
