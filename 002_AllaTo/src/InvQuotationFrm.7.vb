@@ -48,6 +48,7 @@ Partial Friend Class InvQuotationFrm
         ' The inventory branch needs a matching row and one of New, Add or Edit showing "Done". In
         ' any other case the quotation lookup runs, even if inventory holds the part.
         If RecordCheck.Tables("Inventory").Rows.Count > 0 And (NewCmd.Text = "Done" Or AddCmd.Text = "Done" Or EditCmd.Text = "Done") Then
+            If CheckNull(RecordCheck.Tables("Inventory").Rows(0).Item("Category")) = False Then Category = RecordCheck.Tables("Inventory").Rows(0).Item("Category")
             If Category = "AssemblyBOM" Then
                 AssType = NewAssembly.GetAssemblyType(ManfPartNumCmb.Text)
                 ' These assembly types stop the quote. The part number is cleared and the cursor
