@@ -440,7 +440,7 @@ Partial Friend Class InvQuotationFrm
 
         ' For a new quotation with a typed number, a duplicate is reported and focus goes back to
         ' the number. The entry is not cleared.
-        If AutoQuoteFlag = 0 And NewCmd.Text = "Done" Then
+        If AutoQuoteFlag = 0 And (NewCmd.Text = "Done" Or NewCmd.Text = "Completo") Then
             If TmpQuoteInfo.CheckForDupQuoteNum(PoNumTxt.Text) = True Then
                 If LanguageFlag = 0 Then Response = MsgBox("Duplicate Quotation Order Number", MsgBoxStyle.Critical, "Please Change")
                 If LanguageFlag = 1 Then Response = MsgBox("Cotización número repetido", MsgBoxStyle.Critical, "Por favor, Cambio")
