@@ -635,7 +635,7 @@ EndSearch:
 		End If
 		
 		Dim TotalCost As Single
-		TotalCost = CSng(UnitCostTxt.Text) * CInt(QtyTxt.Text)
+		TotalCost = CSng(UnitCostTxt.Text) * If(IsNumeric(QtyTxt.Text), CInt(QtyTxt.Text), 0)
 		
 		' The total is always shown at two places, whatever UnitCostDecimalPlaces is.
 		TotalCostTxt.Text = VB6.Format(TotalCost, "###########0.00")
