@@ -501,7 +501,7 @@ Partial Friend Class InvProposalOrderFrm
             StockNumTxt.Text = ""
         End If
 
-        GlobalS.PictureFilename = SODs.Tables("Proposal").Rows(RowNum).Item("StockNum")
+        GlobalS.PictureFilename = StockNumTxt.Text
         Image.FindImage(Picture1, GlobalS.PictureFilename)
 
         If CheckNull(SODs.Tables("Proposal").Rows(RowNum).Item("SalesPerson")) = False Then

@@ -119,7 +119,7 @@ Partial Friend Class InvSalesOrderFrm
             StockNumTxt.Text = ""
         End If
 
-        GlobalS.PictureFilename = SODs.Tables("Sales").Rows(RowNum).Item("StockNum")
+        GlobalS.PictureFilename = StockNumTxt.Text
         Image.FindImage(Picture1, GlobalS.PictureFilename)
 
         If CheckNull(SODs.Tables("Sales").Rows(RowNum).Item("SalesPerson")) = False Then
