@@ -160,6 +160,7 @@ Partial Friend Class InvSalesOrderFrm
             ' is not caught here.
             SalesTemplateSelectForm.ShowDialog()
         Catch ex As Exception
+            SalesTemplateSelectForm.Dispose()
             SalesTemplateSelectForm = New SalesTemplateSelectFrm
             SalesTemplateSelectForm.ShowDialog()
         End Try
