@@ -24,6 +24,8 @@ Partial Friend Class InvSalesOrderFrm
         If Temp = 39 Or Temp = 124 Or Temp = 91 Or Temp = 93 Then
             KeyAscii = 32
             eventArgs.Handled = True
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            Exit Sub
         End If
         ' Escape is swallowed and nothing is searched.
         If Temp = 27 Then
@@ -41,7 +43,10 @@ Partial Friend Class InvSalesOrderFrm
         ' forced to 32 so the option blocks below, which skip Enter and need Temp > 31, still run
         ' once.
         If Not SmartCMBFlag AndAlso Not PartNameOpt.Checked Then
-            If Temp <> Keys.Return Then Exit Sub
+            If Temp <> Keys.Return Then
+                Me.Cursor = System.Windows.Forms.Cursors.Default
+                Exit Sub
+            End If
             ' Single quotes are doubled to stay inside the SQL string literal. "O'Brien" becomes
             ' "'O''Brien%';". The text is not upper-cased here.
             SearchStr = "'" & EnterTxt.Text.Replace("'", "''") & "%';"
