@@ -115,7 +115,7 @@ Partial Friend Class InvProposalOrderFrm
                 ' CheckAndFixSQLChar1, and the result is then uppercased.
                 If Len(Trim(SON)) > 14 Then SON = VB.Left(SON, 14)
                 For z = 1 To Len(Trim(SON))
-                    TSONum = TSONum & GlobalS.CheckAndFixSQLChar1(Mid(SON, z, 1))
+                    TSONum = TSONum & GlobalS.CheckAndFixSQLChar1(Mid(Trim(SON), z, 1))
                 Next z
                 TSONum = UCase(TSONum)
             End If

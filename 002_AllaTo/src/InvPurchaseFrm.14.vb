@@ -127,7 +127,7 @@ Partial Friend Class InvPurchaseFrm
                         CataStr = VB.Left(CataStr, 14)
                     End If
                     For SNCntr = 1 To Len(Trim(CataStr))
-                        PrefixStr = PrefixStr & CheckAndFixSQLChar1(Mid(CataStr, SNCntr, 1))
+                        PrefixStr = PrefixStr & CheckAndFixSQLChar1(Mid(Trim(CataStr), SNCntr, 1))
                     Next SNCntr
                     PrefixStr = UCase(PrefixStr)
                     ' Spaces are removed after uppercasing, so the 14-character cap applies to the

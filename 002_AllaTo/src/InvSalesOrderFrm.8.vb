@@ -40,7 +40,7 @@ Partial Friend Class InvSalesOrderFrm
         ' is shown.
         CustDs = CustSingleInfo.GetSingleInfo(Trim(CustomerNameCmb.Text))
         If CustDs.Tables("Customer").Rows.Count > 0 Then
-            If CheckNull((CustDs.Tables("Customer").Rows(0).Item("CustomerName"))) > 0 Then
+            If Not CheckNull((CustDs.Tables("Customer").Rows(0).Item("CustomerName"))) Then
                 ' The padded name becomes the message box caption: a 10-character name gets 53
                 ' spaces appended so the caption is 63 characters. An empty or null name gives 63
                 ' spaces.
@@ -263,7 +263,7 @@ Partial Friend Class InvSalesOrderFrm
                     ' Only the trimmed length of the prefix is walked. Each character is passed
                     ' through CheckAndFixSQLChar1, and the joined result is upper-cased.
                     For i As Integer = 1 To VB.Len(VB.Trim(SaleOrderPrefix))
-                        FixedSalesOrderPrefix = FixedSalesOrderPrefix & CheckAndFixSQLChar1(VB.Mid(SaleOrderPrefix, i, 1))
+                        FixedSalesOrderPrefix = FixedSalesOrderPrefix & CheckAndFixSQLChar1(VB.Mid(VB.Trim(SaleOrderPrefix), i, 1))
                     Next
                     FixedSalesOrderPrefix = UCase(FixedSalesOrderPrefix)
                 End If

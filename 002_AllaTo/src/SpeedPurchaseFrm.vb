@@ -682,7 +682,7 @@ again:
                 ' CheckAndFixSQLChar1 before it is uppercased.
                 If Len(VB.Trim(PrefixStr)) > 14 Then PrefixStr = VB.Left(PrefixStr, 14)
                 For I = 1 To Len(VB.Trim(PrefixStr))
-                    PONumString = PONumString & GlobalS.CheckAndFixSQLChar1(Mid(PrefixStr, I, 1))
+                    PONumString = PONumString & GlobalS.CheckAndFixSQLChar1(Mid(VB.Trim(PrefixStr), I, 1))
                 Next I
                 PONumString = UCase(PONumString)
                 If GlobalS.PoPrefixFilterBlankSpaces = 1 Then
