@@ -1317,7 +1317,7 @@ EndSearch:
             SUISOb = New SetUnitsItemMasterFrm
             SUISOb.ShowDialog()
         End Try
-        Try : SUISOb = Nothing : Catch ex As Exception : End Try
+        Try : SUISOb.Dispose() : SUISOb = Nothing : Catch ex As Exception : End Try
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
         UnitsData = VInfo.GetInventoryStockNumInfo(GlobalStockNum)

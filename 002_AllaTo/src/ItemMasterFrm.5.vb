@@ -271,6 +271,8 @@ Partial Friend Class ItemMasterFrm
             sMatchingText = ManfNameCmb.Text & Chr(KeyAscii)
         End If
 
+        If ManfNameCmb.SelectionStart > -1 Then iSeekingSelStart = ManfNameCmb.SelectionStart
+
         If Len(Trim(sMatchingText)) > 0 Then
 
             ManfNameData = VInfo.SmartComboGetManfNameInfo(sMatchingText)
@@ -474,6 +476,7 @@ EventExitSub:
 
 
             Try
+                If SUISOb IsNot Nothing Then SUISOb.Dispose()
                 SUISOb = Nothing
             Catch ex As Exception
 
