@@ -240,6 +240,28 @@ Public Class BarcodeTests
         Assert.Empty(Items(New PackingListFrm, "LoadPackingType", "PackagingTypeCmb"))
     End Sub
 
+    ' An item type edited and saved under its unchanged name goes back to Edit; deleting the last one empties the grid.
+    <Fact>
+    Public Sub ItemTypeKeptUnderItsNameAndTheLastOneDeleted()
+        For Each r As DataRow In New ItemTypeInfo().GetAllInfo().Tables("PackingListItemType").Rows
+            Call New ItemTypeInfo().DeleteItemType(r("ItemType"))
+        Next
+        Dim shown As New List(Of String)
+        Dim msgs = RunForm(New ItemTypeFrm, Sub(f)
+                                                Dim t = CType(f, ItemTypeFrm)
+                                                t.AddCmd.PerformClick()
+                                                t.ItemTypeTxt.Text = "Crate"
+                                                t.AddCmd.PerformClick()
+                                                t.EditCmd.PerformClick()
+                                                t.EditCmd.PerformClick()
+                                                shown.Add(t.EditCmd.Text)
+                                                t.DelCmd.PerformClick()
+                                                shown.Add(CStr(CType(t.DBGrid1.DataSource, DataTable).Rows.Count))
+                                            End Sub)
+        Assert.Equal({"OK To Delete this Item Type"}, msgs)
+        Assert.Equal({"Edit", "0"}, shown)
+    End Sub
+
     ''' <summary>Sets a prompt set up in BarcoderConfigFrm (Utilities, Change Barcode Prompts) and makes it current.</summary>
     Private Sub SetPrompts(ByVal name As String, ByVal ParamArray prompts As String())
         inputs.Enqueue(name)

@@ -214,6 +214,8 @@ Friend Class CategoryFrm
             ' After SetupGrid1 the current row is row 0.
             SubCategoryDS = ICc.GetSubCategoryInfo(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0))
             DisplaySubCategoryGrid()
+        Else
+            SubCategoryDS.Tables("SubCategory").Clear()
         End If
 
     End Sub
@@ -312,7 +314,7 @@ Friend Class CategoryFrm
 
             ' The duplicate check runs after the unchanged-name test. This order stops a category
             ' saved under its own name from being reported as a duplicate.
-            If rs.Tables("Category").Rows.Count > 0 Then
+            If rs.Tables("Category").Rows.Count > 0 And UCase(OldCategoryName) <> UCase(CategoryNameTxt.Text) Then
 
                 If LanguageFlag = 0 Then Response = MsgBox("Duplicate Category Name please Change", 16, CategoryNameTxt.Text)
                 If LanguageFlag = 1 Then Response = MsgBox("Se trata de un duplicado Nombre, por favor de Cambio", 16, CategoryNameTxt.Text)
@@ -729,7 +731,7 @@ Friend Class CategoryFrm
             ' same name is not reported as a duplicate.
             rs = ICc.GetSingleSubCategoryInfo(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0), SubcategoryNameTxt.Text)
 
-            If rs.Tables("SubCategory").Rows.Count > 0 Then
+            If rs.Tables("SubCategory").Rows.Count > 0 And UCase(OldCategoryName) <> UCase(SubcategoryNameTxt.Text) Then
                 If LanguageFlag = 0 Then Response = MsgBox("Duplicate Sub Category Name please Change", 16, SubcategoryNameTxt.Text)
                 If LanguageFlag = 1 Then Response = MsgBox("Se trata de un duplicado Nombre, por favor de Cambio", 16, SubcategoryNameTxt.Text)
                 SubcategoryNameTxt.Focus()

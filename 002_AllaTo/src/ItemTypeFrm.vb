@@ -241,7 +241,7 @@ Friend Class ItemTypeFrm
 
                 ObjDs = ItemTypeData.GetSingleInfo(ItemTypeTxt.Text)
 
-                If ObjDs.Tables("PackingListItemType").Rows.Count > 0 Then
+                If ObjDs.Tables("PackingListItemType").Rows.Count > 0 And UCase(CurrentPackagingType) <> UCase(ItemTypeTxt.Text) Then
                     If LanguageFlag = 0 Then
                         iAnswer = MsgBox("Duplicate Item Type Please Change", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, ItemTypeTxt.Text)
                     End If
@@ -322,11 +322,11 @@ Friend Class ItemTypeFrm
 
         With DBGrid1
 
-            ' With no rows the DataSource is not reassigned, so the grid keeps whatever it last
-            ' showed.
+            ' The DataSource is always reassigned. With no rows the grid is not expanded or
+            ' navigated.
+            .DataSource = ItemTypeDs.Tables("PackingListItemType")
             If ItemTypeDs.Tables("PackingListItemType").Rows.Count > 0 Then
 
-                .DataSource = ItemTypeDs.Tables("PackingListItemType")
                 ExpandAllRows(DBGrid1)
 
                 .NavigateTo(0, "PackingListItemType")

@@ -195,7 +195,7 @@ Friend Partial Class PackagingTypeFrm
             End If
 
             tmpds = PackagingTypeInfo.GetSingleInfo(PackagingTypeTxt.Text)
-            If tmpds.Tables("PackingListPackagingType").Rows.Count > 0 Then
+            If tmpds.Tables("PackingListPackagingType").Rows.Count > 0 And VB.UCase(CurrentPackagingType) <> VB.UCase(PackagingTypeTxt.Text) Then
                 If GlobalS.LanguageFlag = 0 Then
                     Response = MsgBox("Duplicate Packaging Type, Please Change", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, PackagingTypeTxt.Text)
                 End If
@@ -254,9 +254,9 @@ Friend Partial Class PackagingTypeFrm
         Dim infoObject As New VIC.PackagingTypeInfo()
         With DBGrid1
             PackagingTypeDs = infoObject.GetAllInfo
-            ' The grid is bound only when at least one row exists.
+            ' The grid is always bound; with no rows it is not expanded or navigated.
+            .DataSource = PackagingTypeDs.Tables("PackingListPackagingType")
             If PackagingTypeDs.Tables("PackingListPackagingType").Rows.Count > 0 Then
-                .DataSource = PackagingTypeDs.Tables("PackingListPackagingType")
                 ' Expand(-1) opens every row, and NavigateTo then shows the table's rows starting
                 ' at row 0.
                 ExpandAllRows(DBGrid1)
