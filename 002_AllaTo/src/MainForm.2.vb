@@ -154,6 +154,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -172,6 +173,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -189,6 +191,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -205,6 +208,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -221,6 +225,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -237,6 +242,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -253,6 +259,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -269,6 +276,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -285,6 +293,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -301,6 +310,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -317,6 +327,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try

@@ -73,6 +73,7 @@ Partial Public Class MainForm
         Try
             ' Clearing the reference does not dispose the form. A form closed after ShowDialog is
             ' not disposed automatically.
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -157,6 +158,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -177,6 +179,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -193,6 +196,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -213,6 +217,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -229,6 +234,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -245,6 +251,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -261,6 +268,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -281,6 +289,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -297,6 +306,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -313,6 +323,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -329,6 +340,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -345,6 +357,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -361,6 +374,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -382,6 +396,7 @@ Partial Public Class MainForm
             PasswordForm.ShowDialog()
         End Try
         Try
+            PasswordForm.Dispose()
             PasswordForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -410,6 +425,7 @@ Partial Public Class MainForm
                 TempForm.ShowDialog()
             End Try
             Try
+                TempForm.Dispose()
                 TempForm = Nothing
             Catch OtherEx As Exception
             End Try
@@ -427,6 +443,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -443,6 +460,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -459,6 +477,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -475,6 +494,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -491,6 +511,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -512,6 +533,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -528,6 +550,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -544,6 +567,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -560,6 +584,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -579,6 +604,7 @@ Partial Public Class MainForm
         ' clearing the reference does nothing to the closed dialog.
         Me.Cursor = Cursors.Default
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -594,6 +620,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
@@ -610,6 +637,7 @@ Partial Public Class MainForm
             TempForm.ShowDialog()
         End Try
         Try
+            TempForm.Dispose()
             TempForm = Nothing
         Catch OtherEx As Exception
         End Try
