@@ -44,6 +44,7 @@ Partial Public Class MainForm
                 myForm.ShowDialog()
             End Try
             Try
+                myForm.Dispose()
                 myForm = Nothing
             Catch ex As Exception
             End Try
@@ -63,9 +64,10 @@ Partial Public Class MainForm
             myForm = New CostCodesFrm
             myForm.ShowDialog()
         End Try
-        ' ShowDialog does not dispose the form when it closes. Clearing the local reference only
-        ' leaves it for garbage collection.
+        ' ShowDialog does not dispose the form when it closes, so it is disposed here before the
+        ' local reference is cleared.
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -83,6 +85,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -118,6 +121,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -134,6 +138,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
 
@@ -152,6 +157,7 @@ Partial Public Class MainForm
 
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -168,6 +174,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -202,6 +209,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -222,6 +230,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -263,6 +272,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -279,6 +289,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -295,6 +306,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -311,6 +323,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -327,6 +340,7 @@ Partial Public Class MainForm
             myForm.ShowDialog
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -343,6 +357,7 @@ Partial Public Class MainForm
             myForm.ShowDialog
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -360,6 +375,7 @@ Partial Public Class MainForm
             PackingListForm.ShowDialog()
         End Try
         Try
+            PackingListForm.Dispose()
             PackingListForm = Nothing
         Catch
         End Try
@@ -376,6 +392,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -410,6 +427,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -428,6 +446,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -446,6 +465,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -462,6 +482,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -478,6 +499,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch
         End Try
@@ -526,6 +548,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -542,6 +565,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -590,6 +614,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
         End Try
@@ -607,6 +632,7 @@ Partial Public Class MainForm
             myForm.ShowDialog()
         End Try
         Try
+            myForm.Dispose()
             myForm = Nothing
         Catch ex As Exception
 
