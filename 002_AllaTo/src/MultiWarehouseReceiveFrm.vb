@@ -233,9 +233,9 @@ EventExitSub:
 
         For KLoop = 1 To NumberOfWarehouses
 
-            ' Every RecvQty must hold a number here; a cleared cell leaves DBNull, which the
-            ' implicit Integer conversion cannot take.
-            TempSum += PrintDt.Rows(KLoop - 1).Item("RecvQty")
+            ' A cleared cell leaves DBNull, which the implicit Integer conversion cannot take,
+            ' so it adds nothing to the sum.
+            If Not IsDBNull(PrintDt.Rows(KLoop - 1).Item("RecvQty")) Then TempSum += PrintDt.Rows(KLoop - 1).Item("RecvQty")
 
         Next KLoop
 
@@ -272,7 +272,7 @@ EventExitSub:
 
         For KLoop = 1 To NumberOfWarehouses
 
-            TempSum += PrintDt.Rows(KLoop - 1).Item("RecvQty")
+            If Not IsDBNull(PrintDt.Rows(KLoop - 1).Item("RecvQty")) Then TempSum += PrintDt.Rows(KLoop - 1).Item("RecvQty")
 
         Next KLoop
 
