@@ -227,7 +227,7 @@ Zzz:
                 OffsetDaysTxt.Focus()
                 Exit Sub
             End If
-            If IsNumeric(OffsetDaysTxt.Text) = False Then
+            If IsNumeric(OffsetDaysTxt.Text) = False OrElse CDbl(OffsetDaysTxt.Text) > Integer.MaxValue OrElse CDbl(OffsetDaysTxt.Text) < Integer.MinValue Then
                 If GlobalS.LanguageFlag = 0 Then Msg = MsgBox("Please Enter Numeric Offset Days", MsgBoxStyle.Critical, "Information Required")
                 If GlobalS.LanguageFlag = 1 Then Msg = MsgBox("Por favor, Ingrese numérico Offset Días", MsgBoxStyle.Critical, "Información requirió")
                 OffsetDaysTxt.Focus()

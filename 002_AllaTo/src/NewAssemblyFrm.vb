@@ -156,8 +156,9 @@ Friend Class NewAssemblyFrm
             AssemblyNumTxt.Text = strsqlcheck
         End If
 		
-		' A blank or non-numeric offset becomes "0", so the CInt below always gets numeric text.
-		If Not (IsNumeric(OffsetDaysTxt.Text)) Then
+		' A blank, non-numeric or out-of-range offset becomes "0", so the CInt below always gets
+		' numeric text that fits an Integer.
+		If Not (IsNumeric(OffsetDaysTxt.Text)) OrElse CDbl(OffsetDaysTxt.Text) > Integer.MaxValue OrElse CDbl(OffsetDaysTxt.Text) < Integer.MinValue Then
 			OffsetDaysTxt.Text = "0"
 		End If
 

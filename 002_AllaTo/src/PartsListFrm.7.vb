@@ -364,7 +364,7 @@ Partial Friend Class PartsListFrm
 
 		If AddPartCmd.Text = "Done" Or EditPartCmd.Text = "Done" Then Exit Sub
 		If Not IsNumeric(AssyHrsTxt.Text) Then AssyHrsTxt.Text = "0.0"
-		If Not IsNumeric(OffsetDaysTxt.Text) Then OffsetDaysTxt.Text = "0"
+		If Not IsNumeric(OffsetDaysTxt.Text) OrElse CDbl(OffsetDaysTxt.Text) > Integer.MaxValue OrElse CDbl(OffsetDaysTxt.Text) < Integer.MinValue Then OffsetDaysTxt.Text = "0"
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 		If AssyRevLevelTxt.Text <> LastAssemblyRev Or CSng(AssyHrsTxt.Text) <> LastAssemblyHrs Or CInt(OffsetDaysTxt.Text) <> LastOffsetDays Or DropShipChk.Checked <> LastDropShip Then
 			AssemblyInfoTbl.UpdateRevNumAndLaborHrs(GlobalAssemblyStockNum, UCase(AssyRevLevelTxt.Text), CSng(AssyHrsTxt.Text), CurrentUser, OffsetDaysTxt.Text, DropShipChk.Checked)
