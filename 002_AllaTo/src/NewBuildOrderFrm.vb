@@ -84,8 +84,8 @@ Public Class NewBuildOrderFrm
                 Me.WarehouseLbl.Visible = True
                 Me.WarehouseCmb.Visible = True
             Else
-                Me.WarehouseLbl.Visible = True
-                Me.WarehouseCmb.Visible = True
+                Me.WarehouseLbl.Visible = False
+                Me.WarehouseCmb.Visible = False
             End If
         End If
     End Sub
