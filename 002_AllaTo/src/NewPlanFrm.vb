@@ -125,6 +125,7 @@ Friend Class NewPlanFrm
 		If MultiWarehouseFlag = 1 Then
 			GlobalPlanWarehouseNum = WarehouseCmb.Text
 		End If
+		CancelFlag = False
 		Me.Close()
 		
 	End Sub
@@ -145,8 +146,9 @@ Friend Class NewPlanFrm
 				If LanguageFlag = 1 Then
 					AnswerMsg = MsgBox("Debes agregar un Almacén primero" & vbCr & "Seleccionar el inventario y después agregar el almacén", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Ningún almacén encontrado")
 				End If
-				' Closing here skips the reset of CancelFlag below, so it keeps whatever value it
-				' had before.
+				' Closing here skips the rest of the setup below, so CancelFlag is set to True
+				' first.
+				CancelFlag = True
 				Me.Close()
 				Exit Sub
 			End If
@@ -171,8 +173,8 @@ Friend Class NewPlanFrm
 		CurrentDateLbl.Text = Format(Today, ComputerDateFormat)
 		' Defaults the due date to today, which passes the past-date check.
 		PlanDueDateTxt.Value = Today
-		' Only Cancel sets this back to True, so a Create close leaves it False for the caller.
-		CancelFlag = False
+		' Only Create sets this to False, so any other close leaves it True for the caller.
+		CancelFlag = True
 		
 	End Sub
 	

@@ -200,6 +200,7 @@ Friend Class NewWorkOrderFrm
                 If LanguageFlag = 1 Then
                     Msg = MsgBox("Debes agregar un Almacén primero" & Chr(13) & "Seleccionar el inventario y después agregar el almacén", MsgBoxStyle.Critical, "Ningún almacén encontrado")
                 End If
+                CancelFlag = True
                 DefInstance.Close()
                 Exit Sub
             End If
