@@ -108,6 +108,7 @@ Partial Public Class NewRMAFrm
             TmpUserField5 = CType("", String)
         End If
         Dim tmpAssyRev As String = Assembly.GetAssemblyRevision(StockNumlbl.Text)
+        TmpWeight = CType("", String)
 
         ' A blank assembly revision means a plain part, and its purchase revisions are offered in
         ' the combo. Otherwise the assembly revision is shown in RevNumTxt and the combo is
