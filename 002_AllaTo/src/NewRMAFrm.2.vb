@@ -326,7 +326,7 @@ Partial Public Class NewRMAFrm
 
             Dim Msg As MsgBoxResult
             ' On a bad quantity, the entry stays open so the user can correct it.
-            If IsNumeric(ItemQtyTxt.Text) = False Then
+            If IsNumeric(ItemQtyTxt.Text) = False OrElse Math.Round(CDbl(ItemQtyTxt.Text)) > Integer.MaxValue OrElse Math.Round(CDbl(ItemQtyTxt.Text)) < Integer.MinValue Then
                 If LanguageFlag = 0 Then Msg = MsgBox("Please Enter a Numeric Quantity", MsgBoxStyle.Critical, "Information Required")
                 If LanguageFlag = 1 Then Msg = MsgBox("Por favor, escriba Un numérico Cantidad", MsgBoxStyle.Critical, "Información requirió")
                 ItemQtyTxt.Focus()
@@ -335,7 +335,7 @@ Partial Public Class NewRMAFrm
             Dim strFilter As String
             ' Single quotes are doubled for the filter expression, so a stock number AB'1 becomes
             ' 'AB''1'.
-            strFilter = "AssemblyNum LIKE '" + Replace(StockNumlbl.Text, "'", "''") + "'"
+            strFilter = "AssemblyNum = '" + Replace(StockNumlbl.Text, "'", "''") + "'"
 
             Dim SortStr As String = "AssemblyNum"
             ' Any existing row whose AssemblyNum matches the stock number blocks the add. A part

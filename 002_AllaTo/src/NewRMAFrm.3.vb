@@ -34,7 +34,7 @@ Partial Public Class NewRMAFrm
             ItemQtyTxt.Focus()
         ElseIf EditItemCmd.Text = "Done" Or EditItemCmd.Text = "Completo" Then
             ' Validate the quantity entry
-            If IsNumeric(ItemQtyTxt.Text) = False Then
+            If IsNumeric(ItemQtyTxt.Text) = False OrElse Math.Round(CDbl(ItemQtyTxt.Text)) > Integer.MaxValue OrElse Math.Round(CDbl(ItemQtyTxt.Text)) < Integer.MinValue Then
                 If LanguageFlag = 0 Then MsgBox("Please Enter a Numeric Quantity", vbCritical, "Information Required")
                 If LanguageFlag = 1 Then MsgBox("Por favor, escriba Un numérico Cantidad", vbCritical, "Información requirió")
                 ItemQtyTxt.Focus()
@@ -44,13 +44,12 @@ Partial Public Class NewRMAFrm
             SortColumn = "AssemblyNum"
             ' Only the first of the sorted matches on the grid's assembly number is changed. With
             ' no match the table is untouched, but the controls are still restored.
-            Criteria = "AssemblyNum LIKE '" & DBGrid1.Item(DBGrid1.CurrentRowIndex, 0) & "'"
+            Criteria = "AssemblyNum = '" & Replace(CStr(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0)), "'", "''") & "'"
             RowsToEdit = ItemsDT.Select(Criteria, SortColumn)
             If RowsToEdit.GetUpperBound(0) > -1 Then
                 RowsToEdit(0).BeginEdit()
                 ' IsNumeric accepts decimals, which CInt rounds to even, e.g. "2.5" gives 2 and
-                ' "3.5" gives 4. A value beyond the Integer range passes IsNumeric but makes CInt
-                ' throw.
+                ' "3.5" gives 4. A value beyond the Integer range is rejected by the check above.
                 RowsToEdit(0).Item("ItemQty") = CInt(ItemQtyTxt.Text)
                 If Len(Trim(ItemCommentRTxt.Text)) > 0 Then
                     RowsToEdit(0).Item("ItemComment") = Trim(ItemCommentRTxt.Text)
@@ -94,7 +93,7 @@ Partial Public Class NewRMAFrm
         If PromptText = MsgBoxResult.Yes Then
             ' Get the item from the Datatable to be Removed
             SortColumn = "AssemblyNum"
-            Criteria = "AssemblyNum LIKE '" & DBGrid1.Item(DBGrid1.CurrentRowIndex, 0) & "'"
+            Criteria = "AssemblyNum = '" & Replace(CStr(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0)), "'", "''") & "'"
             RowsToDelete = ItemsDT.Select(Criteria, SortColumn)
 
             ' If it is found in the DataTable, mark it for deletion
