@@ -131,12 +131,12 @@ Partial Public Class NewWorkOrderTravelerFrm
         If LanguageFlag = 0 Then
             TabControl1.TabPages(0).Text = "Information 1"
             TabControl1.TabPages(1).Text = "Information 2"
-            TabControl1.TabPages(1).Text = "Information 3"
+            TabControl1.TabPages(2).Text = "Information 3"
         End If
         If LanguageFlag = 1 Then
             TabControl1.TabPages(0).Text = "Información 1"
             TabControl1.TabPages(1).Text = "Información 2"
-            TabControl1.TabPages(1).Text = "Información 3"
+            TabControl1.TabPages(2).Text = "Información 3"
         End If
         ' Values 0 to 7 select one search option, and any other value leaves none checked.
         ' Checking an option here fires its CheckedChanged handler.
@@ -184,7 +184,7 @@ Partial Public Class NewWorkOrderTravelerFrm
         End If
         ' The traveler, its account and its items are saved in that order, all keyed by the same
         ' number text. The checks above use the trimmed length, but the text is saved as typed.
-        TravelerInfo.AddWorkOrderTraveler(WorkOrderTravelerNumTxt.Text, WorkOrderTravelerNameTxt.Text, WOComment.Text, TravelerDateCreatedLbl.Text, CustomerNameCmb.Text, Format(StartDateTxt.Value, ""), UserDefField1Txt.Text, UserDefField2Txt.Text, UserDefField3Txt.Text, UserDefField4Txt.Text, SerialNumRTxt.Text, CustomerOrderNumTxt.Text, WorkStatusTxt.Text)
+        TravelerInfo.AddWorkOrderTraveler(WorkOrderTravelerNumTxt.Text, WorkOrderTravelerNameTxt.Text, WOComment.Text, TravelerDateCreatedLbl.Text, CustomerNameCmb.Text, Format(StartDateTxt.Value, ComputerDateFormat), UserDefField1Txt.Text, UserDefField2Txt.Text, UserDefField3Txt.Text, UserDefField4Txt.Text, SerialNumRTxt.Text, CustomerOrderNumTxt.Text, WorkStatusTxt.Text)
         ' The account takes only the first 40 characters of the customer name. A 50-character name
         ' is cut to its first 40, and shorter names pass unchanged.
         AInfo.AddAccount(WorkOrderTravelerNumTxt.Text, Strings.Left(CustomerNameCmb.Text, 40))
