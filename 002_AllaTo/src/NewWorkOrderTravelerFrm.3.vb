@@ -279,7 +279,7 @@ Partial Public Class NewWorkOrderTravelerFrm
         Dim Purchase As New PurchaseInfo
         Cursor = Cursors.WaitCursor
 
-        If SearchLst.Items.Count < 1 Then Exit Sub 'right click problem 6/27/2004
+        If SearchLst.Items.Count < 1 Then Cursor = Cursors.Default : Exit Sub 'right click problem 6/27/2004
         If ManfNameOpt.Checked = True Then
             SearchString = "'" & Replace(SearchLst.Text, "'", "''") & "';"
             SearchString = Mid(SearchString, 1, Len(SearchString) - 1)
@@ -415,6 +415,7 @@ Partial Public Class NewWorkOrderTravelerFrm
         If PartNameOpt.Checked = True And GlobalS.DataHasBeenRefined = True Then
             SearchDs = Inv.GetInventoryStockNumInfo(SearchLst.Text)
             DisplayStockScreen(SearchDs)
+            Cursor = Cursors.Default
             Exit Sub
         Else
             If SupplierNumOpt.Checked = True Then
@@ -488,7 +489,7 @@ Partial Public Class NewWorkOrderTravelerFrm
                 Image1.FindImage(Picture1, GlobalS.PictureFilename)
             End If
         End If
-        If PartNameOpt.Checked = True Then
+        If PartNameOpt.Checked = True And GlobalS.DataHasBeenRefined = True Then
             If SearchDs.Tables("Inventory").Rows.Count = 0 Then Exit Sub
             If GlobalS.CheckNull(SearchDs.Tables("Inventory").Rows(SearchLst.SelectedIndex).Item("PartDescription")) = False Then
                 NameLbl.Visible = True
