@@ -303,7 +303,7 @@ Partial Public Class NewWorkOrderTravelerFrm
 
             ' Single quotes are doubled so a stock number such as O'Ring stays inside the string
             ' literal of the filter.
-            SQLStr = "AssemblyNum LIKE '" & Replace(StockNumlbl.Text, "'", "''") & "'"
+            SQLStr = "AssemblyNum = '" & Replace(StockNumlbl.Text, "'", "''") & "'"
             PartUpdateArr = ItemsDT.Select(SQLStr, "AssemblyNum")
 
             ' An empty result array has an upper bound of -1, so this branch means the part is

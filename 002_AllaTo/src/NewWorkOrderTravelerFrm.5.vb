@@ -41,7 +41,7 @@ Partial Public Class NewWorkOrderTravelerFrm
             End If
             ' The "" turns a null assembly number into an empty string, and doubled apostrophes
             ' keep the filter expression valid.
-            ItemFilter = "AssemblyNum LIKE '" & Replace(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0) & "", "'", "''") & "'"
+            ItemFilter = "AssemblyNum = '" & Replace(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0) & "", "'", "''") & "'"
             ItemsSort = "AssemblyNum"
             ItemsFoundRows = ItemsDT.Select(ItemFilter, ItemsSort)
             ' With no matching row, nothing is saved but the form still leaves edit mode.
@@ -85,7 +85,7 @@ Partial Public Class NewWorkOrderTravelerFrm
          MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.YesNo, "Confirmar Eliminar")
         ' If LanguageFlag is neither 0 nor 1, no prompt is shown and nothing is removed.
         If MsgText = MsgBoxResult.Yes Then
-            ItemFilter = "AssemblyNum LIKE '" & Replace(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0) & "", "'", "''") & "'"
+            ItemFilter = "AssemblyNum = '" & Replace(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0) & "", "'", "''") & "'"
             ItemsSort = "AssemblyNum"
             ItemsFoundRows = ItemsDT.Select(ItemFilter, ItemsSort)
             If ItemsFoundRows.GetUpperBound(0) > -1 Then
