@@ -294,7 +294,8 @@ Partial Public Class NewWorkOrderTravelerFrm
             ItemQtyTxt.Focus()
         ElseIf AddItemCmd.Text = "Done" Or AddItemCmd.Text = "Completo" Then
 
-            If IsNumeric(ItemQtyTxt.Text) = False Then
+            If IsNumeric(ItemQtyTxt.Text) = False OrElse Math.Round(CDbl(ItemQtyTxt.Text)) < Integer.MinValue _
+             OrElse Math.Round(CDbl(ItemQtyTxt.Text)) > Integer.MaxValue Then
                 If LanguageFlag = 0 Then Msg = MsgBox("Please Enter a Numeric Quantity", MsgBoxStyle.Critical, "Information Required")
                 If LanguageFlag = 1 Then Msg = MsgBox("Por favor, escriba Un numérico Cantidad", MsgBoxStyle.Critical, "Información requirió")
                 ItemQtyTxt.Focus()

@@ -33,7 +33,8 @@ Partial Public Class NewWorkOrderTravelerFrm
             ItemQtyTxt.Visible = True
             ItemQtyTxt.Focus()
         ElseIf EditItemCmd.Text = "Done" Or EditItemCmd.Text = "Completo" Then
-            If Not IsNumeric(ItemQtyTxt.Text) Then
+            If Not IsNumeric(ItemQtyTxt.Text) OrElse Math.Round(CDbl(ItemQtyTxt.Text)) < Integer.MinValue _
+             OrElse Math.Round(CDbl(ItemQtyTxt.Text)) > Integer.MaxValue Then
                 If LanguageFlag = 0 Then MsgBox("Please Enter a Numeric Quantity", MsgBoxStyle.Critical, "Information Required")
                 If LanguageFlag = 1 Then MsgBox("Por favor, escriba Un numérico Cantidad", MsgBoxStyle.Critical, "Información requirió")
                 ItemQtyTxt.Focus()
@@ -48,7 +49,7 @@ Partial Public Class NewWorkOrderTravelerFrm
             If ItemsFoundRows.GetUpperBound(0) > -1 Then
                 ItemsFoundRows(0).BeginEdit()
                 ' IsNumeric accepts decimals such as "2.5", which CInt rounds to 2; values outside
-                ' the Integer range throw.
+                ' the Integer range are turned away by the check above.
                 ItemsFoundRows(0)("ItemQty") = CInt(ItemQtyTxt.Text)
                 ' A blank or all-space comment is stored as an empty string, not null.
                 If Len(Trim(ItemCommentRTxt.Text)) > 0 Then
