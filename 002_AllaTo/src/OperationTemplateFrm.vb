@@ -65,14 +65,12 @@ Public Class OperationTemplateFrm
                     ConfirmAns = MsgBox("Name MUST be up to 30 Chars Max", MsgBoxStyle.OkCancel, "Invalid Number of Chrs")
                     If ConfirmAns = MsgBoxResult.Cancel Then
                         NewCmd.Text = "Create New Template"
-                        EditCmd.Enabled = True
-                        DelCmd.Enabled = True
+                        RestoreRightsButtons()
                         Exit Sub
                     End If
                 ElseIf Len(Trim(GlobalTemplateName)) = 0 Then
                     NewCmd.Text = "Create New Template"
-                    EditCmd.Enabled = True
-                    DelCmd.Enabled = True
+                    RestoreRightsButtons()
                     Exit Sub
                 Else
 
@@ -83,7 +81,7 @@ Public Class OperationTemplateFrm
                     ' joined. The result is both the duplicate lookup key and the name stored on
                     ' the rows.
                     For I = 1 To Len(Trim(GlobalTemplateName))
-                        BadChars = CheckAndFixSQLChar4(Mid(GlobalTemplateName, I, 1))
+                        BadChars = CheckAndFixSQLChar4(Mid(Trim(GlobalTemplateName), I, 1))
                         TempString = TempString & BadChars
                     Next I
                     'See if Template already there
@@ -93,8 +91,7 @@ Public Class OperationTemplateFrm
                         ConfirmAns = MsgBox("Duplicate Name Please Change", MsgBoxStyle.OkCancel, "Duplicate Name")
                         If ConfirmAns = MsgBoxResult.Cancel Then
                             NewCmd.Text = "Create New Template"
-                            EditCmd.Enabled = True
-                            DelCmd.Enabled = True
+                            RestoreRightsButtons()
                             Exit Sub
                         End If
                     Else
@@ -138,12 +135,22 @@ Public Class OperationTemplateFrm
             InfoTxt.Text = "Available Templates"
             GetAvailableTemplateNames()
             NewCmd.Text = "Create New Template"
-            EditCmd.Enabled = True
-            DelCmd.Enabled = True
+            RestoreRightsButtons()
             Exit Sub
         End If
 
 
+    End Sub
+    Private Sub RestoreRightsButtons()
+        If UCase(GlobalPassword) <> SP Then
+            NewCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("EmployeeAdd")
+            EditCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("EmployeeEdit")
+            DelCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("EmployeeDelete")
+        Else
+            NewCmd.Enabled = True
+            EditCmd.Enabled = True
+            DelCmd.Enabled = True
+        End If
     End Sub
     Private Sub SetupOperationGrid()
         Dim ts As New DataGridTableStyle
@@ -599,8 +606,7 @@ Public Class OperationTemplateFrm
             InfoTxt.Text = "Available Templates"
             GetAvailableTemplateNames()
             EditCmd.Text = "Edit Template"
-            NewCmd.Enabled = True
-            DelCmd.Enabled = True
+            RestoreRightsButtons()
             Exit Sub
         End If
     End Sub
