@@ -521,6 +521,18 @@ Public Class AssemblyTests
     End Sub
 
     <Fact>
+    Public Sub OperationNameWithLeadingSpacesIsSavedWhole()
+        Exec("Wholesale.mdb", "DELETE FROM Operations")
+        OnMenu(Of OperationsFrm)(Function(m) m.AddEditOperationsMnu,
+            Sub(o)
+                o.AddCmd.PerformClick()
+                o.OperationNameTxt.Text = "  Solder"
+                o.AddCmd.PerformClick()
+            End Sub)
+        Assert.Equal("Solder", Rows("Wholesale.mdb", "SELECT OperationName FROM Operations"))
+    End Sub
+
+    <Fact>
     Public Sub WipShortagesAndAssemblyBurdenAreShown()
         AddBoard()
         Exec("Assembly.mdb", "DELETE FROM WorkOrderShortParts", "INSERT INTO WorkOrderShortParts (WorkOrderNum, AssemblyNumber, ChildPartNum, QtyShort, ItemNumber) VALUES ('WO1', 'ASSY1', 'C-2', 4, 2)")

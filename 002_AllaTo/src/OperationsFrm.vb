@@ -83,7 +83,7 @@ Friend Class OperationsFrm
             ' Each character passes through CheckAndFixSQLChar4 on its own. The result replaces
             ' the box text so that the duplicate check and the save both use the cleaned name.
             For I As Integer = 1 To Len(Trim(OperationNameTxt.Text))
-                tempstr = tempstr & CheckAndFixSQLChar4(Mid(OperationNameTxt.Text, I, 1))
+                tempstr = tempstr & CheckAndFixSQLChar4(Mid(Trim(OperationNameTxt.Text), I, 1))
             Next I
             OperationNameTxt.Text = tempstr
             TempDs = OperationRecord.GetSingleInfo(OperationNameTxt.Text)
@@ -277,7 +277,7 @@ Friend Class OperationsFrm
 			
             Dim tempstr As String = ""
             For I As Integer = 1 To Len(Trim(OperationNameTxt.Text))
-                tempstr = tempstr & CheckAndFixSQLChar4(Mid(OperationNameTxt.Text, I, 1))
+                tempstr = tempstr & CheckAndFixSQLChar4(Mid(Trim(OperationNameTxt.Text), I, 1))
             Next I
             OperationNameTxt.Text = tempstr
             TempDs = OperationRecord.GetSingleInfo(OperationNameTxt.Text)
