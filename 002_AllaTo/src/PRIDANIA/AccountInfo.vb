@@ -150,7 +150,7 @@ Namespace PRIDANIA
             Dim SQLCommand As New OleDbCommand("ReqAccount", Connection)
             With SQLCommand
                 .Connection = Connection
-                .CommandText = "SELECT * FROM ReqAccount WHERE AccountNum LIKE ?" & " ORDER BY AccountNum " & ";"
+                .CommandText = "SELECT * FROM ReqAccount WHERE AccountNum = ?" & " ORDER BY AccountNum " & ";"
                 .Parameters.AddWithValue("AccountNum", If(OldNum, ""))
 
             End With
@@ -190,7 +190,7 @@ Namespace PRIDANIA
             Dim SQLCommand As New OleDbCommand("ReqAccount", Connection)
             With SQLCommand
                 .Connection = Connection
-                .CommandText = "SELECT * FROM ReqAccount WHERE AccountNum LIKE ?" & " ORDER BY AccountNum " & ";"
+                .CommandText = "SELECT * FROM ReqAccount WHERE AccountNum = ?" & " ORDER BY AccountNum " & ";"
                 .Parameters.AddWithValue("AccountNum", If(AccountNum, ""))
             End With
             SQLDataAdapter.SelectCommand = SQLCommand
