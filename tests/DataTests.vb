@@ -128,6 +128,25 @@ Public Class DataTests
         Assert.Equal(5 + 2 * (3 * 2 + 5) + (2 + 2 * 1) * 10, burden.GetAssyBurdenCost(top), 3)
     End Sub
 
+    ' SUB (1 x P1 at 2.00) is used in A and in B; A is used in TA, B in TB. Costing SUB re-costs both chains.
+    <Fact>
+    Public Sub AssemblyCostRollsUpThroughEveryParentOfALevel()
+        Dim [sub] = S1 & "U", a = S1 & "A", b = S1 & "B", ta = S1 & "TA", tb = S1 & "TB", p1 = S1 & "1"
+        AddPoLine(p1, p1, 10, 2, received:=10)
+        For Each n In {[sub], a, b, ta, tb} : AddAssembly(n, "0") : Next
+        Dim ai As New AssemblyInfo
+        ai.AddAssemblyPart([sub], p1, "Each", "1", "", "1", "")
+        ai.AddAssemblyPart(a, [sub], "Each", "1", "", "1", "")
+        ai.AddAssemblyPart(b, [sub], "Each", "1", "", "1", "")
+        ai.AddAssemblyPart(ta, a, "Each", "1", "", "1", "")
+        ai.AddAssemblyPart(tb, b, "Each", "1", "", "1", "")
+        ai.CalcLevels([sub])
+        Call New AssemblyCostInfo().GetAssemblyCompleteCost([sub], New ProgressBar)
+        Dim burden As New BurdenCostInfo
+        Assert.Equal(2.0, burden.GetAssyBurdenCost(ta), 3)
+        Assert.Equal(2.0, burden.GetAssyBurdenCost(tb), 3)
+    End Sub
+
     <Fact>
     Public Sub LastNumInfoHandsOutTheNextNumber()
         Dim ln As New LastNumInfo

@@ -27,12 +27,15 @@ Public Class AssemblyCostInfo
         Dim WhereUsedCount As Integer
         Dim AssyArray() As String
         Dim AssyParentArray() As String
+        Dim NextParentArray() As String
+        Dim NextCount As Integer
         Dim SubAssyQtyArray() As Integer
         Dim PurchaseInfo As New PurchaseInfo
         Dim AssyInfo As New AssemblyInfo
         ReDim AssyArray(1)
         ReDim SubAssyQtyArray(1)
         ReDim AssyParentArray(1)
+        ReDim NextParentArray(0)
 
         'This load purchase cost and inventory issued dataset from sql to use encached data to improve performance
         'Note the purchase cost data is loaded again after each level's costs are stored, so the levels above price it at its new cost
@@ -85,21 +88,27 @@ Public Class AssemblyCostInfo
                 Next N
                 PurchaseInfo.GetALLPurchaseCostInfo()
                 If WhereUsedCount > 0 Then
-                    ' ReDim without Preserve discards the previous level's parents; index 0 stays
-                    ' unused.
-                    ReDim AssyParentArray(WhereUsedCount)
+                    ' Users of every assembly in this level are collected for the next level;
+                    ' index 0 stays unused.
+                    ReDim Preserve NextParentArray(NextCount + WhereUsedCount)
                     'make the parent array = current assembly array
                     For p As Integer = 1 To WhereUsedCount
-                        AssyParentArray(p) = AssyArray(p)
+                        NextParentArray(NextCount + p) = AssyArray(p)
                     Next p
-                    'update loop
-                    LoopCounter = WhereUsedCount
-                    FirstFlag = False
-                    Continue Do  'out of for loop
+                    NextCount += WhereUsedCount
                 End If
                 'allow screen updates
                 Application.DoEvents()
             Next K
+            If NextCount > 0 Then
+                AssyParentArray = NextParentArray
+                'update loop
+                LoopCounter = NextCount
+                FirstFlag = False
+                NextCount = 0
+                ReDim NextParentArray(0)
+                Continue Do
+            End If
             ' This point is reached only when no K in this pass produced any where-used rows.
             Exit Do
         Loop
@@ -566,7 +575,7 @@ Public Class AssemblyCostInfo
         '...........................................
         'below gets the assembly level info for all assys
         '............................................
-        sqlStr = "'" & AssyNum & "'ORDER BY L0,L1,L2,L3,L4,L5,L6,L7,L8,L9,L10,L11,L12,L13,L14,L15 ;"
+        sqlStr = "'" & Replace(AssyNum, "'", "''") & "'ORDER BY L0,L1,L2,L3,L4,L5,L6,L7,L8,L9,L10,L11,L12,L13,L14,L15 ;"
         Dim CountL0Lvls As Integer
         Dim CountL1Lvls As Integer
         Dim CountL2Lvls As Integer
