@@ -28,7 +28,7 @@ Partial Public Class AssemblyInfo
         DS.Clear()
         DA.Fill(DS, "AssemblyMaster")
         DT = DS.Tables("AssemblyMaster")
-        MySearch = "ChildPartNum LIKE '" & ChildPartNum & "'"
+        MySearch = "ChildPartNum = '" & If(ChildPartNum, String.Empty).Replace("'", "''") & "'"
         ResultDV = DT.Select(MySearch, FindField)
 
         For UpperBound = 0 To ResultDV.GetUpperBound(0)
@@ -119,7 +119,7 @@ Partial Public Class AssemblyInfo
         Dim FileNumber As Integer = FreeFile()
         FileExists = SystemImageDir & CoLogo & PictureType
         Dim stream As FileStream = New FileStream(FileExists, FileMode.OpenOrCreate, FileAccess.Read)
-        Dim logo2(stream.Length) As Byte
+        Dim logo2(stream.Length - 1) As Byte
 
         stream.Read(logo2, 0, CType(stream.Length, Integer))
         stream.Close()
