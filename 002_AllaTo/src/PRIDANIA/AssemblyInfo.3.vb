@@ -73,7 +73,7 @@ Partial Public Class AssemblyInfo
         os = New FileStream(filewithpath, FileMode.OpenOrCreate, FileAccess.Read)
 
         Dim imageData As Byte()
-        imageData = New Byte(os.Length) {}
+        imageData = New Byte(os.Length - 1) {}
 
         os.Read(imageData, 0, os.Length)
         os.Close()
@@ -149,7 +149,8 @@ Partial Public Class AssemblyInfo
         ds2.Clear()
         da2.Fill(ds2, "LevelMaster")
         If ds2.Tables("LevelMaster").Rows.Count < 1 Then
-            Return ds2
+            x.LoadMultiLevelPrint(lastAssemblyNumber, lastAssemblyName, lastAssemblyNumber, lastAssemblyName, 1, ds, arrayindex, imageData, AssemblyNumRev, ProgressBar1, PrintPictures)
+            Return ds
         End If
 
         index = 0
@@ -271,6 +272,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level2)
                 index = index + 1
                 ArrayAssembly(index, 1) = level2
+                level3name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1) 'legacy data: some assembly names are numbers, use dts in report to fix problem
                 ArrayAssembly(index, 3) = 1
             End If
@@ -281,6 +283,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level3)
                 index = index + 1
                 ArrayAssembly(index, 1) = level3
+                level4name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 2
             End If
@@ -291,6 +294,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level4)
                 index = index + 1
                 ArrayAssembly(index, 1) = level4
+                level5name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 3
             End If
@@ -301,6 +305,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level5)
                 index = index + 1
                 ArrayAssembly(index, 1) = level5
+                level6name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 4
             End If
@@ -311,6 +316,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level6)
                 index = index + 1
                 ArrayAssembly(index, 1) = level6
+                level7name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 5
             End If
@@ -321,6 +327,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level7)
                 index = index + 1
                 ArrayAssembly(index, 1) = level7
+                level8name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 6
             End If
@@ -331,6 +338,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level8)
                 index = index + 1
                 ArrayAssembly(index, 1) = level8
+                level9name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 7
             End If
@@ -341,6 +349,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level9)
                 index = index + 1
                 ArrayAssembly(index, 1) = level9
+                level10name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 8
             End If
@@ -351,6 +360,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level10)
                 index = index + 1
                 ArrayAssembly(index, 1) = level10
+                level11name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 9
             End If
@@ -361,6 +371,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level11)
                 index = index + 1
                 ArrayAssembly(index, 1) = level11
+                level12name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 10
             End If
@@ -371,6 +382,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level12)
                 index = index + 1
                 ArrayAssembly(index, 1) = level12
+                level13name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 11
             End If
@@ -381,6 +393,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level13)
                 index = index + 1
                 ArrayAssembly(index, 1) = level13
+                level14name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 12
             End If
@@ -391,6 +404,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level14)
                 index = index + 1
                 ArrayAssembly(index, 1) = level14
+                level15name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 13
             End If
@@ -401,6 +415,7 @@ Partial Public Class AssemblyInfo
                 AssemblyName1 = x.GetAssemblyName1(level15)
                 index = index + 1
                 ArrayAssembly(index, 1) = level15
+                level16name = " "
                 ArrayAssembly(index, 2) = CStr(AssemblyName1)
                 ArrayAssembly(index, 3) = 14
             End If
