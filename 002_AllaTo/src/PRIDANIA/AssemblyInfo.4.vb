@@ -204,7 +204,7 @@ Partial Public Class AssemblyInfo
 
         If Data.Tables("AssemblyName").Rows.Count > 0 Then
 
-            Return (CSng(Data.Tables("AssemblyName").Rows(0).Item("LaborHrs")))
+            If Not IsDBNull(Data.Tables("AssemblyName").Rows(0).Item("LaborHrs")) Then Return (CSng(Data.Tables("AssemblyName").Rows(0).Item("LaborHrs")))
 
         End If
 

@@ -332,7 +332,7 @@ Partial Public Class AssemblyInfo
                     Released = ""
                     ReleasedDate = ""
                 End If
-                LaborHrs = Dataset5.Tables("AssemblyName").Rows(0).Item("LaborHrs")
+                If Not IsDBNull(Dataset5.Tables("AssemblyName").Rows(0).Item("LaborHrs")) Then LaborHrs = Dataset5.Tables("AssemblyName").Rows(0).Item("LaborHrs")
             End If
 
             ProgressBar1.Maximum = mydataset.Tables("AssemblyMaster").Rows.Count
