@@ -212,6 +212,7 @@ Partial Public Class AssemblyInfo
                     n3 = New TreeNode
                     n3.Text = strL1
                     entry1.Nodes.Add(n3)
+                    strL2Temp = " "
                 End If
                 If strL2 <> strL2Temp And strL2 <> " " Then
                     n4 = New TreeNode
@@ -219,78 +220,91 @@ Partial Public Class AssemblyInfo
                     ' A level can be attached only once a node exists at the level above. n3 to
                     ' n16 are Nothing until their level has been added at least once.
                     n3.Nodes.Add(n4)
+                    strL3Temp = " "
                 End If
 
                 If strL3 <> strL3Temp And strL3 <> " " Then
                     n5 = New TreeNode
                     n5.Text = strL3
                     n4.Nodes.Add(n5)
+                    strL4Temp = " "
                 End If
 
                 If strL4 <> strL4Temp And strL4 <> " " Then
                     n6 = New TreeNode
                     n6.Text = strL4
                     n5.Nodes.Add(n6)
+                    strL5Temp = " "
                 End If
 
                 If strL5 <> strL5Temp And strL5 <> " " Then
                     n7 = New TreeNode
                     n7.Text = strL5
                     n6.Nodes.Add(n7)
+                    strL6Temp = " "
                 End If
 
                 If strL6 <> strL6Temp And strL6 <> " " Then
                     n8 = New TreeNode
                     n8.Text = strL6
                     n7.Nodes.Add(n8)
+                    strL7Temp = " "
                 End If
 
                 If strL7 <> strL7Temp And strL7 <> " " Then
                     n9 = New TreeNode
                     n9.Text = strL7
                     n8.Nodes.Add(n9)
+                    strL8Temp = " "
                 End If
 
                 If strL8 <> strL8Temp And strL8 <> " " Then
                     n10 = New TreeNode
                     n10.Text = strL8
                     n9.Nodes.Add(n10)
+                    strL9Temp = " "
                 End If
 
                 If strL9 <> strL9Temp And strL9 <> " " Then
                     n11 = New TreeNode
                     n11.Text = strL9
                     n10.Nodes.Add(n11)
+                    strL10Temp = " "
                 End If
 
                 If strL10 <> strL10Temp And strL10 <> " " Then
                     n12 = New TreeNode
                     n12.Text = strL10
                     n11.Nodes.Add(n12)
+                    strL11Temp = " "
                 End If
 
                 If strL11 <> strL11Temp And strL11 <> " " Then
                     n13 = New TreeNode
                     n13.Text = strL11
                     n12.Nodes.Add(n13)
+                    strL12Temp = " "
                 End If
 
                 If strL12 <> strL12Temp And strL12 <> " " Then
                     n14 = New TreeNode
                     n14.Text = strL12
                     n13.Nodes.Add(n14)
+                    strL13Temp = " "
                 End If
 
                 If strL13 <> strL13Temp And strL13 <> " " Then
                     n15 = New TreeNode
                     n15.Text = strL13
                     n14.Nodes.Add(n15)
+                    strL14Temp = " "
                 End If
 
                 If strL14 <> strL14Temp And strL14 <> " " Then
                     n16 = New TreeNode
                     n16.Text = strL14
                     n15.Nodes.Add(n16)
+                    strL15Temp = " "
                 End If
 
                 If strL15 <> strL15Temp And strL15 <> " " Then
