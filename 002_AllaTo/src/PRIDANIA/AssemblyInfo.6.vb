@@ -197,7 +197,7 @@ Partial Public Class AssemblyInfo
         Cmd.Connection = dCon
         Cmd.Parameters.AddWithValue("@AssemblyNumber", AssemblyNumber)
 
-        Cmd.CommandText = "SELECT * FROM AssemblyName WHERE AssemblyNumber LIKE ? ORDER BY AssemblyNumber " & ";"
+        Cmd.CommandText = "SELECT * FROM AssemblyName WHERE AssemblyNumber = ? ORDER BY AssemblyNumber " & ";"
         dAd.SelectCommand = Cmd
         dSet.Clear()
         dAd.Fill(dSet, "AssemblyName")
@@ -222,7 +222,7 @@ Partial Public Class AssemblyInfo
 
         Cmd.Parameters.AddWithValue("@AssemblyNum", AssemblyNum)
         Cmd.Connection = dCon
-        Cmd.CommandText = "SELECT * FROM AssemblyMaster WHERE ParentAssemblyNumber LIKE ? ORDER BY ItemNumber " & ";"
+        Cmd.CommandText = "SELECT * FROM AssemblyMaster WHERE ParentAssemblyNumber = ? ORDER BY ItemNumber " & ";"
         DAd.SelectCommand = Cmd
         DSet.Clear()
         DAd.Fill(DSet, "AssemblyMaster")
@@ -251,7 +251,7 @@ Partial Public Class AssemblyInfo
 
         Cmd.Parameters.AddWithValue("@AssemblyNum", AssemblyNum)
         Cmd.Connection = dCon
-        Cmd.CommandText = "SELECT  * FROM LevelMaster WHERE L0  LIKE ?"
+        Cmd.CommandText = "SELECT  * FROM LevelMaster WHERE L0  = ?"
         DAd.SelectCommand = Cmd
         DSet.Clear()
         DAd.Fill(DSet, "LevelMaster")
