@@ -89,7 +89,7 @@ Partial Public Class AssemblyInfo
         CmdTxt2 = "?"
         objCmd.Parameters.AddWithValue("ParentAssemblyNumber", If(ParentAssemblyNumber, ""))
         objCmd.Parameters.AddWithValue("ChildPartNum", If(ChildPartNum, ""))
-        objCmd.CommandText = "SELECT * FROM AssemblyMaster WHERE ParentAssemblyNumber LIKE " & CmdTxt1 & " AND ChildPartNum LIKE " & CmdTxt2 & " AND OutDate IS NULL  ORDER BY ChildPartNum ;"
+        objCmd.CommandText = "SELECT * FROM AssemblyMaster WHERE ParentAssemblyNumber = " & CmdTxt1 & " AND ChildPartNum = " & CmdTxt2 & " AND OutDate IS NULL  ORDER BY ChildPartNum ;"
         objAdapter.SelectCommand = objCmd
         objDataSet.Clear()
         objAdapter.Fill(objDataSet, "AssemblyMaster")
@@ -109,7 +109,7 @@ Partial Public Class AssemblyInfo
             objAdapter.Update(objDataSet, "AssemblyMaster")
             objCmd.Parameters.Clear()
             objCmd.Parameters.AddWithValue("ParentAssemblyNumber", If(ParentAssemblyNumber, ""))
-            objCmd.CommandText = "SELECT * FROM AssemblyName WHERE AssemblyNumber LIKE " & CmdTxt1 & " ORDER BY AssemblyNumber ;"
+            objCmd.CommandText = "SELECT * FROM AssemblyName WHERE AssemblyNumber = " & CmdTxt1 & " ORDER BY AssemblyNumber ;"
             objAdapter.SelectCommand = objCmd
             objDataSet.Clear()
             objAdapter.Fill(objDataSet, "AssemblyName")
@@ -279,10 +279,15 @@ Partial Public Class AssemblyInfo
         Dim RowNo As Integer
         For RowNo = 1 To objDataSet.Tables("AssemblyMaster").Rows.Count
             PB.Value = RowNo
-            SearchString = "StockNum LIKE '" & objDataSet.Tables("AssemblyMaster").Rows(RowNo - 1).Item("ChildPartNum") & "'"
+            SearchString = "StockNum = '" & Replace(CStr(objDataSet.Tables("AssemblyMaster").Rows(RowNo - 1).Item("ChildPartNum")), "'", "''") & "'"
             rowFound = objTable.Select(SearchString, SortExpression)
-            ManfPartNum = rowFound(0).Item("ManfPartNum")
-            StockNum = rowFound(0).Item("StockNum")
+            If rowFound.Length > 0 Then
+                ManfPartNum = If(IsDBNull(rowFound(0).Item("ManfPartNum")), "", CStr(rowFound(0).Item("ManfPartNum")))
+                StockNum = rowFound(0).Item("StockNum")
+            Else
+                ManfPartNum = ""
+                StockNum = ""
+            End If
             If Not (CheckNull(objDataSet.Tables("AssemblyMaster").Rows(RowNo - 1).Item("RevLevel"))) Then
                 RevNum = objDataSet.Tables("AssemblyMaster").Rows(RowNo - 1).Item("RevLevel")
             Else
@@ -294,7 +299,7 @@ Partial Public Class AssemblyInfo
                 PartDescr = " "
             End Try
             ListTxt = objDataSet.Tables("AssemblyMaster").Rows(RowNo - 1).Item("ItemNumber")
-            StrLen = 24 - Len(objDataSet.Tables("AssemblyMaster").Rows(RowNo - 1).Item("ChildPartNum"))
+            StrLen = Math.Max(24 - Len(objDataSet.Tables("AssemblyMaster").Rows(RowNo - 1).Item("ChildPartNum")), 0)
             ListTxt = ListTxt + objDataSet.Tables("AssemblyMaster").Rows(RowNo - 1).Item("ChildPartNum") + VB.StrDup(StrLen, " ")
 
             ListTxt = ListTxt + PartDescr
@@ -328,7 +333,7 @@ Partial Public Class AssemblyInfo
         CmdTxt2 = "?"
         objCmd.Parameters.AddWithValue("ParentAssemblyNumber", If(ParentAssemblyNumber, ""))
         objCmd.Parameters.AddWithValue("ChildPartNum", If(ChildPartNum, ""))
-        objCmd.CommandText = "SELECT * FROM AssemblyMaster WHERE ParentAssemblyNumber LIKE " & CmdTxt1 & " AND ChildPartNum LIKE " & CmdTxt2 & " AND OutDate IS NULL " & " ORDER BY ChildPartNum " & ";"
+        objCmd.CommandText = "SELECT * FROM AssemblyMaster WHERE ParentAssemblyNumber = " & CmdTxt1 & " AND ChildPartNum = " & CmdTxt2 & " AND OutDate IS NULL " & " ORDER BY ChildPartNum " & ";"
 
         objAdapter.SelectCommand = objCmd
         objDataSet.Clear()
@@ -349,7 +354,7 @@ Partial Public Class AssemblyInfo
 
             objCmd.Parameters.Clear()
             objCmd.Parameters.AddWithValue("ParentAssemblyNumber", If(ParentAssemblyNumber, ""))
-            objCmd.CommandText = "SELECT * FROM AssemblyName WHERE AssemblyNumber LIKE " & CmdTxt1 & " ORDER BY AssemblyNumber " & ";"
+            objCmd.CommandText = "SELECT * FROM AssemblyName WHERE AssemblyNumber = " & CmdTxt1 & " ORDER BY AssemblyNumber " & ";"
             objAdapter.SelectCommand = objCmd
             objDataSet.Clear()
             objAdapter.Fill(objDataSet, "AssemblyName")
