@@ -388,7 +388,7 @@ Partial Public Class AssemblyInfo
 
                     With New System.IO.FileStream(Filenm, IO.FileMode.OpenOrCreate, IO.FileAccess.Read)
                         Dim FileContents() As Byte
-                        ReDim FileContents(.Length)
+                        ReDim FileContents(.Length - 1)
                         .Read(FileContents, 0, .Length)
                         .Close()
                         MultiLevelRow1.Item("PartImage") = FileContents
