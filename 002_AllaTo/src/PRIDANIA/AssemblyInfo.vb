@@ -67,7 +67,7 @@ Namespace PRIDANIA
 
             With Cmd
                 .Connection = Cnn
-                .CommandText = "SELECT ParentAssemblyNumber , ChildPartNum ,OutDate , ItemNumber , AutoNumber FROM AssemblyMaster WHERE ChildPartNum LIKE ? ORDER BY ItemNumber ;"
+                .CommandText = "SELECT ParentAssemblyNumber , ChildPartNum ,OutDate , ItemNumber , AutoNumber FROM AssemblyMaster WHERE ChildPartNum = ? ORDER BY ItemNumber ;"
             End With
 
 
@@ -249,7 +249,7 @@ Namespace PRIDANIA
 
             With Cmd
                 .Connection = Cnn
-                .CommandText = "SELECT ChildPartNum , ItemNumber , AutoNumber FROM ReleasedAssemblyMaster WHERE ChildPartNum LIKE ? ORDER BY ItemNumber ;"
+                .CommandText = "SELECT ChildPartNum , ItemNumber , AutoNumber FROM ReleasedAssemblyMaster WHERE ChildPartNum = ? ORDER BY ItemNumber ;"
             End With
 
 
@@ -591,7 +591,7 @@ NextNum:
 
             With Cmd
                 .Connection = Cnn
-                .CommandText = "SELECT AssemblyNumber FROM AssemblyName WHERE AssemblyNumber LIKE ?"
+                .CommandText = "SELECT AssemblyNumber FROM AssemblyName WHERE AssemblyNumber = ?"
             End With
 
             Data.SelectCommand = Cmd

@@ -14,7 +14,7 @@ Namespace PRIDANIA
             SearchString = If(OldNum, "")
 
             MyFullCmd.Connection = MyFullCnn
-            MyFullCmd.CommandText = "SELECT AutoNumber, StockNum    FROM ECOChangeItems WHERE StockNum  LIKE ?"
+            MyFullCmd.CommandText = "SELECT AutoNumber, StockNum    FROM ECOChangeItems WHERE StockNum  = ?"
             MyFullCmd.Parameters.AddWithValue("@SearchString", SearchString)
             MyDa.SelectCommand = MyFullCmd
             MyFullDs.Clear()
