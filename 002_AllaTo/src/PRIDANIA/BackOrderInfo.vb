@@ -130,10 +130,10 @@ Public Class BackOrderInfo
 		' WhatNum must be exactly "StockNum" or "ManfPartNum", because the text is compared
 		' case-sensitively. Any other value leaves the constructor's command text in place.
 		If WhatNum = "StockNum" Then
-			cmd.CommandText = "SELECT * FROM BackOrder WHERE StockNum LIKE ? ORDER BY StockNum ;"
+			cmd.CommandText = "SELECT * FROM BackOrder WHERE StockNum = ? ORDER BY StockNum ;"
 		End If
 		If WhatNum = "ManfPartNum" Then
-			cmd.CommandText = "SELECT * FROM BackOrder WHERE ManfPartNum LIKE ? ORDER BY StockNum ;"
+			cmd.CommandText = "SELECT * FROM BackOrder WHERE ManfPartNum = ? ORDER BY StockNum ;"
 		End If
 		cmd.Parameters.AddWithValue("@OldNum", If(OldNum, ""))
 		DataAdapter1.SelectCommand = cmd
