@@ -194,7 +194,7 @@ Namespace PRIDANIA
             VoiceDataSet.Tables("Voice").Rows(0).BeginEdit()
             'This will edit the prompt info in the VoiceDataSet after testing
             If Len(Trim(InfoAry(1))) > 0 Then
-                VoiceDataSet.Tables("Voice").Rows(0)("NamePrompt") = InfoAry(1)
+                VoiceDataSet.Tables("Voice").Rows(0)("NamePrompt") = Trim(InfoAry(1))
             Else
                 VoiceDataSet.Tables("Voice").Rows(0)("NamePrompt") = " "
             End If
