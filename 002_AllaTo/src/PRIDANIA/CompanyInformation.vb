@@ -180,6 +180,7 @@ Namespace PRIDANIA
                 If Len(Trim(Emailserver)) > 0 Then drow("EmailServer") = Emailserver
                 If Len(Trim(EmailSubject)) > 0 Then drow("EmailSubject") = EmailSubject
                 If Len(Trim(EmailBody)) > 0 Then drow("EmailBody") = EmailBody
+                If Len(Trim(Salesftr)) > 0 Then drow("SalesFooterMemo") = Salesftr
                 drow("UseAuthentication") = UseAuthentication
                 drow("UserAuthentication") = UserAuthentication
                 drow("SystemAuthentication") = SystemAuthentication
@@ -220,10 +221,10 @@ Namespace PRIDANIA
             Try
                 Daptr1.Fill(DatasetInfo, "CompanyInfo")
             Catch Ex As Exception
+                Throw
             End Try
 
-            ' If the fill failed, the table is absent and this line throws. That exception is not
-            ' caught here.
+            ' A failed fill is passed on to the caller above, so the table is present here.
             If DatasetInfo.Tables("CompanyInfo").Rows.Count > 0 Then
                 ' A value that CheckNull reports as null gives an empty footer, the same as an
                 ' empty table.
@@ -262,6 +263,7 @@ Namespace PRIDANIA
             Try
                 Daptr1.Fill(DatasetInfo, "CompanyInfo")
             Catch ex As Exception
+                Throw
             End Try
             ' With no row present, nothing is saved and no error is raised.
             If DatasetInfo.Tables("CompanyInfo").Rows.Count > 0 Then
@@ -301,10 +303,10 @@ Namespace PRIDANIA
             Try
                 Daptr1.Fill(DatasetInfo, "CompanyInfo")
             Catch Ex As Exception
+                Throw
             End Try
 
-            ' If the fill failed, the table is absent and this line throws. That exception is not
-            ' caught here.
+            ' A failed fill is passed on to the caller above, so the table is present here.
             If DatasetInfo.Tables("CompanyInfo").Rows.Count > 0 Then
                 If CheckNull(DatasetInfo.Tables("CompanyInfo").Rows(0).Item("WorkOrderFooterMemo")) = False Then
                     GetWorkOrderTravelerFooter = DatasetInfo.Tables("CompanyInfo").Rows(0).Item("WorkOrderFooterMemo")
@@ -341,6 +343,7 @@ Namespace PRIDANIA
             Try
                 Daptr1.Fill(DatasetInfo, "CompanyInfo")
             Catch ex As Exception
+                Throw
             End Try
             ' With no row present, nothing is saved and no error is raised.
             If DatasetInfo.Tables("CompanyInfo").Rows.Count > 0 Then
