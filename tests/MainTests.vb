@@ -519,6 +519,19 @@ Public Class MainConfigTests
         Assert.True(wrong.Count = 0, String.Join(",", wrong))
     End Sub
 
+    <Fact>
+    Public Sub PercentagePriceIsSavedAndReadBackAtTheNextStart()
+        MainTests.RunForm(New ConfigFrm, Sub(f)
+                                   Dim c = CType(f, ConfigFrm)
+                                   AllaToDb.Press(c.EditCustomFields)
+                                   c.PrecentagePrice1Txt.Text = "15"
+                                   AllaToDb.Press(c.EditCustomFields)
+                               End Sub)
+        GlobalS.PrecentagePrice1 = 0
+        cs.ReadConfig()
+        Assert.Equal(0.15, GlobalS.PrecentagePrice1, 4)
+    End Sub
+
     ''' <summary>Shows the warehouse list as Check Stock's "View All Warehouses" does (a dialog); step reads it.</summary>
     Private Shared Function ShowWarehouseList(ByVal [step] As Action(Of DisplayAllWarehousesFrm)) As UiDriver
         Dim ui As New UiDriver

@@ -400,12 +400,12 @@ Namespace PRIDANIA
             ConfigFile.SetValue("Config", "UsePercentagePrice5", CStr(GlobalS.UsePercentagePrice5))
             ConfigFile.SetValue("Config", "UsePercentagePrice6", CStr(GlobalS.UsePercentagePrice6))
 
-            ConfigFile.SetValue("Config", "PrecentagePrice1", CStr(GlobalS.PrecentagePrice1))
-            ConfigFile.SetValue("Config", "PrecentagePrice2", CStr(GlobalS.PrecentagePrice2))
-            ConfigFile.SetValue("Config", "PrecentagePrice3", CStr(GlobalS.PrecentagePrice3))
-            ConfigFile.SetValue("Config", "PrecentagePrice4", CStr(GlobalS.PrecentagePrice4))
-            ConfigFile.SetValue("Config", "PrecentagePrice5", CStr(GlobalS.PrecentagePrice5))
-            ConfigFile.SetValue("Config", "PrecentagePrice6", CStr(GlobalS.PrecentagePrice6))
+            ConfigFile.SetValue("Config", "PrecentagePrice1", CStr(GlobalS.PrecentagePrice1 / 0.01))
+            ConfigFile.SetValue("Config", "PrecentagePrice2", CStr(GlobalS.PrecentagePrice2 / 0.01))
+            ConfigFile.SetValue("Config", "PrecentagePrice3", CStr(GlobalS.PrecentagePrice3 / 0.01))
+            ConfigFile.SetValue("Config", "PrecentagePrice4", CStr(GlobalS.PrecentagePrice4 / 0.01))
+            ConfigFile.SetValue("Config", "PrecentagePrice5", CStr(GlobalS.PrecentagePrice5 / 0.01))
+            ConfigFile.SetValue("Config", "PrecentagePrice6", CStr(GlobalS.PrecentagePrice6 / 0.01))
         End Sub
         ''' <summary>
         ''' Writes the purchase custom field titles and their use flags. Each flag is stored in the
