@@ -101,7 +101,7 @@ Public Class CostCodesInfo
         DC = New OleDbCommand("CostCodes", ConS)
         DC.Connection = ConS
         CodeS = If(OldNum, "")
-        DC.CommandText = "SELECT * FROM CostCodes WHERE CostCode LIKE ? ORDER BY CostCode ;"
+        DC.CommandText = "SELECT * FROM CostCodes WHERE CostCode = ? ORDER BY CostCode ;"
         DC.Parameters.AddWithValue("CostCode", CodeS)
         DA.SelectCommand = DC
         DS.Clear()
@@ -132,7 +132,7 @@ Public Class CostCodesInfo
         DC = New OleDbCommand("CostCodes", ConS)
         DC.Connection = ConS
         CodeS = If(CostCode, "")
-        DC.CommandText = "SELECT * FROM CostCodes WHERE CostCode LIKE ? ORDER BY CostCode ;"
+        DC.CommandText = "SELECT * FROM CostCodes WHERE CostCode = ? ORDER BY CostCode ;"
         DC.Parameters.AddWithValue("CostCode", CodeS)
         DA.SelectCommand = DC
         DS.Clear()
