@@ -34,11 +34,11 @@ Public Class CountryCodesInfo
         If Not TxtData Then Exit Sub
         ' File number 1 must not be open elsewhere while this runs.
         FileOpen(1, SystemLabelDir & "CountryCodes.txt", OpenMode.Input)
+        Try
         DRC = DS.Tables("CountryCodes").Rows
         Do Until EOF(1)
-            ' Input ends a field at a comma or line end, so a line holding a comma splits into two
-            ' records.
-            Input(1, Field)
+            ' LineInput reads the whole line, so a comma inside a column stays in its field.
+            Field = LineInput(1)
             'pull from file countryname,country1,country2,ProbBuy
             CountryName = Trim(Left(Field, 48))
             Code1 = Mid(Field, 49, 2)
@@ -56,7 +56,9 @@ Public Class CountryCodesInfo
             DRC.Add(DR)
 
         Loop
+        Finally
         FileClose(1)
+        End Try
         DB = New OleDbCommandBuilder(DA)
         ' All new rows go to the database in one Update after the file is closed.
         DA.Update(DS, "CountryCodes")
@@ -87,9 +89,10 @@ Public Class CountryCodesInfo
         TxtData = System.IO.File.Exists(SystemLabelDir & "CountryCodes.txt")
         If Not TxtData Then Exit Sub
         FileOpen(1, SystemLabelDir & "CountryCodes.txt", OpenMode.Input)
+        Try
         DRC = DS.Tables("CountryCodes").Rows
         Do Until EOF(1)
-            Input(1, Field)
+            Field = LineInput(1)
             'pull from file countryname,country1,country2,ProbBuy
             CountryName = Trim(Left(Field, 48))
             Code1 = Mid(Field, 49, 2)
@@ -105,7 +108,9 @@ Public Class CountryCodesInfo
             DRC.Add(DR)
 
         Loop
+        Finally
         FileClose(1)
+        End Try
         DB = New SqlClient.SqlCommandBuilder(DA)
         DA.Update(DS, "CountryCodes")
 
