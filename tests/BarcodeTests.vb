@@ -195,6 +195,25 @@ Public Class BarcodeTests
     End Sub
 
     <Fact>
+    Public Sub CustomerWhoseNameBeginsAnotherCustomersNameIsAdded()
+        Dim msgs = Through("ScanCustomerMnu", Function(f)
+                                                  Dim c = TryCast(f, CustomerFrm)
+                                                  If c Is Nothing Then Return False
+                                                  Later(f, Sub()
+                                                               For Each name In {"Brill Works Ltd", "Brill Works"}
+                                                                   c.AddCmd.PerformClick()
+                                                                   c.CustomerNametxt.Text = name
+                                                                   c.AddCmd.PerformClick()
+                                                               Next
+                                                               c.Close()
+                                                           End Sub)
+                                                  Return True
+                                              End Function)
+        Assert.Empty(msgs)
+        Assert.Equal(2, New CustomerInfo().GetSearchInfo("Brill Works").Tables("Customer").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub CategoryIsAddedOfferedAndDeleted()
         Dim offered As String() = Nothing
         Dim msgs = Through("CategoryMnu", Function(f)

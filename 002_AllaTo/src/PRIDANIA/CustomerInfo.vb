@@ -38,11 +38,11 @@ Public Class CustomerInfo
         Dim Connecting As New OleDb.OleDbConnection(GlobalS.ConnectionString1)  'connect the connection object to the oledb provider
         OleDbCommand1 = New Data.OleDb.OleDbCommand("Customer", Connecting)
         Dim myVariable As String
-        myVariable = Name & "%"
+        myVariable = If(Name, "")
 
         OleDbCommand1.Connection = Connecting
 
-        OleDbCommand1.CommandText = "SELECT * FROM Customer WHERE CustomerName LIKE ? ORDER BY CustomerName ;"
+        OleDbCommand1.CommandText = "SELECT * FROM Customer WHERE CustomerName = ? ORDER BY CustomerName ;"
         OleDbCommand1.Parameters.AddWithValue("CustomerName", myVariable)
 
 
@@ -167,7 +167,7 @@ Public Class CustomerInfo
 
         OleDbCommand1.Connection = Connecting
 
-        OleDbCommand1.CommandText = "SELECT * FROM Customer WHERE ContactName LIKE ? AND AccountNum LIKE ? ORDER BY CustomerName ;"
+        OleDbCommand1.CommandText = "SELECT * FROM Customer WHERE ContactName = ? AND AccountNum = ? ORDER BY CustomerName ;"
         OleDbCommand1.Parameters.AddWithValue("ContactName", myVariable)
         OleDbCommand1.Parameters.AddWithValue("AccountNum", myVariable2)
 
