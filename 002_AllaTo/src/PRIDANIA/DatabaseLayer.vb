@@ -78,7 +78,7 @@ Public Class BurdenCostInfo
         cmd = New OleDbCommand( _
            "BurdenCost" _
            , conn)
-        Dim reserve As String = "'" & "------Nora-----" & "';"
+        Dim reserve As String = "'" & "---------------" & "';"
         cmd.Connection = conn
 
         cmd.CommandText = "SELECT * FROM BurdenCost WHERE BurdenCost NOT LIKE " & reserve
@@ -645,7 +645,7 @@ Public Class CheckValidEntry
         Dim I As Integer
         Dim B As String
 
-        For I = 1 To Len(Trim(Str))
+        For I = 1 To Len(RTrim(Str))
             A = Mid(Str, I, 1)
             Select Case Asc(A)
                 Case 91 ' [ insert blank
