@@ -575,8 +575,9 @@ Namespace PRIDANIA
             Dim i As Integer
             For i = 1 To MyDs.Tables("ECOControl").Rows.Count
                 PB.Value = i
-                If UCase(MyDs.Tables("ECOControl").Rows(i - 1).Item("PrevRevLevel")) = UCase(RevLevel) _
-                And MyDs.Tables("ECOControl").Rows(i - 1).Item("EcoNum") <> EcoNum Then
+                If Not IsDBNull(MyDs.Tables("ECOControl").Rows(i - 1).Item("PrevRevLevel")) _
+                AndAlso UCase(MyDs.Tables("ECOControl").Rows(i - 1).Item("PrevRevLevel")) = UCase(RevLevel) _
+                AndAlso MyDs.Tables("ECOControl").Rows(i - 1).Item("EcoNum") <> EcoNum Then
                     Return True
                 End If
             Next
