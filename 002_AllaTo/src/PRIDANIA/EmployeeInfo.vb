@@ -45,7 +45,7 @@ Public Class EmployeeInfo
                 Exit Sub
             End If
             For I = 1 To .Tables("Employee").Rows.Count
-                If Len(Trim(.Tables("Employee").Rows(I - 1)("BarcodeName"))) > 0 Then
+                If Len(Trim(.Tables("Employee").Rows(I - 1)("BarcodeName").ToString())) > 0 Then
                     Temp = Trim(.Tables("Employee").Rows(I - 1)("BarcodeName"))
                     Dim Image As Object
                     Image = FreeFile()
@@ -185,7 +185,7 @@ Public Class EmployeeInfo
             If .Tables("Employee").Rows.Count > 0 Then
                 .Tables("Employee").Columns.Add("Picture", Type.GetType("System.String"))
                 For I = 0 To .Tables("Employee").Rows.Count - 1
-                    If Len(Trim(.Tables("Employee").Rows(I)("BarcodeName"))) > 0 Then
+                    If Len(Trim(.Tables("Employee").Rows(I)("BarcodeName").ToString())) > 0 Then
                         Dim Temp As String
                         Temp = Trim(.Tables("Employee").Rows(I)("BarcodeName"))
                         Dim BarcodeFileName As String
@@ -212,7 +212,7 @@ Public Class EmployeeInfo
                             File = SystemBarcodeImageDir & "Barcode" & Temp & ".jpg"
                             Dim fs1 As New FileStream(File, FileMode.OpenOrCreate, FileAccess.Read)
                             Dim binaryContent1() As Byte
-                            binaryContent1 = New Byte(fs1.Length) {}
+                            binaryContent1 = New Byte(fs1.Length - 1) {}
                             'This method will read the document and at the end the document will be stored in our variable
                             fs1.Read(binaryContent1, 0, fs1.Length)
                             fs1.Close()
@@ -221,7 +221,7 @@ Public Class EmployeeInfo
                             File = SystemImageDir & Temp & ".jpg"
                             Dim fs2 As New FileStream(File, FileMode.OpenOrCreate, FileAccess.Read)
                             Dim binaryContent2() As Byte
-                            binaryContent2 = New Byte(fs2.Length) {}
+                            binaryContent2 = New Byte(fs2.Length - 1) {}
                             'This method will read the document and at the end the document will be stored in our variable
                             fs2.Read(binaryContent2, 0, fs2.Length)
                             fs2.Close()
@@ -230,7 +230,7 @@ Public Class EmployeeInfo
                             File = SystemImageDir & "SCRATCH1.jpg"
                             Dim fs3 As New FileStream(File, FileMode.OpenOrCreate, FileAccess.Read)
                             Dim binaryContent3() As Byte
-                            binaryContent3 = New Byte(fs3.Length) {}
+                            binaryContent3 = New Byte(fs3.Length - 1) {}
                             'This method will read the document and at the end the document will be stored in our variable
                             fs3.Read(binaryContent3, 0, fs3.Length)
                             fs3.Close()
@@ -648,6 +648,7 @@ Public Class EmployeeInfo
                 .Clear()
             End With
         Catch ex As Exception
+            Throw
         End Try
         Try
             MyDa.Fill(MyDs, "Passwords")
