@@ -364,7 +364,7 @@ Partial Public Class AssemblyInfo
         mycommand.Parameters.AddWithValue("ChildPartNum", ChildAssyNum)
         ' The LEFT OUTER JOIN keeps AssemblyMaster lines that have no AssemblyName row. For those
         ' lines, Released, AssemblyNumber and AssemblyName come back as DBNull.
-        mycommand.CommandText = "SELECT AssemblyMaster.ChildPartNum , AssemblyMaster.ParentAssemblyNumber  , AssemblyMaster.OutDate , AssemblyName.AssemblyNumber , AssemblyName.Released , AssemblyName.AssemblyName FROM AssemblyMaster LEFT OUTER JOIN AssemblyName ON AssemblyMaster.ParentAssemblyNumber = AssemblyName.AssemblyNumber Where AssemblyMaster.ChildPartNum LIKE ? AND AssemblyMaster.OutDate IS NULL  ORDER BY AssemblyMaster.ChildPartNum ;"
+        mycommand.CommandText = "SELECT AssemblyMaster.ChildPartNum , AssemblyMaster.ParentAssemblyNumber  , AssemblyMaster.OutDate , AssemblyMaster.AutoNumber , AssemblyMaster.RevLevel , AssemblyName.AssemblyNumber , AssemblyName.Released , AssemblyName.AssemblyName FROM AssemblyMaster LEFT OUTER JOIN AssemblyName ON AssemblyMaster.ParentAssemblyNumber = AssemblyName.AssemblyNumber Where AssemblyMaster.ChildPartNum LIKE ? AND AssemblyMaster.OutDate IS NULL  ORDER BY AssemblyMaster.ChildPartNum ;"
         MydataAdapter.SelectCommand = mycommand
         mydataset.Clear()
         MydataAdapter.Fill(mydataset, "AssemblyMaster")
@@ -377,7 +377,7 @@ Partial Public Class AssemblyInfo
         PB.Visible = True
         For ii = 1 To mydataset.Tables("AssemblyMaster").Rows.Count
             PB.Value = ii
-            If mydataset.Tables("AssemblyMaster").Rows(ii - 1)("Released") = True Then
+            If Not CheckNull(mydataset.Tables("AssemblyMaster").Rows(ii - 1)("Released")) AndAlso mydataset.Tables("AssemblyMaster").Rows(ii - 1)("Released") = True Then
                 ReturnString = ReturnString & mydataset.Tables("AssemblyMaster").Rows(ii - 1)("AssemblyNumber") & "    " & mydataset.Tables("AssemblyMaster").Rows(ii - 1)("AssemblyName") & vbCr
             Else
                 mydataset.Tables("AssemblyMaster").Rows(ii - 1).BeginEdit()
@@ -389,6 +389,9 @@ Partial Public Class AssemblyInfo
             End If
         Next
         Dim mycommandbuilder As New OleDb.OleDbCommandBuilder(MydataAdapter)
+        MydataAdapter.UpdateCommand = New OleDb.OleDbCommand("UPDATE AssemblyMaster SET RevLevel = ? WHERE AutoNumber = ?", MyConnection)
+        MydataAdapter.UpdateCommand.Parameters.Add("RevLevel", OleDb.OleDbType.VarWChar, 0, "RevLevel")
+        MydataAdapter.UpdateCommand.Parameters.Add("AutoNumber", OleDb.OleDbType.Integer, 0, "AutoNumber")
         MydataAdapter.Update(mydataset, "AssemblyMaster")
         Return ReturnString
 
