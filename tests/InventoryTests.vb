@@ -442,6 +442,14 @@ Public Class InventoryTests
     End Sub
 
     <Fact>
+    Public Sub InventoryAdjustmentKeepsItsWarehouseForAWarehouseSearch()
+        Dim s1 = AddPart("IW" & Tag, "Spring " & Tag, 8)
+        Call New InventoryAdjustmentInfo().LogUpdateDifference(s1, "IW" & Tag, "Pat", 5, Format(Now, "MM/dd/yyyy"), "Update", "4" & Tag)
+        Dim found = New InventoryAdjustmentInfo().GetInventoryAdjustmentInfo("WarehouseNum", "Stock #", "4" & Tag, "", "").Tables("InvUpdate")
+        Assert.Equal({s1}, found.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("StockNum"))))
+    End Sub
+
+    <Fact>
     Public Sub SerialNumberConditionIsAdded()
         Dim f As New SerialNumberConditionFrm
         Drive(f, Sub()
@@ -592,6 +600,7 @@ Public Class WarehouseTransferTests
             GlobalS.CurrentUserWarehouse = userWarehouse
         End Try
     End Sub
+
 
     <Fact>
     Public Sub SingleWarehouseStockIsMovedIntoANewWarehouseFromTheUtilitiesMenu()

@@ -101,6 +101,9 @@ Public Class InventoryAdjustmentInfo
                                            " AND DateOfInvUpdate BETWEEN ? AND ? ORDER BY " & SortStr & ";"
 
         End Select
+        If SortStr = "" AndAlso MyOleDbCommand.CommandText.IndexOf(" ORDER BY ") >= 0 Then
+            MyOleDbCommand.CommandText = MyOleDbCommand.CommandText.Substring(0, MyOleDbCommand.CommandText.IndexOf(" ORDER BY ")) & ";"
+        End If
         YourOleDbAdapter.SelectCommand = MyOleDbCommand
         Info.Clear()
         ' Fill opens the closed connection and closes it again, so no explicit Open is needed.
@@ -178,6 +181,9 @@ Public Class InventoryAdjustmentInfo
         newrow("LastInvQty") = InStockQty
         newrow("NewInvQty") = Qty
         newrow("DateOfInvUpdate") = CDate(DateOfUpdate)
+        If Len(Trim(WarehouseNum)) > 0 Then
+            newrow("WarehouseNum") = WarehouseNum
+        End If
        
         rows.Add(newrow)
 
