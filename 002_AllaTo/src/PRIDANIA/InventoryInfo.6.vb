@@ -465,7 +465,7 @@ Partial Public Class InventoryInfo
             OleDbDataAdapter1.Update(DataSet1, "Inventory")
             System.Windows.Forms.Application.DoEvents()
             ' Reads back the value just assigned, so this equals Qty.
-            Return DataSet1.Tables("Inventory").Rows(0).Item("QtyInStock")
+            Return DataSet1.Tables("Inventory").Rows(0).Item(If(GlobalS.MultiWarehouseFlag = 1, WareHouseNum & "QtyInStock", "QtyInStock"))
         Else
             Exit Function
         End If
@@ -489,8 +489,8 @@ Partial Public Class InventoryInfo
         OleDbDataAdapter1.Fill(DataSet1, "Inventory")
 
         If DataSet1.Tables("Inventory").Rows.Count > 0 Then
-            ' CStr on a DBNull description throws InvalidCastException instead of returning "".
-            Return CStr(DataSet1.Tables("Inventory").Rows(0).Item("PartDescription"))
+            ' A DBNull description is returned as "".
+            Return Convert.ToString(DataSet1.Tables("Inventory").Rows(0).Item("PartDescription"))
         Else
             Return ""
         End If
