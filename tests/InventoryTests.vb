@@ -601,6 +601,32 @@ Public Class WarehouseTransferTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub WarehouseTransferMovesOnlyThePartWhoseNumberIsGiven()
+        Dim userWarehouse = GlobalS.CurrentUserWarehouse
+        GlobalS.MultiWarehouseFlag = 1
+        Try
+            Dim w As New MultiWarehouseFrm
+            Drive(w, Sub()
+                         For Each n In {"1", "2"}
+                             w.AddCmd.PerformClick()
+                             w.NumTxt.Text = n & Tag
+                             w.NameTxt.Text = "Store " & n
+                             w.AddCmd.PerformClick()
+                         Next
+                     End Sub)
+            GlobalS.CurrentUserWarehouse = "1" & Tag
+            ' Two parts whose numbers differ where the one moved has an underscore.
+            Exec("Wholesale.mdb", "UPDATE Inventory SET StockNum = 'W1" & Tag & "' WHERE StockNum = '" & AddPart("WA" & Tag, "Valve " & Tag, 9) & "'",
+                 "UPDATE Inventory SET StockNum = 'W_" & Tag & "' WHERE StockNum = '" & AddPart("WB" & Tag, "Valve " & Tag, 9) & "'")
+            Call New InventoryInfo().InventoryWarehouseTransfer("W_" & Tag, "1" & Tag, "2" & Tag, 4)
+            Dim q = Function(s As String) CStr(Scalar("Wholesale.mdb", "SELECT [1" & Tag & "QtyInStock] || '/' || [2" & Tag & "QtyInStock] FROM Inventory WHERE StockNum = '" & s & "'"))
+            Assert.Equal({"9/0", "5/4"}, {q("W1" & Tag), q("W_" & Tag)})
+        Finally
+            GlobalS.MultiWarehouseFlag = 0
+            GlobalS.CurrentUserWarehouse = userWarehouse
+        End Try
+    End Sub
 
     <Fact>
     Public Sub SingleWarehouseStockIsMovedIntoANewWarehouseFromTheUtilitiesMenu()

@@ -203,7 +203,7 @@ Partial Public Class InventoryInfo
         '/ Create the DataAdapter and add the associated commands.
         SearchString = StockNum
         InventoryCmd.Connection = OleDbConnection
-        InventoryCmd.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        InventoryCmd.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         InventoryCmd.Parameters.AddWithValue("StockNum", If(SearchString, ""))
         InventoryAdp.SelectCommand = InventoryCmd
         '/ Clear the dataset.
@@ -214,8 +214,7 @@ Partial Public Class InventoryInfo
         If InventorySet.Tables("Inventory").Rows.Count = 0 Then
             Exit Sub
         End If
-        ' Only the first match in StockNum order is edited, even if the LIKE pattern matches
-        ' several items.
+        ' Only the first match in StockNum order is edited.
         With InventorySet.Tables("Inventory").Rows(0)
             .BeginEdit()
             If CheckNull(PurchaseUnits) = False Then

@@ -36,11 +36,10 @@ Partial Public Class InventoryInfo
 		
 		Dim con As OleDbConnection = New OleDbConnection(GlobalS.ConnectionString1)
 		cmd = New OleDbCommand("Inventory", con)
-		' A null stock number is searched as an empty string. LIKE wildcards in StockNum can match
-		' several items, and only Rows(0) is then changed.
+		' A null stock number is searched as an empty string.
 		strSQL = If(StockNum, "")
 		cmd.Connection = con
-		cmd.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+		cmd.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
 		cmd.Parameters.AddWithValue("StockNum", strSQL)
 		da.SelectCommand = cmd
 		ds1.Clear()
@@ -495,7 +494,7 @@ Partial Public Class InventoryInfo
 		cmd.Connection = con
 		
 		strSQL = If(StockNum, "")
-		cmd.CommandText = "SELECT  * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+		cmd.CommandText = "SELECT  * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
 		cmd.Parameters.AddWithValue("StockNum", strSQL)
 		da.SelectCommand = cmd
 		ds1.Clear()

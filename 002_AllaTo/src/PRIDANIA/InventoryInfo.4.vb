@@ -17,9 +17,7 @@ Partial Public Class InventoryInfo
         cmd = New OleDbCommand("Inventory", cn)
         cmd.Connection = cn
 
-        ' LIKE lets wildcards in StockNum match several rows. Only the first row in StockNum order
-        ' is changed.
-        cmd.CommandText = "SELECT  * FROM Inventory" & " WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        cmd.CommandText = "SELECT  * FROM Inventory" & " WHERE StockNum = ? ORDER BY StockNum ;"
         cmd.Parameters.AddWithValue("@StockNum", StockNum)
         da.SelectCommand = cmd
         ds.Clear()
@@ -195,7 +193,7 @@ Partial Public Class InventoryInfo
         ' Keep a key column and every column written below in this list. The command builder can
         ' only update what is selected.
         cmd.CommandText = "SELECT  StockNum , QtyInStock , NeedToReorder , ReOrderQty , BinLocation , AutoNumber  , Purchase_InventoryUnits " & _
-        ", Category FROM Inventory" & " WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        ", Category FROM Inventory" & " WHERE StockNum = ? ORDER BY StockNum ;"
         cmd.Parameters.AddWithValue("@StockNum", StockNum)
         da.SelectCommand = cmd
         ds.Clear()
@@ -251,7 +249,7 @@ Partial Public Class InventoryInfo
         cmd = New OleDbCommand("Inventory", cn)
         cmd.Connection = cn
 
-        cmd.CommandText = "SELECT  * FROM Inventory" & " WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        cmd.CommandText = "SELECT  * FROM Inventory" & " WHERE StockNum = ? ORDER BY StockNum ;"
         cmd.Parameters.AddWithValue("@StockNum", StockNum)
         da.SelectCommand = cmd
         ds.Clear()

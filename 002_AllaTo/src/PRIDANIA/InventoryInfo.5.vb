@@ -50,9 +50,8 @@ Partial Public Class InventoryInfo
             ' The parts to return are the BOM quantity per assembly times the number of assemblies
             ' taken apart. For example, 3 per assembly times 4 assemblies gives 12.
             InvTotQty = AssyDS.Tables("AssemblyMaster").Rows(lngI - 1)("Quantity") * Qty
-            ' No wildcard is added, so LIKE matches the stock number as given, and only the first
-            ' matching row is updated. A child part missing from Inventory is skipped silently.
-            InvCMD.CommandText = "SELECT  * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+            ' Only the row of that stock number is updated. A child part missing from Inventory is skipped silently.
+            InvCMD.CommandText = "SELECT  * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
             ' The command is reused for every BOM line, so the parameter list must be emptied
             ' first. OLE DB binds "?" placeholders by position, so a leftover parameter would be
             ' bound instead of the new one.
@@ -281,7 +280,7 @@ Partial Public Class InventoryInfo
         'Sets the OleDbCommands data connection.
         InvCMD.Connection = InvConnection
         'Assign the DataAdapters Command to the OleDbCommand.
-        InvCMD.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        InvCMD.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         InvCMD.Parameters.AddWithValue("StockNum", SQLstring)
 
         InvDA.SelectCommand = InvCMD
@@ -590,8 +589,8 @@ Partial Public Class InventoryInfo
     End Function
 
     ''' <summary>
-    ''' Renames the stock number or maker part number of the first matching item. The old value is
-    ''' matched with LIKE and no wildcard is added.
+    ''' Renames the stock number or maker part number of the first matching item. An old stock
+    ''' number is matched exactly, an old maker part number with LIKE and no wildcard added.
     ''' </summary>
     Public Sub ChangeInventoryStockNum_ManfPartNum(ByVal OldNum As String, ByVal NewNum As String, ByVal WhatNum As String)
 
@@ -614,7 +613,7 @@ Partial Public Class InventoryInfo
         InvCMD.Connection = InvConnection
         'Assign the DataAdapters Command to the OleDbCommand.
         If WhatNum = "StockNum" Then
-            InvCMD.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+            InvCMD.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         End If
 
         ' WhatNum must be exactly "StockNum" or "ManfPartNum", and the comparison is

@@ -18,9 +18,8 @@ Partial Public Class InventoryInfo
         Cmd = New System.Data.OleDb.OleDbCommand("Inventory", myConnection1)
         Cmd.Connection = myConnection1
         ' SELECT * keeps the key columns in the result, which the command builder at the end
-        ' relies on. With LIKE, wildcard characters in StockNum can match several items, and only
-        ' the first in StockNum order is edited.
-        Cmd.CommandText = "SELECT * " & "FROM Inventory " & "WHERE StockNum LIKE ? " & "ORDER BY StockNum ;"
+        ' relies on.
+        Cmd.CommandText = "SELECT * " & "FROM Inventory " & "WHERE StockNum = ? " & "ORDER BY StockNum ;"
         ' Nothing is sent as an empty string.
         Cmd.Parameters.AddWithValue("@StockNum", If(StockNum, ""))
 
@@ -410,7 +409,7 @@ Partial Public Class InventoryInfo
         'Create a select command
         Cmd = New System.Data.OleDb.OleDbCommand("Inventory", myConnection2)
         Cmd.Connection = myConnection2
-        Cmd.CommandText = "SELECT * " & "FROM Inventory " & "WHERE StockNum LIKE ? " & "ORDER BY StockNum ;"
+        Cmd.CommandText = "SELECT * " & "FROM Inventory " & "WHERE StockNum = ? " & "ORDER BY StockNum ;"
         Cmd.Parameters.AddWithValue("@StockNum", If(StockNum, ""))
 
         OleDbDataAdapter1.SelectCommand = Cmd

@@ -23,9 +23,9 @@ Partial Public Class InventoryInfo
         ' A Nothing stock number is sent as an empty string rather than a null parameter.
         Str = If(StockNum, "")
         command.Connection = cn
-        ' LIKE treats wildcard characters in StockNum as patterns. Only Rows(0), the first match
-        ' in StockNum order, is changed, so a pattern touches a single part.
-        command.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        ' StockNum is matched exactly, so wildcard characters are not treated as patterns. Only
+        ' Rows(0), the first match in StockNum order, is changed.
+        command.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         command.Parameters.AddWithValue("@StockNum", Str)
 
         ad.SelectCommand = command
@@ -74,7 +74,7 @@ Partial Public Class InventoryInfo
 
         Str = If(StockNum, "")
         command.Connection = cn
-        command.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        command.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         command.Parameters.AddWithValue("@StockNum", Str)
 
         ad.SelectCommand = command
@@ -118,7 +118,7 @@ Partial Public Class InventoryInfo
 
         Str = If(StockNum, "")
         command.Connection = cn
-        command.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        command.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         command.Parameters.AddWithValue("@StockNum", Str)
 
         ad.SelectCommand = command
@@ -196,7 +196,7 @@ Partial Public Class InventoryInfo
 
         Str = If(StockNum, "")
         command.Connection = cn
-        command.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        command.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         command.Parameters.AddWithValue("@StockNum", Str)
 
         ad.SelectCommand = command
@@ -231,7 +231,7 @@ Partial Public Class InventoryInfo
 
         Str = If(StockNum, "")
         command.Connection = cn
-        command.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        command.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         command.Parameters.AddWithValue("@StockNum", Str)
 
         ad.SelectCommand = command
@@ -368,7 +368,7 @@ Partial Public Class InventoryInfo
 
         Str = If(StockNum, "")
         command.Connection = cn
-        command.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        command.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         command.Parameters.AddWithValue("@StockNum", Str)
 
         ad.SelectCommand = command
@@ -421,7 +421,7 @@ Partial Public Class InventoryInfo
         command.Connection = cn
         ' AutoNumber is in the column list so the command builder has a column it can use to
         ' target the UPDATE.
-        command.CommandText = "SELECT StockNum , NumberIssued , AutoNumber FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        command.CommandText = "SELECT StockNum , NumberIssued , AutoNumber FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         command.Parameters.AddWithValue("@StockNum", Str)
 
         ad.SelectCommand = command
@@ -490,7 +490,7 @@ Partial Public Class InventoryInfo
 
         Str = If(StockNum, "")
         command.Connection = cn
-        command.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        command.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         command.Parameters.AddWithValue("@StockNum", Str)
 
         ad.SelectCommand = command

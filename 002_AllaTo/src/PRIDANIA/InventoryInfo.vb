@@ -33,10 +33,8 @@ Partial Public Class InventoryInfo
         MyCommand.Parameters.AddWithValue("@StockNum", If(StockNum, ""))
         MyCommand.Connection = MyConnection
 
-        ' StockNum is used as a LIKE pattern, so wildcards can match several items. Only the first
-        ' row in StockNum order is edited. When nothing matches, the sub returns and nothing is
-        ' written.
-        MyCommand.CommandText = "SELECT * FROM Inventory WHERE StockNum LIKE ? ORDER BY StockNum ;"
+        ' When nothing matches, the sub returns and nothing is written.
+        MyCommand.CommandText = "SELECT * FROM Inventory WHERE StockNum = ? ORDER BY StockNum ;"
         MyDataAdapter.SelectCommand = MyCommand
 
         ' '** load up a dataset with any parts that can fit the chosen criteria **
