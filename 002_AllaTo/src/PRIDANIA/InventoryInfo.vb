@@ -633,6 +633,8 @@ Partial Public Class InventoryInfo
             Try
                 If Not CheckNull(MyDataSet.Tables("Inventory").Rows(X - 1).Item("PartDateCode")) Then
                     tempDate = CDate(MyDataSet.Tables("Inventory").Rows(X - 1).Item("PartDateCode"))
+                Else
+                    Continue For
                 End If
 
                 ' The comparison is strict, so a date equal to the cutoff is excluded. A row whose
