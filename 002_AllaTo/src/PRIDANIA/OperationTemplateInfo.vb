@@ -150,7 +150,7 @@ Public Class OperationTemplateInfo
         Dim SQLString As String
         MyCommand.Parameters.AddWithValue("TemplateName", If(TemplateName, String.Empty))
         MyCommand.Connection = MyConnection
-        SQLString = "SELECT * FROM OperationTemplate WHERE TemplateName LIKE ?  ORDER BY OperationName ;"
+        SQLString = "SELECT * FROM OperationTemplate WHERE TemplateName = ?  ORDER BY OperationName ;"
         MyCommand.CommandText = SQLString
         MyAdapter.SelectCommand = MyCommand
         MyDataset.Clear()
@@ -215,7 +215,7 @@ Public Class OperationTemplateInfo
         Dim SQLString As String
         MyCommand.Parameters.AddWithValue("TemplateName", If(TemplateName, String.Empty))
         MyCommand.Connection = MyConnection
-        SQLString = "SELECT * FROM OperationTemplate WHERE TemplateName LIKE ?  ORDER BY OperationName ;"
+        SQLString = "SELECT * FROM OperationTemplate WHERE TemplateName = ?  ORDER BY OperationName ;"
         MyCommand.CommandText = SQLString
         MyAdapter.SelectCommand = MyCommand
         MyDataset.Clear()
