@@ -37,7 +37,7 @@ Public Class PackagingTypeInfo
         Dim cmd As New OleDb.OleDbCommand("PackingListPackagingType", conn)
         cmd.Connection = conn
         cmd.Parameters.AddWithValue("?", If(PackagingType, ""))
-        cmd.CommandText = "SELECT * FROM PackingListPackagingType WHERE PackagingType LIKE ? ORDER BY PackagingType ;"
+        cmd.CommandText = "SELECT * FROM PackingListPackagingType WHERE PackagingType = ? ORDER BY PackagingType ;"
         da.SelectCommand = cmd
         ds.Clear()
         da.Fill(ds, "PackingListPackagingType")
@@ -69,7 +69,7 @@ Public Class PackagingTypeInfo
         Dim cmd As New OleDb.OleDbCommand("PackingListPackagingType", conn)
         cmd.Connection = conn
         cmd.Parameters.AddWithValue("?", If(OldNum, ""))
-        cmd.CommandText = "SELECT * FROM PackingListPackagingType WHERE PackagingType LIKE ? ORDER BY PackagingType ;"
+        cmd.CommandText = "SELECT * FROM PackingListPackagingType WHERE PackagingType = ? ORDER BY PackagingType ;"
         da.SelectCommand = cmd
         ds.Clear()
         da.Fill(ds, "PackingListPackagingType")
@@ -91,7 +91,7 @@ Public Class PackagingTypeInfo
         Dim cmd As New OleDb.OleDbCommand("PackingListPackagingType", conn)
         cmd.Connection = conn
         cmd.Parameters.AddWithValue("?", If(PackagingType, ""))
-        cmd.CommandText = "SELECT * FROM PackingListPackagingType WHERE PackagingType LIKE ? ORDER BY PackagingType ;"
+        cmd.CommandText = "SELECT * FROM PackingListPackagingType WHERE PackagingType = ? ORDER BY PackagingType ;"
         da.SelectCommand = cmd
 
         ds.Clear()
