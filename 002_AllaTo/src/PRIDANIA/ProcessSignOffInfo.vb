@@ -67,7 +67,7 @@ Public Class ProcessSignOffInfo
         DataCommand = New OleDbCommand("ProcessSignoff", DataConn)
 
         DataCommand.Connection = DataConn
-        DataCommand.CommandText = "SELECT * FROM ProcessSignoff WHERE ProcessSignoffName LIKE ? ORDER BY ProcessSignoffName ;"
+        DataCommand.CommandText = "SELECT * FROM ProcessSignoff WHERE ProcessSignoffName = ? ORDER BY ProcessSignoffName ;"
         DataCommand.Parameters.AddWithValue("?", strPRIDANIA)
 
         Data.SelectCommand = DataCommand
@@ -113,7 +113,7 @@ Public Class ProcessSignOffInfo
         DataCommand = New OleDbCommand("ProcessSignoff", DataConn)
 
         DataCommand.Connection = DataConn
-        DataCommand.CommandText = "SELECT * FROM ProcessSignoff WHERE ProcessSignoffName LIKE ? ORDER BY ProcessSignoffName ;"
+        DataCommand.CommandText = "SELECT * FROM ProcessSignoff WHERE ProcessSignoffName = ? ORDER BY ProcessSignoffName ;"
         DataCommand.Parameters.AddWithValue("?", strPRIDANIA)
         Data.SelectCommand = DataCommand
 
@@ -148,7 +148,7 @@ Public Class ProcessSignOffInfo
         DataCommand = New OleDbCommand("ProcessSignoff", DataConn)
 
         DataCommand.Connection = DataConn
-        DataCommand.CommandText = "SELECT * FROM ProcessSignoff WHERE ProcessSignoffName LIKE ? ORDER BY ProcessSignoffName ;"
+        DataCommand.CommandText = "SELECT * FROM ProcessSignoff WHERE ProcessSignoffName = ? ORDER BY ProcessSignoffName ;"
         DataCommand.Parameters.AddWithValue("?", strPRIDANIA)
         Data.SelectCommand = DataCommand
 
@@ -158,8 +158,7 @@ Public Class ProcessSignOffInfo
         If Info.Tables("ProcessSignoff").Rows.Count > 0 Then
             With Info.Tables("ProcessSignoff").Rows
 
-                ' Only the first match is deleted, even when the LIKE pattern matches several
-                ' rows.
+                ' Only the first match is deleted.
                 Info.Tables("ProcessSignoff").Rows(0).Delete()
 
             End With
@@ -330,7 +329,7 @@ Public Class ProcessSignoffTemplateInfo
         DataCommand = New OleDbCommand("ProcessSignOffTemplate", DataConn)
 
         DataCommand.Connection = DataConn
-        DataCommand.CommandText = "SELECT * FROM ProcessSignOffTemplate WHERE TemplateName LIKE ?  ORDER BY ProcessSignOffName ;"
+        DataCommand.CommandText = "SELECT * FROM ProcessSignOffTemplate WHERE TemplateName = ?  ORDER BY ProcessSignOffName ;"
         DataCommand.Parameters.AddWithValue("?", strPRIDANIA)
 
         Data.SelectCommand = DataCommand
@@ -393,7 +392,7 @@ Public Class ProcessSignoffTemplateInfo
         DataCommand = New OleDbCommand("ProcessSignOffTemplate", DataConn)
 
         DataCommand.Connection = DataConn
-        DataCommand.CommandText = "SELECT * FROM ProcessSignOffTemplate WHERE TemplateName LIKE ?  ORDER BY ProcessSignOffName ;"
+        DataCommand.CommandText = "SELECT * FROM ProcessSignOffTemplate WHERE TemplateName = ?  ORDER BY ProcessSignOffName ;"
         DataCommand.Parameters.AddWithValue("?", strPRIDANIA)
 
         Data.SelectCommand = DataCommand
