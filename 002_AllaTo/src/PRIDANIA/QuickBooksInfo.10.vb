@@ -165,7 +165,7 @@ Partial Public Class QuickBooksInfo
                     ' Line feeds are removed and carriage returns are kept as the line separator.
                     ' For example, "A" CR LF "B" CR LF "C" becomes "A" CR "B" CR "C", which splits
                     ' into 3 parts, upper bound 2, filling addr1 to addr3.
-                    For MyHouseNum = 1 To Len(Trim(InvoiceAddress))
+                    For MyHouseNum = 1 To Len(InvoiceAddress)
                         If Mid(InvoiceAddress, MyHouseNum, 1) <> vbLf Then
                             AddressString = AddressString & Mid(InvoiceAddress, MyHouseNum, 1)
                         End If
@@ -262,7 +262,7 @@ Partial Public Class QuickBooksInfo
                     InvToAppend.Quantity.SetValue(CDbl(SalesDs.Tables("Sales").Rows(i - 1).Item("Qty")))
                     ' Format rounds the unit price to five decimals before it goes back to Double.
                     ' For example, 12.345678 becomes 12.34568.
-                    InvToAppend.Amount.SetValue(CDbl(Format(SalesDs.Tables("Sales").Rows(i - 1).Item("UnitPrice"), "########0.00000")))
+                    InvToAppend.Amount.SetValue(Math.Round(CDbl(SalesDs.Tables("Sales").Rows(i - 1).Item("Qty")) * CDbl(Format(SalesDs.Tables("Sales").Rows(i - 1).Item("UnitPrice"), "########0.00000")), 2))
 
                 End If
 
@@ -282,7 +282,7 @@ Partial Public Class QuickBooksInfo
             Try
                 ' If the table or column is absent, the Catch leaves StatusMsg empty rather than
                 ' failing the whole call.
-                StatusMsg = CStr(QbInvRawDs.Tables("InvoiceModRq").Rows(0).Item("statusMessage"))
+                StatusMsg = CStr(QbInvRawDs.Tables("InvoiceModRs").Rows(0).Item("statusMessage"))
             Catch ex As Exception
                 StatusMsg = ""
             End Try
@@ -461,7 +461,7 @@ Partial Public Class QuickBooksInfo
                     InvoiceAddress = CStr(SalesDs.Tables("Sales").Rows(0).Item("DropShipAddress"))
                     AddressString = ""
 
-                    For MyHouseNum = 1 To Len(Trim(InvoiceAddress))
+                    For MyHouseNum = 1 To Len(InvoiceAddress)
                         If Mid(InvoiceAddress, MyHouseNum, 1) <> vbLf Then
                             AddressString = AddressString & Mid(InvoiceAddress, MyHouseNum, 1)
                         End If
@@ -544,7 +544,7 @@ Partial Public Class QuickBooksInfo
                     InvToAppend.Quantity.SetValue(CDbl(SalesDs.Tables("Sales").Rows(i - 1).Item("Qty")))
                     ' The unit price is rounded to five decimals before conversion, as in
                     ' ModifyInvoice.
-                    InvToAppend.Amount.SetValue(CDbl(Format(SalesDs.Tables("Sales").Rows(i - 1).Item("UnitPrice"), "########0.00000")))
+                    InvToAppend.Amount.SetValue(Math.Round(CDbl(SalesDs.Tables("Sales").Rows(i - 1).Item("Qty")) * CDbl(Format(SalesDs.Tables("Sales").Rows(i - 1).Item("UnitPrice"), "########0.00000")), 2))
 
                 End If
 
@@ -563,7 +563,7 @@ Partial Public Class QuickBooksInfo
             Try
                 ' Falls back to an empty StatusMsg when this table or column is not in the parsed
                 ' response.
-                StatusMsg = CStr(QbRawDs.Tables("SalesOrderModRq").Rows(0).Item("statusMessage"))
+                StatusMsg = CStr(QbRawDs.Tables("SalesOrderModRs").Rows(0).Item("statusMessage"))
             Catch ex As Exception
                 StatusMsg = ""
             End Try
