@@ -57,7 +57,7 @@ Partial Public Class QuickBooksInfo
         ' The name is split at the first space. For example, "Jane Q Doe" gives Pos 5, FirstName
         ' "Jane" and LastName "Q Doe".
         Dim Pos As Integer = InStr(EmployeeName, " ")
-        Dim FirstName As String = Left(EmployeeName, Pos - 1)
+        Dim FirstName As String = Left(EmployeeName, Math.Max(Pos - 1, 0))
         Dim LastName As String = Mid(EmployeeName, Pos + 1, Len(EmployeeName))
 
         Dim oQBResponseSet As QBFC6.IMsgSetResponse
@@ -139,7 +139,7 @@ Partial Public Class QuickBooksInfo
         Dim MiddleInitial As String
         Try
             'if there is a space, get the letter after the space
-            MiddleInitial = Mid(EmployeeName, Space + 1, 1)
+            If Space > 0 Then MiddleInitial = Mid(EmployeeName, Space + 1, 1)
         Catch ex As Exception
 
         End Try
