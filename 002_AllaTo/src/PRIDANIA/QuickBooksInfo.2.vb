@@ -359,7 +359,7 @@ Partial Public Class QuickBooksInfo
                     ' or CR breaks give one element per line, e.g. "A\r\nB\r\nC" gives three
                     ' elements and UpperBound 2. Text broken only by line feeds stays a single
                     ' line.
-                    For i = 1 To Len(Trim(ParseAddr))
+                    For i = 1 To Len(ParseAddr)
                         If Mid(ParseAddr, i, 1) <> Chr(10) Then
                             NewAddr = NewAddr & Mid(ParseAddr, i, 1)
                         End If
