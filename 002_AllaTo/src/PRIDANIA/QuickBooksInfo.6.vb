@@ -121,7 +121,7 @@ Partial Public Class QuickBooksInfo
                     parts = ""
                     ' Removing line feeds lets CR LF breaks split on CR alone, so "Unit 2" CR LF
                     ' "Main St" gives two lines.
-                    For I = 1 To Len(Trim(Invdetails))
+                    For I = 1 To Len(Invdetails)
                         If Mid(Invdetails, I, 1) <> vbLf Then
                             parts = parts + (Mid(Invdetails, I, 1))
                         End If
