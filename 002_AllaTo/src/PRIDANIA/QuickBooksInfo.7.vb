@@ -141,7 +141,7 @@ Partial Public Class QuickBooksInfo
                     ServerData = ""
                     ' Dropping line feeds lets both CR LF and bare CR breaks split on CR, e.g. "A"
                     ' CR LF "B" CR LF "C" gives three parts.
-                    For i = 1 To Len(Trim(svalue))
+                    For i = 1 To Len(svalue)
                         If Mid(svalue, i, 1) <> vbLf Then
                             ServerData = ServerData + Mid(svalue, i, 1)
                         End If
