@@ -134,7 +134,7 @@ Partial Public Class QuickBooksInfo
             Try
                 ' The status text is read from the response XML. If that table or column is
                 ' absent, the lookup throws and the message is left blank.
-                StatusMsg = SOResponse.Tables("InvoiceModRq").Rows(0).Item("statusMessage")
+                StatusMsg = SOResponse.Tables("InvoiceModRs").Rows(0).Item("statusMessage")
             Catch ex As Exception
                 StatusMsg = ""
             End Try
@@ -154,7 +154,8 @@ Partial Public Class QuickBooksInfo
             End If
 
         Catch excep As Exception
-            ' StatusMsg is not set here, so it keeps whatever was assigned before the failure.
+            ' The exception text is placed in StatusMsg.
+            StatusMsg = excep.Message
             Return (False)
         End Try
 
@@ -280,7 +281,7 @@ Partial Public Class QuickBooksInfo
             SOResponse.ReadXml(iresponesReader, XmlReadMode.Auto)
 
             Try
-                StatusMsg = SOResponse.Tables("SalesOrderModRq").Rows(0).Item("statusMessage")
+                StatusMsg = SOResponse.Tables("SalesOrderModRs").Rows(0).Item("statusMessage")
             Catch ex As Exception
                 ' Unlike the invoice path, a missing status field leaves the exception text in
                 ' StatusMsg.
@@ -466,7 +467,7 @@ Partial Public Class QuickBooksInfo
                     Dim NewADList As String = ""
 
 
-                    For Ctr1 = 1 To Len(Trim(DropShipAD))
+                    For Ctr1 = 1 To Len(DropShipAD)
 
                         Select Case Mid(DropShipAD, Ctr1, 1)
                             Case Chr(10)
@@ -566,7 +567,7 @@ Partial Public Class QuickBooksInfo
                     SalesRec.ItemRef.FullName.SetValue(qbVicColName)
                     SalesRec.Quantity.SetValue(CDbl(SalesDs.Tables("Sales").Rows(X - 1)("Qty")))
 
-                    SalesRec.Amount.SetValue(CDbl(Format(SalesDs.Tables("Sales").Rows(X - 1)("UnitPrice"), "########0.00000")))
+                    SalesRec.Amount.SetValue(CDbl(Format(SalesDs.Tables("Sales").Rows(X - 1)("UnitPrice") * SalesDs.Tables("Sales").Rows(X - 1)("Qty"), "########0.00")))
 
                 End If
 
@@ -583,7 +584,7 @@ Partial Public Class QuickBooksInfo
             QbSalesOrdersDs.ReadXml(iresponesReader, XmlReadMode.Auto)
 
             Try
-                StatusMsg = QbSalesOrdersDs.Tables("SalesReceiptModRq").Rows(0).Item("statusMessage")
+                StatusMsg = QbSalesOrdersDs.Tables("SalesReceiptModRs").Rows(0).Item("statusMessage")
             Catch ex As Exception
                 StatusMsg = ""
             End Try
