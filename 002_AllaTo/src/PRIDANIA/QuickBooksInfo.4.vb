@@ -157,7 +157,7 @@ Partial Public Class QuickBooksInfo
                     TempStr = ""
                     ' Line feeds are dropped so that a CR LF pair leaves a single CR to split on.
                     ' For example, "A" CR LF "B" becomes "A" CR "B" and then {"A","B"}.
-                    For i As Integer = 1 To Len(Trim(strInput))
+                    For i As Integer = 1 To Len(strInput)
                         If (Mid(strInput, i, 1) <> vbLf) Then
                             TempStr = TempStr + Mid(strInput, i, 1)
                         End If

@@ -210,7 +210,7 @@ Partial Public Class QuickBooksInfo
 
                 ' Line feeds are removed so that CR/LF line breaks split on CR alone. For example,
                 ' "12 Main St" CR LF "Springfield" gives two clean lines with no stray LF.
-                For i = 1 To Len(Trim(AddressString))
+                For i = 1 To Len(AddressString)
                     If Mid(AddressString, i, 1) <> Chr(10) Then
                         TempString = TempString & Mid(AddressString, i, 1)
                     End If
@@ -268,7 +268,7 @@ Partial Public Class QuickBooksInfo
                 Dim AddressString As String = CStr(ds.Tables("Customer").Rows(0).Item("ShippingAddressMemo"))
                 Dim TempString As String = ""
 
-                For i = 1 To Len(Trim(AddressString))
+                For i = 1 To Len(AddressString)
                     If Mid(AddressString, i, 1) <> Chr(10) Then
                         TempString = TempString & Mid(AddressString, i, 1)
                     End If

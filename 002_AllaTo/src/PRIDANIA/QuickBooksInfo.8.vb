@@ -169,10 +169,9 @@ Partial Public Class QuickBooksInfo
                     strOut1 = ""
 
                     ' Removes LF characters so that a CRLF-separated address splits cleanly on CR.
-                    ' The loop stops at the trimmed length, so characters past that length in the
-                    ' untrimmed string are dropped. For example, "Acme" & vbCrLf & "12 Main St"
-                    ' gives "Acme" & vbCr & "12 Main St", which splits into two lines.
-                    For ijh = 1 To Len(Trim(strIn1))
+                    ' For example, "Acme" & vbCrLf & "12 Main St" gives "Acme" & vbCr & "12 Main St",
+                    ' which splits into two lines.
+                    For ijh = 1 To Len(strIn1)
                         If Mid(strIn1, ijh, 1) <> Chr(10) Then
                             strOut1 = strOut1 + Mid(strIn1, ijh, 1)
                         End If

@@ -112,7 +112,7 @@ Partial Public Class QuickBooksInfo
                     Dim TempAddress2 As String = ""
                     ' Line feeds are dropped so that carriage returns alone mark line breaks. CRLF
                     ' and bare CR memos both split, but an LF-only memo stays one line.
-                    For i = 1 To Len(Trim(TempAddress))
+                    For i = 1 To Len(TempAddress)
                         If Mid(TempAddress, i, 1) <> Chr(10) Then
                             TempAddress2 += Mid(TempAddress, i, 1)
                         End If
@@ -246,7 +246,7 @@ Partial Public Class QuickBooksInfo
                 termsadd.DiscountPct.SetValue(0)
             End If
             If Terms = "Net 1" Then
-                termsadd.StdDueDays.SetValue(5)
+                termsadd.StdDueDays.SetValue(1)
                 termsadd.StdDiscountDays.SetValue(0)
                 termsadd.DiscountPct.SetValue(0)
             End If
