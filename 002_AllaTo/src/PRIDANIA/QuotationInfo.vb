@@ -259,9 +259,9 @@ Public Class QuotationInfo
         ' per line.
         Do Until (i = Dataset1.Tables("Quotation").Rows.Count)
             If i = 0 Then
-                Total = Total + Dataset1.Tables("Quotation").Rows(I).Item("ShippingCost") + Dataset1.Tables("Quotation").Rows(I).Item("TotalCost")
+                Total = Total + NullToZero(Dataset1.Tables("Quotation").Rows(I).Item("ShippingCost")) + NullToZero(Dataset1.Tables("Quotation").Rows(I).Item("TotalCost"))
             Else
-                Total = Total + Dataset1.Tables("Quotation").Rows(I).Item("TotalCost")
+                Total = Total + NullToZero(Dataset1.Tables("Quotation").Rows(I).Item("TotalCost"))
             End If
             i = i + 1
         Loop
@@ -416,10 +416,10 @@ Public Class QuotationInfo
                 ' UnitCost * Qty, not from the stored TotalCost, so this total can differ from the
                 ' one AddNewQuoteInfo returns when TotalCost was typed in separately.
                 If i = 1 Then
-                    TheTotal = TheTotal + Dataset1.Tables("Quotation").Rows(i - 1).Item("ShippingCost") + Dataset1.Tables("Quotation").Rows(i - 1).Item("UnitCost") * Dataset1.Tables("Quotation").Rows(i - 1).Item("Qty")
+                    TheTotal = TheTotal + NullToZero(Dataset1.Tables("Quotation").Rows(i - 1).Item("ShippingCost")) + NullToZero(Dataset1.Tables("Quotation").Rows(i - 1).Item("UnitCost")) * NullToZero(Dataset1.Tables("Quotation").Rows(i - 1).Item("Qty"))
 
                 Else
-                    TheTotal = TheTotal + Dataset1.Tables("Quotation").Rows(i - 1).Item("UnitCost") * Dataset1.Tables("Quotation").Rows(i - 1).Item("Qty")
+                    TheTotal = TheTotal + NullToZero(Dataset1.Tables("Quotation").Rows(i - 1).Item("UnitCost")) * NullToZero(Dataset1.Tables("Quotation").Rows(i - 1).Item("Qty"))
                 End If
                 If UseSalesTaxFlag = 1 Then
                     ' This runs only when sales tax is on, and then every row needs a non-null
@@ -430,8 +430,8 @@ Public Class QuotationInfo
                         ' A rate of 0.08 on UnitCost 10 and Qty 3 adds 2.4, giving a line of 32.4.
                         ' The rate is looked up again for each taxable row, using that row's
                         ' SupplierName.
-                        TheTotal = TheTotal + SalesTaxPercent * Dataset1.Tables("Quotation").Rows(i - 1).Item("UnitCost") * Dataset1.Tables("Quotation").Rows(i - 1).Item("Qty")
-                        TotalSalesTax = TotalSalesTax + (SalesTaxPercent * Dataset1.Tables("Quotation").Rows(i - 1).Item("UnitCost") * Dataset1.Tables("Quotation").Rows(i - 1).Item("Qty"))
+                        TheTotal = TheTotal + SalesTaxPercent * NullToZero(Dataset1.Tables("Quotation").Rows(i - 1).Item("UnitCost")) * NullToZero(Dataset1.Tables("Quotation").Rows(i - 1).Item("Qty"))
+                        TotalSalesTax = TotalSalesTax + (SalesTaxPercent * NullToZero(Dataset1.Tables("Quotation").Rows(i - 1).Item("UnitCost")) * NullToZero(Dataset1.Tables("Quotation").Rows(i - 1).Item("Qty")))
                     End If
                 End If
 
@@ -913,6 +913,16 @@ Public Class QuotationInfo
             Value = Value.Substring(1, Value.Length - 2).Replace("""""", """")
         End If
         Return Value
+    End Function
+
+    ''' <summary>
+    ''' Returns a numeric column value as Single, treating a null column as 0.
+    ''' </summary>
+    Private Function NullToZero(ByVal Value As Object) As Single
+        If IsDBNull(Value) Then
+            Return 0
+        End If
+        Return CSng(Value)
     End Function
 
 
