@@ -210,7 +210,8 @@ Public Class RMAInfo
             If Not CheckNull((DT.Rows(a - 1).Item("RevNum"))) Then MyDataRow("RevNum") = Trim(DT.Rows(a - 1).Item("RevNum"))
 
             'Conditional statement to get the ManfPartNum.  If currently in inventory, assign this Manf Part Number
-            ManfPartNum = APNI.GetInventoryManfPartNum(Trim(DT.Rows(a - 1).Item("AssemblyNum")))
+            ManfPartNum = ""
+            If Not CheckNull((DT.Rows(a - 1).Item("AssemblyNum"))) Then ManfPartNum = APNI.GetInventoryManfPartNum(Trim(DT.Rows(a - 1).Item("AssemblyNum")))
             If Len(Trim(ManfPartNum)) > 0 Then
                 MyDataRow("ManfPartNum") = ManfPartNum
             End If
@@ -270,19 +271,19 @@ Public Class RMAInfo
             If Len(Trim(RMAName)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("RMAName") = RMAName
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("RMAName") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("RMAName") = DBNull.Value
             End If
 
             If Len(Trim(ItemComment)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("ItemComment") = ItemComment
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("ItemComment") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("ItemComment") = DBNull.Value
             End If
 
             If Len(Trim(RMAComment)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("RMAComment") = RMAComment
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("RMAComment") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("RMAComment") = DBNull.Value
             End If
 
             ' A blank CustomerName or DueDate keeps the stored value, unlike the other fields,
@@ -298,43 +299,43 @@ Public Class RMAInfo
             If Len(Trim(UserDef1)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef1") = UserDef1
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef1") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef1") = DBNull.Value
             End If
 
             If Len(Trim(UserDef2)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef2") = UserDef2
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef2") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef2") = DBNull.Value
             End If
 
             If Len(Trim(UserDef3)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef3") = UserDef3
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef3") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef3") = DBNull.Value
             End If
 
             If Len(Trim(UserDef4)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef4") = UserDef4
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef4") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("UserDef4") = DBNull.Value
             End If
 
             If Len(Trim(SerialNum)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("SerialNum") = SerialNum
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("SerialNum") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("SerialNum") = DBNull.Value
             End If
 
             If Len(Trim(CustomerOrderNum)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("CustomerOrderNum") = CustomerOrderNum
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("CustomerOrderNum") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("CustomerOrderNum") = DBNull.Value
             End If
 
             If Len(Trim(WorkStatus)) > 0 Then
                 MyDataSet.Tables("RMA").Rows(a - 1).Item("WorkStatus") = WorkStatus
             Else 'Else null the field out
-                MyDataSet.Tables("RMA").Rows(a - 1).Item("WorkStatus") = Nothing
+                MyDataSet.Tables("RMA").Rows(a - 1).Item("WorkStatus") = DBNull.Value
             End If
 
             MyDataSet.Tables("RMA").Rows(a - 1).EndEdit()
