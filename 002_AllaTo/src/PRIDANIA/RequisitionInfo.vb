@@ -142,7 +142,7 @@ Public Class RequisitionInfo
                     ' Each inventory stock number becomes a DataTable filter over the in-memory
                     ' history. A summary row covers only the rows whose StockNum matches that
                     ' filter. Stock numbers with no history add no row.
-                    TheNum = "StockNum LIKE '" & InventoryDs.Tables("Inventory").Rows(x - 1).Item("StockNum") & "'"
+                    TheNum = "StockNum LIKE '" & Replace(InventoryDs.Tables("Inventory").Rows(x - 1).Item("StockNum").ToString(), "'", "''") & "'"
                     ' Sorting by DateReq makes NewRows(0) the earliest entry and the last element
                     ' the latest. StockNum and ManfPartNum are copied from the first, DateReq and
                     ' TimeReq from the last.
@@ -979,7 +979,7 @@ Public Class RequisitionInfo
                 ds2.Clear()
                 da.Fill(ds2, "NonRequisitionInfo")
 
-                cmd.CommandText = "SELECT * FROM RequisitionInfo" & _
+                cmd.CommandText = "SELECT * FROM NonRequisitionInfo" & _
                 " WHERE StockNum LIKE '--------------' ORDER BY " & SortBy & ";"
 
                 da.SelectCommand = cmd
@@ -992,7 +992,7 @@ Public Class RequisitionInfo
                 ReqResultsRows = ds.Tables("NonRequisitionInfo").Rows
                 For x = 1 To InventoryDs.Tables("Inventory").Rows.Count
                     newrow = ds.Tables("NonRequisitionInfo").NewRow
-                    TheNum = "StockNum LIKE '" & InventoryDs.Tables("Inventory").Rows(x - 1).Item("StockNum") & "'"
+                    TheNum = "StockNum LIKE '" & Replace(InventoryDs.Tables("Inventory").Rows(x - 1).Item("StockNum").ToString(), "'", "''") & "'"
                     NewRows = QtyRowsTable.Select(TheNum, FilterStr)
                     TotalQty = 0
 
