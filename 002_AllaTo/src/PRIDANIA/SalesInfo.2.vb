@@ -130,7 +130,7 @@ Namespace PRIDANIA
             Num = Chr(39) & Replace(StockNum, "'", "''") & Chr(39)
 
 
-            MyOleDbCommand.CommandText = "SELECT * FROM Sales WHERE StockNum LIKE " & Num & " ORDER BY SalesOrderNum DESC;"
+            MyOleDbCommand.CommandText = "SELECT * FROM Sales WHERE StockNum = " & Num & " ORDER BY SalesOrderNum DESC;"
 
             MyDataAdapter.SelectCommand = MyOleDbCommand
 
@@ -243,10 +243,10 @@ Namespace PRIDANIA
             MyOleDbCommand.Connection = MyOleDbConnection
 
             If WhatNum = "StockNum" Then
-                MyOleDbCommand.CommandText = "SELECT  SODate , StockNum , ManfPartNum , PartDateCode , PartDescription , AutoNumber   FROM Sales WHERE StockNum  LIKE " & Num
+                MyOleDbCommand.CommandText = "SELECT  SODate , StockNum , ManfPartNum , PartDateCode , PartDescription , AutoNumber   FROM Sales WHERE StockNum  = " & Num
             End If
             If WhatNum = "ManfPartNum" Then
-                MyOleDbCommand.CommandText = "SELECT  SODate , StockNum , ManfPartNum , PartDateCode , PartDescription , AutoNumber  FROM Sales WHERE ManfPartNum  LIKE " & Num
+                MyOleDbCommand.CommandText = "SELECT  SODate , StockNum , ManfPartNum , PartDateCode , PartDescription , AutoNumber  FROM Sales WHERE ManfPartNum  = " & Num
             End If
             MyDataAdapter.SelectCommand = MyOleDbCommand
 
