@@ -320,6 +320,29 @@ Public Class SalesTests
         Assert.Equal({"SO-1|S-200|4|7.5|30"}, Rows("SELECT SalesOrderNum, StockNum, Qty, UnitPrice, TotalPrice FROM Sales"))
     End Sub
 
+    ''' <summary>A line edited to another part, same quantity: the old part gets its stock back, the new part gives it.</summary>
+    <Fact>
+    Public Sub SalesOrderLineEditedToAnotherPartMovesTheStock()
+        Setup()
+        AddPart("S-100", "MS-100", "Part S-100", 20, 2.5)
+        AddPart("S-200", "MS-200", "Part S-200", 10, 4)
+        GlobalS.SalesOrderDecreaseInvQty = 1
+        Dim f As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = f
+        Play(f, Sub()
+                    NewOrder(f, "SO-2", {("S-100", "3", "10.00")})
+                    f.StockNumLst.SelectedIndex = 0
+                    f.EditCmd.PerformClick()
+                    f.StockNumTxt.Text = "S-200"
+                    f.ManfPartNumTxt.Text = "MS-200"
+                    Leave(f.QtyTxt)
+                    f.EditCmd.PerformClick()
+                End Sub, AddressOf Dialogs)
+        Assert.Equal({"S-200|3"}, Rows("SELECT StockNum, Qty FROM Sales"))
+        Assert.Equal(20, Qty("S-100"))
+        Assert.Equal(7, Qty("S-200"))
+    End Sub
+
     ''' <summary>Sales Order (its menu): a new order's second line, entered where "Done" asks for another line item, is saved with the next item number.</summary>
     <Fact>
     Public Sub SalesOrderTakesAnotherLineWithItsNumber()

@@ -281,9 +281,17 @@ Partial Public Class SalesInfo
             SOinfosinfo.UpdateSOTotalGP(Infoary(0), TotalItemCost, SOInfoDs.Tables("Sales").Rows.Count)
 
             ' Stock moves by the new quantity minus the old one, e.g. 5 to 8 takes 3 more. It
-            ' applies to the stock number in Infoary(6). If the edited row was not found, OldQty
-            ' is 0 and the whole new quantity counts.
-            If WebShoppingCartFlag = 0 And SalesOrderDecreaseInvQty = 1 Then inventoryinfosinfo.AdjustInventoryQty(Infoary(6), CInt(Infoary(13)) - OldQty, WarehouseNum)
+            ' applies to the stock number in Infoary(6). If the stock number changed, the old item
+            ' gets its old quantity back and the new item takes the whole new quantity. If the
+            ' edited row was not found, OldQty is 0 and the whole new quantity counts.
+            If WebShoppingCartFlag = 0 And SalesOrderDecreaseInvQty = 1 Then
+                If Len(Trim(Infoary(6))) > 0 And Infoary(6) <> OldStockNum Then
+                    inventoryinfosinfo.AdjustInventoryQty(OldStockNum, -OldQty, WarehouseNum)
+                    inventoryinfosinfo.AdjustInventoryQty(Infoary(6), CInt(Infoary(13)), WarehouseNum)
+                Else
+                    inventoryinfosinfo.AdjustInventoryQty(Infoary(6), CInt(Infoary(13)) - OldQty, WarehouseNum)
+                End If
+            End If
 
         End If
 
