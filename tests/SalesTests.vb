@@ -731,6 +731,37 @@ Public Class SalesTests
         Assert.Equal({"Starter kit", "2 22.50 18 19"}, shown)
         Assert.Equal({"SO-T|S-930|2|4|8", "SO-T|S-940|1|9.5|9.5"}, Rows("SELECT SalesOrderNum, StockNum, Qty, UnitPrice, TotalPrice FROM Sales ORDER BY StockNum"))
     End Sub
+
+    ''' <summary>Deleting a sales order template removes all of its lines.</summary>
+    <Fact>
+    Public Sub SalesOrderTemplateIsDeletedWithAllItsLines()
+        AddPart("S-930", "MS-930", "Part S-930", 20, 2)
+        AddPart("S-940", "MS-940", "Part S-940", 20, 3)
+        Exec("DELETE FROM SalesOrderTemplate")
+        OnMenu(Of SalesOrderTemplateFrm)(
+            Function(m) m.SalesOrderTemplateMnu,
+            Sub(t)
+                t.NewCmd.PerformClick()
+                For Each s In {"S-930", "S-940"}
+                    t.StockNumTxt.Text = s
+                    t.QtyTxt.Text = "1"
+                    t.PriceTxt.Text = "4.00"
+                    t.AddItemCmd.PerformClick()
+                Next
+                t.TemplateLst.SelectedIndex = 0
+                t.DelCmd.PerformClick()
+            End Sub,
+            Function(d)
+                Dim n = TryCast(d, NewSalesOrderTemplateFrm)
+                If n Is Nothing Then Return Dialogs(d)
+                n.TemplateNumTxt.Text = "KIT-2"
+                n.TemplateNameTxt.Text = "Kit"
+                n.CreateCmd.PerformClick()
+                Return True
+            End Function)
+        Assert.Empty(Rows("SELECT TemplateNum, StockNum FROM SalesOrderTemplate"))
+    End Sub
+
     ''' <summary>
     ''' Sales tax: only taxable lines bear the customer's rate (8 %), shipping is counted once; the totals stay right when a
     ''' taxed line is followed by an untaxed one, and when the first line is deleted.

@@ -532,7 +532,10 @@ Partial Public Class SalesInfo
 
         If dscmd2.Tables("SalesOrderTemplate").Rows.Count = 0 Then Exit Sub
 
-        dscmd2.Tables("SalesOrderTemplate").Rows(0).Delete()
+        Dim x As Integer
+        For x = 0 To dscmd2.Tables("SalesOrderTemplate").Rows.Count - 1
+            dscmd2.Tables("SalesOrderTemplate").Rows(x).Delete()
+        Next
 
         cb = New OleDbCommandBuilder(da)
         da.Update(dscmd2, "SalesOrderTemplate")
