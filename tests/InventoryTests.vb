@@ -461,6 +461,18 @@ Public Class InventoryTests
     End Sub
 
     <Fact>
+    Public Sub SerialNumberConditionWithAnUnderscoreIsAddedBesideAnother()
+        Call New SerialNumberConditionInfo().AddCondition("UsedX" & Tag)
+        Dim f As New SerialNumberConditionFrm
+        Drive(f, Sub()
+                     f.AddCmd.PerformClick()
+                     f.ConditionTxt.Text = "Used_" & Tag
+                     f.AddCmd.PerformClick()
+                 End Sub)
+        Assert.Single(New SerialNumberConditionInfo().GetAllInfo().Tables(0).Select("Condition = 'Used_" & Tag & "'"))
+    End Sub
+
+    <Fact>
     Public Sub SerialNumbersAreRequisitionedFoundWhereUsedOfferedForReturnAndPrinted()
         Dim s1 = AddPart("SN" & Tag, "Meter " & Tag, 3)
         Dim po = CStr(New PurchaseInfo().SearchPurchaseInventory("'Unknown' ORDER BY SupplierName;", "SupplierNameND").Tables(0).Select("ManfPartNum = 'SN" & Tag & "'")(0)("PONum"))

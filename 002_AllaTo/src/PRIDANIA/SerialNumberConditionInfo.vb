@@ -2,7 +2,7 @@ Namespace PRIDANIA
 
 	''' <summary>
 	''' Data access for the list of allowed serial-number conditions, keyed by the Condition text.
-	''' Matches use LIKE, so wildcard characters in an argument can reach other conditions. Each
+	''' Matches compare the whole Condition text, so wildcard characters match only themselves. Each
 	''' call opens and closes its own connection through Fill and Update.
 	''' </summary>
 	Public Class SerialNumberConditionInfo
@@ -38,7 +38,7 @@ Namespace PRIDANIA
 
 			Command.Connection = Connection
 			Command.CommandText = "SELECT * FROM SerialNumberCondition " & _
-			   "WHERE Condition LIKE ? ORDER BY Condition ;"
+			   "WHERE Condition = ? ORDER BY Condition ;"
 			Command.Parameters.AddWithValue("@Condition", If(Condition, ""))
 			DataAdapter.SelectCommand = Command
 			DataSet.Clear() 'must ZERO-out
@@ -64,7 +64,7 @@ Namespace PRIDANIA
 
 			Command.Connection = Connection
 			Command.CommandText = "SELECT * FROM SerialNumberCondition " & _
-				"WHERE Condition LIKE ? ORDER BY Condition ;"
+				"WHERE Condition = ? ORDER BY Condition ;"
 			Command.Parameters.AddWithValue("@Condition", If(Condition, ""))
 			DataAdapter.SelectCommand = Command
 			DataSet.Clear() 'must ZERO-out
@@ -99,7 +99,7 @@ Namespace PRIDANIA
 
 			Command.Connection = Connection
 			Command.CommandText = "SELECT * FROM SerialNumberCondition " & _
-				"WHERE Condition LIKE ? ORDER BY Condition ;"
+				"WHERE Condition = ? ORDER BY Condition ;"
 			Command.Parameters.AddWithValue("@OldNum", If(OldNum, ""))
 			DataAdapter.SelectCommand = Command
 			DataSet.Clear() 'must ZERO-out
@@ -126,7 +126,7 @@ Namespace PRIDANIA
 			Command = New OleDb.OleDbCommand("SerialNumberCondition", Connection)
 			Command.Connection = Connection
 			Command.CommandText = "SELECT * FROM SerialNumberCondition " & _
-				 "WHERE Condition LIKE ? ORDER BY Condition ;"
+				 "WHERE Condition = ? ORDER BY Condition ;"
 			Command.Parameters.AddWithValue("@Condition", If(Condition, ""))
 			DataAdapter.SelectCommand = Command
 			DataSet.Clear() 'must ZERO-out
