@@ -40,7 +40,7 @@ Public Class ShippingAccountInfo
         SAComm.Connection = SAConn
 
         SAComm.Parameters.AddWithValue("@ShippingAccountNum", If(AccountNum, String.Empty))
-        SAComm.CommandText = "SELECT * FROM ShippingAccount WHERE ShippingAccountNum LIKE ? ORDER BY ShippingAccountNum ;"
+        SAComm.CommandText = "SELECT * FROM ShippingAccount WHERE ShippingAccountNum = ? ORDER BY ShippingAccountNum ;"
 
         SADA.SelectCommand = SAComm
 
@@ -64,7 +64,7 @@ Public Class ShippingAccountInfo
         SAComm.Connection = SAConn
 
         SAComm.Parameters.AddWithValue("@ShippingAccountNum", If(AccountNum, String.Empty))
-        SAComm.CommandText = "SELECT * FROM ShippingAccount WHERE ShippingAccountNum LIKE ? ORDER BY ShippingAccountNum ;"
+        SAComm.CommandText = "SELECT * FROM ShippingAccount WHERE ShippingAccountNum = ? ORDER BY ShippingAccountNum ;"
 
         SADA.SelectCommand = SAComm
 
@@ -98,7 +98,7 @@ Public Class ShippingAccountInfo
         SAComm.Connection = SAConn
 
         SAComm.Parameters.AddWithValue("@ShippingAccountNum", If(OldNum, String.Empty))
-        SAComm.CommandText = "SELECT * FROM ShippingAccount WHERE ShippingAccountNum LIKE ? ORDER BY ShippingAccountNum ;"
+        SAComm.CommandText = "SELECT * FROM ShippingAccount WHERE ShippingAccountNum = ? ORDER BY ShippingAccountNum ;"
 
         SADA.SelectCommand = SAComm
 
@@ -130,7 +130,7 @@ Public Class ShippingAccountInfo
         SAComm.Connection = SAConn
 
         SAComm.Parameters.AddWithValue("@ShippingAccountNum", If(AccountNum, String.Empty))
-        SAComm.CommandText = "SELECT * FROM ShippingAccount WHERE ShippingAccountNum LIKE ? ORDER BY ShippingAccountNum ;"
+        SAComm.CommandText = "SELECT * FROM ShippingAccount WHERE ShippingAccountNum = ? ORDER BY ShippingAccountNum ;"
 
         SADA.SelectCommand = SAComm
 
