@@ -943,6 +943,35 @@ Public Class SalesTests
         Assert.Equal({"W-100|RC1|True|SO-7", "W-100|RC2|True|SO-7", "W-200|RC1|True|"}, t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
     End Sub
 
+    ''' <summary>Pending Orders within dates, on a machine whose locale writes the day first.</summary>
+    <Fact>
+    Public Sub PendingWebOrdersWithinDatesAreFoundUnderADayFirstLocale()
+        Dim day = Function(n As Integer) "'" & Today.AddDays(n).ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & " 10:00:00'"
+        Dim cart = Sub(sql As String) DatabaseFiles.Exec("WholesaleRequisitions.mdb", sql)
+        cart("DELETE FROM ShoppingCartOrders")
+        For Each o In {("W-300", 0), ("W-400", -60)}
+            cart("INSERT INTO ShoppingCartOrders (CustomerOrderNum, CustomerName, ManfPartNum, Quantity, DateOrdered, Pending) VALUES ('" & o.Item1 & "', 'Web Buyer', 'RC1', 1, " & day(o.Item2) & ", 1)")
+        Next
+        Dim shown As New List(Of String)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Dim dateFormat = GlobalS.ComputerDateFormat ' MainForm reads it from the locale
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            OnMenu(Of PendingOrdersFrm)(Function(m) m.PendingOrdersMnu,
+                                        Sub(f)
+                                            f.WithInDateRangeOpt.Checked = True
+                                            f.StartDateTxt.Value = Today.AddDays(-7)
+                                            f.EndDateTxt.Value = Today
+                                            f.SearchCmd.PerformClick()
+                                            shown.Add(String.Join(",", CType(f.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("CustomerOrderNum"))))
+                                        End Sub)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            GlobalS.ComputerDateFormat = dateFormat
+        End Try
+        Assert.Equal({"W-300"}, shown)
+    End Sub
+
     ''' <summary>
     ''' Packing more pieces than the order holds asks first (No keeps the item open, unsaved); a packing list with an
     ''' empty box is not finished until the box is removed.

@@ -327,7 +327,9 @@ Public Class ShoppingCartInfo
 		End If
 
 		If SearchMode = "Pending_NotPending_Dates" Then
-			objCommand.CommandText = "SELECT  *  FROM ShoppingCartOrders WHERE DateOrdered  Between #" & FromdatePick & "# And  #" & ToDatePick & "# AND Pending = " & Pending & " Order By  AutoNumber DESC ;"
+			objCommand.CommandText = "SELECT  *  FROM ShoppingCartOrders WHERE DateOrdered  Between ? And  ? AND Pending = " & Pending & " Order By  AutoNumber DESC ;"
+			objCommand.Parameters.Add("?", OleDbType.Date).Value = FromdatePick
+			objCommand.Parameters.Add("?", OleDbType.Date).Value = ToDatePick
 		End If
 
 		DataAdapter.SelectCommand = objCommand
