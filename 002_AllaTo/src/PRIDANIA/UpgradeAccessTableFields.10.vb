@@ -91,8 +91,11 @@ Partial Public Class UpgradeAccessTableFields
             ' Fill opens the closed connection and closes it again itself, so cnP is closed before
             ' the Open calls below.
             dataadapter.Fill(dsTable, sTable)
+        Catch excpt As OleDbException
+            iErrorCode = excpt.ErrorCode
         Catch excpt As Exception
-            iErrorCode = CType(excpt, OleDbException).ErrorCode
+            CheckSupplierTable = excpt.Message
+            GoTo ExitFunction
         End Try
 
 
@@ -264,8 +267,11 @@ ExitFunction:
         Try
 
             dataadapter.Fill(dsTable, sTable)
+        Catch excpt As OleDbException
+            iErrorCode = excpt.ErrorCode
         Catch excpt As Exception
-            iErrorCode = CType(excpt, OleDbException).ErrorCode
+            CheckVoiceTable = excpt.Message
+            GoTo ExitFunction
         End Try
 
 
@@ -423,8 +429,11 @@ ExitFunction:
         Try
 
             dataadapter.Fill(dsTable, sTable)
+        Catch excpt As OleDbException
+            iErrorCode = excpt.ErrorCode
         Catch excpt As Exception
-            iErrorCode = CType(excpt, OleDbException).ErrorCode
+            CheckWarehouseNamesTable = excpt.Message
+            GoTo ExitFunction
         End Try
 
 
@@ -571,8 +580,11 @@ ExitFunction:
         Try
 
             dataadapter.Fill(dsTable, sTable)
+        Catch excpt As OleDbException
+            iErrorCode = excpt.ErrorCode
         Catch excpt As Exception
-            iErrorCode = CType(excpt, OleDbException).ErrorCode
+            CheckCostCodeTable = excpt.Message
+            GoTo ExitFunction
         End Try
 
 
