@@ -72,7 +72,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             adapter.Fill(ds, SQL)
         Catch Exp As Exception
-            errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
+            If TypeOf Exp Is OleDb.OleDbException Then errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
         End Try
 
         ' Only this error code is taken as a missing table. Any other Fill failure falls through
@@ -232,7 +232,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             adapter.Fill(ds, SQL)
         Catch Exp As Exception
-            errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
+            If TypeOf Exp Is OleDb.OleDbException Then errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
         End Try
 
         If errornumber = -2147217865 Then
@@ -392,7 +392,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             adapter.Fill(ds, SQL)
         Catch Exp As Exception
-            errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
+            If TypeOf Exp Is OleDb.OleDbException Then errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
         End Try
 
         If errornumber = -2147217865 Then
@@ -542,7 +542,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             adapter.Fill(ds, SQL)
         Catch Exp As Exception
-            errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
+            If TypeOf Exp Is OleDb.OleDbException Then errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
         End Try
 
         If errornumber = -2147217865 Then

@@ -75,7 +75,7 @@ Partial Public Class UpgradeAccessTableFields
             DataAdapter.Fill(DsOutput, Table)
         Catch ex As Exception
             'if we get this error, the table is not to be found or isnt proper and can be created
-            ErrNum = CType(ex, OleDbException).ErrorCode
+            If TypeOf ex Is OleDbException Then ErrNum = CType(ex, OleDbException).ErrorCode
         End Try
         ' Only this error code leads to CREATE TABLE. A successful Fill leaves ErrNum at 0, and
         ' any other error code also goes on to the column checks below.
@@ -289,7 +289,7 @@ Error_Out:
             DataAdapter.Fill(DsOutput, Table)
         Catch ex As Exception
             'if we get this error, the table is not to be found or isnt proper and can be created
-            ErrNum = CType(ex, OleDbException).ErrorCode
+            If TypeOf ex Is OleDbException Then ErrNum = CType(ex, OleDbException).ErrorCode
         End Try
         ' Only this code leads to creation and seeding. Otherwise the existing rows stay untouched
         ' and only columns are checked.
@@ -503,7 +503,7 @@ Error_Out:
             DataAdapter.Fill(DsOutput, Table)
         Catch ex As Exception
             'if we get this error, the table is not to be found or isnt proper and can be created
-            ErrNum = CType(ex, OleDbException).ErrorCode
+            If TypeOf ex Is OleDbException Then ErrNum = CType(ex, OleDbException).ErrorCode
         End Try
         ' Only on creation is the country list loaded. An existing empty table is not refilled
         ' here.
@@ -707,7 +707,7 @@ Error_Out:
             DataAdapter.Fill(DsOutput, Table)
         Catch ex As Exception
             'if we get this error, the table is not to be found or isnt proper and can be created
-            ErrNum = CType(ex, OleDbException).ErrorCode
+            If TypeOf ex Is OleDbException Then ErrNum = CType(ex, OleDbException).ErrorCode
         End Try
         ' Only this code creates the table. No rows are added, so a new Customer table starts
         ' empty.

@@ -157,7 +157,7 @@ Partial Public Class UpgradeAccessTableFields
             Catch ex As Exception
                 ' ErrorCode stays 0 when the select succeeds. Any failure code other than the
                 ' missing-table one also takes the existing-table path.
-                ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+                If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
             End Try
 
             'The error code is -2147217865 if the table does not exist.
@@ -398,7 +398,7 @@ NormalExit:
             Try
                 myAdapter.Fill(myDataSet, UniqueTable)
             Catch ex As Exception
-                ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+                If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
             End Try
 
             'The error code is -2147217865 if the table does not exist.
@@ -619,7 +619,7 @@ NormalExit:
             Try
                 myAdapter.Fill(myDataSet, UniqueTable)
             Catch ex As Exception
-                ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+                If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
             End Try
 
             'The error code is -2147217865 if the table does not exist.
@@ -842,7 +842,7 @@ NormalExit:
             Try
                 myAdapter.Fill(myDataSet, UniqueTable)
             Catch ex As Exception
-                ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+                If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
             End Try
 
             'The error code is -2147217865 if the table does not exist.

@@ -70,7 +70,7 @@ Partial Public Class UpgradeAccessTableFields
             ' through to the ALTER path.
             DA.Fill(DS, TableName)
         Catch Exp As Exception
-            ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
+            If TypeOf Exp Is OleDb.OleDbException Then ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
         End Try
         ' A newly created table already has every column, so the column checks and the null fixing
         ' are skipped.
@@ -236,7 +236,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             DA.Fill(DS, TableName)
         Catch Exp As Exception
-            ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
+            If TypeOf Exp Is OleDb.OleDbException Then ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
         End Try
         ' Creation returns at once, so no FixNulls runs for a new table.
         If ErrorNum = -2147217865 Then ' Table does not exist Result
@@ -392,7 +392,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             DA.Fill(DS, TableName)
         Catch Exp As Exception
-            ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
+            If TypeOf Exp Is OleDb.OleDbException Then ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
         End Try
         ' A missing table is created whole and the check ends there.
         If ErrorNum = -2147217865 Then ' Table does not exist Result
@@ -541,7 +541,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             DA.Fill(DS, TableName)
         Catch Exp As Exception
-            ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
+            If TypeOf Exp Is OleDb.OleDbException Then ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
         End Try
         ' Creation returns at once, without column checks.
         If ErrorNum = -2147217865 Then ' Table does not exist Result

@@ -90,7 +90,7 @@ Partial Public Class UpgradeAccessTableFields
             ' table.
             TestDA.Fill(TestDS, SearchString)
         Catch exp As Exception
-            ErrorCode1 = CType(exp, OleDbException).ErrorCode
+            If TypeOf exp Is OleDbException Then ErrorCode1 = CType(exp, OleDbException).ErrorCode
         End Try
 
         'the values under constant 'ErrorCode' - are Ref 'My 'Magic Numbers
@@ -281,7 +281,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             TestDA.Fill(TestDS, SearchString)
         Catch exp As Exception
-            ErrorCode1 = CType(exp, OleDbException).ErrorCode
+            If TypeOf exp Is OleDbException Then ErrorCode1 = CType(exp, OleDbException).ErrorCode
         End Try
 
         'the values under constant 'ErrorCode' - are Ref 'My 'Magic Numbers

@@ -68,7 +68,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             w_DA.Fill(w_DS, TableName)
         Catch ex As Exception
-            ErrorNum = CType(ex, OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is OleDb.OleDbException Then ErrorNum = CType(ex, OleDb.OleDbException).ErrorCode
         End Try
 
         ' Only this error code from the fill leads to creating the table. Any other failure falls
@@ -261,7 +261,7 @@ Lend:
         Try
             w_DA.Fill(w_DS, TableName)
         Catch ex As Exception
-            ErrorNum = CType(ex, OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is OleDb.OleDbException Then ErrorNum = CType(ex, OleDb.OleDbException).ErrorCode
         End Try
 
         ' Only this error code from the fill leads to creating the table. Any other failure falls

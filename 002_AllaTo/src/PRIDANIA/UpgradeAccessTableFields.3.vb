@@ -85,7 +85,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch dbEx As Exception
             '// No Data  Returned ??
-            lOleDbError = DirectCast(dbEx, OleDbException).ErrorCode '  This is used to determin if the table was created newly
+            If TypeOf dbEx Is OleDbException Then lOleDbError = DirectCast(dbEx, OleDbException).ErrorCode '  This is used to determin if the table was created newly
 
         End Try
         If lOleDbError = -2147217865 Then
@@ -257,7 +257,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch dbEx As Exception
             '// No Data  Returned ??
-            lOleDbError = DirectCast(dbEx, OleDbException).ErrorCode '  This is used to determin if the table was created newly
+            If TypeOf dbEx Is OleDbException Then lOleDbError = DirectCast(dbEx, OleDbException).ErrorCode '  This is used to determin if the table was created newly
 
         End Try
         If lOleDbError = -2147217865 Then
@@ -503,7 +503,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch dbEx As Exception
             '// No Data  Returned ??
-            lOleDbError = DirectCast(dbEx, OleDbException).ErrorCode '  This is used to determin if the table was created newly
+            If TypeOf dbEx Is OleDbException Then lOleDbError = DirectCast(dbEx, OleDbException).ErrorCode '  This is used to determin if the table was created newly
 
         End Try
         If lOleDbError = -2147217865 Then

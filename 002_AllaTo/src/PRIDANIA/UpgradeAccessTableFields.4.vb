@@ -95,7 +95,7 @@ Partial Public Class UpgradeAccessTableFields
             MyDataAdapter.Fill(MyDataSet, ReadTable)
 
         Catch MyException As System.Exception
-            LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf MyException Is System.Data.OleDb.OleDbException Then LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
         End Try
 
         ' Only this error code from Fill leads to creating the table. A successful Fill leaves
@@ -313,7 +313,7 @@ Partial Public Class UpgradeAccessTableFields
             MyDataAdapter.Fill(MyDataSet, ReadTable)
 
         Catch MyException As System.Exception
-            LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf MyException Is System.Data.OleDb.OleDbException Then LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
         End Try
 
         If LErr = -2147217865 Then
@@ -519,7 +519,7 @@ Partial Public Class UpgradeAccessTableFields
             MyDataAdapter.Fill(MyDataSet, ReadTable)
 
         Catch MyException As System.Exception
-            LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf MyException Is System.Data.OleDb.OleDbException Then LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
         End Try
 
         If LErr = -2147217865 Then
@@ -726,7 +726,7 @@ Partial Public Class UpgradeAccessTableFields
             MyDataAdapter.Fill(MyDataSet, ReadTable)
 
         Catch MyException As System.Exception
-            LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf MyException Is System.Data.OleDb.OleDbException Then LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
         End Try
 
         If LErr = -2147217865 Then

@@ -73,7 +73,7 @@ Partial Public Class UpgradeAccessTableFields
             ' table-not-found falls through to the upgrade path.
             ACCESSda.Fill(ACCESSds, TableName)
         Catch ex As Exception
-            VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is System.Data.OleDb.OleDbException Then VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
         End Try
 
         '-2147217865 == Table Not Found Error
@@ -244,7 +244,7 @@ END_DEF:
         Try
             ACCESSda.Fill(ACCESSds, TableName)
         Catch ex As Exception
-            VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is System.Data.OleDb.OleDbException Then VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
         End Try
 
         '-2147217865 == Table Not Found Error
@@ -399,7 +399,7 @@ END_DEF:
         Try
             ACCESSda.Fill(ACCESSds, TableName)
         Catch ex As Exception
-            VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is System.Data.OleDb.OleDbException Then VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
         End Try
 
         '-2147217865 == Table Not Found Error
@@ -630,7 +630,7 @@ END_DEF:
         Try
             ACCESSda.Fill(ACCESSds, TableName)
         Catch ex As Exception
-            VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is System.Data.OleDb.OleDbException Then VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
         End Try
 
         '-2147217865 == Table Not Found Error

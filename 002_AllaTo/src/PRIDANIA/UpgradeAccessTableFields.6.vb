@@ -81,9 +81,8 @@ Partial Public Class UpgradeAccessTableFields
             AdapterSchema.Fill(DataSetSchema, TableName)
         Catch ex As Exception
             ' Fill opens and closes a closed connection by itself, so ConnectC is closed again at
-            ' this point. The cast assumes an OleDbException; an exception of another type leaves
-            ' this method as InvalidCastException.
-            ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+            ' this point. An exception of another type than OleDbException leaves ErrorCode at 0.
+            If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
         End Try
         'table does not exist yet, create it
         If ErrorCode = -2147217865 Then
@@ -324,7 +323,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             AdapterSchema.Fill(DataSetSchema, PoTableName)
         Catch ex As Exception
-            ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
         End Try
         'table does not exist yet, create it
         If ErrorCode = -2147217865 Then
@@ -559,7 +558,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             AdapterSchema.Fill(DataSetSchema, TableName)
         Catch ex As Exception
-            ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
         End Try
         'table does not exist yet, create it
         If ErrorCode = -2147217865 Then

@@ -97,7 +97,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch Exp As Exception
 
-            ErrorCode = CType(Exp, OleDbException).ErrorCode
+            If TypeOf Exp Is OleDbException Then ErrorCode = CType(Exp, OleDbException).ErrorCode
 
 
         End Try
@@ -343,7 +343,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch Exp As Exception
 
-            ErrorCode = CType(Exp, OleDbException).ErrorCode
+            If TypeOf Exp Is OleDbException Then ErrorCode = CType(Exp, OleDbException).ErrorCode
 
 
         End Try
@@ -610,7 +610,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch Exp As Exception
 
-            ErrorCode = CType(Exp, OleDbException).ErrorCode
+            If TypeOf Exp Is OleDbException Then ErrorCode = CType(Exp, OleDbException).ErrorCode
 
 
         End Try
@@ -853,7 +853,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch Exp As Exception
 
-            ErrorCode = CType(Exp, OleDbException).ErrorCode
+            If TypeOf Exp Is OleDbException Then ErrorCode = CType(Exp, OleDbException).ErrorCode
 
 
         End Try

@@ -112,7 +112,7 @@ Partial Public Class UpgradeAccessTableFields
         Catch eFill As Exception
             ' Only this error code leads to table creation. Any other caught code falls through to
             ' the upgrade path.
-            ADONETError = CType(eFill, OleDbException).ErrorCode
+            If TypeOf eFill Is OleDbException Then ADONETError = CType(eFill, OleDbException).ErrorCode
         End Try
 
 
@@ -377,7 +377,7 @@ Partial Public Class UpgradeAccessTableFields
             TheSQLAdapterObject.Fill(TheDataSet, TableName)
             '  Reading File from Database
         Catch eFill As Exception
-            ADONETError = CType(eFill, OleDbException).ErrorCode
+            If TypeOf eFill Is OleDbException Then ADONETError = CType(eFill, OleDbException).ErrorCode
         End Try
 
 
@@ -613,7 +613,7 @@ Partial Public Class UpgradeAccessTableFields
             TheSQLAdapterObject.Fill(TheDataSet, TableName)
             '  Reading File from Database
         Catch eFill As Exception
-            ADONETError = CType(eFill, OleDbException).ErrorCode
+            If TypeOf eFill Is OleDbException Then ADONETError = CType(eFill, OleDbException).ErrorCode
         End Try
 
 
@@ -841,7 +841,7 @@ Partial Public Class UpgradeAccessTableFields
             TheSQLAdapterObject.Fill(TheDataSet, TableName)
             '  Reading File from Database
         Catch eFill As Exception
-            ADONETError = CType(eFill, OleDbException).ErrorCode
+            If TypeOf eFill Is OleDbException Then ADONETError = CType(eFill, OleDbException).ErrorCode
         End Try
 
 

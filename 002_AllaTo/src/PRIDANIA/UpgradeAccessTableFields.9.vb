@@ -72,7 +72,7 @@ Partial Public Class UpgradeAccessTableFields
 			' explicit Open below.
 			DataA.Fill(DataB, myTableName)
 		Catch ex As Exception
-			errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+			If TypeOf ex Is System.Data.OleDb.OleDbException Then errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
 		End Try
 		' Only this error code is taken to mean the table is missing. Any other fill error, or a
 		' successful fill, goes on to the column checks.
@@ -226,7 +226,7 @@ Partial Public Class UpgradeAccessTableFields
 		Try
 			DataA.Fill(DataB, myTableName)
 		Catch ex As Exception
-			errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+			If TypeOf ex Is System.Data.OleDb.OleDbException Then errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
 		End Try
 		If (errorcode = -2147217865) Then
 			Try
@@ -360,7 +360,7 @@ Partial Public Class UpgradeAccessTableFields
 		Try
 			DataA.Fill(DataB, myTableName)
 		Catch ex As Exception
-			errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+			If TypeOf ex Is System.Data.OleDb.OleDbException Then errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
 		End Try
 		If (errorcode = -2147217865) Then
 			Try
@@ -496,7 +496,7 @@ Partial Public Class UpgradeAccessTableFields
 		Try
 			DataA.Fill(DataB, myTableName)
 		Catch ex As Exception
-			errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+			If TypeOf ex Is System.Data.OleDb.OleDbException Then errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
 		End Try
 		If (errorcode = -2147217865) Then
 			Try

@@ -97,7 +97,7 @@ Partial Public Class UpgradeAccessTableFields
 			' this call.
 			da.Fill(ds, TableName)
 		Catch ex As Exception
-			ErrCode = CType(ex, OleDbException).ErrorCode
+			If TypeOf ex Is OleDbException Then ErrCode = CType(ex, OleDbException).ErrorCode
 		End Try
 		
 		
@@ -323,7 +323,7 @@ Partial Public Class UpgradeAccessTableFields
 			da.Fill(ds, TableName)
 		Catch ex As Exception
 			' A missing table leaves the code checked below, and success leaves ErrCode at 0.
-			ErrCode = CType(ex, OleDbException).ErrorCode
+			If TypeOf ex Is OleDbException Then ErrCode = CType(ex, OleDbException).ErrorCode
 		End Try
 		
 		
@@ -519,7 +519,7 @@ Partial Public Class UpgradeAccessTableFields
 		Try 
 			da.Fill(ds, TableName)
 		Catch ex As Exception
-			ErrCode = CType(ex, OleDbException).ErrorCode
+			If TypeOf ex Is OleDbException Then ErrCode = CType(ex, OleDbException).ErrorCode
 		End Try
 		
 		
@@ -717,7 +717,7 @@ Partial Public Class UpgradeAccessTableFields
 			' afterwards.
 			da.Fill(ds, TableName)
 		Catch ex As Exception
-			ErrCode = CType(ex, OleDbException).ErrorCode
+			If TypeOf ex Is OleDbException Then ErrCode = CType(ex, OleDbException).ErrorCode
 		End Try
 		
 		

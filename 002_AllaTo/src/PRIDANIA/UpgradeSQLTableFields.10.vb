@@ -87,7 +87,7 @@ Partial Public Class UpgradeSQLTableFields
             ' SqlException leaves its number in ErrorNum.
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
-            ErrorNum = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
         End Try
 
         ' 208 is SQL Server's invalid object name error, read here as the table not existing yet.
@@ -238,7 +238,7 @@ OutOfHere:
         Try
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
-            ErrorNum = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
         End Try
 
         If ErrorNum = 208 Then
@@ -370,7 +370,7 @@ OutOfHere:
         Try
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
-            ErrorNum = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
         End Try
 
         If ErrorNum = 208 Then
@@ -498,7 +498,7 @@ OutOfHere:
         Try
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
-            ErrorNum = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
         End Try
 
         If ErrorNum = 208 Then
@@ -658,7 +658,7 @@ OutOfHere:
         Try
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
-            ErrorNum = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
         End Try
 
         If ErrorNum = 208 Then

@@ -98,7 +98,7 @@ Partial Public Class UpgradeSQLTableFields
             ' successful read, is handled as the table already existing.
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
-            RowErrNum = CType(RowErr, SqlException).Number
+            If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
         End Try
 
         If RowErrNum = 208 Then
@@ -266,7 +266,7 @@ OpenFailureExit:
         Try
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
-            RowErrNum = CType(RowErr, SqlException).Number
+            If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
         End Try
 
         ' Same missing-table test as in CheckInvUpdateTable.
@@ -422,7 +422,7 @@ OpenFailureExit:
         Try
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
-            RowErrNum = CType(RowErr, SqlException).Number
+            If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
         End Try
 
         If RowErrNum = 208 Then
@@ -593,7 +593,7 @@ OpenFailureExit:
         Try
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
-            RowErrNum = CType(RowErr, SqlException).Number
+            If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
         End Try
 
         ' Any result other than 208, including success, goes to the column check.
@@ -745,7 +745,7 @@ OpenFailureExit:
         Try
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
-            RowErrNum = CType(RowErr, SqlException).Number
+            If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
         End Try
 
         If RowErrNum = 208 Then

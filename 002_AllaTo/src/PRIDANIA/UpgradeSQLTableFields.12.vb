@@ -108,7 +108,7 @@ Partial Public Class UpgradeSQLTableFields
             ' name) here means the table does not exist.
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
-            cnt100 = CType(E, SqlException).Number
+            If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
         End Try
 
         ' If Fill succeeds, cnt100 stays 0 and the code goes on to the column checks.
@@ -262,7 +262,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
-            cnt100 = CType(E, SqlException).Number
+            If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
         End Try
 
         ' Error 208 from Fill means ShoppingCart is missing, so it is created instead of altered.
@@ -407,7 +407,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
-            cnt100 = CType(E, SqlException).Number
+            If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
         End Try
 
         ' Error 208 from Fill means ShoppingCartFavorites is missing.
@@ -556,7 +556,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
-            cnt100 = CType(E, SqlException).Number
+            If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
         End Try
 
         ' Error 208 from Fill means ShoppingCartOrders is missing.
@@ -699,7 +699,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
-            cnt100 = CType(E, SqlException).Number
+            If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
         End Try
 
         ' Error 208 from Fill means StockLabels is missing.

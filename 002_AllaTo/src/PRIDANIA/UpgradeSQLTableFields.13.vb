@@ -89,7 +89,7 @@ Partial Public Class UpgradeSQLTableFields
             tableDA.Fill(ds, tableName)
 
         Catch ex As Exception
-            number = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
 
         End Try
 
@@ -229,7 +229,7 @@ Partial Public Class UpgradeSQLTableFields
             tableDA.Fill(ds, tableName)
 
         Catch ex As Exception
-            number = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
 
         End Try
 
@@ -377,7 +377,7 @@ Partial Public Class UpgradeSQLTableFields
             tableDA.Fill(ds, tableName)
 
         Catch ex As Exception
-            number = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
 
         End Try
 
@@ -520,7 +520,7 @@ Partial Public Class UpgradeSQLTableFields
             tableDA.Fill(ds, tableName)
 
         Catch ex As Exception
-            number = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
 
         End Try
 
@@ -666,7 +666,7 @@ Partial Public Class UpgradeSQLTableFields
             tableDA.Fill(ds, tableName)
 
         Catch ex As Exception
-            number = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
 
         End Try
 

@@ -68,7 +68,7 @@ Partial Public Class UpgradeSQLTableFields
                 ' the connection itself, so the connection is closed again afterwards.
                 da.Fill(ds, TableName)
             Catch ex As Exception
-                Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
             End Try
             ' SQL Server error 208 is "invalid object name", taken here to mean the table is
             ' missing. Any other error number, or a successful read that leaves Errnum at 0, takes
@@ -204,7 +204,7 @@ Partial Public Class UpgradeSQLTableFields
             Try 'to read the table
                 da.Fill(ds, TableName)
             Catch ex As Exception
-                Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
             End Try
             If Errnum = 208 Then
                 Try 'to open connection
@@ -318,7 +318,7 @@ Partial Public Class UpgradeSQLTableFields
             Try 'to read the table
                 da.Fill(ds, TableName)
             Catch ex As Exception
-                Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
             End Try
             If Errnum = 208 Then
                 Try 'to open connection
@@ -429,7 +429,7 @@ Partial Public Class UpgradeSQLTableFields
             Try 'to read the table
                 da.Fill(ds, TableName)
             Catch ex As Exception
-                Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
             End Try
             If Errnum = 208 Then
                 Try 'to open connection
@@ -541,7 +541,7 @@ Partial Public Class UpgradeSQLTableFields
             Try 'to read the table
                 da.Fill(ds, TableName)
             Catch ex As Exception
-                Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
             End Try
             If Errnum = 208 Then
                 Try 'to open connection

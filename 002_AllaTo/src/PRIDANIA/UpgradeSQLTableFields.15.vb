@@ -109,7 +109,7 @@ Partial Public Class UpgradeSQLTableFields
             ' 208 is the SQL Server "invalid object name" error, meaning the table does not exist.
             ' Any other error number leaves lErrNum non-zero but still falls through to the column
             ' pass.
-            lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then
@@ -263,7 +263,7 @@ Partial Public Class UpgradeSQLTableFields
         Catch ex As Exception
             ' Error 208 means the table is missing. Any other number falls through to the column
             ' pass.
-            lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then
@@ -401,7 +401,7 @@ Partial Public Class UpgradeSQLTableFields
         Catch ex As Exception
             ' Error 208 means the table is missing. Any other number falls through to the column
             ' pass.
-            lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then
@@ -550,7 +550,7 @@ Partial Public Class UpgradeSQLTableFields
         Catch ex As Exception
             ' Error 208 means the table is missing. Any other number falls through to the column
             ' pass.
-            lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then
@@ -700,7 +700,7 @@ Partial Public Class UpgradeSQLTableFields
         Catch ex As Exception
             ' Error 208 means the table is missing. Any other number falls through to the column
             ' pass.
-            lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then

@@ -102,7 +102,7 @@ Partial Public Class UpgradeSQLTableFields
             amsDataAdapter.Fill(amsDataSet, SQLTable)
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
-            CheckError = CType(sExp, SqlClient.SqlException).Number
+            If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
         End Try
 
         ' Any other outcome takes the alter path, including a successful read or a different SQL
@@ -262,7 +262,7 @@ PROC_EXIT:
             amsDataAdapter.Fill(amsDataSet, SQLTable)
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
-            CheckError = CType(sExp, SqlClient.SqlException).Number
+            If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
         End Try
 
         If CheckError = 208 Then
@@ -401,7 +401,7 @@ PROC_EXIT:
             amsDataAdapter.Fill(amsDataSet, SQLTable)
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
-            CheckError = CType(sExp, SqlClient.SqlException).Number
+            If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
         End Try
 
         If CheckError = 208 Then
@@ -542,7 +542,7 @@ PROC_EXIT:
             amsDataAdapter.Fill(amsDataSet, SQLTable)
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
-            CheckError = CType(sExp, SqlClient.SqlException).Number
+            If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
         End Try
 
         If CheckError = 208 Then
@@ -681,7 +681,7 @@ PROC_EXIT:
             amsDataAdapter.Fill(amsDataSet, SQLTable)
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
-            CheckError = CType(sExp, SqlClient.SqlException).Number
+            If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
         End Try
 
         If CheckError = 208 Then

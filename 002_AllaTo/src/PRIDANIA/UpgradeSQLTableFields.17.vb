@@ -113,7 +113,7 @@ Partial Public Class UpgradeSQLTableFields
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
             ' Only the error number is kept. If the table exists, lError stays 0.
-            lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
         End Try
 
 
@@ -298,7 +298,7 @@ ConnectionError:
         Try
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
-            lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
         End Try
 
 
@@ -484,7 +484,7 @@ ConnectionError:
         Try
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
-            lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
         End Try
 
 
@@ -661,7 +661,7 @@ ConnectionError:
         Try
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
-            lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
         End Try
 
 
@@ -851,7 +851,7 @@ ConnectionError:
         Try
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
-            lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
         End Try
 
 

@@ -85,7 +85,7 @@ Partial Public Class UpgradeSQLTableFields
             ' afterwards and has to be opened explicitly below.
             DA.Fill(DS, TableName)
         Catch ex As Exception
-            Value = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then Value = CType(ex, SqlException).Number
         End Try
 
         'now check if tabel exists
@@ -243,7 +243,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DA.Fill(DS, TableName)
         Catch ex As Exception
-            Value = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then Value = CType(ex, SqlException).Number
         End Try
 
         'now check if tabel exists
@@ -391,7 +391,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DA.Fill(DS, TableName)
         Catch ex As Exception
-            Value = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then Value = CType(ex, SqlException).Number
         End Try
 
         'now check if tabel exists
@@ -631,7 +631,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DA.Fill(DS, TableName)
         Catch ex As Exception
-            Value = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then Value = CType(ex, SqlException).Number
         End Try
 
         'now check if tabel exists

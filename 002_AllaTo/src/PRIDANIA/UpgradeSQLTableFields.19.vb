@@ -107,7 +107,7 @@ Partial Public Class UpgradeSQLTableFields
             ' Any result other than error 208, including success, leads to the alter branch.
             TempDataAdapter.Fill(TempDataSet, tempTableName)
         Catch aErr As Exception
-            TempNum = CType(aErr, SqlClient.SqlException).Number
+            If TypeOf aErr Is SqlClient.SqlException Then TempNum = CType(aErr, SqlClient.SqlException).Number
         End Try
 
 

@@ -107,7 +107,7 @@ Partial Public Class UpgradeSQLTableFields
 
         Catch ex As Exception
             'Get The Sql Exception Number
-            SqlExceptionErrorNumber = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then SqlExceptionErrorNumber = CType(ex, SqlException).Number
         End Try
         'Check To See If Sql 208 Error ( Table Define Not Found ) = True, Meaning The Table Does Not Exist
         If SqlExceptionErrorNumber = 208 Then
@@ -301,7 +301,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             SqlDAP.Fill(DS, DCSDBName)
         Catch ex As Exception
-            SqlExceptionErrorNumber = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then SqlExceptionErrorNumber = CType(ex, SqlException).Number
         End Try
 
         'Check To See If Sql 208 Error ( Table Define Not Found ) = True, Meaning The Table Does Not Exist
@@ -472,7 +472,7 @@ Partial Public Class UpgradeSQLTableFields
 
         Catch ex As Exception
             'Get The Sql Exception Number
-            SqlExceptionErrorNumber = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then SqlExceptionErrorNumber = CType(ex, SqlException).Number
         End Try
 
         'Check To See If Sql 208 Error ( Table Define Not Found ) = True, Meaning The Table Does Not Exist
@@ -622,7 +622,7 @@ Partial Public Class UpgradeSQLTableFields
             SqlDAP.Fill(DS, DCSDBName)
         Catch ex As Exception
             'Get The Sql Exception Number
-            SqlExceptionErrorNumber = CType(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then SqlExceptionErrorNumber = CType(ex, SqlException).Number
         End Try
 
         'Check To See If Sql 208 Error ( Table Define Not Found ) = True, Meaning The Table Does Not Exist

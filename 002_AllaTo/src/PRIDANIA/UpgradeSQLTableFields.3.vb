@@ -142,7 +142,7 @@ Partial Public Class UpgradeSQLTableFields
             ' is opened explicitly below. A successful fill leaves Error_Renamed at 0.
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
-            Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
         End Try
 
         ' 208 is SQL Server's invalid object name error, meaning the table does not exist. Any
@@ -292,7 +292,7 @@ Partial Public Class UpgradeSQLTableFields
         Try 'test that command works on table
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
-            Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
         End Try
 
         ' 208 is the invalid object name error, so only a missing table takes the create path.
@@ -426,7 +426,7 @@ Partial Public Class UpgradeSQLTableFields
         Try 'test that command works on table
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
-            Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
         End Try
 
         ' 208 is the invalid object name error, so only a missing table takes the create path.
@@ -560,7 +560,7 @@ Partial Public Class UpgradeSQLTableFields
         Try 'test that command works on table
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
-            Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
         End Try
 
         ' 208 is the invalid object name error, so only a missing table takes the create path.
@@ -693,7 +693,7 @@ Partial Public Class UpgradeSQLTableFields
         Try 'test that command works on table
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
-            Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
         End Try
 
         ' 208 is the invalid object name error, so only a missing table takes the create path.

@@ -95,7 +95,7 @@ Partial Public Class UpgradeSQLTableFields
             ' afterwards and must be opened below.
             da.Fill(ds, NewTable)
         Catch ex As Exception
-            lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
+            If TypeOf ex Is System.Data.SqlClient.SqlException Then lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
         End Try
 
         'test ability of SQL to connect to SQL database 
@@ -292,7 +292,7 @@ Partial Public Class UpgradeSQLTableFields
             ' Fill leaves Conn closed; it is opened explicitly below.
             da.Fill(ds, NewTable)
         Catch ex As Exception
-            lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
+            If TypeOf ex Is System.Data.SqlClient.SqlException Then lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
         End Try
 
         'test ability of SQL to connect to SQL database 
@@ -482,7 +482,7 @@ Partial Public Class UpgradeSQLTableFields
             ' Fill leaves Conn closed; it is opened explicitly below.
             da.Fill(ds, NewTable)
         Catch ex As Exception
-            lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
+            If TypeOf ex Is System.Data.SqlClient.SqlException Then lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
         End Try
 
         'test ability of SQL to connect to SQL database 
@@ -684,7 +684,7 @@ Partial Public Class UpgradeSQLTableFields
             ' Fill leaves Conn closed; it is opened explicitly below.
             da.Fill(ds, NewTable)
         Catch ex As Exception
-            lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
+            If TypeOf ex Is System.Data.SqlClient.SqlException Then lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
         End Try
 
         'test ability of SQL to connect to SQL database 

@@ -75,11 +75,10 @@ Partial Public Class UpgradeSQLTableFields
             Try
                 ' Fill serves only as an existence probe. It opens and closes the connection
                 ' itself, so the connection is closed afterwards. SQL Server error 208 is "invalid
-                ' object name". Any other SqlException falls through to the upgrade path. A
-                ' failure that is not a SqlException makes the cast throw out of this method.
+                ' object name". Any other failure falls through to the upgrade path.
                 SqlDataAdapter.Fill(DataSet, TableName)
             Catch SQLex As Exception
-                TSCode = CType(SQLex, SqlClient.SqlException).Number
+                If TypeOf SQLex Is SqlClient.SqlException Then TSCode = CType(SQLex, SqlClient.SqlException).Number
             End Try
 
         End If
@@ -235,7 +234,7 @@ UpgradeResultReturn:
                 ' Same probe as in the other checks: only error 208 leads to creation.
                 SqlDataAdapter.Fill(DataSet, TableName)
             Catch SQLex As Exception
-                TSCode = CType(SQLex, SqlClient.SqlException).Number
+                If TypeOf SQLex Is SqlClient.SqlException Then TSCode = CType(SQLex, SqlClient.SqlException).Number
             End Try
 
 
@@ -391,7 +390,7 @@ UpgradeResultReturn:
                 ' Same probe as in the other checks: only error 208 leads to creation.
                 SqlDataAdapter.Fill(DataSet, TableName)
             Catch SQLex As Exception
-                TSCode = CType(SQLex, SqlClient.SqlException).Number
+                If TypeOf SQLex Is SqlClient.SqlException Then TSCode = CType(SQLex, SqlClient.SqlException).Number
             End Try
         End If
 

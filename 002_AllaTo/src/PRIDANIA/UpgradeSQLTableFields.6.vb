@@ -128,7 +128,7 @@ Partial Public Class UpgradeSQLTableFields
             ' again afterwards and is opened explicitly in both branches below.
             SCRIPTAdapt.Fill(TABLEDS, TableName)
         Catch Exp As Exception
-            ErrNumber = CType(Exp, SqlException).Number
+            If TypeOf Exp Is SqlException Then ErrNumber = CType(Exp, SqlException).Number
         End Try
 
         ' SQL Server error 208 is "Invalid object name", taken here to mean the table is missing.
@@ -301,7 +301,7 @@ Function_Exit:
         Try
             SCRIPTAdapt.Fill(TABLEDS, TableName)
         Catch Exp As Exception
-            ErrNumber = CType(Exp, SqlException).Number
+            If TypeOf Exp Is SqlException Then ErrNumber = CType(Exp, SqlException).Number
         End Try
 
         ' Only error 208 leads to creation; everything else goes to the upgrade branch.
@@ -458,7 +458,7 @@ Function_Exit:
         Try
             SCRIPTAdapt.Fill(TABLEDS, TableName)
         Catch Exp As Exception
-            ErrNumber = CType(Exp, SqlException).Number
+            If TypeOf Exp Is SqlException Then ErrNumber = CType(Exp, SqlException).Number
         End Try
 
         ' Only error 208 leads to creation; everything else goes to the upgrade branch.
@@ -634,7 +634,7 @@ Function_Exit:
         Try
             SCRIPTAdapt.Fill(TABLEDS, TableName)
         Catch Exp As Exception
-            ErrNumber = CType(Exp, SqlException).Number
+            If TypeOf Exp Is SqlException Then ErrNumber = CType(Exp, SqlException).Number
         End Try
 
 

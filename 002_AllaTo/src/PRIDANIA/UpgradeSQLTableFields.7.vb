@@ -117,7 +117,7 @@ Partial Public Class UpgradeSQLTableFields
             ' SQL Server error 208 means the object name is invalid, i.e. the table is missing.
             ' Any other error leaves myErrNum different from 208, so the ALTER pass runs as for an
             ' existing table.
-            myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
         End Try
 
         ' Creation returns at once, so a new table gets neither the ALTER pass nor any
@@ -328,7 +328,7 @@ Partial Public Class UpgradeSQLTableFields
             myDataAdapter.Fill(myDataSet, myTable)
         Catch myERR As Exception
             ' Error 208 here, too, is the only result that leads to CREATE TABLE.
-            myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
         End Try
 
         If myErrNum = 208 Then
@@ -491,7 +491,7 @@ Partial Public Class UpgradeSQLTableFields
             ' Fill leaves the connection closed, whatever its outcome.
             myDataAdapter.Fill(myDataSet, myTable)
         Catch myERR As Exception
-            myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
         End Try
 
         If myErrNum = 208 Then
@@ -642,7 +642,7 @@ Partial Public Class UpgradeSQLTableFields
             ' Probe only; the loaded template rows are not used.
             myDataAdapter.Fill(myDataSet, myTable)
         Catch myERR As Exception
-            myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
         End Try
 
         If myErrNum = 208 Then
@@ -794,7 +794,7 @@ Partial Public Class UpgradeSQLTableFields
         Catch myERR As Exception
             ' Only error 208 leads to CREATE TABLE; any other probe error goes on to the ALTER
             ' pass.
-            myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
         End Try
 
         If myErrNum = 208 Then

@@ -91,7 +91,7 @@ Partial Public Class UpgradeSQLTableFields
             ' table only to prove the table exists.
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
-            No4 = CType(exSQL, SqlException).Number
+            If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
         End Try
 
         ' SQL Server error 208 is an invalid object name, meaning the table is missing. Any other
@@ -240,7 +240,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
-            No4 = CType(exSQL, SqlException).Number
+            If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
         End Try
 
         If No4 = 208 Then
@@ -375,7 +375,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
-            No4 = CType(exSQL, SqlException).Number
+            If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
         End Try
 
         If No4 = 208 Then
@@ -510,7 +510,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
-            No4 = CType(exSQL, SqlException).Number
+            If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
         End Try
 
         If No4 = 208 Then
@@ -665,7 +665,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
-            No4 = CType(exSQL, SqlException).Number
+            If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
         End Try
 
         ' Error 208 means the table is missing; the CREATE then runs with the unnamed defaults,

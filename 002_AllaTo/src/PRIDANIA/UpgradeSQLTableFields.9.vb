@@ -99,7 +99,7 @@ Partial Public Class UpgradeSQLTableFields
             ' this. Only a SqlException is expected here, and its Number picks the path below.
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
-            ErrNum = DirectCast(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
         End Try
 
         ' SQL Server error 208 is "Invalid object name", meaning the table is missing. Any other
@@ -230,7 +230,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
-            ErrNum = DirectCast(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
         End Try
 
         ' Error 208 means the table is missing, so it is created with every column and no ALTER
@@ -352,7 +352,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
-            ErrNum = DirectCast(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
         End Try
 
         ' Error 208 means the table is missing, so it is created with every column.
@@ -472,7 +472,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
-            ErrNum = DirectCast(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
         End Try
 
         ' Error 208 means the table is missing, so it is created with every column.
@@ -609,7 +609,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
-            ErrNum = DirectCast(ex, SqlException).Number
+            If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
         End Try
 
         ' Error 208 means the table is missing, so it is created with every column.

@@ -77,7 +77,7 @@ Partial Public Class UpgradeSQLTableFields
             ' for the Open calls below.
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
-            CheckTableNum = CType(myerror, SqlException).Number
+            If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
         End Try
         ' SQL Server error 208 is an invalid object name, taken here to mean the table does not
         ' exist. A successful read or any other error number goes on to the column checks.
@@ -219,7 +219,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
-            CheckTableNum = CType(myerror, SqlException).Number
+            If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
         End Try
         ' Error 208 means the table is missing, so it is created whole.
         If CheckTableNum = 208 Then
@@ -348,7 +348,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
-            CheckTableNum = CType(myerror, SqlException).Number
+            If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
         End Try
         ' Error 208 means the table is missing, so it is created whole.
         If CheckTableNum = 208 Then
@@ -476,7 +476,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
-            CheckTableNum = CType(myerror, SqlException).Number
+            If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
         End Try
         ' Error 208 means the table is missing, so it is created whole.
         If CheckTableNum = 208 Then
@@ -605,7 +605,7 @@ Partial Public Class UpgradeSQLTableFields
         Try
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
-            CheckTableNum = CType(myerror, SqlException).Number
+            If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
         End Try
         ' Error 208 means the table is missing, so it is created whole.
         If CheckTableNum = 208 Then
