@@ -72,7 +72,7 @@ Partial Public Class UpgradeAccessTableFields
             ' must be opened explicitly on both paths below.
             DataAdapter.Fill(DataSet, TableName) 'fire the SQL at the database
         Catch ex As System.Exception
-            R = CType(ex, OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is OleDb.OleDbException Then R = CType(ex, OleDb.OleDbException).ErrorCode
         End Try
         ' Only this error code from the fill leads to creating the table. A successful fill, or
         ' any other failure, goes on to column matching.
@@ -253,7 +253,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             DataAdapter.Fill(DataSet, TableName) 'fire the SQL at the database
         Catch ex As System.Exception
-            R = CType(ex, OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is OleDb.OleDbException Then R = CType(ex, OleDb.OleDbException).ErrorCode
         End Try
         ' Creation happens only for this fill error code. Other failures fall through to column
         ' matching.
@@ -424,7 +424,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             DataAdapter.Fill(DataSet, TableName) 'fire the SQL at the database
         Catch ex As System.Exception
-            R = CType(ex, OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is OleDb.OleDbException Then R = CType(ex, OleDb.OleDbException).ErrorCode
         End Try
         If R = -2147217865 Then 'The table is missing
             Try 'Lets create it
@@ -577,7 +577,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             DataAdapter.Fill(DataSet, TableName) 'fire the SQL at the database
         Catch ex As System.Exception
-            R = CType(ex, OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is OleDb.OleDbException Then R = CType(ex, OleDb.OleDbException).ErrorCode
         End Try
         If R = -2147217865 Then 'The table is missing
             Try 'Lets create it
