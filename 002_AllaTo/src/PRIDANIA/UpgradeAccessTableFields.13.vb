@@ -185,8 +185,8 @@ Partial Public Class UpgradeAccessTableFields
 
 
         cmd.CommandText = "ALTER TABLE " & TheTable & _
-        " ADD AutoNumber COUNTER constraint AutoNumber PRIMARY KEY  "
-        ' Any failure of this ADD is taken to mean the AutoNumber column is already present,
+        " ADD AutoNum COUNTER constraint AutoNum PRIMARY KEY  "
+        ' Any failure of this ADD is taken to mean the AutoNum column is already present,
         ' whatever the actual cause.
         Try
             cmd.ExecuteNonQuery()
@@ -203,7 +203,7 @@ Partial Public Class UpgradeAccessTableFields
             ' With the column already present, only the primary key is tried. A failure here is
             ' read as the key already existing and is left out of the result.
             cmd.CommandText = "ALTER TABLE " & TheTable & _
-            " ADD constraint AutoNumber PRIMARY KEY (AutoNumber) "
+            " ADD constraint AutoNum PRIMARY KEY (AutoNum) "
             Try
                 cmd.ExecuteNonQuery()
                 BlnAlterTable = False
