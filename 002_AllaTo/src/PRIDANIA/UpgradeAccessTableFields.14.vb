@@ -109,7 +109,9 @@ Partial Public Class UpgradeAccessTableFields
 
             ' ErrorCode is an Integer; widening it into the Long keeps its negative value for the
             ' comparison below.
-            RecCount = CType(exp, OleDbException).ErrorCode
+            If TypeOf exp Is OleDbException Then
+                RecCount = CType(exp, OleDbException).ErrorCode
+            End If
 
         End Try
 
@@ -328,7 +330,9 @@ Partial Public Class UpgradeAccessTableFields
             OleDbDataAdapter1.Fill(DataSet1, CommandPull)
         Catch exp As Exception
 
-            RecCount = CType(exp, OleDbException).ErrorCode
+            If TypeOf exp Is OleDbException Then
+                RecCount = CType(exp, OleDbException).ErrorCode
+            End If
 
         End Try
 
@@ -531,7 +535,9 @@ Partial Public Class UpgradeAccessTableFields
             OleDbDataAdapter1.Fill(DataSet1, CommandPull)
         Catch exp As Exception
 
-            RecCount = CType(exp, OleDbException).ErrorCode
+            If TypeOf exp Is OleDbException Then
+                RecCount = CType(exp, OleDbException).ErrorCode
+            End If
 
         End Try
 
@@ -734,7 +740,9 @@ Partial Public Class UpgradeAccessTableFields
             OleDbDataAdapter1.Fill(DataSet1, CommandPull)
         Catch exp As Exception
 
-            RecCount = CType(exp, OleDbException).ErrorCode
+            If TypeOf exp Is OleDbException Then
+                RecCount = CType(exp, OleDbException).ErrorCode
+            End If
 
         End Try
 
