@@ -77,8 +77,11 @@ Partial Public Class UpgradeAccessTableFields
         Try
             'Find out if the database will open in the most base format
             adp.Fill(dsDataSet, sTable)
+        Catch E As System.Data.OleDb.OleDbException
+            lError = E.ErrorCode
         Catch E As Exception
-            lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            sWork = E.Message
+            GoTo PROC_EXIT
         End Try
         ' Only this exact error code leads to creating the table. lError stays 0 when the fill
         ' succeeds, and any other code falls through to the upgrade path below.
@@ -250,7 +253,7 @@ PROC_EXIT:
             'Find out if the database will open in the most base format
             adp.Fill(dsDataSet, sTable)
         Catch E As Exception
-            lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf E Is System.Data.OleDb.OleDbException Then lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
         End Try
         If lError = -2147217865 Then
             'The Database did not open.  It crashed or is corrupt
@@ -414,7 +417,7 @@ PROC_EXIT:
             'Find out if the database will open in the most base format
             adp.Fill(dsDataSet, sTable)
         Catch E As Exception
-            lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf E Is System.Data.OleDb.OleDbException Then lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
         End Try
         If lError = -2147217865 Then
             'The Database did not open.  It crashed or is corrupt
@@ -575,7 +578,7 @@ PROC_EXIT:
             'Find out if the database will open in the most base format
             adp.Fill(dsDataSet, sTable)
         Catch E As Exception
-            lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf E Is System.Data.OleDb.OleDbException Then lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
         End Try
         If lError = -2147217865 Then
             'The Database did not open.  It crashed or is corrupt
