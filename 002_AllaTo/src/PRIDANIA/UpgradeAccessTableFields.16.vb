@@ -111,7 +111,7 @@ Partial Public Class UpgradeAccessTableFields
             'SENDING A Select * FROM MYSELECTCommandText   //myconnection will throw an exception 
             'The fields in the sql command text are: return of error code number is:  -2147217865 
             'set the errorcode to the exception type
-            lngError = CType(ex, OleDbException).ErrorCode
+            If TypeOf ex Is OleDbException Then lngError = CType(ex, OleDbException).ErrorCode
         End Try
         ' Only this exact ErrorCode is taken as a missing table, as the comment above notes. Any
         ' other failure falls through to the column checks as if the table existed.
@@ -338,7 +338,7 @@ Partial Public Class UpgradeAccessTableFields
             'SENDING A Select * FROM MYSELECTCommandText   //myconnection will throw an exception 
             'The fields in the sql command text are: return of error code number is:  -2147217865 
             'set the errorcode to the exception type
-            lngError = CType(ex, OleDbException).ErrorCode
+            If TypeOf ex Is OleDbException Then lngError = CType(ex, OleDbException).ErrorCode
         End Try
         ' Any error code other than this one goes on to the column checks, not to CREATE.
         If lngError = -2147217865 Then
@@ -541,7 +541,7 @@ Partial Public Class UpgradeAccessTableFields
             'SENDING A Select * FROM MYSELECTCommandText   //myconnection will throw an exception 
             'The fields in the sql command text are: return of error code number is:  -2147217865 
             'set the errorcode to the exception type
-            lngError = CType(ex, OleDbException).ErrorCode
+            If TypeOf ex Is OleDbException Then lngError = CType(ex, OleDbException).ErrorCode
         End Try
         ' Any other error code goes on to the column checks.
         If lngError = -2147217865 Then
@@ -752,7 +752,7 @@ Partial Public Class UpgradeAccessTableFields
             'SENDING A Select * FROM MYSELECTCommandText   //myconnection will throw an exception 
             'The fields in the sql command text are: return of error code number is:  -2147217865 
             'set the errorcode to the exception type
-            lngError = CType(ex, OleDbException).ErrorCode
+            If TypeOf ex Is OleDbException Then lngError = CType(ex, OleDbException).ErrorCode
         End Try
         ' Any other error code goes on to the column checks.
         If lngError = -2147217865 Then
