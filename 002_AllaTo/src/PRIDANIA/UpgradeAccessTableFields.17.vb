@@ -76,11 +76,15 @@ Partial Public Class UpgradeAccessTableFields
             ' and must be opened explicitly below.
             adoDA.Fill(adoDS, TableName)
         Catch adoError As Exception
-            ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
+            If TypeOf adoError Is OleDb.OleDbException Then
+                ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
+            Else
+                Return adoError.Message
+            End If
         End Try
 
-        ' This error code is the only one that leads to creating the table. Any other Fill error
-        ' falls through to the column pass against the existing table.
+        ' This error code is the only one that leads to creating the table. Any other OleDb Fill
+        ' error falls through to the column pass against the existing table.
         If ErrorNumber = -2147217865 Then
             Try
                 adoDB.Open()
@@ -141,8 +145,9 @@ Partial Public Class UpgradeAccessTableFields
                 TableExists = False
             Catch mssqlerror As Exception
                 TableExists = True
+                If adoDS.Tables.Contains(TableName) AndAlso Not adoDS.Tables(TableName).Columns.Contains(Trim(FieldsArr(K)).Split(" "c)(0)) Then FieldsStr &= vbCr & FieldsArr(K) & " Field " & mssqlerror.Message
             End Try
-            ' Only added columns appear in the report. ALTER COLUMN results below are never
+            ' Added columns and absent columns whose ADD failed appear in the report. ALTER COLUMN results below are never
             ' recorded.
             If TableExists = False Then FieldsStr &= vbCr & FieldsArr(K) & " Field  Added "
             ' Access DB's don't have a memo type field so I use LongText type but it can't be altered
@@ -234,7 +239,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             adoDA.Fill(adoDS, TableName)
         Catch adoError As Exception
-            ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
+            If TypeOf adoError Is OleDb.OleDbException Then ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
         End Try
 
         ' Same missing-table test as in CheckECOControlTable; any other Fill error goes on to the
@@ -375,7 +380,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             adoDA.Fill(adoDS, TableName)
         Catch adoError As Exception
-            ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
+            If TypeOf adoError Is OleDb.OleDbException Then ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
         End Try
 
         If ErrorNumber = -2147217865 Then
@@ -514,7 +519,7 @@ Partial Public Class UpgradeAccessTableFields
         Try
             adoDA.Fill(adoDS, TableName)
         Catch adoError As Exception
-            ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
+            If TypeOf adoError Is OleDb.OleDbException Then ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
         End Try
 
         If ErrorNumber = -2147217865 Then
