@@ -121,11 +121,15 @@ Partial Public Class UpgradeAccessTableFields
             ' closed here and each branch below opens it.
             objDataAdapter.Fill(objDataSetAccessDB, strTableName)
 
+        Catch ex As OleDbException
+
+            ' An OleDbException gives the error code. Any other exception is returned as the
+            ' report text.
+            lngErrorNumber = ex.ErrorCode
+
         Catch ex As Exception
 
-            ' The cast expects Fill to fail with an OleDbException. Any other exception makes the
-            ' cast itself throw out of this method.
-            lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            Return ex.Message
 
         End Try
 
@@ -393,7 +397,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch ex As Exception
 
-            lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is System.Data.OleDb.OleDbException Then lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
 
         End Try
 
@@ -656,7 +660,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch ex As Exception
 
-            lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is System.Data.OleDb.OleDbException Then lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
 
         End Try
 
@@ -924,7 +928,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch ex As Exception
 
-            lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If TypeOf ex Is System.Data.OleDb.OleDbException Then lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
 
         End Try
 
