@@ -66,8 +66,10 @@ Partial Public Class UpgradeAccessTableFields
             ' Fill opens and closes the still-closed connection by itself. It is used only to
             ' probe whether the table exists, and the rows it loads are not used here.
             myAdapter.Fill(myDataSet, myTableName)
+        Catch E As OleDbException
+            ErrorCount = E.ErrorCode
         Catch E As Exception
-            ErrorCount = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            Return E.Message
         End Try
         ' Only this error code leads to creating the table. A successful fill, or any other OleDb
         ' error, goes to the upgrade branch.
@@ -227,8 +229,10 @@ Partial Public Class UpgradeAccessTableFields
         End If
         Try
             myAdapter.Fill(myDataSet, myTableName)
+        Catch E As OleDbException
+            ErrorCount = E.ErrorCode
         Catch E As Exception
-            ErrorCount = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            Return E.Message
         End Try
         ' Only this error code creates the table. Every other outcome upgrades it.
         If ErrorCount = -2147217865 Then
@@ -378,8 +382,10 @@ Partial Public Class UpgradeAccessTableFields
         End If
         Try
             myAdapter.Fill(myDataSet, myTableName)
+        Catch E As OleDbException
+            ErrorCount = E.ErrorCode
         Catch E As Exception
-            ErrorCount = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            Return E.Message
         End Try
         ' Only this error code creates the table. Every other outcome upgrades it.
         If ErrorCount = -2147217865 Then
@@ -524,8 +530,10 @@ Partial Public Class UpgradeAccessTableFields
         End If
         Try
             myAdapter.Fill(myDataSet, myTableName)
+        Catch E As OleDbException
+            ErrorCount = E.ErrorCode
         Catch E As Exception
-            ErrorCount = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            Return E.Message
         End Try
         ' Only this error code creates the table. Every other outcome upgrades it.
         If ErrorCount = -2147217865 Then
