@@ -91,6 +91,20 @@ Friend Class ChangePasswordFrm
         RequisitionFrame.Enabled = False
 
 	End Sub
+	''' <summary>
+	''' Leaves add or edit mode: the password boxes read-only and white again, the check boxes' buttons
+	''' and frames disabled.
+	''' </summary>
+	Private Sub LockEntry()
+		UserPasswordTxt.ReadOnly = True
+		ECOSignOffPasswordTxt.ReadOnly = True
+		UserPasswordTxt.BackColor = System.Drawing.Color.White
+		UserNameCmb.BackColor = System.Drawing.Color.White
+		ECOSignOffPasswordTxt.BackColor = System.Drawing.Color.White
+		ClearAllCmd.Enabled = False
+		SelectAllCmd.Enabled = False
+		DisableFrames()
+	End Sub
 	Public Sub EnableFrames()
 		SalesFrame.Enabled = True
 		PurchaseFrame.Enabled = True
@@ -248,16 +262,7 @@ Friend Class ChangePasswordFrm
 			EditCmd.Enabled = True
 			DelCmd.Enabled = True
 
-			UserPasswordTxt.ReadOnly = True
-			ECOSignOffPasswordTxt.ReadOnly = True
-
-			UserPasswordTxt.BackColor = System.Drawing.Color.White
-			UserNameCmb.BackColor = System.Drawing.Color.White
-            ECOSignOffPasswordTxt.BackColor = System.Drawing.Color.White
-
-			ClearAllCmd.Enabled = False
-			SelectAllCmd.Enabled = False
-			DisableFrames()
+			LockEntry()
 
 			LoadPasswordAry()
 
@@ -368,17 +373,7 @@ Friend Class ChangePasswordFrm
 			AddCmd.Enabled = True
 			DelCmd.Enabled = True
 			UserNameCmb.Enabled = True
-			UserPasswordTxt.ReadOnly = True
-			ECOSignOffPasswordTxt.ReadOnly = True
-
-            UserPasswordTxt.BackColor = System.Drawing.Color.White
-            UserNameCmb.BackColor = System.Drawing.Color.White
-            ECOSignOffPasswordTxt.BackColor = System.Drawing.Color.White
-
-            ClearAllCmd.Enabled = False
-            SelectAllCmd.Enabled = False
-
-            DisableFrames()
+			LockEntry()
 
             LoadPasswordAry()
 
@@ -443,14 +438,7 @@ Friend Class ChangePasswordFrm
             End If
             EditCmd.Enabled = True
             DelCmd.Enabled = True
-            UserPasswordTxt.ReadOnly = True
-            ECOSignOffPasswordTxt.ReadOnly = True
-            UserPasswordTxt.BackColor = System.Drawing.Color.White
-            UserNameCmb.BackColor = System.Drawing.Color.White
-            ECOSignOffPasswordTxt.BackColor = System.Drawing.Color.White
-            ClearAllCmd.Enabled = False
-            SelectAllCmd.Enabled = False
-            DisableFrames()
+            LockEntry()
         End If
         If PasswordDs.Tables("Passwords").Rows.Count = 0 And (EditCmd.Text = "Done" Or EditCmd.Text = "Completo") Then 
             If LanguageFlag = 0 Then
