@@ -15,15 +15,7 @@ Public Class OperationTemplateFrm
     Private Sub OperationTemplateFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         GetAvailableTemplateNames()
         'Populate Rights
-        If UCase(GlobalPassword) <> SP Then
-            NewCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("EmployeeAdd")
-            EditCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("EmployeeEdit")
-            DelCmd.Enabled = RightsDs.Tables("Passwords").Rows(0)("EmployeeDelete")
-        Else
-            NewCmd.Enabled = True
-            EditCmd.Enabled = True
-            DelCmd.Enabled = True
-        End If
+        RestoreRightsButtons()
         'If GlobalPurchaseReportDateRangeOpt = 0 then NormalOp
         If GlobalPurchaseReportDateRangeOpt = 0 Then
             Frame1.Visible = True
