@@ -185,7 +185,7 @@ Partial Friend Class BackorderFrm
 				Exit Sub
 			Else
 				KeyAscii = KeyPressed
-				SearchString = "'" & (EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & VB.Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength)).Replace("'", "''") & "%';"
+				SearchString = "'" & GlobalS.TextWithKey(EnterTxt, VB.Chr(KeyAscii)).Replace("'", "''") & "%';"
 				If KeyAscii = 13 Then
 					SearchString = "'" & "%" & EnterTxt.Text.Replace("'", "''") & "%';"
 				End If

@@ -71,7 +71,7 @@ Partial Public Class BuildOrderFrm
             SearchText = EnterBOTxt.Text
             e.Handled = True
         Else
-            SearchText = EnterBOTxt.Text.Substring(0, EnterBOTxt.SelectionStart) & Chr(KeyAscii) & EnterBOTxt.Text.Substring(EnterBOTxt.SelectionStart + EnterBOTxt.SelectionLength)
+            SearchText = GlobalS.TextWithKey(EnterBOTxt, Chr(KeyAscii))
         End If
 
         Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -228,7 +228,7 @@ Partial Public Class BuildOrderFrm
         If KeyAscii <> 13 And KeyAscii < 25 Then Exit Sub
 
         If AssyNumOpt.Checked = True And KeyAscii <> 13 Then
-            SearchStr = "'" & Replace(EnterAsyTxt.Text.Substring(0, EnterAsyTxt.SelectionStart) & Chr(KeyAscii) & EnterAsyTxt.Text.Substring(EnterAsyTxt.SelectionStart + EnterAsyTxt.SelectionLength), "'", "''") & "%'"
+            SearchStr = "'" & Replace(GlobalS.TextWithKey(EnterAsyTxt, Chr(KeyAscii)), "'", "''") & "%'"
             SearchBOMDs = AsyInfo.SearchAssembly(SearchStr, "AssyNum")
         ElseIf AssyNameOpt.Checked = True And KeyAscii = 13 Then
             SearchStr = "'%" & Replace(EnterAsyTxt.Text, "'", "''") & "%'"

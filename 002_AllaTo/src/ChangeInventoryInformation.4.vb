@@ -38,7 +38,7 @@ Partial Friend Class ChangeInventoryInformation
                 Exit Sub
             End If
             KeyAscii = KeyAscii
-            SearchPhrase = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
+            SearchPhrase = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyAscii)), "'", "''") & "%';"
             If KeyAscii = 13 Then SearchPhrase = "'%" & Replace(EnterTxt.Text, "'", "''") & "%';"
         End If
         SearchLst1.Visible = False

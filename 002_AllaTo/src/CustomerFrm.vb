@@ -781,7 +781,7 @@ STARTSHOWLOGIN:
         End If
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         If KeyAscii <> 13 And KeyAscii > 31 Then
-            SearchDs = CustomerObj.GetSearchInfo(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength))
+            SearchDs = CustomerObj.GetSearchInfo(GlobalS.TextWithKey(EnterTxt, Chr(KeyAscii)))
             Dim RowCntr As Integer = SearchDs.Tables("Customer").Rows.Count
             If RowCntr = 0 Then
                 SearchLst.DataSource = Nothing

@@ -37,7 +37,7 @@ Partial Friend Class EcoFrm
 			SearchText = SearchTxtBox.Text
 			eventArgs.Handled = True
 		Else
-			SearchText = SearchTxtBox.Text.Substring(0, SearchTxtBox.SelectionStart) & Chr(KeyAscii) & SearchTxtBox.Text.Substring(SearchTxtBox.SelectionStart + SearchTxtBox.SelectionLength)
+			SearchText = GlobalS.TextWithKey(SearchTxtBox, Chr(KeyAscii))
 		End If
 		Cursor = System.Windows.Forms.Cursors.WaitCursor
 		ECOSearchDs = EcoInfoObj.GetSearchInfo("'" & Replace(SearchText, "'", "''") & "%'", "EcoNum", "", "", "EcoNum")

@@ -65,7 +65,7 @@ Partial Friend Class GetNewStockNumFrm
 			' The typed key is not yet part of EnterTxt.Text while KeyPress runs, so it is put in
 			' by hand at the caret, in place of any selected text, in its uppercased form. Example:
 			' text "AB", caret at the end and the key "c" give "'ABC%';".
-			SearchStr = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyCode) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%'" & ";"
+			SearchStr = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyCode)), "'", "''") & "%'" & ";"
 			' Enter with part name checked matches the text anywhere in the field. Example: "AB"
 			' gives "'%AB%';".
 			If KeyCode = 13 Then SearchStr = "'%" & Replace(EnterTxt.Text, "'", "''") & "%'" & ";" ' If Enter is pressed

@@ -386,6 +386,13 @@ End Sub
 
 
     ''' <summary>
+    ''' The text a search box will hold once the key being pressed lands: KeyPress runs before the
+    ''' box takes the key, which goes in at the caret, in place of any selected text.
+    ''' </summary>
+    Public Function TextWithKey(ByVal Box As System.Windows.Forms.TextBox, ByVal Key As String) As String
+        Return Box.Text.Substring(0, Box.SelectionStart) & Key & Box.Text.Substring(Box.SelectionStart + Box.SelectionLength)
+    End Function
+    ''' <summary>
     ''' Only the first character is tested, and Asc throws on an empty string. If the first
     ''' character matches, the whole string is returned as a single space. Unlike
     ''' CheckAndFixSQLChar1, this version also replaces commas.

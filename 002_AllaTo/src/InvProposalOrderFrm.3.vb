@@ -46,7 +46,7 @@ Partial Friend Class InvProposalOrderFrm
             Exit Sub
         Else
             KeyCode = KeyAscii
-            Cmd = "'" & (EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyCode) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength)).Replace("'", "''") & "%';"
+            Cmd = "'" & GlobalS.TextWithKey(EnterTxt, Chr(KeyCode)).Replace("'", "''") & "%';"
             If KeyCode = 13 Then
                 Cmd = "'%" & EnterTxt.Text.Replace("'", "''") & "%';"
             End If

@@ -236,7 +236,7 @@ Partial Friend Class InvPurchaseFrm
             End If
             KeyValue = KeyAscii 'Replace special character with a wildcard
 
-            WildCardTemp = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyValue) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
+            WildCardTemp = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyValue)), "'", "''") & "%';"
             If KeyValue = 13 Then WildCardTemp = "'" & "%" & Replace(EnterTxt.Text, "'", "''") & "%';"
         End If
         If GlobalS.NeedToClearFlag = True Then

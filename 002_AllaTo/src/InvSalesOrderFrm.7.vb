@@ -60,7 +60,7 @@ Partial Friend Class InvSalesOrderFrm
             ' KeyPress fires before the key reaches EnterTxt.Text, so the typed character is
             ' put in by hand at the caret, in place of any selected text, upper-cased if it was
             ' a-z. Typing "b" after "A" gives "'AB%';", a starts-with match.
-            SearchStr = "'" & (EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(Temp) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength)).Replace("'", "''") & "%';"
+            SearchStr = "'" & GlobalS.TextWithKey(EnterTxt, Chr(Temp)).Replace("'", "''") & "%';"
             If Temp = Keys.Return Then
                 ' Part name searches only on Enter and matches anywhere in the text. "bolt" gives
                 ' "'%bolt%';".

@@ -61,7 +61,7 @@ Partial Friend Class MultiWarehouseTransferFrm
                 ' current text with the key being typed put in at the caret, in place of any
                 ' selected text. Typing "c" after "AB" gives 'ABC%'; which is a prefix match with
                 ' the letter in uppercase.
-                SQLString = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
+                SQLString = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyAscii)), "'", "''") & "%';"
                 If KeyAscii = 13 Then
                     ' Enter in part-name mode matches the text anywhere in the description, so
                     ' "PUMP" gives '%PUMP%';.

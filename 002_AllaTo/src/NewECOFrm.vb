@@ -213,7 +213,7 @@ Friend Class NewECOFrm
 		' During KeyPress the new key is not yet in Text, so it is put in at the caret, in place
 		' of any selected text. Quotes are doubled, and the trailing % makes a prefix match: text
 		' "AB" plus 'c' at the end gives 'ABC%';.
-		TempStr = "'" & Replace(Me.EnterAsyTxt.Text.Substring(0, Me.EnterAsyTxt.SelectionStart) & Chr(KeyAscii) & Me.EnterAsyTxt.Text.Substring(Me.EnterAsyTxt.SelectionStart + Me.EnterAsyTxt.SelectionLength), "'", "''") & "%';"
+		TempStr = "'" & Replace(GlobalS.TextWithKey(Me.EnterAsyTxt, Chr(KeyAscii)), "'", "''") & "%';"
 		'Check if we need to Search for all Assemblies Like
 		If KeyAscii = 13 Then
 			' Enter searches for the text anywhere in the field: "AB" gives '%AB%';.

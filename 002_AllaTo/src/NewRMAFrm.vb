@@ -68,7 +68,7 @@ Partial Public Class NewRMAFrm
                 Exit Sub
             Else
                 Lkup = CInt(KeyAscii)
-                TempStr = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(Lkup) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
+                TempStr = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(Lkup)), "'", "''") & "%';"
                 If KeyAscii = 13 Then
                     TempStr = "'%" & Replace(EnterTxt.Text, "'", "''") & "%';"
                 End If

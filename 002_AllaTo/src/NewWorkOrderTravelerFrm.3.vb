@@ -52,7 +52,7 @@ Partial Public Class NewWorkOrderTravelerFrm
                 Exit Sub
             End If
             SearchIndex = Keyascii
-            SearchString = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(CInt(SearchIndex)) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
+            SearchString = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(CInt(SearchIndex))), "'", "''") & "%';"
             If SearchIndex = 13 Then
                 SearchString = "'%" & Replace(EnterTxt.Text, "'", "''") & "%';"
             End If

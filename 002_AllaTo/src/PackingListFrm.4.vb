@@ -235,7 +235,7 @@ Partial Friend Class PackingListFrm
 			' KeyPress fires before the text box takes the key, so the typed character is put in
 			' by hand at the caret, in place of any selected text. In that case it is the
 			' uppercased form from above.
-			SQLStr = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyCode) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
+			SQLStr = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyCode)), "'", "''") & "%';"
 			If KeyCode = 13 Then
 				SQLStr = "'%" & Replace(EnterTxt.Text, "'", "''") & "%';"
 			End If

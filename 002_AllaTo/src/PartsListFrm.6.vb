@@ -53,7 +53,7 @@ Partial Friend Class PartsListFrm
 			If KeyAscii = 13 Then
 				SearchStr = "'" & Replace(EnterAsyTxt.Text, "'", "''") & "%'"
 			Else
-				SearchStr = "'" & Replace(EnterAsyTxt.Text.Substring(0, EnterAsyTxt.SelectionStart) & Chr(KeyAscii) & EnterAsyTxt.Text.Substring(EnterAsyTxt.SelectionStart + EnterAsyTxt.SelectionLength), "'", "''") & "%'"
+				SearchStr = "'" & Replace(GlobalS.TextWithKey(EnterAsyTxt, Chr(KeyAscii)), "'", "''") & "%'"
 			End If
 			SearchAssyDS = AsyInfo.SearchAssembly(SearchStr, "AssyNum")
 		Else

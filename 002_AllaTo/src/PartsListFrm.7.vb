@@ -69,7 +69,7 @@ Partial Friend Class PartsListFrm
 			SearchString = "'" & Replace(EnterTxt.Text, "'", "''") & "%'"
 			eventArgs.Handled = True
 		Else
-			SearchString = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%'"
+			SearchString = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyAscii)), "'", "''") & "%'"
 		End If
 
 		Cursor = System.Windows.Forms.Cursors.WaitCursor

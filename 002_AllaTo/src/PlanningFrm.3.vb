@@ -321,7 +321,7 @@ Partial Friend Class PlanningFrm
         ' KeyPress fires before the key reaches Text, so the new character is put in by hand at
         ' the caret, in place of any selected text. Typing "c" after "AB" gives 'ABC%'; as a
         ' prefix match, while Enter instead gives '%AB%'; as a contains match.
-        SearchStr = "'" & Replace(EnterAsyTxt.Text.Substring(0, EnterAsyTxt.SelectionStart) & Chr(KeyAscii) & EnterAsyTxt.Text.Substring(EnterAsyTxt.SelectionStart + EnterAsyTxt.SelectionLength), "'", "''") & "%';"
+        SearchStr = "'" & Replace(GlobalS.TextWithKey(EnterAsyTxt, Chr(KeyAscii)), "'", "''") & "%';"
         If KeyAscii = 13 Then SearchStr = "'%" & Replace(EnterAsyTxt.Text, "'", "''") & "%';"
 
         If AssyNumOpt.Checked = True Then

@@ -109,7 +109,7 @@ Partial Friend Class PrintBarcodeSerialNumbersCrystalFrm
             ' KeyPress fires before the text box takes the key, so the pending character is put
             ' in at the caret, in place of any selected text. For example, text "AB", caret at
             ' the end, plus key "c" gives 'ABC%';.
-            Search = "'" + Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAsc) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") + "%';"
+            Search = "'" + Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyAsc)), "'", "''") + "%';"
             If KeyAsc = 13 Then
                 ' With the smart setting, Enter searches for the text anywhere in the field rather
                 ' than as a prefix.

@@ -116,7 +116,7 @@ Friend Class PrintBarcodeSerialNumbersFrm
 			' In this mode the search runs on every key. During KeyPress the box text does not yet
 			' hold the pending character, so it is put in by hand at the caret, in place of any
 			' selected text. Quotes are doubled so the text stays inside the SQL literal.
-			SearchStr = "'" & (EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength)).Replace("'", "''") & "%';"
+			SearchStr = "'" & GlobalS.TextWithKey(EnterTxt, Chr(KeyAscii)).Replace("'", "''") & "%';"
 			If KeyAscii = 13 Then
 				' Enter in this mode widens the search from a prefix match to a contains match by
 				' adding a leading wildcard.

@@ -424,7 +424,7 @@ Public Class ProposalReportCriteria
                 Exit Sub
             End If
             Dim Ch As String
-            Ch = NumTxt.Text.Substring(0, NumTxt.SelectionStart) + Chr(KeyAscii) + NumTxt.Text.Substring(NumTxt.SelectionStart + NumTxt.SelectionLength)
+            Ch = GlobalS.TextWithKey(NumTxt, Chr(KeyAscii))
 
             Image.FindImage(Picture1, Ch)
 

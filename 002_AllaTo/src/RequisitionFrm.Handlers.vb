@@ -412,7 +412,7 @@ Partial Friend Class RequisitionFrm
             ' by hand at the caret, in place of any selected text. With "AB" in the box, the caret
             ' at the end and "c" typed, the pattern is 'ABC%'; because the key code was already
             ' raised to upper case.
-            WildCard = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
+            WildCard = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyAscii)), "'", "''") & "%';"
 
 
             ' In smart mode the search runs as each key is typed, so Enter adds nothing except in

@@ -945,7 +945,7 @@ Friend Class ResizeAndUploadPictureFrm
         ' Typed keys give a prefix match ('ABC%'). Enter replaces this with a contains match
         ' ('%ABC%'). Quotes are doubled so the text stays inside the SQL literal: O'NEIL becomes
         ' 'O''NEIL%'.
-        SearchText = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(keyascii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
+        SearchText = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(keyascii)), "'", "''") & "%';"
 
         If keyascii = 13 Then
             SearchText = "'%" & Replace(EnterTxt.Text, "'", "''") & "%';"

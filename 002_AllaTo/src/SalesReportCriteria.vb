@@ -202,7 +202,7 @@ Public Class SalesReportCriteria
                 Exit Sub
             End If
             Picture1.Visible = True
-            Image.FindImage(Picture1, NumTxt.Text.Substring(0, NumTxt.SelectionStart) + Chr(KeyAscii) + NumTxt.Text.Substring(NumTxt.SelectionStart + NumTxt.SelectionLength))
+            Image.FindImage(Picture1, GlobalS.TextWithKey(NumTxt, Chr(KeyAscii)))
         End If
     End Sub
 

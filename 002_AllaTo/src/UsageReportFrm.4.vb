@@ -253,7 +253,7 @@ Partial Friend Class UsageReportFrm
             ' and the new character is put in here at the caret, in place of any selected text.
             ' With "AB" in the box, the caret at the end and the key "c", this gives "'ABC%';"
             ' because KeyAscii was already uppercased.
-            SearchString = "'" & Replace(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength), "'", "''") & "%';"
+            SearchString = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyAscii)), "'", "''") & "%';"
             If KeyAscii = 13 Then
                 ' On Enter in a description search the pattern also gets a leading %, so it
                 ' matches the text anywhere in the description, not only at the start. The Enter

@@ -177,7 +177,7 @@ Partial Class WorkOrderFrm
 			SearchText = EnterWOTxt.Text
 			eventArgs.Handled = True
 		Else
-			SearchText = EnterWOTxt.Text.Substring(0, EnterWOTxt.SelectionStart) & Chr(KeyAscii) & EnterWOTxt.Text.Substring(EnterWOTxt.SelectionStart + EnterWOTxt.SelectionLength)
+			SearchText = GlobalS.TextWithKey(EnterWOTxt, Chr(KeyAscii))
 		End If
 
 		Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -773,7 +773,7 @@ Partial Class WorkOrderFrm
 		If KeyAscii <> 13 And KeyAscii < 25 Then Exit Sub
 
 		If AssyNumOpt.Checked = True And KeyAscii <> 13 Then
-			SearchStr = "'" & Replace(EnterAsyTxt.Text.Substring(0, EnterAsyTxt.SelectionStart) & Chr(KeyAscii) & EnterAsyTxt.Text.Substring(EnterAsyTxt.SelectionStart + EnterAsyTxt.SelectionLength), "'", "''") & "%' ORDER BY AssemblyNumber;"
+			SearchStr = "'" & Replace(GlobalS.TextWithKey(EnterAsyTxt, Chr(KeyAscii)), "'", "''") & "%' ORDER BY AssemblyNumber;"
 			SearchBOMDs = AsyInfo.SearchAssembly(SearchStr, "AssyNum")
 			DisplayAssySearchLst("AssemblyNumber")
 		ElseIf AssyNameOpt.Checked = True And KeyAscii = 13 Then

@@ -67,7 +67,7 @@ Partial Public Class WorkOrderTravelerFrm
         ' Text "AB", caret at the end, plus a typed "c" searches for "ABC", because the character
         ' was uppercased above.
         If KeyAscii <> 13 And KeyAscii > 31 Then
-            SearchDs = MyTraveler.GetSearchInfo(EnterTxt.Text.Substring(0, EnterTxt.SelectionStart) & VB.Chr(KeyAscii) & EnterTxt.Text.Substring(EnterTxt.SelectionStart + EnterTxt.SelectionLength))
+            SearchDs = MyTraveler.GetSearchInfo(GlobalS.TextWithKey(EnterTxt, VB.Chr(KeyAscii)))
             TravelerCnt = SearchDs.Tables("WorkOrderTraveler").Rows.Count
             If TravelerCnt = 0 Then
                 ' DataSource has to be released before Items.Clear, because a ListBox refuses
