@@ -66,7 +66,7 @@ Partial Public Class UpgradeSQLTableFields
         'Clean up last array item that has a field for union, join, or some option after last field.
         ColSplit(UpperBound) = Mid(ColSplit(UpperBound), 1, Len(Trim(ColSplit(UpperBound))) - 1)
         ' Items 0 and 1 are joined only for the schema listing; the loops never read them.
-        ColSplit(0) = ColSplit(0) & ColSplit(1)
+        ColSplit(0) = ColSplit(0) & "," & ColSplit(1)
 
         ' Index 4 must stay the ItemNum item, and inserting a column earlier in the list shifts
         ' it. The named default goes only into the loop and schema text. A table built by CREATE
@@ -220,7 +220,7 @@ OutOfHere:
         Dim UpperBound As Integer = ColSplit.GetUpperBound(0)
         'Clean up last array item that has a field for union, join, or some option after last field.
         ColSplit(UpperBound) = Mid(ColSplit(UpperBound), 1, Len(Trim(ColSplit(UpperBound))) - 1)
-        ColSplit(0) = ColSplit(0) & ColSplit(1)
+        ColSplit(0) = ColSplit(0) & "," & ColSplit(1)
 
         ' Items 5 and 6 are Qty and OffsetDays, counting the header and the AutoNumber half as 0
         ' and 1. Renumber them if a column is inserted before them.
@@ -353,7 +353,7 @@ OutOfHere:
         Dim UpperBound As Integer = ColSplit.GetUpperBound(0)
         'Clean up last array item that has a field for union, join, or some option after last field.
         ColSplit(UpperBound) = Mid(ColSplit(UpperBound), 1, Len(Trim(ColSplit(UpperBound))) - 1)
-        ColSplit(0) = ColSplit(0) & ColSplit(1)
+        ColSplit(0) = ColSplit(0) & "," & ColSplit(1)
 
         ' Index 4 must stay the ItemNum item. A table built by CREATE still gets the unnamed
         ' inline default.
@@ -483,7 +483,7 @@ OutOfHere:
         Dim UpperBound As Integer = ColSplit.GetUpperBound(0)
         'Clean up last array item that has a field for union, join, or some option after last field.
         ColSplit(UpperBound) = Mid(ColSplit(UpperBound), 1, Len(Trim(ColSplit(UpperBound))) - 1)
-        ColSplit(0) = ColSplit(0) & ColSplit(1)
+        ColSplit(0) = ColSplit(0) & "," & ColSplit(1)
 
         ' No column is rewritten with a named default, so the loop uses the CREATE definitions as
         ' they are.
@@ -641,7 +641,7 @@ OutOfHere:
         Dim UpperBound As Integer = ColSplit.GetUpperBound(0)
         'Clean up last array item that has a field for union, join, or some option after last field.
         ColSplit(UpperBound) = Mid(ColSplit(UpperBound), 1, Len(Trim(ColSplit(UpperBound))) - 1)
-        ColSplit(0) = ColSplit(0) & ColSplit(1)
+        ColSplit(0) = ColSplit(0) & "," & ColSplit(1)
         ' UsePassword is item 2, so SalesTaxPercent is 20 and CartDisplays 21. Both indices shift
         ' if a column is inserted before them. A table built by CREATE still gets the unnamed
         ' inline defaults.

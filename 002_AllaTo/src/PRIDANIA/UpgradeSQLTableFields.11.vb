@@ -74,7 +74,7 @@ Partial Public Class UpgradeSQLTableFields
         arrFields(Count) = Mid(arrFields(Count), 1, Len(Trim(arrFields(Count))) - 1)
         ' Joins the header and the identity column so the loops, which start at 2, never try to
         ' add or alter the primary key.
-        arrFields(0) = arrFields(0) & arrFields(1)
+        arrFields(0) = arrFields(0) & "," & arrFields(1)
 
         ' These give the defaults a constraint named after the column. The indexes must follow the
         ' column order above, and inserting a column earlier shifts them. The CREATE TABLE text is
@@ -250,7 +250,7 @@ OpenFailureExit:
         ' The last piece is " CartId nvarchar(25) NULL ) " with a trailing space. It trims to 26
         ' characters, and its first 25 are " CartId nvarchar(25) NULL".
         arrFields(Count) = Mid(arrFields(Count), 1, Len(Trim(arrFields(Count))) - 1)
-        arrFields(0) = arrFields(0) & arrFields(1)
+        arrFields(0) = arrFields(0) & "," & arrFields(1)
         ' Index 6 is Quantity, since StockNum through BinLocation take 2 to 5. It must move if a
         ' column is inserted before it.
         arrFields(6) = " Quantity int NOT NULL CONSTRAINT Quantity DEFAULT (0)"
@@ -400,7 +400,7 @@ OpenFailureExit:
         ' The last piece is " IncludeSubLevel BIT NOT NULL default 0 ) ", and the cut leaves "
         ' IncludeSubLevel BIT NOT NULL default 0".
         arrFields(Count) = Mid(arrFields(Count), 1, Len(Trim(arrFields(Count))) - 1)
-        arrFields(0) = arrFields(0) & arrFields(1)
+        arrFields(0) = arrFields(0) & "," & arrFields(1)
 
         ' Indexes 6 to 9, 11 and 14 are QtyRequired, AssyQty, AssyQtyAfterWip, QtyInWIP,
         ' ItemNumber and PartUnitCost. The BIT columns keep their unnamed "default 0".
@@ -569,7 +569,7 @@ OpenFailureExit:
         ' The last piece is " LeadTimeMemo ntext NULL ) ", and the cut leaves " LeadTimeMemo ntext
         ' NULL".
         arrFields(Count) = Mid(arrFields(Count), 1, Len(Trim(arrFields(Count))) - 1)
-        arrFields(0) = arrFields(0) & arrFields(1)
+        arrFields(0) = arrFields(0) & "," & arrFields(1)
 
         ' Indexes 8 to 10 and 13 to 15 are QtyInStock, TotalQtyRequired, QtyInWIP, QtyShort,
         ' PriorPlanAllocation and QtyOnOrder. The ntext and BIT columns between them are left as
@@ -725,7 +725,7 @@ OpenFailureExit:
         ' The last piece is " SellPrice float NOT NULL default 0 ) ", and the cut leaves "
         ' SellPrice float NOT NULL default 0".
         arrFields(Count) = Mid(arrFields(Count), 1, Len(Trim(arrFields(Count))) - 1)
-        arrFields(0) = arrFields(0) & arrFields(1)
+        arrFields(0) = arrFields(0) & "," & arrFields(1)
 
         ' Indexes 6, 13 and 14 are QtyReq, UnitCost and SellPrice. Counting from StockNum at 2,
         ' they must be updated if the list above changes.

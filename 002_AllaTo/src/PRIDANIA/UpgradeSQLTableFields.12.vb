@@ -81,8 +81,8 @@ Partial Public Class UpgradeSQLTableFields
         ' PartDescription nvarchar(100) NULL ".
         sParts(FinalPartLocation) = Mid(sParts(FinalPartLocation), 1, Len(Trim(sParts(FinalPartLocation))) - 1)
         ' The comma in IDENTITY(1,1) split AutoNumber across parts 0 and 1, so they are joined
-        ' here without that comma. From here on, the column loops start at index 2.
-        sParts(0) = sParts(0) & sParts(1)
+        ' here with that comma put back. From here on, the column loops start at index 2.
+        sParts(0) = sParts(0) & "," & sParts(1)
 
         ' These columns get named default constraints, so an ADD creates a default with a known
         ' name. Index 6 is QtyReq, 13 is UnitCost and 14 is SellPrice; each index counts from part
@@ -244,7 +244,7 @@ Partial Public Class UpgradeSQLTableFields
         FinalPartLocation = sParts.GetUpperBound(0)
         sParts(FinalPartLocation) = Mid(sParts(FinalPartLocation), 1, Len(Trim(sParts(FinalPartLocation))) - 1)
         ' Joins AutoNumber back together after the IDENTITY(1,1) comma split it.
-        sParts(0) = sParts(0) & sParts(1)
+        sParts(0) = sParts(0) & "," & sParts(1)
 
         ' Index 7 is Quantity: parts 2 to 6 are ProductID, CartID, StockNum, ManfPartNum and
         ' PartDescription.
@@ -390,7 +390,7 @@ Partial Public Class UpgradeSQLTableFields
         sParts = sTemp.Split(delimiter)
         FinalPartLocation = sParts.GetUpperBound(0)
         sParts(FinalPartLocation) = Mid(sParts(FinalPartLocation), 1, Len(Trim(sParts(FinalPartLocation))) - 1)
-        sParts(0) = sParts(0) & sParts(1)
+        sParts(0) = sParts(0) & "," & sParts(1)
 
         ' Index 7 is Quantity, the same position as in ShoppingCart.
         sParts(7) = " Quantity int NOT NULL CONSTRAINT Quantity DEFAULT (0)"
@@ -538,7 +538,7 @@ Partial Public Class UpgradeSQLTableFields
         sParts = sTemp.Split(delimiter)
         FinalPartLocation = sParts.GetUpperBound(0)
         sParts(FinalPartLocation) = Mid(sParts(FinalPartLocation), 1, Len(Trim(sParts(FinalPartLocation))) - 1)
-        sParts(0) = sParts(0) & sParts(1)
+        sParts(0) = sParts(0) & "," & sParts(1)
 
         ' Index 6 is Quantity: parts 2 to 5 are CustomerOrderNum, CustomerName, ContactName and
         ' ManfPartNum.
@@ -684,7 +684,7 @@ Partial Public Class UpgradeSQLTableFields
         FinalPartLocation = sParts.GetUpperBound(0)
         sParts(FinalPartLocation) = Mid(sParts(FinalPartLocation), 1, Len(Trim(sParts(FinalPartLocation))) - 1)
         ' Joins the AutoNumber parts split by the comma in IDENTITY(1,1).
-        sParts(0) = sParts(0) & sParts(1)
+        sParts(0) = sParts(0) & "," & sParts(1)
 
 
         If GetDatabaseSchema Then

@@ -63,7 +63,7 @@ Partial Public Class UpgradeSQLTableFields
         arrStr(idx) = Mid(arrStr(idx), 1, Len(Trim(arrStr(idx))) - 1)
         ' Rejoins the IDENTITY piece so piece 0 holds the whole key column. Piece 1 is never used
         ' again, which is why the loops below start at 2.
-        arrStr(0) = arrStr(0) & arrStr(1)
+        arrStr(0) = arrStr(0) & "," & arrStr(1)
 
         ' make sure empty cell in db that is integer uses the number zero in other wise sql server will try convert empty cell to number type & this will throw error
 
@@ -210,7 +210,7 @@ Partial Public Class UpgradeSQLTableFields
         arrStr = cmdCreateWipUsed.CommandText.Split(New Char() {","c})
         Dim idx As Integer = arrStr.GetUpperBound(0)
         arrStr(idx) = Mid(arrStr(idx), 1, Len(Trim(arrStr(idx))) - 1)
-        arrStr(0) = arrStr(0) & arrStr(1)
+        arrStr(0) = arrStr(0) & "," & arrStr(1)
 
         ' make sure empty cell in db that is integer uses the number zero in other wise sql server will try convert empty cell to number type & this will throw error
 
@@ -353,7 +353,7 @@ Partial Public Class UpgradeSQLTableFields
         arrStr = cmdCreateWorkOrderParts.CommandText.Split(New Char() {","c})
         Dim idx As Integer = arrStr.GetUpperBound(0)
         arrStr(idx) = Mid(arrStr(idx), 1, Len(Trim(arrStr(idx))) - 1)
-        arrStr(0) = arrStr(0) & arrStr(1)
+        arrStr(0) = arrStr(0) & "," & arrStr(1)
 
         ' make sure empty cell in db that is integer uses the number zero in other wise sql server will try convert empty cell to number type & this will throw error
 
@@ -500,7 +500,7 @@ Partial Public Class UpgradeSQLTableFields
         arrStr = cmdCreateAssemblyMaster.CommandText.Split(New Char() {","c})
         Dim idx As Integer = arrStr.GetUpperBound(0)
         arrStr(idx) = Mid(arrStr(idx), 1, Len(Trim(arrStr(idx))) - 1)
-        arrStr(0) = arrStr(0) & arrStr(1)
+        arrStr(0) = arrStr(0) & "," & arrStr(1)
 
         ' make sure empty cell in db that is integer uses the number zero in other wise sql server will try convert empty cell to number type & this will throw error
 
@@ -645,7 +645,7 @@ Partial Public Class UpgradeSQLTableFields
         arrStr = cmdCreateAssemblyName.CommandText.Split(New Char() {","c})
         Dim idx As Integer = arrStr.GetUpperBound(0)
         arrStr(idx) = Mid(arrStr(idx), 1, Len(Trim(arrStr(idx))) - 1)
-        arrStr(0) = arrStr(0) & arrStr(1)
+        arrStr(0) = arrStr(0) & "," & arrStr(1)
 
         ' make sure empty cell in db that is integer uses the number zero in other wise sql server will try convert empty cell to number type & this will throw error
 

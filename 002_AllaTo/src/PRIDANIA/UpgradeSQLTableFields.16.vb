@@ -73,7 +73,7 @@ Partial Public Class UpgradeSQLTableFields
         ' Elements 0 and 1 are the two halves of the AutoNumber definition, split at the comma
         ' inside IDENTITY(1,1). They are joined here so element 0 carries the table header and key
         ' column, and every loop below starts at 2.
-        arrDatabaseSchema(0) = arrDatabaseSchema(0) + arrDatabaseSchema(1)
+        arrDatabaseSchema(0) = arrDatabaseSchema(0) + "," + arrDatabaseSchema(1)
         ' These indexes are positions in the split array, counted from 2 for WorkOrderNum. Adding
         ' or removing a column earlier in the CREATE text shifts them. The replacements only
         ' affect the schema output and the ALTER statements, because cmd2 still creates the table
@@ -238,7 +238,7 @@ PROC_EXIT:
 
         ' Rejoins the AutoNumber halves split at the IDENTITY comma. The ALTER loop starts at
         ' element 2.
-        arrDatabaseSchema(0) = arrDatabaseSchema(0) + arrDatabaseSchema(1)
+        arrDatabaseSchema(0) = arrDatabaseSchema(0) + "," + arrDatabaseSchema(1)
         arrDatabaseSchema(6) = " ItemQty int NOT NULL CONSTRAINT ItemQty DEFAULT (0)"
         arrDatabaseSchema(12) = " NumAssyReturnedToStock int NOT NULL CONSTRAINT NumAssyReturnedToStock DEFAULT (0)"
         arrDatabaseSchema(13) = " ItemLaborHrs float NOT NULL CONSTRAINT ItemLaborHrs DEFAULT (0)"
@@ -378,7 +378,7 @@ PROC_EXIT:
         ' element still becomes " ItemNumber INT NOT NULL default 0".
         arrDatabaseSchema(lngArraySize) = Mid(arrDatabaseSchema(lngArraySize), 1, Len(Trim(arrDatabaseSchema(lngArraySize))) - 1)
 
-        arrDatabaseSchema(0) = arrDatabaseSchema(0) + arrDatabaseSchema(1)
+        arrDatabaseSchema(0) = arrDatabaseSchema(0) + "," + arrDatabaseSchema(1)
         ' Counting from 2 for WorkOrderNum, QtyShort is element 5 and ItemNumber is element 6.
         ' Moving a column in the CREATE text shifts these.
         arrDatabaseSchema(5) = " QtyShort int NOT NULL CONSTRAINT QtyShort DEFAULT (0)"
@@ -519,7 +519,7 @@ PROC_EXIT:
         ' its surrounding spaces are cut.
         arrDatabaseSchema(lngArraySize) = Mid(arrDatabaseSchema(lngArraySize), 1, Len(Trim(arrDatabaseSchema(lngArraySize))) - 1)
 
-        arrDatabaseSchema(0) = arrDatabaseSchema(0) + arrDatabaseSchema(1)
+        arrDatabaseSchema(0) = arrDatabaseSchema(0) + "," + arrDatabaseSchema(1)
         ' The first columns mirror WorkOrder, so WOTotalHours and WOTotalCost sit at elements 4
         ' and 5 here too.
         arrDatabaseSchema(4) = " WOTotalHours float NOT NULL CONSTRAINT WOTotalHours DEFAULT (0)"
@@ -658,7 +658,7 @@ PROC_EXIT:
         lngArraySize = arrDatabaseSchema.GetUpperBound(0)
         arrDatabaseSchema(lngArraySize) = Mid(arrDatabaseSchema(lngArraySize), 1, Len(Trim(arrDatabaseSchema(lngArraySize))) - 1)
 
-        arrDatabaseSchema(0) = arrDatabaseSchema(0) + arrDatabaseSchema(1)
+        arrDatabaseSchema(0) = arrDatabaseSchema(0) + "," + arrDatabaseSchema(1)
         ' Counting from 2 for WorkOrderTravelerNum, Field6 is element 9 and Field10 is element 13.
         ' Moving a column in the CREATE text shifts these.
         arrDatabaseSchema(9) = " Field6 INT NOT NULL CONSTRAINT Field6 DEFAULT (0)"

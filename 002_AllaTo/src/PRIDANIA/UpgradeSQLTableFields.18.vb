@@ -66,7 +66,7 @@ Partial Public Class UpgradeSQLTableFields
         ' " trims to 27 characters, and the first 26 characters of the untrimmed text are "
         ' FileType nvarchar(3) NULL". This relies on exactly one leading space.
         FieldArray(TestField) = Mid(FieldArray(TestField), 1, Len(Trim(FieldArray(TestField))) - 1)
-        FieldArray(0) = FieldArray(0) & FieldArray(1)
+        FieldArray(0) = FieldArray(0) & "," & FieldArray(1)
 
 
         ' Schema listing returns before any database access.
@@ -227,7 +227,7 @@ Partial Public Class UpgradeSQLTableFields
         FieldArray = SSQL.Split(CChar(","))
         TestField = FieldArray.GetUpperBound(0)
         FieldArray(TestField) = Mid(FieldArray(TestField), 1, Len(Trim(FieldArray(TestField))) - 1)
-        FieldArray(0) = FieldArray(0) & FieldArray(1)
+        FieldArray(0) = FieldArray(0) & "," & FieldArray(1)
 
 
         If GlobalS.GetDatabaseSchema = True Then
@@ -374,7 +374,7 @@ Partial Public Class UpgradeSQLTableFields
         ' After this join, index 6 is Quantity (0 and 1 hold the header and key, 2 to 5 the four
         ' columns before it). The replacement below depends on that order and changes only the ADD
         ' and ALTER text and the schema listing, not the CREATE.
-        FieldArray(0) = FieldArray(0) & FieldArray(1)
+        FieldArray(0) = FieldArray(0) & "," & FieldArray(1)
         'replace quantity
         FieldArray(6) = " Quantity int NOT NULL CONSTRAINT Quantity DEFAULT (0)"
 
@@ -614,7 +614,7 @@ Partial Public Class UpgradeSQLTableFields
         FieldArray(TestField) = Mid(FieldArray(TestField), 1, Len(Trim(FieldArray(TestField))) - 1)
         ' With only the key and one column, index 2 is LastRMANum; the replacement below names its
         ' default constraint for ADD and ALTER only, while the CREATE keeps the unnamed default.
-        FieldArray(0) = FieldArray(0) & FieldArray(1)
+        FieldArray(0) = FieldArray(0) & "," & FieldArray(1)
         'replace LastRMANum
         FieldArray(2) = " LastRMANum int NOT NULL CONSTRAINT LastRMANum DEFAULT (0)"
 

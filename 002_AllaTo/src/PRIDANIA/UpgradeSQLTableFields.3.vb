@@ -105,7 +105,7 @@ Partial Public Class UpgradeSQLTableFields
         ' into NULL instead.
         InvoiceFields(IntFieldCount) = Mid(InvoiceFields(IntFieldCount), 1, Len(Trim(InvoiceFields(IntFieldCount))) - 1)
         ' Joined only for the schema report header; element 1 is not used on its own after this.
-        InvoiceFields(0) = InvoiceFields(0) + InvoiceFields(1)
+        InvoiceFields(0) = InvoiceFields(0) + "," + InvoiceFields(1)
         '********************* Add must check these *************************
         'NOT NULL default zero such as in-Stock etc.
         InvoiceFields(7) = " QtyInStock int NOT NULL CONSTRAINT QtyInStock DEFAULT (0)"
@@ -276,7 +276,7 @@ Partial Public Class UpgradeSQLTableFields
         LastPoFields(IntFieldCount) = Mid(LastPoFields(IntFieldCount), 1, Len(Trim(LastPoFields(IntFieldCount))) - 1)
         ' Element 2 is overwritten just below, so LastInvAddToPONum is the only column here that
         ' keeps the text parsed from the CREATE statement.
-        LastPoFields(0) = LastPoFields(0) + LastPoFields(1)
+        LastPoFields(0) = LastPoFields(0) + "," + LastPoFields(1)
         '********************* Add must check these *************************
         'NOT NULL default zero such as in-Stock etc.
         LastPoFields(2) = " LastPoNum int NOT NULL CONSTRAINT LastPoNum DEFAULT (0)"
@@ -410,7 +410,7 @@ Partial Public Class UpgradeSQLTableFields
         ' The last element here is also element 2, so this trimmed text is replaced by the fixed
         ' definition below.
         LastQuoteFields(IntFieldCount) = Mid(LastQuoteFields(IntFieldCount), 1, Len(Trim(LastQuoteFields(IntFieldCount))) - 1)
-        LastQuoteFields(0) = LastQuoteFields(0) + LastQuoteFields(1)
+        LastQuoteFields(0) = LastQuoteFields(0) + "," + LastQuoteFields(1)
         '********************* Add must check these *************************
         'NOT NULL default zero such as in-Stock etc.
         LastQuoteFields(2) = " LastQuoteNum int NOT NULL CONSTRAINT LastQuoteNum DEFAULT (0)"
@@ -544,7 +544,7 @@ Partial Public Class UpgradeSQLTableFields
         ' The last element here is also element 2, so this trimmed text is replaced by the fixed
         ' definition below.
         LastSalesFields(IntFieldCount) = Mid(LastSalesFields(IntFieldCount), 1, Len(Trim(LastSalesFields(IntFieldCount))) - 1)
-        LastSalesFields(0) = LastSalesFields(0) + LastSalesFields(1)
+        LastSalesFields(0) = LastSalesFields(0) + "," + LastSalesFields(1)
         '********************* Add must check these *************************
         'NOT NULL default zero such as in-Stock etc.
         LastSalesFields(2) = " LastSalesOrderNum int NOT NULL CONSTRAINT LastSalesOrderNum DEFAULT (0)"
@@ -677,7 +677,7 @@ Partial Public Class UpgradeSQLTableFields
         ' The last element here is also element 2, so this trimmed text is replaced by the fixed
         ' definition below.
         LastProposalFields(IntFieldCount) = Mid(LastProposalFields(IntFieldCount), 1, Len(Trim(LastProposalFields(IntFieldCount))) - 1)
-        LastProposalFields(0) = LastProposalFields(0) + LastProposalFields(1)
+        LastProposalFields(0) = LastProposalFields(0) + "," + LastProposalFields(1)
         '********************* Add must check these *************************
         'NOT NULL default zero such as in-Stock etc.
         LastProposalFields(2) = " LastSalesOrderNum int NOT NULL CONSTRAINT LastSalesOrderNum DEFAULT (0)"

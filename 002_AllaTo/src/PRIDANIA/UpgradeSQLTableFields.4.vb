@@ -70,7 +70,7 @@ Partial Public Class UpgradeSQLTableFields
         words(n) = Mid(words(n), 1, Len(Trim(words(n))) - 1) 'Remove last ) from last parameter
         ' words(0) and words(1) are the key column cut at the comma inside IDENTITY(1,1). Every
         ' loop starts at 2, so the key column is never added or altered.
-        words(0) = words(0) + words(1) 'Connect Table Name to rest of array, because it is seperated by (
+        words(0) = words(0) + "," + words(1) 'Connect Table Name to rest of array, because it is seperated by (
         ' Index 2 is this column's place in the split. The CREATE script keeps its unnamed
         ' "default 0"; only the ADD, ALTER and layout text use this named DEFAULT (0) form.
         words(2) = " LastCustomerOrderNum int" & " NOT NULL CONSTRAINT " & "LastCustomerOrderNum " & "DEFAULT (0)"
@@ -270,7 +270,7 @@ Partial Public Class UpgradeSQLTableFields
         Dim words As String() = cmdAlter.CommandText.Split(New Char() {","c})
         Dim n As Integer = words.GetUpperBound(0) 'Get Last Parameter in array
         words(n) = Mid(words(n), 1, Len(Trim(words(n))) - 1) 'Remove last ) from last parameter
-        words(0) = words(0) + words(1) 'Connect Table Name to rest of array, because it is seperated by (
+        words(0) = words(0) + "," + words(1) 'Connect Table Name to rest of array, because it is seperated by (
         ' Index 2 is the LastStockNum column, whose name matches the table's name; ALTER TABLE
         ' LastStockNum ADD LastStockNum is intended.
         words(2) = " LastStockNum" & " int NOT NULL CONSTRAINT " & "LastStockNum " & "DEFAULT (0)"
@@ -460,7 +460,7 @@ Partial Public Class UpgradeSQLTableFields
         ' For example, " SupplierName nvarchar(60) NULL ) " becomes " SupplierName nvarchar(60)
         ' NULL".
         words(n) = Mid(words(n), 1, Len(Trim(words(n))) - 1) 'Remove last ) from last parameter
-        words(0) = words(0) + words(1) 'Connect Table Name to rest of array, because it is seperated by (
+        words(0) = words(0) + "," + words(1) 'Connect Table Name to rest of array, because it is seperated by (
         ' Index 5 must stay on Qty, the only NOT NULL default column. A column added before it in
         ' the script moves Qty and makes this line overwrite the wrong column.
         words(5) = " Qty" & " int NOT NULL CONSTRAINT " & "Qty " & "DEFAULT (0)"
@@ -651,7 +651,7 @@ Partial Public Class UpgradeSQLTableFields
         ' The last piece is " QtyIssued INT NOT NULL default 0 ) ", which is trimmed here and then
         ' replaced at 604.
         words(n) = Mid(words(n), 1, Len(Trim(words(n))) - 1) 'Remove last ) from last parameter
-        words(0) = words(0) + words(1) 'Connect Table Name to rest of array, because it is seperated by (
+        words(0) = words(0) + "," + words(1) 'Connect Table Name to rest of array, because it is seperated by (
         ' Every INT or FLOAT NOT NULL default 0 column gets a named DEFAULT (0) here; nvarchar,
         ' smalldatetime and ntext columns keep their script text. Inserting a column into the
         ' script means renumbering all of these.

@@ -59,7 +59,7 @@ Partial Public Class UpgradeSQLTableFields
         ' UploadRemoteData BIT NOT NULL default 0". This depends on exactly one leading space and
         ' one space before the ")".
         SplitArray(Index) = Mid$(SplitArray(Index), 1, Len(Trim$(SplitArray(Index))) - 1)
-        SplitArray(0) = SplitArray(0) & SplitArray(1)
+        SplitArray(0) = SplitArray(0) & "," & SplitArray(1)
 
 
         ' Schema mode returns before any connection is opened. It gives the header from elements 0
@@ -211,7 +211,7 @@ UpgradeResultReturn:
         SplitArray = SqlCommand2.CommandText.Split(CChar(","))
         Index = SplitArray.GetUpperBound(0)
         SplitArray(Index) = Mid$(SplitArray(Index), 1, Len(Trim$(SplitArray(Index))) - 1)
-        SplitArray(0) = SplitArray(0) & SplitArray(1)
+        SplitArray(0) = SplitArray(0) & "," & SplitArray(1)
         ' Replaces numeric definitions by position (3 = LastItemNum through 10 = QBImportFlag1) so
         ' each default constraint carries the column's name. Only the schema text and the
         ' ADD/ALTER statements see these. A table created from scratch runs the unchanged CREATE
@@ -360,7 +360,7 @@ UpgradeResultReturn:
         SplitArray = SqlCommand2.CommandText.Split(CChar(","))
         Index = SplitArray.GetUpperBound(0)
         SplitArray(Index) = Mid$(SplitArray(Index), 1, Len(Trim$(SplitArray(Index))) - 1)
-        SplitArray(0) = SplitArray(0) & SplitArray(1)
+        SplitArray(0) = SplitArray(0) & "," & SplitArray(1)
         ' Positions must match the CREATE text: 12 = Qty, 44 = Weight, 55 = QBImportFlag. Adding
         ' or removing a column before any of them means renumbering. Purchase_InventoryUnits gets
         ' DEFAULT (1) here but default 0 in the CREATE text, so a newly created table and an

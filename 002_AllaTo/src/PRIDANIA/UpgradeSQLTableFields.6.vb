@@ -93,7 +93,7 @@ Partial Public Class UpgradeSQLTableFields
         ' The comma inside IDENTITY(1,1) splits the AutoNumber column across elements 0 and 1.
         ' Joining them restores the CREATE header with the whole key column. This is why every
         ' later loop starts at 2 and element 1 is never used again.
-        strTableList(0) = strTableList(0) & strTableList(1)
+        strTableList(0) = strTableList(0) & "," & strTableList(1)
 
         ' These indices are positions in the split list. Qty is element 12 because the CREATE text
         ' has twelve commas before it, counting the one inside IDENTITY(1,1). Adding, removing or
@@ -282,7 +282,7 @@ Function_Exit:
         ' Same cut as in CheckQuotationTable: " PoNum nvarchar(20) NULL ) " becomes " PoNum
         ' nvarchar(20) NULL".
         strTableList(MyArraySize) = Mid(strTableList(MyArraySize), 1, Len(Trim(strTableList(MyArraySize))) - 1)
-        strTableList(0) = strTableList(0) & strTableList(1)
+        strTableList(0) = strTableList(0) & "," & strTableList(1)
 
         ' LastItemNum is element 3: three commas precede it, one of them inside IDENTITY(1,1).
         strTableList(3) = " LastItemNum int NOT NULL CONSTRAINT LastItemNum DEFAULT (0)"
@@ -445,7 +445,7 @@ Function_Exit:
         ' characters, and keeping 29 still leaves " AccountNum nvarchar(20) NULL". The cut relies
         ' on the piece starting with a single space.
         strTableList(MyArraySize) = Mid(strTableList(MyArraySize), 1, Len(Trim(strTableList(MyArraySize))) - 1)
-        strTableList(0) = strTableList(0) & strTableList(1)
+        strTableList(0) = strTableList(0) & "," & strTableList(1)
 
         If GetDatabaseSchema = True Then
             strMessage = strTableList(0)
@@ -610,7 +610,7 @@ Function_Exit:
         MyArraySize = strTableList.GetUpperBound(0)
 
         strTableList(MyArraySize) = Mid(strTableList(MyArraySize), 1, Len(Trim(strTableList(MyArraySize))) - 1)
-        strTableList(0) = strTableList(0) & strTableList(1)
+        strTableList(0) = strTableList(0) & "," & strTableList(1)
 
         ' As in CheckQuotationTable, these indices are tied to the comma positions in the CREATE
         ' text above and shift if a column is inserted before them.

@@ -70,7 +70,7 @@ Partial Public Class UpgradeSQLTableFields
         ' nvarchar(20) NULL ) " trims to 28 characters, and its first 27 are " CostCode
         ' nvarchar(20) NULL".
         Words(intUBound) = VB.Mid$(Words(intUBound), 1, VB.Len(VB.Trim(Words(intUBound))) - 1)
-        Words(0) = Words(0) + Words(1)
+        Words(0) = Words(0) + "," + Words(1)
 
         ' These entries give each default a constraint named after its column. The indexes count
         ' pieces of the split text, so adding, removing or moving a column in the CREATE text
@@ -217,7 +217,7 @@ Partial Public Class UpgradeSQLTableFields
         Words = SQLCreateCmd.CommandText.Split(",")
         intUBound = Words.GetUpperBound(0)
         Words(intUBound) = VB.Mid$(Words(intUBound), 1, VB.Len(VB.Trim(Words(intUBound))) - 1)
-        Words(0) = Words(0) + Words(1)
+        Words(0) = Words(0) + "," + Words(1)
 
         If GlobalS.GetDatabaseSchema = True Then
             msg = Words(0)
@@ -338,7 +338,7 @@ Partial Public Class UpgradeSQLTableFields
         Words = SQLCreateCmd.CommandText.Split(",")
         intUBound = Words.GetUpperBound(0)
         Words(intUBound) = VB.Mid$(Words(intUBound), 1, VB.Len(VB.Trim(Words(intUBound))) - 1)
-        Words(0) = Words(0) + Words(1)
+        Words(0) = Words(0) + "," + Words(1)
 
         If GlobalS.GetDatabaseSchema = True Then
             msg = Words(0)
@@ -459,7 +459,7 @@ Partial Public Class UpgradeSQLTableFields
         Words = SQLCreateCmd.CommandText.Split(",")
         intUBound = Words.GetUpperBound(0)
         Words(intUBound) = VB.Mid$(Words(intUBound), 1, VB.Len(VB.Trim(Words(intUBound))) - 1)
-        Words(0) = Words(0) + Words(1)
+        Words(0) = Words(0) + "," + Words(1)
 
         If GlobalS.GetDatabaseSchema = True Then
             msg = Words(0)
@@ -596,7 +596,7 @@ Partial Public Class UpgradeSQLTableFields
         Words = SQLCreateCmd.CommandText.Split(",")
         intUBound = Words.GetUpperBound(0)
         Words(intUBound) = VB.Mid$(Words(intUBound), 1, VB.Len(VB.Trim(Words(intUBound))) - 1)
-        Words(0) = Words(0) + Words(1)
+        Words(0) = Words(0) + "," + Words(1)
 
         If GlobalS.GetDatabaseSchema = True Then
             msg = Words(0)
