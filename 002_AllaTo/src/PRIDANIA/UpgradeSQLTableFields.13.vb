@@ -651,7 +651,7 @@ Partial Public Class UpgradeSQLTableFields
 
         arrStr(4) = " LastItemNum int NOT NULL CONSTRAINT LastItemNum DEFAULT (0)"
         arrStr(5) = " LaborHrs float NOT NULL CONSTRAINT LaborHrs DEFAULT (0)"
-        arrStr(12) = " OffsetDays float NOT NULL CONSTRAINT OffsetDays DEFAULT (0)"
+        arrStr(12) = " OffsetDays int NOT NULL CONSTRAINT OffsetDays DEFAULT (0)"
 
         ' return database schema
         If GlobalS.GetDatabaseSchema = True Then
