@@ -85,7 +85,7 @@ Partial Public Class UpgradeSQLTableFields
         ' trimmed text while Mid starts at the leading space, so " WODateClosed smalldatetime NULL
         ' ) " becomes " WODateClosed smalldatetime NULL".
         FieldList(Len1) = Mid(FieldList(Len1), 1, (Len(Trim(FieldList(Len1))) - 1))
-        FieldList(0) = FieldList(0) & FieldList(1)
+        FieldList(0) = FieldList(0) & "," & FieldList(1)
         ' Index 19 is ItemQty only while the column order above stays the same; inserting a column
         ' before it shifts the index. The named default lets ADD fill existing rows with 0 despite
         ' NOT NULL.
