@@ -140,7 +140,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
 
             If DeleteWorked = True Then
-                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColSplit(i)
+                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColSplit(i))
                 Try
                     SqlSelect.ExecuteNonQuery()
                     DeleteWorked = False
@@ -285,7 +285,7 @@ OutOfHere:
             End If
 
             If DeleteWorked = True Then
-                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColSplit(i)
+                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColSplit(i))
                 Try
                     SqlSelect.ExecuteNonQuery()
                     DeleteWorked = False
@@ -417,7 +417,7 @@ OutOfHere:
             End If
 
             If DeleteWorked = True Then
-                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColSplit(i)
+                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColSplit(i))
                 Try
                     SqlSelect.ExecuteNonQuery()
                     DeleteWorked = False
@@ -545,7 +545,7 @@ OutOfHere:
             End If
 
             If DeleteWorked = True Then
-                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColSplit(i)
+                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColSplit(i))
                 Try
                     SqlSelect.ExecuteNonQuery()
                     DeleteWorked = False
@@ -705,7 +705,7 @@ OutOfHere:
             End If
 
             If DeleteWorked = True Then
-                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColSplit(i)
+                SqlSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColSplit(i))
                 Try
                     SqlSelect.ExecuteNonQuery()
                     DeleteWorked = False

@@ -155,7 +155,7 @@ Partial Public Class UpgradeSQLTableFields
                     strModTable = strModTable & Chr(13) & arrFields(c) & " Field  Added "
                 End If
                 If ErrorFlag = True Then
-                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & arrFields(c)
+                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & AlterColumnText(arrFields(c))
                     Try
                         DBComm1Test.ExecuteNonQuery()
                         ErrorFlag = False
@@ -313,7 +313,7 @@ OpenFailureExit:
                     strModTable = strModTable & Chr(13) & arrFields(c) & " Field  Added "
                 End If
                 If ErrorFlag = True Then
-                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & arrFields(c)
+                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & AlterColumnText(arrFields(c))
                     Try
                         DBComm1Test.ExecuteNonQuery()
                         ErrorFlag = False
@@ -469,7 +469,7 @@ OpenFailureExit:
                     strModTable = strModTable & Chr(13) & arrFields(c) & " Field  Added "
                 End If
                 If ErrorFlag = True Then
-                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & arrFields(c)
+                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & AlterColumnText(arrFields(c))
                     Try
                         DBComm1Test.ExecuteNonQuery()
                         ErrorFlag = False
@@ -639,7 +639,7 @@ OpenFailureExit:
                     strModTable = strModTable & Chr(13) & arrFields(c) & " Field  Added "
                 End If
                 If ErrorFlag = True Then
-                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & arrFields(c)
+                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & AlterColumnText(arrFields(c))
                     Try
                         DBComm1Test.ExecuteNonQuery()
                         ErrorFlag = False
@@ -792,7 +792,7 @@ OpenFailureExit:
                 If ErrorFlag = True Then
                     ' Runs after any ADD failure, not only for an existing column, and its own
                     ' failure is not reported.
-                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & arrFields(c)
+                    DBComm1Test.CommandText = "ALTER TABLE " & strTable & " ALTER COLUMN " & AlterColumnText(arrFields(c))
                     Try
                         DBComm1Test.ExecuteNonQuery()
                         ErrorFlag = False

@@ -159,7 +159,7 @@ Partial Public Class UpgradeSQLTableFields
                 RetStr = RetStr & vbCr & sParts(PartCtr) & " Field  Added "
             End If
             If adds = True Then
-                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & sParts(PartCtr)
+                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & AlterColumnText(sParts(PartCtr))
                 Try
                     SQLTblCmd.ExecuteNonQuery()
                     adds = False
@@ -307,7 +307,7 @@ Partial Public Class UpgradeSQLTableFields
                 RetStr = RetStr & vbCr & sParts(PartCtr) & " Field  Added "
             End If
             If adds = True Then
-                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & sParts(PartCtr)
+                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & AlterColumnText(sParts(PartCtr))
                 Try
                     SQLTblCmd.ExecuteNonQuery()
                     adds = False
@@ -451,7 +451,7 @@ Partial Public Class UpgradeSQLTableFields
                 RetStr = RetStr & vbCr & sParts(PartCtr) & " Field  Added "
             End If
             If adds = True Then
-                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & sParts(PartCtr)
+                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & AlterColumnText(sParts(PartCtr))
                 Try
                     SQLTblCmd.ExecuteNonQuery()
                     adds = False
@@ -601,7 +601,7 @@ Partial Public Class UpgradeSQLTableFields
                 RetStr = RetStr & vbCr & sParts(PartCtr) & " Field  Added "
             End If
             If adds = True Then
-                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & sParts(PartCtr)
+                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & AlterColumnText(sParts(PartCtr))
                 Try
                     SQLTblCmd.ExecuteNonQuery()
                     adds = False
@@ -744,7 +744,7 @@ Partial Public Class UpgradeSQLTableFields
                 RetStr = RetStr & vbCr & sParts(PartCtr) & " Field  Added "
             End If
             If adds = True Then
-                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & sParts(PartCtr)
+                SQLTblCmd.CommandText = "ALTER TABLE " & TblName & " ALTER COLUMN " & AlterColumnText(sParts(PartCtr))
                 Try
                     SQLTblCmd.ExecuteNonQuery()
                     adds = False

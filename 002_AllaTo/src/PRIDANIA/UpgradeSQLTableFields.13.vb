@@ -143,7 +143,7 @@ Partial Public Class UpgradeSQLTableFields
 
 
             If Changed = True Then
-                cmdGetTempInventory.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & arrStr(x)
+                cmdGetTempInventory.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & AlterColumnText(arrStr(x))
                 Try
                     cmdGetTempInventory.ExecuteNonQuery()
                     Changed = False
@@ -276,7 +276,7 @@ Partial Public Class UpgradeSQLTableFields
 
 
             If Changed = True Then
-                cmdGetWipUsed.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & arrStr(x)
+                cmdGetWipUsed.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & AlterColumnText(arrStr(x))
                 Try
                     cmdGetWipUsed.ExecuteNonQuery()
                     Changed = False
@@ -424,7 +424,7 @@ Partial Public Class UpgradeSQLTableFields
 
 
             If Changed = True Then
-                cmdGetWorkOrderParts.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & arrStr(x)
+                cmdGetWorkOrderParts.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & AlterColumnText(arrStr(x))
                 Try
                     cmdGetWorkOrderParts.ExecuteNonQuery()
                     Changed = False
@@ -567,7 +567,7 @@ Partial Public Class UpgradeSQLTableFields
 
 
             If Changed = True Then
-                cmdGetAssemblyMaster.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & arrStr(x)
+                cmdGetAssemblyMaster.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & AlterColumnText(arrStr(x))
                 Try
                     cmdGetAssemblyMaster.ExecuteNonQuery()
                     Changed = False
@@ -713,7 +713,7 @@ Partial Public Class UpgradeSQLTableFields
 
 
             If Changed = True Then
-                cmdGetAssemblyName.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & arrStr(x)
+                cmdGetAssemblyName.CommandText = "ALTER TABLE " & tableName & " ALTER COLUMN " & AlterColumnText(arrStr(x))
                 Try
                     cmdGetAssemblyName.ExecuteNonQuery()
                     Changed = False

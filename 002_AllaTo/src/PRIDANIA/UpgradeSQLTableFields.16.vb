@@ -160,7 +160,7 @@ Partial Public Class UpgradeSQLTableFields
                     CheckWorkOrderTable = CheckWorkOrderTable & vbCr & arrDatabaseSchema(lngCounter) & " Field  Added "
                 End If
                 If blnRtn = True Then
-                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & arrDatabaseSchema(lngCounter)
+                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & AlterColumnText(arrDatabaseSchema(lngCounter))
                     Try
                         Cmd.ExecuteNonQuery()
                         blnRtn = False
@@ -309,7 +309,7 @@ PROC_EXIT:
                     CheckWorkOrderItemsTable = CheckWorkOrderItemsTable & vbCr & arrDatabaseSchema(lngCounter) & " Field  Added "
                 End If
                 If blnRtn = True Then
-                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & arrDatabaseSchema(lngCounter)
+                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & AlterColumnText(arrDatabaseSchema(lngCounter))
                     Try
                         Cmd.ExecuteNonQuery()
                         blnRtn = False
@@ -448,7 +448,7 @@ PROC_EXIT:
                     CheckWorkOrderShortPartsTable = CheckWorkOrderShortPartsTable & vbCr & arrDatabaseSchema(lngCounter) & " Field  Added "
                 End If
                 If blnRtn = True Then
-                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & arrDatabaseSchema(lngCounter)
+                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & AlterColumnText(arrDatabaseSchema(lngCounter))
                     Try
                         Cmd.ExecuteNonQuery()
                         blnRtn = False
@@ -589,7 +589,7 @@ PROC_EXIT:
                     CheckWorkOrderTravelerTable = CheckWorkOrderTravelerTable & vbCr & arrDatabaseSchema(lngCounter) & " Field  Added "
                 End If
                 If blnRtn = True Then
-                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & arrDatabaseSchema(lngCounter)
+                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & AlterColumnText(arrDatabaseSchema(lngCounter))
                     Try
                         Cmd.ExecuteNonQuery()
                         blnRtn = False
@@ -728,7 +728,7 @@ PROC_EXIT:
                     CheckFAA8130Table = CheckFAA8130Table & vbCr & arrDatabaseSchema(lngCounter) & " Field  Added "
                 End If
                 If blnRtn = True Then
-                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & arrDatabaseSchema(lngCounter)
+                    Cmd.CommandText = "ALTER TABLE " & SQLTable & " ALTER COLUMN " & AlterColumnText(arrDatabaseSchema(lngCounter))
                     Try
                         Cmd.ExecuteNonQuery()
                         blnRtn = False

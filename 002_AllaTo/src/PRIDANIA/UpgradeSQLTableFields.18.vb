@@ -137,7 +137,7 @@ Partial Public Class UpgradeSQLTableFields
 
             If ChangeOccured = True Then
                 'field exists try changing properties
-                Comm.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & FieldArray(MyField)
+                Comm.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(FieldArray(MyField))
                 Try
                     Comm.ExecuteNonQuery()
                     ChangeOccured = False
@@ -290,7 +290,7 @@ Partial Public Class UpgradeSQLTableFields
 
             If ChangeOccured = True Then
                 'field exists try changing properties
-                Comm.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & FieldArray(MyField)
+                Comm.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(FieldArray(MyField))
                 Try
                     Comm.ExecuteNonQuery()
                     ChangeOccured = False
@@ -438,7 +438,7 @@ Partial Public Class UpgradeSQLTableFields
 
             If ChangeOccured = True Then
                 'field exists try changing properties
-                Comm.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & FieldArray(MyField)
+                Comm.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(FieldArray(MyField))
                 Try
                     Comm.ExecuteNonQuery()
                     ChangeOccured = False
@@ -678,7 +678,7 @@ Partial Public Class UpgradeSQLTableFields
 
             If ChangeOccured = True Then
                 'field exists try changing properties
-                Comm.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & FieldArray(MyField)
+                Comm.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(FieldArray(MyField))
                 Try
                     Comm.ExecuteNonQuery()
                     ChangeOccured = False

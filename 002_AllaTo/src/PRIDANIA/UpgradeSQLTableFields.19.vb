@@ -161,7 +161,7 @@ Partial Public Class UpgradeSQLTableFields
                     ' A failed ADD is taken to mean the column already exists. ALTER COLUMN then
                     ' tries to bring its type and nullability in line, and its outcome is not
                     ' reported.
-                    TempCommand1.CommandText = "ALTER TABLE " & tempTableName & " ALTER COLUMN " & FieldList(tempint)
+                    TempCommand1.CommandText = "ALTER TABLE " & tempTableName & " ALTER COLUMN " & AlterColumnText(FieldList(tempint))
 
                     Try
                         TempCommand1.ExecuteNonQuery()
@@ -228,6 +228,13 @@ ErrorHandler:
         Application.DoEvents()
 
     End Sub
+
+    ''' <summary>
+    ''' A column definition without its DEFAULT clause, named or not, which ALTER COLUMN does not take.
+    ''' </summary>
+    Public Function AlterColumnText(ByVal Field As String) As String
+        Return Split(Split(Field, " CONSTRAINT ")(0), " default ", -1, CompareMethod.Text)(0)
+    End Function
 
 #End Region
 

@@ -197,7 +197,7 @@ Partial Public Class UpgradeSQLTableFields
 
             'Alter Field Type If Nessesary
             If CreatingTable = True Then
-                ADOcom.CommandText = "ALTER TABLE " & DCSDBName & " ALTER COLUMN " & MyStrArray(x)
+                ADOcom.CommandText = "ALTER TABLE " & DCSDBName & " ALTER COLUMN " & AlterColumnText(MyStrArray(x))
                 Try
                     ADOcom.ExecuteNonQuery()
                     CreatingTable = False
@@ -352,7 +352,7 @@ Partial Public Class UpgradeSQLTableFields
             If CreatingTable = False Then MyResult += vbCr & MyStrArray(x) & " Field  Added "
             'Alter Field Type If Nessesary
             If CreatingTable = True Then
-                ADOcom.CommandText = "ALTER TABLE " & DCSDBName & " ALTER COLUMN " & MyStrArray(x)
+                ADOcom.CommandText = "ALTER TABLE " & DCSDBName & " ALTER COLUMN " & AlterColumnText(MyStrArray(x))
                 Try
                     ADOcom.ExecuteNonQuery()
                     CreatingTable = False
@@ -518,7 +518,7 @@ Partial Public Class UpgradeSQLTableFields
             If CreatingTable = False Then MyResult += vbCr & MyStrArray(x) & " Field  Added "
             'Alter Field Type If Nessesary
             If CreatingTable = True Then
-                ADOcom.CommandText = "ALTER TABLE " & DCSDBName & " ALTER COLUMN " & MyStrArray(x)
+                ADOcom.CommandText = "ALTER TABLE " & DCSDBName & " ALTER COLUMN " & AlterColumnText(MyStrArray(x))
                 Try
                     ADOcom.ExecuteNonQuery()
                     CreatingTable = False
@@ -672,7 +672,7 @@ Partial Public Class UpgradeSQLTableFields
             'Alter Field Type If Nessesary
             If CreatingTable = True Then
 
-                ADOcom.CommandText = "ALTER TABLE " & DCSDBName & " ALTER COLUMN " & MyStrArray(x)
+                ADOcom.CommandText = "ALTER TABLE " & DCSDBName & " ALTER COLUMN " & AlterColumnText(MyStrArray(x))
                 Try
                     ADOcom.ExecuteNonQuery()
                     CreatingTable = False

@@ -201,7 +201,7 @@ Partial Public Class UpgradeSQLTableFields
                 Buffer = Buffer + ControlChars.Cr + InvoiceFields(FieldCount) + " Field  Added "
             End If
             If ColumnExists = True Then
-                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & InvoiceFields(FieldCount)
+                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & AlterColumnText(InvoiceFields(FieldCount))
                 Try
                     sqlcom.ExecuteNonQuery()
                     ColumnExists = False
@@ -340,7 +340,7 @@ Partial Public Class UpgradeSQLTableFields
                 Buffer = Buffer + ControlChars.Cr + LastPoFields(FieldCount) + " Field  Added "
             End If
             If ColumnExists = True Then
-                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & LastPoFields(FieldCount)
+                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & AlterColumnText(LastPoFields(FieldCount))
                 Try
                     sqlcom.ExecuteNonQuery()
                     ColumnExists = False
@@ -473,7 +473,7 @@ Partial Public Class UpgradeSQLTableFields
                 Buffer = Buffer + ControlChars.Cr + LastQuoteFields(FieldCount) + " Field  Added "
             End If
             If ColumnExists = True Then
-                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & LastQuoteFields(FieldCount)
+                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & AlterColumnText(LastQuoteFields(FieldCount))
                 Try
                     sqlcom.ExecuteNonQuery()
                     ColumnExists = False
@@ -607,7 +607,7 @@ Partial Public Class UpgradeSQLTableFields
                 Buffer = Buffer + ControlChars.Cr + LastSalesFields(FieldCount) + " Field  Added "
             End If
             If ColumnExists = True Then
-                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & LastSalesFields(FieldCount)
+                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & AlterColumnText(LastSalesFields(FieldCount))
                 Try
                     sqlcom.ExecuteNonQuery()
                     ColumnExists = False
@@ -740,7 +740,7 @@ Partial Public Class UpgradeSQLTableFields
                 Buffer = Buffer + ControlChars.Cr + LastProposalFields(FieldCount) + " Field  Added "
             End If
             If ColumnExists = True Then
-                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & LastProposalFields(FieldCount)
+                sqlcom.CommandText = "ALTER TABLE " & WhosCommand & " ALTER COLUMN " & AlterColumnText(LastProposalFields(FieldCount))
                 Try
                     sqlcom.ExecuteNonQuery()
                     ColumnExists = False

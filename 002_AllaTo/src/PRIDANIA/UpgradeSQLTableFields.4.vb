@@ -185,7 +185,7 @@ Partial Public Class UpgradeSQLTableFields
                 'Only set each fields type and length if a new field was not added above.
                 If blnOptionalFieldsAdded = True Then 'existing field 
                     'Change Field Type And Length.
-                    cmd.CommandText = "ALTER TABLE " & NewTable & " ALTER COLUMN " & words(ParameterCollectionIndex)
+                    cmd.CommandText = "ALTER TABLE " & NewTable & " ALTER COLUMN " & AlterColumnText(words(ParameterCollectionIndex))
                     Try
                         ' Runs only after a failed ADD.
                         cmd.ExecuteNonQuery()
@@ -273,7 +273,7 @@ Partial Public Class UpgradeSQLTableFields
         words(0) = words(0) + "," + words(1) 'Connect Table Name to rest of array, because it is seperated by (
         ' Index 2 is the LastStockNum column, whose name matches the table's name; ALTER TABLE
         ' LastStockNum ADD LastStockNum is intended.
-        words(2) = " LastStockNum" & " int NOT NULL CONSTRAINT " & "LastStockNum " & "DEFAULT (0)"
+        words(2) = " LastStockNum" & " int NOT NULL CONSTRAINT " & "LastStockNumDefault " & "DEFAULT (0)"
 
 
         ' Everything above this line is run every time this table is looked at
@@ -375,7 +375,7 @@ Partial Public Class UpgradeSQLTableFields
                 'Only set each fields type and length if a new field was not added above.
                 If blnOptionalFieldsAdded = True Then 'existing field 
                     'Change Field Type And Length.
-                    cmd.CommandText = "ALTER TABLE " & NewTable & " ALTER COLUMN " & words(ParameterCollectionIndex)
+                    cmd.CommandText = "ALTER TABLE " & NewTable & " ALTER COLUMN " & AlterColumnText(words(ParameterCollectionIndex))
                     Try
                         cmd.ExecuteNonQuery()
                         'Table Changes To Field Made Successfuly 
@@ -565,7 +565,7 @@ Partial Public Class UpgradeSQLTableFields
                 'Only set each fields type and length if a new field was not added above.
                 If blnOptionalFieldsAdded = True Then 'existing field 
                     'Change Field Type And Length.
-                    cmd.CommandText = "ALTER TABLE " & NewTable & " ALTER COLUMN " & words(ParameterCollectionIndex)
+                    cmd.CommandText = "ALTER TABLE " & NewTable & " ALTER COLUMN " & AlterColumnText(words(ParameterCollectionIndex))
                     Try
                         cmd.ExecuteNonQuery()
                         'Table Changes To Field Made Successfuly 
@@ -767,7 +767,7 @@ Partial Public Class UpgradeSQLTableFields
                 'Only set each fields type and length if a new field was not added above.
                 If blnOptionalFieldsAdded = True Then 'existing field 
                     'Change Field Type And Length.
-                    cmd.CommandText = "ALTER TABLE " & NewTable & " ALTER COLUMN " & words(ParameterCollectionIndex)
+                    cmd.CommandText = "ALTER TABLE " & NewTable & " ALTER COLUMN " & AlterColumnText(words(ParameterCollectionIndex))
                     Try
                         ' Runs only after a failed ADD; its outcome is not reported.
                         cmd.ExecuteNonQuery()

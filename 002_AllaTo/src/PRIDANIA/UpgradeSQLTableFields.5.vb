@@ -136,7 +136,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
 
             If Successful Then
-                SqlCommand.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & SplitArray(i)
+                SqlCommand.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(SplitArray(i))
                 Try
                     SqlCommand.ExecuteNonQuery()
                     Successful = False
@@ -288,7 +288,7 @@ UpgradeResultReturn:
             End If
 
             If Successful Then
-                SqlCommand.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & SplitArray(i)
+                SqlCommand.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(SplitArray(i))
                 Try
                     SqlCommand.ExecuteNonQuery()
                     Successful = False
@@ -442,7 +442,7 @@ UpgradeResultReturn:
             End If
 
             If Successful Then
-                SqlCommand.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & SplitArray(i)
+                SqlCommand.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(SplitArray(i))
                 Try
                     SqlCommand.ExecuteNonQuery()
                     Successful = False

@@ -187,7 +187,7 @@ Partial Public Class UpgradeSQLTableFields
                     strMessage = strMessage & vbCr & strTableList(x) & " Field  Added "
                 End If
                 If ConstraintExists = True Then
-                    SqlCommandSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & strTableList(x)
+                    SqlCommandSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(strTableList(x))
                     Try
                         SqlCommandSelect.ExecuteNonQuery()
                         ConstraintExists = False
@@ -353,7 +353,7 @@ Function_Exit:
                     strMessage = strMessage & vbCr & strTableList(x) & " Field  Added "
                 End If
                 If ConstraintExists = True Then
-                    SqlCommandSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & strTableList(x)
+                    SqlCommandSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(strTableList(x))
                     Try
                         SqlCommandSelect.ExecuteNonQuery()
                         ConstraintExists = False
@@ -510,7 +510,7 @@ Function_Exit:
                     strMessage = strMessage & vbCr & strTableList(x) & " Field  Added "
                 End If
                 If ConstraintExists = True Then
-                    SqlCommandSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & strTableList(x)
+                    SqlCommandSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(strTableList(x))
                     Try
                         SqlCommandSelect.ExecuteNonQuery()
                         ConstraintExists = False
@@ -688,7 +688,7 @@ Function_Exit:
                     strMessage = strMessage & vbCr & strTableList(x) & " Field  Added "
                 End If
                 If ConstraintExists = True Then
-                    SqlCommandSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & strTableList(x)
+                    SqlCommandSelect.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(strTableList(x))
                     Try
                         SqlCommandSelect.ExecuteNonQuery()
                         ConstraintExists = False

@@ -152,7 +152,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
 
             If FieldAdded = True Then
-                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + Words(intCount)
+                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + AlterColumnText(Words(intCount))
                 Try
                     SQLCmd.ExecuteNonQuery()
                     FieldAdded = False
@@ -277,7 +277,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
 
             If FieldAdded = True Then
-                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + Words(intCount)
+                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + AlterColumnText(Words(intCount))
                 Try
                     SQLCmd.ExecuteNonQuery()
                     FieldAdded = False
@@ -398,7 +398,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
 
             If FieldAdded = True Then
-                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + Words(intCount)
+                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + AlterColumnText(Words(intCount))
                 Try
                     SQLCmd.ExecuteNonQuery()
                     FieldAdded = False
@@ -518,7 +518,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
 
             If FieldAdded = True Then
-                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + Words(intCount)
+                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + AlterColumnText(Words(intCount))
                 Try
                     SQLCmd.ExecuteNonQuery()
                     FieldAdded = False
@@ -655,7 +655,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
 
             If FieldAdded = True Then
-                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + Words(intCount)
+                SQLCmd.CommandText = "ALTER TABLE " + FieldName + " ALTER COLUMN " + AlterColumnText(Words(intCount))
                 Try
                     SQLCmd.ExecuteNonQuery()
                     FieldAdded = False
