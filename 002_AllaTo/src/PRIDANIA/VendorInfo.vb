@@ -44,7 +44,7 @@ Public Class VendorInfo
         ' No wildcard is added, so the whole name must match.
         SqlString = Name & ""
         Command.Connection = Connection
-        Command.CommandText = "SELECT * FROM Supplier WHERE SupplierName LIKE ? ORDER BY SupplierName ;"
+        Command.CommandText = "SELECT * FROM Supplier WHERE SupplierName = ? ORDER BY SupplierName ;"
         Command.Parameters.AddWithValue("@SupplierName", SqlString)
         DataAdapter.SelectCommand = Command
         ds.Clear()
@@ -53,8 +53,8 @@ Public Class VendorInfo
         Return ds
     End Function
     ''' <summary>
-    ''' Returns True when at least one supplier matches. The match rule is the same as in
-    ''' GetSingleInfo.
+    ''' Returns True when at least one supplier matches. A supplier matches only when its name
+    ''' equals Name exactly.
     ''' </summary>
     Public Function CheckForDupSupplierName(ByVal Name As String) As Boolean
         Dim Command As OleDbCommand
@@ -66,7 +66,7 @@ Public Class VendorInfo
         Command = New OleDbCommand("Supplier", Connection)
         SqlString = Name & ""
         Command.Connection = Connection
-        Command.CommandText = "SELECT * FROM Supplier WHERE SupplierName LIKE ? ORDER BY SupplierName ;"
+        Command.CommandText = "SELECT * FROM Supplier WHERE SupplierName = ? ORDER BY SupplierName ;"
         Command.Parameters.AddWithValue("@SupplierName", SqlString)
         DataAdapter.SelectCommand = Command
         ds.Clear()
@@ -128,7 +128,7 @@ Public Class VendorInfo
         Command = New OleDbCommand("Supplier", Connection)
         Command.Connection = Connection
         SqlString = InfoAry(1) & ""
-        Command.CommandText = "SELECT * FROM Supplier WHERE SupplierName LIKE ? ORDER BY SupplierName ;"
+        Command.CommandText = "SELECT * FROM Supplier WHERE SupplierName = ? ORDER BY SupplierName ;"
         Command.Parameters.AddWithValue("@SupplierName", SqlString)
         DataAdapter.SelectCommand = Command
         ds.Clear()
@@ -392,7 +392,7 @@ Public Class VendorInfo
         Command.Connection = Connection
 
         SqlString = Name & ""
-        Command.CommandText = "SELECT * FROM Supplier WHERE SupplierName LIKE ? ORDER BY SupplierName ;"
+        Command.CommandText = "SELECT * FROM Supplier WHERE SupplierName = ? ORDER BY SupplierName ;"
         Command.Parameters.AddWithValue("@SupplierName", SqlString)
         DataAdapter.SelectCommand = Command
         ds.Clear()
