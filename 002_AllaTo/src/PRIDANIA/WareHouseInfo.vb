@@ -59,7 +59,7 @@ Public Class WareHouseInfo
         Command.Connection = Connection
 
         SqlString = WarehouseNum & ""
-        Command.CommandText = "SELECT * FROM WarehouseNames WHERE WareHouseNum LIKE ? ORDER BY WareHouseNum ;"
+        Command.CommandText = "SELECT * FROM WarehouseNames WHERE WareHouseNum = ? ORDER BY WareHouseNum ;"
         Command.Parameters.AddWithValue("@WareHouseNum", SqlString)
         DataAdapter.SelectCommand = Command
         ds.Clear()
@@ -100,7 +100,7 @@ Public Class WareHouseInfo
         Command = New OleDbCommand("WarehouseNames", Connection)
         SqlString = WarehouseNum & ""
         Command.Connection = Connection
-        Command.CommandText = "SELECT * FROM WarehouseNames WHERE WareHouseNum LIKE ? ORDER BY WareHouseNum ;"
+        Command.CommandText = "SELECT * FROM WarehouseNames WHERE WareHouseNum = ? ORDER BY WareHouseNum ;"
         Command.Parameters.AddWithValue("@WareHouseNum", SqlString)
         DataAdapter.SelectCommand = Command
         ds.Clear()
@@ -126,7 +126,7 @@ Public Class WareHouseInfo
         Command = New OleDbCommand("WarehouseNames", Connection)
         Command.Connection = Connection
         SqlString = WarehouseNum & ""
-        Command.CommandText = "SELECT * FROM WarehouseNames WHERE WareHouseNum LIKE ?  ORDER BY WareHouseNum ;"
+        Command.CommandText = "SELECT * FROM WarehouseNames WHERE WareHouseNum = ?  ORDER BY WareHouseNum ;"
         Command.Parameters.AddWithValue("@WareHouseNum", SqlString)
         DataAdapter.SelectCommand = Command
         ds.Clear()
