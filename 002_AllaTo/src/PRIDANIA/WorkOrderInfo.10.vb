@@ -129,7 +129,7 @@ Partial Public Class WorkOrderInfo
             InventoryDR = InventoryDataSet.Tables("Inventory").Select(SelectStr, Sort)
 
             ' Only the first inventory row is used. When the part has no inventory row, these
-            ' three values are not reassigned in this pass.
+            ' three values are cleared in this pass.
             If InventoryDR.GetUpperBound(0) > -1 Then
                 If CheckNull(InventoryDR(0).Item("PartDescription")) = False Then
                     IIPartDesc = CStr(InventoryDR(0).Item("PartDescription"))
@@ -142,6 +142,10 @@ Partial Public Class WorkOrderInfo
                     IIManfPartNum = ""
                 End If
                 IInStock = InventoryDR(0).Item("QtyInStock")
+            Else
+                IIPartDesc = ""
+                IIManfPartNum = ""
+                IInStock = 0
             End If
 
 
@@ -156,7 +160,7 @@ Partial Public Class WorkOrderInfo
 
             If CBool(DetailedFlag) Then
 
-                WorkOrderPartsDataSet = GetWorkOrderPartsInfo(CStr(WorkOrderShortPartsDataSet.Tables("WorkOrderShortParts").Rows(RecordCount - 1).Item("WorkOrderNum")), CStr(WorkOrderShortPartsDataSet.Tables("WorkOrderShortParts").Rows(RecordCount - 1).Item("AssemblyNumber")), CStr(WorkOrderShortPartsDataSet.Tables("WorkOrderShortParts").Rows(RecordCount - 1).Item("ChildPartNum")))
+                WorkOrderPartsDataSet = GetWorkOrderPartsInfo(CStr(WorkOrderShortDR(0).Item("WorkOrderNum")), CStr(WorkOrderShortDR(0).Item("AssemblyNumber")), CStr(WorkOrderShortDR(0).Item("ChildPartNum")))
                 ' The detail values are read from the first WorkOrderParts row only. When no row
                 ' is found, they are not reassigned.
                 If WorkOrderPartsDataSet.Tables("WorkOrderParts").Rows.Count > 0 Then
@@ -307,6 +311,10 @@ Partial Public Class WorkOrderInfo
                     IIManfPartNum = ""
                 End If
                 IInStock = InventoryDR(0).Item("QtyInStock")
+            Else
+                IIPartDesc = ""
+                IIManfPartNum = ""
+                IInStock = 0
             End If
             If MultiWarehouseFlag = 1 Then
                 ' For Multiwarehousing: Call GetQtyInStock function instead of using the one in the datatable
