@@ -430,6 +430,8 @@ Partial Public Class WorkOrderInfo
             ' An empty match array has upper bound -1, so this tests for at least one match.
             If foundrow.GetUpperBound(0) > -1 Then
                 strOutFile = foundrow(0).Item("PartDescription")
+            Else
+                strOutFile = ""
             End If
             If Len(Trim(strOutFile)) > 0 Then
                 WOADS.Tables("WorkOrderParts").Rows(Row - 1).Item("AssemblyName") = strOutFile
@@ -439,6 +441,8 @@ Partial Public Class WorkOrderInfo
             foundrow = InvDS.Tables("Inventory").Select(strSearch, strOutField)
             If foundrow.GetUpperBound(0) > -1 Then
                 strOutFile = foundrow(0).Item("PartDescription")
+            Else
+                strOutFile = ""
             End If
             If Len(Trim(strOutFile)) > 0 Then
                 WOADS.Tables("WorkOrderParts").Rows(Row - 1).Item("PartDescription") = strOutFile
