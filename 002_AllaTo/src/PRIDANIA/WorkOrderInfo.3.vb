@@ -226,6 +226,7 @@ Partial Public Class WorkOrderInfo
             ' numbers match, the first after sorting by StockNum is used.
             strFilter = "StockNum LIKE '" & ds.Tables("WorkOrderParts").Rows(i - 1).Item("AssemblyNumber") & "'"
             foundRows = InventoryDescriptionInfoDS.Tables("Inventory").Select(strFilter, strSort)
+            org = ""
             ' An upper bound above -1 means Select found at least one row.
             If foundRows.GetUpperBound(0) > -1 Then
                 If Not GlobalS.CheckNull(foundRows(0).Item("PartDescription")) Then
@@ -237,6 +238,7 @@ Partial Public Class WorkOrderInfo
             If VB.Len(VB.Trim(org)) > 0 Then ds.Tables("WorkOrderParts").Rows(i - 1).Item("AssemblyName") = org
             strSort = "StockNum"
             strFilter = "StockNum LIKE '" & ds.Tables("WorkOrderParts").Rows(i - 1).Item("ChildPartNum") & "'"
+            org = ""
             foundRows = InventoryDescriptionInfoDS.Tables("Inventory").Select(strFilter, strSort)
             If foundRows.GetUpperBound(0) > -1 Then
                 If Not GlobalS.CheckNull(foundRows(0).Item("PartDescription")) Then
