@@ -82,6 +82,9 @@ Partial Public Class WorkOrderInfo
         If Len(Trim(WarehouseNum)) > 0 Then
             WorkOrderRow.Item("WareHouseNum") = WarehouseNum
         End If
+        If Len(Trim(AccountNum)) > 0 Then
+            WorkOrderRow.Item("AccountNum") = AccountNum
+        End If
         WorkOrderRow.Item("WOClosed") = False
         WorkOrderRow.Item("WOTotalHours") = 0
         WorkOrderRow.Item("WOTotalCost") = 0
