@@ -66,7 +66,7 @@ Partial Public Class WorkOrderInfo
                 dRow.Item("AssyQty") = QtyToBuild
                 If Len(Trim(strInvUnits)) > 0 Then dRow.Item("Units") = strInvUnits 'put units in
                 dRow.Item("ItemNumber") = 0 'this is for receiving.
-                If Len(Trim(ME_Separator_Dots)) > 0 Then dRow.Item("RevNum") = RevNum
+                If Len(Trim(RevNum)) > 0 Then dRow.Item("RevNum") = RevNum
                 dRow.Item("PartUnitCost") = CurrentCost
                 dRow.Item("ItemsIndex") = ItemsIndex
                 .Add(dRow)
@@ -480,7 +480,7 @@ SkipEditingThisPart:
             QtyRemoved = Qty
             Return 0
         Else
-            II.SubtractQtyFromStock(AssyNum, Qty, WarehouseNum)
+            II.SubtractQtyFromStock(AssyNum, QtySupply, WarehouseNum)
             QtyRemoved = QtySupply
             Return Qty - QtySupply
         End If
