@@ -190,13 +190,13 @@ Namespace PRIDANIA
         End Sub
         ''' <summary>
         ''' Makes the folders that the program reads and writes when they are missing: the picture,
-        ''' barcode picture and label data folders and the Import folder of the base folder. The
+        ''' barcode picture, closed work order and label data folders and the Import folder of the base folder. The
         ''' blank picture SCRATCH1, printed where a part or the company has no picture, is put into
         ''' the picture folder when it is missing there.
         ''' </summary>
         Public Sub CreateMissingFolders()
             Dim FoundFile As Boolean
-            For Each Folder As String In New String() {GlobalS.SystemImageDir, GlobalS.SystemBarcodeImageDir, GlobalS.ClientLabelImportDir, GlobalS.SystemBaseDir & "Import\"}
+            For Each Folder As String In New String() {GlobalS.SystemImageDir, GlobalS.SystemBarcodeImageDir, GlobalS.SystemClosedWOPath, GlobalS.ClientLabelImportDir, GlobalS.SystemBaseDir & "Import\"}
                 FoundFile = System.IO.Directory.Exists(Folder)
                 If Not FoundFile Then
                     Try

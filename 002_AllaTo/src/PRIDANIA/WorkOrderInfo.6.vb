@@ -245,7 +245,7 @@ NextRecord:
         ' The shortage table is saved last, after stock and QtyInWIP have been written.
         MyOleDbCommandBuilder = New OleDbCommandBuilder(MyOleDbDataAdapter)
         MyOleDbDataAdapter.Update(MyDataSet, "WorkOrderShortParts")
-        TmpNumRemoved = QtyShort
+        TmpNumRemoved = QtyInStock
 
     End Sub
 
@@ -504,7 +504,7 @@ NextRecord:
 
         '3. Create command that will get all of our data.
         MyOleDbCommand = New OleDbCommand("WorkOrderParts", MyOleDbConnection)
-        tmpClosedPath = UCase(GlobalS.SystemClosedWOPath)
+        tmpClosedPath = GlobalS.SystemClosedWOPath
         MyOleDbCommand.Connection = MyOleDbConnection
         ' Only parts with QtyRequired above zero are archived.
         MyOleDbCommand.CommandText = "SELECT * FROM WorkOrderParts WHERE WorkOrderNum  LIKE ? AND QtyRequired > 0  ORDER BY AssemblyNumber ;"
@@ -517,11 +517,11 @@ NextRecord:
         MyOleDbDataAdapter.Fill(MyDataSet, "WorkOrderParts")
         Try
             ' The path and the number are joined directly, so SystemClosedWOPath must end with a
-            ' directory separator. Any exception from the write is caught and dropped, and the
-            ' caller carries on.
+            ' directory separator. Any exception from the write is passed on to the caller, so the
+            ' closing routine stops before the parts are deleted.
             MyDataSet.WriteXml(tmpClosedPath & WorkOrderNum & ".xml")
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
