@@ -120,7 +120,7 @@ Partial Public Class WorkOrderInfo
                 ItemDateIssued = Format(KitBomDS.Tables("WorkOrderItems").Rows(0)("DateItemIssuedToWIP"), ComputerDateFormat)
             End If
             If CheckNull(KitBomDS.Tables("WorkOrderItems").Rows(0)("ItemComment")) = False Then
-                ItemComment = Format(KitBomDS.Tables("WorkOrderItems").Rows(0)("ItemComment"), ComputerDateFormat)
+                ItemComment = KitBomDS.Tables("WorkOrderItems").Rows(0)("ItemComment").ToString()
             End If
             ' ItemQty is read without CheckNull, so a null quantity throws here. With no header
             ' row it stays 0, and every KitQty becomes 0.
@@ -352,7 +352,7 @@ Partial Public Class WorkOrderInfo
                     ItemDateIssued = Format(KitBomDS.Tables("WorkOrderItems").Rows(0)("DateItemIssuedToWIP"), ComputerDateFormat)
             End If
             If CheckNull(KitBomDS.Tables("WorkOrderItems").Rows(0)("ItemComment")) = False Then
-                ItemComment = Format(KitBomDS.Tables("WorkOrderItems").Rows(0)("ItemComment"), ComputerDateFormat)
+                ItemComment = KitBomDS.Tables("WorkOrderItems").Rows(0)("ItemComment").ToString()
             End If
             ItemQty = KitBomDS.Tables("WorkOrderItems").Rows(0)("ItemQty")
             ' NumAssyReturnedToStock has no null check, like ItemQty, so a null value throws on
@@ -414,6 +414,8 @@ Partial Public Class WorkOrderInfo
 
             'get qtyrequired and qty in wip from workorderparts file
             KitBomDS = GetWorkOrderPartsInfo(WorkOrderNum, AssyNum, MyWorkOrderShortDataSet.Tables("WorkOrderShortParts").Rows(counter - 1)("ChildPartNum"))
+            TempQtyRequired = 0
+            TempQtyInWIP = 0
 
             If KitBomDS.Tables("WorkOrderParts").Rows.Count > 0 Then
                 TempQtyRequired = KitBomDS.Tables("WorkOrderParts").Rows(0)("QtyRequired")
@@ -434,7 +436,7 @@ Partial Public Class WorkOrderInfo
             End If
 
             ' These are written whether or not a WorkOrderParts row was found. TempQtyRequired and
-            ' TempQtyInWIP are not reset inside the loop.
+            ' TempQtyInWIP are reset to 0 for each part.
             MyWorkOrderShortDataSet.Tables("WorkOrderShortParts").Rows(counter - 1)("QtyRequired") = TempQtyRequired
             MyWorkOrderShortDataSet.Tables("WorkOrderShortParts").Rows(counter - 1)("QtyInWip") = TempQtyInWIP
 
