@@ -112,7 +112,7 @@ Partial Public Class WorkOrderInfo
             Sort = "ChildPartNum"
             PB.Value = RecordCount
             ' ChildPartNum is placed inside single quotes in the DataTable filter expression.
-            SelectStr = "ChildPartNum LIKE '" & DistinctPartsDataSet.Tables("WorkOrderShortParts").Rows(RecordCount - 1).Item("ChildPartNum") & "'"
+            SelectStr = "ChildPartNum = '" & Replace(Convert.ToString(DistinctPartsDataSet.Tables("WorkOrderShortParts").Rows(RecordCount - 1).Item("ChildPartNum")), "'", "''") & "'"
             WorkOrderShortDR = WorkOrderShortPartsDataSet.Tables("WorkOrderShortParts").Select(SelectStr, Sort)
             QtyShort = 0
             For icounter As Integer = 0 To WorkOrderShortDR.GetUpperBound(0)
@@ -125,7 +125,7 @@ Partial Public Class WorkOrderInfo
             Sort = "StockNum"
             ' StockNum is matched against the inventory data loaded once before the loop, so there
             ' is no database call per part here.
-            SelectStr = "StockNum LIKE '" & DistinctPartsDataSet.Tables("WorkOrderShortParts").Rows(RecordCount - 1).Item("ChildPartNum") & "'"
+            SelectStr = "StockNum = '" & Replace(Convert.ToString(DistinctPartsDataSet.Tables("WorkOrderShortParts").Rows(RecordCount - 1).Item("ChildPartNum")), "'", "''") & "'"
             InventoryDR = InventoryDataSet.Tables("Inventory").Select(SelectStr, Sort)
 
             ' Only the first inventory row is used. When the part has no inventory row, these
@@ -294,7 +294,7 @@ Partial Public Class WorkOrderInfo
             Sort = "StockNum"
             ' Get the current QtyInStock of the current ChildPartNum from the Inventory table.
             ' If Multiwarehouse is enabled for Quickbooks, then only get the Qty for the current warehouse.
-            tempStr = "StockNum LIKE '" & WorkOrderShortPartsDataSet.Tables("WorkOrderShortParts").Rows(RecordCount - 1).Item("ChildPartNum") & "'"
+            tempStr = "StockNum = '" & Replace(Convert.ToString(WorkOrderShortPartsDataSet.Tables("WorkOrderShortParts").Rows(RecordCount - 1).Item("ChildPartNum")), "'", "''") & "'"
             ' This is a filter on the preloaded inventory table. ChildPartNum is quoted inside the
             ' expression.
             InventoryDR = InventoryDataSet.Tables("Inventory").Select(tempStr, Sort)

@@ -422,10 +422,9 @@ Partial Public Class WorkOrderInfo
             End If
 
             strOutField = "StockNum"
-            ' This is a DataTable filter expression. Without wildcards, LIKE matches the exact
-            ' stock number. The sort by StockNum makes foundrow(0) the lowest match when several
-            ' rows match.
-            strSearch = "StockNum LIKE '" & WOADS.Tables("WorkOrderParts").Rows(Row - 1).Item("AssemblyNumber") & "'"
+            ' This is a DataTable filter expression that matches the exact stock number. The sort
+            ' by StockNum makes foundrow(0) the lowest match when several rows match.
+            strSearch = "StockNum = '" & Replace(Convert.ToString(WOADS.Tables("WorkOrderParts").Rows(Row - 1).Item("AssemblyNumber")), "'", "''") & "'"
             foundrow = InvDS.Tables("Inventory").Select(strSearch, strOutField)
             ' An empty match array has upper bound -1, so this tests for at least one match.
             If foundrow.GetUpperBound(0) > -1 Then
@@ -437,7 +436,7 @@ Partial Public Class WorkOrderInfo
                 WOADS.Tables("WorkOrderParts").Rows(Row - 1).Item("AssemblyName") = strOutFile
             End If
             strOutField = "StockNum"
-            strSearch = "StockNum LIKE '" & WOADS.Tables("WorkOrderParts").Rows(Row - 1).Item("ChildPartNum") & "'"
+            strSearch = "StockNum = '" & Replace(Convert.ToString(WOADS.Tables("WorkOrderParts").Rows(Row - 1).Item("ChildPartNum")), "'", "''") & "'"
             foundrow = InvDS.Tables("Inventory").Select(strSearch, strOutField)
             If foundrow.GetUpperBound(0) > -1 Then
                 strOutFile = foundrow(0).Item("PartDescription")

@@ -222,9 +222,9 @@ Partial Public Class WorkOrderInfo
 
             ' get part description
             strSort = "StockNum"
-            ' The part number is placed inside a DataTable LIKE expression. When several stock
+            ' The part number is placed inside a DataTable = expression. When several stock
             ' numbers match, the first after sorting by StockNum is used.
-            strFilter = "StockNum LIKE '" & ds.Tables("WorkOrderParts").Rows(i - 1).Item("AssemblyNumber") & "'"
+            strFilter = "StockNum = '" & Replace(Convert.ToString(ds.Tables("WorkOrderParts").Rows(i - 1).Item("AssemblyNumber")), "'", "''") & "'"
             foundRows = InventoryDescriptionInfoDS.Tables("Inventory").Select(strFilter, strSort)
             org = ""
             ' An upper bound above -1 means Select found at least one row.
@@ -237,7 +237,7 @@ Partial Public Class WorkOrderInfo
             End If
             If VB.Len(VB.Trim(org)) > 0 Then ds.Tables("WorkOrderParts").Rows(i - 1).Item("AssemblyName") = org
             strSort = "StockNum"
-            strFilter = "StockNum LIKE '" & ds.Tables("WorkOrderParts").Rows(i - 1).Item("ChildPartNum") & "'"
+            strFilter = "StockNum = '" & Replace(Convert.ToString(ds.Tables("WorkOrderParts").Rows(i - 1).Item("ChildPartNum")), "'", "''") & "'"
             org = ""
             foundRows = InventoryDescriptionInfoDS.Tables("Inventory").Select(strFilter, strSort)
             If foundRows.GetUpperBound(0) > -1 Then

@@ -113,8 +113,8 @@ Partial Public Class WorkOrderInfo
             ' Pop the progressbar
             PB.Value = I
             ' Search row using KeyFields
-            MyStrSearch = "ChildPartNum LIKE '" & MyDistinctDataSet.Tables("WorkOrderParts").Rows(I - 1).Item("ChildPartNum") & "'"
-            ' With no wildcard characters in the part number, LIKE here matches the part exactly.
+            MyStrSearch = "ChildPartNum = '" & Replace(Convert.ToString(MyDistinctDataSet.Tables("WorkOrderParts").Rows(I - 1).Item("ChildPartNum")), "'", "''") & "'"
+            ' The = comparison here matches the part exactly.
             MyRows = NewDataSet.Tables("WorkOrderParts").Select(MyStrSearch, MyKeyFields)
             MyWipQty = 0
             MyserialNumbers = ""
@@ -125,7 +125,9 @@ Partial Public Class WorkOrderInfo
             ' rows with 3 and 4 give 7. Work stations from those rows are joined with no
             ' separator.
             For J = 0 To MyRows.GetUpperBound(0)
-                MyWipQty = MyWipQty + MyRows(J).Item("QtyInWIP")
+                If Not CheckNull(MyRows(J).Item("QtyInWIP")) Then
+                    MyWipQty = MyWipQty + MyRows(J).Item("QtyInWIP")
+                End If
                 ' Add work station
                 MyItemWorkStation = MyItemWorkStation & GetWorkOrderItemWorkStation(MyRows(J).Item("WorkOrderNum"), MyRows(J).Item("AssemblyNumber"), MyDateItemIssuedToWIP)
                 ' Add serial numbers
@@ -139,9 +141,12 @@ Partial Public Class WorkOrderInfo
             ' we'll do a find to return a collection of rows that match
             MyKeyFields = "StockNum"
             ' Search row using KeyFields
-            MyStrSearch = "StockNum LIKE '" & MyDistinctDataSet.Tables("WorkOrderParts").Rows(I - 1).Item("ChildPartNum") & "'"
+            MyStrSearch = "StockNum = '" & Replace(Convert.ToString(MyDistinctDataSet.Tables("WorkOrderParts").Rows(I - 1).Item("ChildPartNum")), "'", "''") & "'"
             ' Only the first inventory row found is used.
             MyrowsU = NewDataSet2.Tables("Inventory").Select(MyStrSearch, MyKeyFields)
+            MyPartDescription = ""
+            MyManfPartNum = ""
+            MyInventoryQty = 0
 
             If MyrowsU.GetUpperBound(0) > -1 Then
                 If Not CheckNull(MyrowsU(0).Item("PartDescription")) Then
@@ -349,8 +354,11 @@ Partial Public Class WorkOrderInfo
             ' we'll do a find to return a collection of rows that match
             MyKeyFields = "StockNum"
             ' Search row using KeyFields
-            MyStrSearch = "StockNum LIKE '" & NewDataSet.Tables("WorkOrderParts").Rows(I - 1).Item("ChildPartNum") & "'"
+            MyStrSearch = "StockNum = '" & Replace(Convert.ToString(NewDataSet.Tables("WorkOrderParts").Rows(I - 1).Item("ChildPartNum")), "'", "''") & "'"
             MyrowsU = NewDataSet2.Tables("Inventory").Select(MyStrSearch, MyKeyFields)
+            MyPartDescription = ""
+            MyManfPartNum = ""
+            MyInventoryQty = 0
 
             If MyrowsU.GetUpperBound(0) > -1 Then
                 If Not CheckNull(MyrowsU(0).Item("PartDescription")) Then
@@ -604,8 +612,11 @@ Partial Public Class WorkOrderInfo
                 ' we'll do a find to return a collection of rows that match
                 MyKeyFields1 = "StockNum"
                 ' Search row using KeyFields
-                MyStrSearch1 = "StockNum LIKE '" & NewDataSet3.Tables("WorkOrderParts").Rows(j - 1).Item("ChildPartNum") & "'"
+                MyStrSearch1 = "StockNum = '" & Replace(Convert.ToString(NewDataSet3.Tables("WorkOrderParts").Rows(j - 1).Item("ChildPartNum")), "'", "''") & "'"
                 MyrowsU = NewDataSetInventory.Tables("Inventory").Select(MyStrSearch1, MyKeyFields1)
+                MyPartDescription = ""
+                MyManfPartNum = ""
+                MyInventoryQty = 0
 
                 If MyrowsU.GetUpperBound(0) > -1 Then
                     If Not CheckNull(MyrowsU(0).Item("PartDescription")) Then
