@@ -53,7 +53,7 @@ Public Class WorkOrderTemplate
         SearchTerm = If(TemplateName, "")
 
         DBCommand.Connection = DBConnection
-        DBCommand.CommandText = "SELECT * FROM WorkOrderTemplate WHERE TemplateName LIKE ? ORDER BY AssemblyNumber ;"
+        DBCommand.CommandText = "SELECT * FROM WorkOrderTemplate WHERE TemplateName = ? ORDER BY AssemblyNumber ;"
         DBCommand.Parameters.AddWithValue("@TemplateName", SearchTerm)
 
         DBAdapter.SelectCommand = DBCommand
@@ -173,7 +173,7 @@ Public Class WorkOrderTemplate
         SearchTerm = If(TemplateName, "")
 
         DBCommand.Connection = DBConnection
-        DBCommand.CommandText = "SELECT * FROM WorkOrderTemplate WHERE TemplateName LIKE ? ORDER BY AssemblyNumber ;"
+        DBCommand.CommandText = "SELECT * FROM WorkOrderTemplate WHERE TemplateName = ? ORDER BY AssemblyNumber ;"
         DBCommand.Parameters.AddWithValue("@TemplateName", SearchTerm)
 
         DBAdapter.SelectCommand = DBCommand
@@ -207,7 +207,7 @@ Public Class WorkOrderTemplate
 
 
         DBCommand.Connection = DBConnection
-        DBCommand.CommandText = "SELECT * FROM WorkOrderTemplate WHERE TemplateName LIKE ? ORDER BY AssemblyNumber ;"
+        DBCommand.CommandText = "SELECT * FROM WorkOrderTemplate WHERE TemplateName = ? ORDER BY AssemblyNumber ;"
         DBCommand.Parameters.AddWithValue("@TemplateName", SearchTerm)
 
         DBAdapter.SelectCommand = DBCommand
@@ -326,7 +326,7 @@ Public Class WorkOrderTemplate
 
 
         DBCommand.Connection = DBConnection
-        DBCommand.CommandText = "SELECT * FROM WorkOrderTemplate WHERE TemplateName LIKE ? ORDER BY AssemblyNumber ;"
+        DBCommand.CommandText = "SELECT * FROM WorkOrderTemplate WHERE TemplateName = ? ORDER BY AssemblyNumber ;"
         DBCommand.Parameters.AddWithValue("@TemplateName", SearchTerm)
 
         DBAdapter.SelectCommand = DBCommand
