@@ -61,8 +61,8 @@ Partial Friend Class PackingListFrm
 			Exit Function
 		End If
 
-		' Only the exact text "0" counts as zero here.
-		If Trim(QtyOfPkgTxt.Text) = "0" Or Len(Trim(QtyOfPkgTxt.Text)) < 1 Then
+		' Any numeric text equal to zero counts as zero here.
+		If CDbl(QtyOfPkgTxt.Text) = 0 Or Len(Trim(QtyOfPkgTxt.Text)) < 1 Then
 			If LanguageFlag = 0 Then PrintMsg = MsgBox("Please Select Qty of Pkg(s)", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Information Needed")
 			If LanguageFlag = 1 Then PrintMsg = MsgBox("Por favor, seleccione Cantidad de paquetes", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Información requirió")
 			QtyOfPkgTxt.ReadOnly = False
@@ -80,7 +80,7 @@ Partial Friend Class PackingListFrm
 			Exit Function
 		End If
 
-		If Trim(QtyEachPkgTxt.Text) = "0" Or Len(Trim(QtyEachPkgTxt.Text)) < 1 Then
+		If CDbl(QtyEachPkgTxt.Text) = 0 Or Len(Trim(QtyEachPkgTxt.Text)) < 1 Then
 			If LanguageFlag = 0 Then PrintMsg = MsgBox("Please Select Qty Each Pkg", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Information Needed")
 			If LanguageFlag = 1 Then PrintMsg = MsgBox("Por favor, seleccione Cantidad de cada envase", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Información requirió")
 			QtyEachPkgTxt.ReadOnly = False
@@ -321,7 +321,7 @@ Partial Friend Class PackingListFrm
 		Dim NewShipToAddr As String
 		NewShipToAddr = ""
 		Dim X As Integer
-		For X = 1 To (Len(Trim(StripAddr)))
+		For X = 1 To (Len(StripAddr))
 			If (Mid(StripAddr, X, 1) <> """") And (Mid(StripAddr, X, 1) <> "'") And (Mid(StripAddr, X, 1) <> ",") And (Mid(StripAddr, X, 1) <> vbLf) And (Mid(StripAddr, X, 1) <> vbCr) Then
 				NewShipToAddr = NewShipToAddr & Mid(StripAddr, X, 1)
 			Else
@@ -383,6 +383,8 @@ Partial Friend Class PackingListFrm
                 Try
                     check.SetTotalBoxes(SalesOrderNumLbl.Text, CInt(TotalNumOfBoxesLbl.Text))
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Error")
+                    Exit Sub
                 End Try
                 ItemFrame.Enabled = True
                 AddBoxCmd.ForeColor = System.Drawing.Color.Black
