@@ -141,7 +141,7 @@ Partial Friend Class PackingListFrm
             RemoveItemCmd.Enabled = True
             BoxFrame.Enabled = True
             Frame1.Enabled = True
-            If CreateNewCmd.Text = "Create New" Then
+            If CreateNewCmd.Text = "Create New" Or CreateNewCmd.Text = "Crear nuevo" Then
                 PrintCmd.Enabled = True
                 PrintBarcodeCmd.Enabled = True
                 PrintInvoiceCmd.Enabled = True

@@ -385,8 +385,8 @@ Partial Friend Class PackingListFrm
 	Private Sub PackingListFrm_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 		Dim Cancel As Short = eventArgs.Cancel
 		
-		' Closing is cancelled while CreateNewCmd shows "Done". The Short value 1 becomes True.
-		If CreateNewCmd.Text = "Done" Then Cancel = 1
+		' Closing is cancelled while CreateNewCmd shows "Done" or "Completo". The Short 1 becomes True.
+		If CreateNewCmd.Text = "Done" Or CreateNewCmd.Text = "Completo" Then Cancel = 1
 		eventArgs.Cancel = Cancel
 		
 	End Sub
