@@ -100,8 +100,8 @@ Partial Friend Class PackingListFrm
 			
 			
 			SortOrder = "StockNum"
-			' No wildcards are added, so the pattern matches the stock number as a whole.
-			Criteria = "StockNum LIKE '" & InternalStockNumLbl.Text & "'"
+			' The stock number is compared as a whole, with any apostrophe doubled.
+			Criteria = "StockNum = '" & Replace(InternalStockNumLbl.Text, "'", "''") & "'"
 			PartNumFoundArray = SalesDs.Tables("Sales").Select(Criteria, SortOrder)
 			If PartNumFoundArray.GetUpperBound(0) > -1 Then
 				For Index = 0 To PartNumFoundArray.GetUpperBound(0)
@@ -238,6 +238,7 @@ Partial Friend Class PackingListFrm
 			SQLStr = "'" & Replace(GlobalS.TextWithKey(EnterTxt, Chr(KeyCode)), "'", "''") & "%';"
 			If KeyCode = 13 Then
 				SQLStr = "'%" & Replace(EnterTxt.Text, "'", "''") & "%';"
+				KeyCode = 32
 			End If
 		End If
 		
