@@ -40,9 +40,9 @@ Public Class PackingListStockSelectFrm
 
         SearchList.DataSource = SalesDs.Tables("Sales")
         SearchList.DisplayMember = "StockNum"
-        ' Cleared only when the order has rows; on an empty order the flag keeps its earlier
-        ' value.
-        GlobalS.CancelFlag = False
+        ' Set only when the order has rows, so closing without Submit counts as cancelled; on an
+        ' empty order the flag keeps its earlier value.
+        GlobalS.CancelFlag = True
     End Sub
 
     Private Sub PackingListStockSelectFrm_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
