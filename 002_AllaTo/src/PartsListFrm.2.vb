@@ -377,22 +377,23 @@ Partial Friend Class PartsListFrm
             ' Pads the item number to a six-character column. For example, item 7 gets 5 spaces
             ' and item 42 gets 4, so both end in the same column. Item numbers of 100000 and up
             ' get no padding.
-            If (CInt(ItemNum) >= 1 And CInt(ItemNum) < 10) Then
+            LenSpaceItem = 5
+            If (CInt(Val(ItemNum)) >= 1 And CInt(Val(ItemNum)) < 10) Then
                 LenSpaceItem = 5
             End If
-            If (CInt(ItemNum) >= 10 And CInt(ItemNum) < 100) Then
+            If (CInt(Val(ItemNum)) >= 10 And CInt(Val(ItemNum)) < 100) Then
                 LenSpaceItem = 4
             End If
-            If (CInt(ItemNum) >= 100 And CInt(ItemNum) < 1000) Then
+            If (CInt(Val(ItemNum)) >= 100 And CInt(Val(ItemNum)) < 1000) Then
                 LenSpaceItem = 3
             End If
-            If (CInt(ItemNum) >= 1000 And CInt(ItemNum) < 10000) Then
+            If (CInt(Val(ItemNum)) >= 1000 And CInt(Val(ItemNum)) < 10000) Then
                 LenSpaceItem = 2
             End If
-            If (CInt(ItemNum) >= 10000 And CInt(ItemNum) < 100000) Then
+            If (CInt(Val(ItemNum)) >= 10000 And CInt(Val(ItemNum)) < 100000) Then
                 LenSpaceItem = 1
             End If
-            If CInt(ItemNum) >= 100000 Then
+            If CInt(Val(ItemNum)) >= 100000 Then
                 LenSpaceItem = 0
             End If
             SpaceNeeded = LenSpaceItem - Len(Trim(ItemNum))
