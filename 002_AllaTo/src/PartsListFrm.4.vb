@@ -290,7 +290,7 @@ Partial Friend Class PartsListFrm
                     tmpStr4 = Trim(Mid(tmpStr2, NextComma + 1, Len(tmpStr2)))
                     ' Strips a trailing carriage return left on the quantity so IsNumeric can
                     ' accept it.
-                    If Asc(VB.Right(tmpStr4, 1)) = 13 Then
+                    If Len(tmpStr4) > 0 AndAlso Asc(VB.Right(tmpStr4, 1)) = 13 Then
                         tmpStr4 = VB.Left(tmpStr4, Len(tmpStr4) - 1)
                     End If
                     If IsNumeric(tmpStr4) Then
@@ -378,7 +378,7 @@ Partial Friend Class PartsListFrm
                     Catch ex As Exception
                         AsyQty = 0
                     End Try
-                    StockNum = CStr(tmpds.Tables("SolidWorks").Rows(i - 1)(2))
+                    StockNum = Convert.ToString(tmpds.Tables("SolidWorks").Rows(i - 1)(2))
                     ResultsDataSet = InvInfoObj.GetInfo(StockNum)
                     If ResultsDataSet.Tables("Inventory").Rows.Count > 0 Then
                         If Not GlobalS.CheckNull(ResultsDataSet.Tables("Inventory").Rows(0)("InventoryUnits")) Then
@@ -439,7 +439,9 @@ Partial Friend Class PartsListFrm
                 For i = 1 To tmpDt2.Rows.Count
                     ' A stock number of "*" is listed as not imported instead of being looked up.
                     ' Stock numbers not found in inventory are skipped here without being listed.
-                    If tmpDt2.Rows(i - 1).Item("StockNum") <> "*" Then
+                    If GlobalS.CheckNull(tmpDt2.Rows(i - 1).Item("StockNum")) Then
+                        ' A blank stock number has no part to look up.
+                    ElseIf tmpDt2.Rows(i - 1).Item("StockNum") <> "*" Then
                         ResultsDataSet = InvInfoObj.GetInfo(CStr(tmpDt2.Rows(i - 1).Item("StockNum")))
                         If ResultsDataSet.Tables("Inventory").Rows.Count > 0 Then
                             If Not GlobalS.CheckNull(ResultsDataSet.Tables("Inventory").Rows(0)("InventoryUnits")) Then
@@ -457,7 +459,7 @@ Partial Friend Class PartsListFrm
                                 uName = RevLevel
                             End If
                             srch = "StockNum"
-                            StockNumFilter = "StockNum LIKE '" & tmpDt2.Rows(i - 1).Item("StockNum") & "'"
+                            StockNumFilter = "StockNum = '" & Replace(CStr(tmpDt2.Rows(i - 1).Item("StockNum")), "'", "''") & "'"
                             tmpRows = ResultsDataTable.Select(StockNumFilter, srch)
                             If tmpRows.GetUpperBound(0) > -1 Then
                                 ' In formats 0 and 1 each row is one unit, so the quantity is the
@@ -468,6 +470,7 @@ Partial Friend Class PartsListFrm
                                     PartType = ""
                                     StockNum = ""
                                     For j = 0 To tmpRows.GetUpperBound(0)
+                                        tmpStr3 = ""
                                         If Not GlobalS.CheckNull(tmpRows(j).Item("PartDescription")) Then
                                             tmpStr3 = Trim(CStr(tmpRows(j).Item("PartDescription")))
                                         End If
@@ -476,6 +479,7 @@ Partial Friend Class PartsListFrm
                                     Next j
                                     PartType = VB.Left(PartType, Len(PartType) - 1)
                                 Else
+                                    PartType = ""
                                     If Not GlobalS.CheckNull(tmpRows(0).Item("PartDescription")) Then
                                         PartType = Trim(CStr(tmpRows(0).Item("PartDescription")))
                                     End If
@@ -528,9 +532,9 @@ ExitPoint:
         NameLbl.Text = tm
         Me.Cursor = Cursors.Default
         BomImportFileName = "C:\BomImport.CSV"
-        ' The CSV is deleted only when the import reached this point without a cancel. The
+        ' The CSV is deleted only when a CSV import reached this point without a cancel. The
         ' wrong-format exits leave it in place so it can be corrected and retried.
-        If UCase(Dir(BomImportFileName)) = "BOMIMPORT.CSV" And Not GlobalS.CancelFlag Then Kill(BomImportFileName)
+        If UCase(Dir(BomImportFileName)) = "BOMIMPORT.CSV" And Not GlobalS.CancelFlag And GlobalS.BomImportFormat <> 3 Then Kill(BomImportFileName)
         ' The dialog appears only when entries were appended to the heading. The text is cleared
         ' afterwards so the next import starts empty.
         If GlobalS.SampleFrameDisplayInfo <> "The Following Parts were NOT Imported :" Then
