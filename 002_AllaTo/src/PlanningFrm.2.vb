@@ -330,11 +330,9 @@ Partial Friend Class PlanningFrm
             'ISSUE TEMP INVENTORY AS NEEDED.  WE'RE NOT KEEPING TRACK OF WHICH INVENTORY WAS PULLED OUT.  WE'RE OVERWRITING THE QTY AND STOCK NUM.
             'NOTE: THIS WON'T WORK IF THE SAME SUB ASSEMBLY OCCURS IN TWO OR MORE DIFFERENT PLANS
 
-            InStockQty = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("AssyQty")
-
-            ' The temp-inventory quantity replaces AssyQty only when the sub assembly differs from
-            ' the last one matched. LastPlanSubAssemblyNum changes only on a match, so the rows of
-            ' one sub assembly need to arrive together.
+            ' The sub assembly is looked up only when it differs from the last one matched; later
+            ' rows of it keep the quantity found. LastPlanSubAssemblyNum changes only on a match, so
+            ' the rows of one sub assembly need to arrive together.
             If LastPlanSubAssemblyNum <> SubAssemblyNum Then
 
 
@@ -424,6 +422,18 @@ Partial Friend Class PlanningFrm
                 End If
 
 
+                If CheckNull(PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RevNum")) = False Then
+                    RevNum = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RevNum")
+                Else
+                    RevNum = ""
+                End If
+
+                If CheckNull(PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RefDes")) = False Then
+                    RefDes = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RefDes")
+                Else
+                    RefDes = ""
+                End If
+
                 Call DeletePlanShortageInfo.EditPlanShortageInfo(GlobalS.GlobalPlanOrderNum, PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("ChildPartNum"), PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("AssemblyNumber"), _
           QtyShortOfAssembly, RevNum, PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("ItemNumber"), RefDes, PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("Units"), PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("IncludeSublevel"))
 
@@ -462,6 +472,8 @@ Partial Friend Class PlanningFrm
             End If
 
             WorkOrderNum = ""
+
+            Dummy = 0
 
             QtyToBuild = CurrentShortPartsDs.Tables("PlanShortage").Rows(X - 1).Item("TotalQtyRequired")
 
