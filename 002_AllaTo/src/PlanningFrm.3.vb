@@ -19,6 +19,7 @@ Partial Friend Class PlanningFrm
         ' The button caption is the mode state; these strings, including the double space, must
         ' match the captions set below exactly.
         If CreateNewCmd.Text = ("Create New  Plan") Then
+            Dim PlanFrameWasVisible As Boolean = PlanFrame.Visible
             PlanFrame.Visible = False
             Cursor = Cursors.WaitCursor
             Try
@@ -37,6 +38,7 @@ Partial Friend Class PlanningFrm
             ' CancelFlag is read after the dialog closes; when set, no plan is added and the
             ' caption stays, so the next click opens the dialog again.
             If CancelFlag = True Then
+                PlanFrame.Visible = PlanFrameWasVisible
                 Exit Sub
             End If
 
@@ -135,6 +137,7 @@ Partial Friend Class PlanningFrm
             PlanFrame.Visible = False
             DisplayShortageCmd.Visible = False
             PrintShortageCmd.Enabled = False
+            DoNotExecFlag = False
             Exit Sub
         End If
         ' After a delete, the first remaining plan becomes current.
@@ -168,6 +171,7 @@ Partial Friend Class PlanningFrm
             ' OLE colour &HFF is pure red, since OLE order is blue, green, red.
             DoWhatLbl.ForeColor = ColorTranslator.FromOle(&HFF)
             DoWhatLbl.Text = "Select Assembly"
+            DoWhatLbl.Visible = True
             CreateNewCmd.Enabled = False
             DeleteCmd.Enabled = False
             PrintCmd.Enabled = False
@@ -243,6 +247,8 @@ Partial Friend Class PlanningFrm
             ' DBGrid1.CurrentRowIndex; moving the row would apply the edit to another assembly.
             DBGrid1.Enabled = False
         ElseIf EditItemCmd.Text = ("Done") Then
+            ' A non-numeric quantity leaves the form in "Done" mode with nothing saved.
+            If Not IsNumeric(PlanItemQtyTxt.Text) Then Exit Sub
             ' The snapshot is rewritten and the shortage date flagged only when the quantity
             ' really changed. CInt rounds, so "2.5" becomes 2.
             If OldItemQty <> CInt(PlanItemQtyTxt.Text) Then
