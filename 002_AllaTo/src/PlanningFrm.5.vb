@@ -59,9 +59,9 @@ Partial Friend Class PlanningFrm
             SubtractQtyOnOrderChk.Checked = False
         End If
 
-        ' A null ShortageDateCalc disables only printing; the display button keeps whatever state
-        ' the previous row left.
+        ' A null ShortageDateCalc disables both displaying and printing the shortage.
         If CheckNull(PlanDs.Tables("Plan").Rows(DBGrid1.CurrentRowIndex).Item("ShortageDateCalc")) = True Then
+            DisplayShortageCmd.Enabled = False
             PrintShortageCmd.Enabled = False
         ElseIf DateDiff(DateInterval.Day, CDate(PlanDs.Tables("Plan").Rows(DBGrid1.CurrentRowIndex).Item("ShortageDateCalc")), CDate("01/01/2000")) = 0 Then
             DisplayShortageCmd.Enabled = False
