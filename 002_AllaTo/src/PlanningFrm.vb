@@ -467,7 +467,7 @@ Partial Friend Class PlanningFrm
 		End If
 		If AddItemCmd.Text = "Done" Then
 			' A zero or non-numeric quantity leaves the form in "Done" mode with nothing saved.
-			If Val(PlanItemQtyTxt.Text) = 0 Then Exit Sub
+			If Not IsNumeric(PlanItemQtyTxt.Text) OrElse Val(PlanItemQtyTxt.Text) = 0 Then Exit Sub
 			If AssyNumOpt.Checked = True Then
 				AsyNum = Trim(SearchAsyLst.Text)
 				AsyName = Trim(NameLbl.Text)
