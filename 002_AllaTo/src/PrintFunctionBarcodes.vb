@@ -79,10 +79,13 @@ Friend Class PrintFunctionBarcodes
 		End If
 		Exit Sub
 PortAreadyOpen: 
-		' 8005 is MSComm's port-already-open error. Any other error just ends Load with the port
-		' closed.
+		' 8005 is MSComm's port-already-open error. Any other error is shown and the form
+		' closes.
 		If Err.Number = 8005 Then
 			Dim response As MsgBoxResult = MsgBox("Please Change Printer Serial Port", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, "Serial Port Already Open")
+			Me.Close()
+		Else
+			MsgBox(Err.Description, MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, "Serial Port Error")
 			Me.Close()
 		End If
 	End Sub
