@@ -126,7 +126,7 @@ Friend Class PrintFunctionBarcodesCrystal
 					DestNum = FreeFile
 					
 					Dim lFileStream As New IO.FileStream(BcImageFilename, IO.FileMode.OpenOrCreate, IO.FileAccess.Read)
-					Dim lImageByteBuffer(CType(lFileStream.Length, Integer)) As Byte
+					Dim lImageByteBuffer(CType(lFileStream.Length, Integer) - 1) As Byte
 					lFileStream.Read(lImageByteBuffer, 0, lFileStream.Length)
 					lFileStream.Close()
 					
