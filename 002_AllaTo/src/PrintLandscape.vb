@@ -179,7 +179,7 @@ Public Class PrintLandscape
 
         RepDoc.PrintOptions.ApplyPageMargins(RepMargins)
         RepDoc.SetDataSource(PrintDt)
-        CrystalReportViewer1.ReportSource = RepDoc
+        ReplaceReportSource(RepDoc)
         ' Stored only after the preview is rebuilt, so a later LostFocus with the same text skips
         ' the reload.
         OldTopMargin = TopMarginTxt.Text
@@ -220,7 +220,7 @@ Public Class PrintLandscape
         RepDoc.PrintOptions.ApplyPageMargins(RepMargins)
 
         RepDoc.SetDataSource(PrintDt)
-        CrystalReportViewer1.ReportSource = RepDoc
+        ReplaceReportSource(RepDoc)
         OldBottomMargin = BottomMarginTxt.Text
     End Sub
 
@@ -258,7 +258,7 @@ Public Class PrintLandscape
         RepDoc.PrintOptions.ApplyPageMargins(RepMargins)
 
         RepDoc.SetDataSource(PrintDt)
-        CrystalReportViewer1.ReportSource = RepDoc
+        ReplaceReportSource(RepDoc)
         OldLeftMargin = LeftmarginTxt.Text
 
     End Sub
@@ -297,7 +297,7 @@ Public Class PrintLandscape
         RepDoc.PrintOptions.ApplyPageMargins(RepMargins)
 
         RepDoc.SetDataSource(PrintDt)
-        CrystalReportViewer1.ReportSource = RepDoc
+        ReplaceReportSource(RepDoc)
         OldRightMargin = RightMarginTxt.Text
 
     End Sub
@@ -321,6 +321,15 @@ Public Class PrintLandscape
     Private Sub RightMarginTxt_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) _
             Handles RightMarginTxt.GotFocus
         OldRightMargin = RightMarginTxt.Text
+    End Sub
+
+    Private Sub ReplaceReportSource(ByVal NewDoc As ReportDocument)
+        Dim OldDoc As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        CrystalReportViewer1.ReportSource = NewDoc
+        If OldDoc IsNot Nothing AndAlso OldDoc IsNot NewDoc Then
+            OldDoc.Close()
+            OldDoc.Dispose()
+        End If
     End Sub
 
 

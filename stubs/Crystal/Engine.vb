@@ -44,6 +44,14 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             m_Name = Path.GetFileName(filename.Replace("\"c, "/"c))
         End Sub
 
+        ''' <summary>Closes the report: lets go of the file it was loaded from, its data source and
+        ''' its subreports.</summary>
+        Public Sub Close()
+            m_FileName = Nothing
+            m_DataSource = Nothing
+            Subreports.Clear()
+        End Sub
+
         Public Sub SetDataSource(ByVal dataSet As Object)
             m_DataSource = dataSet
         End Sub
