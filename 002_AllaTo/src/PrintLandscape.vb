@@ -149,6 +149,7 @@ Public Class PrintLandscape
         ' A non-numeric entry in this box is replaced by "0.00" before use, so the margin becomes
         ' 0.
         If Not IsNumeric(TopMarginTxt.Text) Then TopMarginTxt.Text = "0.00"
+        If Not System.IO.File.Exists(SystemReportDir & PrintReportName) Then Return
         Dim RepMargins As PageMargins
         ' A new ReportDocument is loaded from the file on every change, so margins and CostRes are
         ' set on a document untouched by earlier edits.
@@ -193,6 +194,7 @@ Public Class PrintLandscape
         ' Same steps as the top margin handler: compare, replace non-numeric text with "0.00",
         ' reload, and reapply all four margins.
         If Not IsNumeric(BottomMarginTxt.Text) Then BottomMarginTxt.Text = "0.00"
+        If Not System.IO.File.Exists(SystemReportDir & PrintReportName) Then Return
         Dim RepMargins As PageMargins
         Dim RepDoc As New ReportDocument
         RepDoc.Load(SystemReportDir & PrintReportName)
@@ -231,6 +233,7 @@ Public Class PrintLandscape
 
         ' Same steps as the top margin handler, keyed on the left margin box.
         If Not IsNumeric(LeftmarginTxt.Text) Then LeftmarginTxt.Text = "0.00"
+        If Not System.IO.File.Exists(SystemReportDir & PrintReportName) Then Return
         Dim RepMargins As PageMargins
         Dim RepDoc As New ReportDocument
         RepDoc.Load(SystemReportDir & PrintReportName)
@@ -270,6 +273,7 @@ Public Class PrintLandscape
 
         ' Same steps as the top margin handler, keyed on the right margin box.
         If Not IsNumeric(RightMarginTxt.Text) Then RightMarginTxt.Text = "0.00"
+        If Not System.IO.File.Exists(SystemReportDir & PrintReportName) Then Return
         Dim RepMargins As PageMargins
         Dim RepDoc As New ReportDocument
         RepDoc.Load(SystemReportDir & PrintReportName)

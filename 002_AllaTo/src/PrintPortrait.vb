@@ -122,6 +122,7 @@ Public Class PrintPortrait
                 TopMarginTxt.Text = "0.00"
             End If
         End If
+        If Not System.IO.File.Exists(GlobalS.SystemReportDir & GlobalS.PrintReportName) Then Exit Sub
         Dim myReportDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument
         myReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument
         myReportDocument.Load(GlobalS.SystemReportDir & GlobalS.PrintReportName)
@@ -151,7 +152,12 @@ Public Class PrintPortrait
         ' before the data source and viewer are set.
         myReportDocument.PrintOptions.ApplyPageMargins(boMargins)
         myReportDocument.SetDataSource(GlobalS.PrintDt)
+        Dim previousDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
         Me.CrystalReportViewer1.ReportSource = myReportDocument
+        If previousDocument IsNot Nothing Then
+            previousDocument.Close()
+            previousDocument.Dispose()
+        End If
         ' Recorded only after a refresh, so the next comparison is made against the text the
         ' preview now shows.
         OldTopMargin = TopMarginTxt.Text
@@ -166,6 +172,7 @@ Public Class PrintPortrait
                 BottomMarginTxt.Text = "0.00"
             End If
         End If
+        If Not System.IO.File.Exists(GlobalS.SystemReportDir & GlobalS.PrintReportName) Then Exit Sub
         Dim myReportDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument
         myReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument
         myReportDocument.Load(GlobalS.SystemReportDir & GlobalS.PrintReportName)
@@ -191,7 +198,12 @@ Public Class PrintPortrait
 
         myReportDocument.PrintOptions.ApplyPageMargins(boMargins)
         myReportDocument.SetDataSource(GlobalS.PrintDt)
+        Dim previousDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
         Me.CrystalReportViewer1.ReportSource = myReportDocument
+        If previousDocument IsNot Nothing Then
+            previousDocument.Close()
+            previousDocument.Dispose()
+        End If
         OldBottomMargin = BottomMarginTxt.Text
 
     End Sub
@@ -204,6 +216,7 @@ Public Class PrintPortrait
                 LeftmarginTxt.Text = "0.00"
             End If
         End If
+        If Not System.IO.File.Exists(GlobalS.SystemReportDir & GlobalS.PrintReportName) Then Exit Sub
         Dim myReportDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument
         myReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument
         myReportDocument.Load(GlobalS.SystemReportDir & GlobalS.PrintReportName)
@@ -229,7 +242,12 @@ Public Class PrintPortrait
 
         myReportDocument.PrintOptions.ApplyPageMargins(boMargins)
         myReportDocument.SetDataSource(GlobalS.PrintDt)
+        Dim previousDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
         Me.CrystalReportViewer1.ReportSource = myReportDocument
+        If previousDocument IsNot Nothing Then
+            previousDocument.Close()
+            previousDocument.Dispose()
+        End If
         OldLeftMargin = LeftmarginTxt.Text
 
     End Sub
@@ -242,6 +260,7 @@ Public Class PrintPortrait
                 RightMarginTxt.Text = "0.00"
             End If
         End If
+        If Not System.IO.File.Exists(GlobalS.SystemReportDir & GlobalS.PrintReportName) Then Exit Sub
         Dim myReportDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument
         myReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument
         myReportDocument.Load(GlobalS.SystemReportDir & GlobalS.PrintReportName)
@@ -267,7 +286,12 @@ Public Class PrintPortrait
 
         myReportDocument.PrintOptions.ApplyPageMargins(boMargins)
         myReportDocument.SetDataSource(GlobalS.PrintDt)
+        Dim previousDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
         Me.CrystalReportViewer1.ReportSource = myReportDocument
+        If previousDocument IsNot Nothing Then
+            previousDocument.Close()
+            previousDocument.Dispose()
+        End If
         OldRightMargin = RightMarginTxt.Text
 
     End Sub
