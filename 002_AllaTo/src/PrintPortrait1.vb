@@ -138,6 +138,7 @@ Public Class PrintPortrait1
     Private Sub TopMarginTxt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TopMarginTxt.LostFocus
         ' Unchanged text means the preview already matches, so the reload is skipped.
         If TopMarginTxt.Text = OldTopMargin Then Exit Sub
+        If Not BoolFile Then Exit Sub
         ' Non-numeric text becomes "0.00" so the CSng below does not fail for this box. The other
         ' three boxes are read as they stand.
         If Not IsNumeric(TopMarginTxt.Text) Then
@@ -165,7 +166,7 @@ Public Class PrintPortrait1
         End Try
         oRpt.PrintOptions.ApplyPageMargins(margins)
         GetData(oRpt)
-        CrystalReportViewer1.ReportSource = oRpt
+        ShowReport(oRpt)
         ' Recorded only after a successful redraw, so leaving the box again with this text does
         ' nothing.
         OldTopMargin = TopMarginTxt.Text
@@ -174,6 +175,7 @@ Public Class PrintPortrait1
     Private Sub BottomMarginTxt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles BottomMarginTxt.LostFocus
         ' Same steps as TopMarginTxt_LostFocus, for the bottom margin.
         If BottomMarginTxt.Text = OldBottomMargin Then Exit Sub
+        If Not BoolFile Then Exit Sub
         If Not IsNumeric(BottomMarginTxt.Text) Then
             BottomMarginTxt.Text = "0.00"
         End If
@@ -197,13 +199,14 @@ Public Class PrintPortrait1
         End Try
         oRpt.PrintOptions.ApplyPageMargins(margins)
         GetData(oRpt)
-        CrystalReportViewer1.ReportSource = oRpt
+        ShowReport(oRpt)
         OldBottomMargin = BottomMarginTxt.Text
     End Sub
 
     Private Sub LeftmarginTxt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LeftmarginTxt.LostFocus
         ' Same steps as TopMarginTxt_LostFocus, for the left margin.
         If LeftmarginTxt.Text = OldLeftMargin Then Exit Sub
+        If Not BoolFile Then Exit Sub
         If Not IsNumeric(LeftmarginTxt.Text) Then
             LeftmarginTxt.Text = "0.00"
         End If
@@ -227,13 +230,14 @@ Public Class PrintPortrait1
         End Try
         oRpt.PrintOptions.ApplyPageMargins(margins)
         GetData(oRpt)
-        CrystalReportViewer1.ReportSource = oRpt
+        ShowReport(oRpt)
         OldLeftMargin = LeftmarginTxt.Text
     End Sub
 
     Private Sub RightMarginTxt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RightMarginTxt.LostFocus
         ' Same steps as TopMarginTxt_LostFocus, for the right margin.
         If RightMarginTxt.Text = OldRightMargin Then Exit Sub
+        If Not BoolFile Then Exit Sub
         If Not IsNumeric(RightMarginTxt.Text) Then
             RightMarginTxt.Text = "0.00"
         End If
@@ -257,8 +261,17 @@ Public Class PrintPortrait1
         End Try
         oRpt.PrintOptions.ApplyPageMargins(margins)
         GetData(oRpt)
-        CrystalReportViewer1.ReportSource = oRpt
+        ShowReport(oRpt)
         OldRightMargin = RightMarginTxt.Text
+    End Sub
+
+    Private Sub ShowReport(ByVal Rpt As ReportDocument)
+        Dim OldRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        CrystalReportViewer1.ReportSource = Rpt
+        If OldRpt IsNot Nothing AndAlso OldRpt IsNot Rpt Then
+            OldRpt.Close()
+            OldRpt.Dispose()
+        End If
     End Sub
 
     Private Sub TopMarginTxt_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TopMarginTxt.GotFocus
