@@ -34,8 +34,8 @@ Partial Class PurchaseReportFrm
 			' the Purchase table row with the same index, so grid row order must match table row
 			' order.
 			NewPurchasedetailDs = MyPurchaseInfo.GetPoLastItemNum(CStr(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0)))
-			' With no PoLastItemNum row, the invoice number, tax, total and paid fields keep the
-			' previous order's values.
+			' With no PoLastItemNum row, the invoice number, tax, total and paid fields are
+			' cleared.
 			If NewPurchasedetailDs.Tables("PoLastItemNum").Rows.Count > 0 Then
 				If Not GlobalS.CheckNull(NewPurchasedetailDs.Tables("PoLastItemNum").Rows(0).Item("InvoiceNum")) Then
 					InvoiceNumTxt.Text = CStr(NewPurchasedetailDs.Tables("PoLastItemNum").Rows(0).Item("InvoiceNum"))
@@ -57,6 +57,14 @@ Partial Class PurchaseReportFrm
 					PaidInfullLbl.BackColor = Color.DarkGray
 					PaidInFullChk.BackColor = Color.DarkGray
 				End If
+			Else
+				InvoiceNumTxt.Text = ""
+				ToTalSalesTaxLbl.Text = ""
+				TotalPOCost.Text = ""
+				PaidInFullChk.Checked = False
+				InvoicePanel.BackColor = Color.DarkGray
+				PaidInfullLbl.BackColor = Color.DarkGray
+				PaidInFullChk.BackColor = Color.DarkGray
 			End If
 			' Load this PO's line details before SetupGrid10 runs.
 			PurchaseDetailDs = MyPurchaseInfo.GetPurchaseInfo(CStr(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0)), "PONum", "")
