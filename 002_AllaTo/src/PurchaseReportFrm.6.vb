@@ -147,11 +147,13 @@ Partial Friend Class PurchaseReportFrm
             Catch ex As Exception
                 ' After a failure the dialog is retried once with a new form. A second failure
                 ' leaves the handler with the wait cursor still set.
+                MessageForm.Dispose()
                 MessageForm = New MessageFrm
                 MessageForm.ShowDialog()
 
             End Try
             Try
+                MessageForm.Dispose()
                 MessageForm = Nothing
             Catch ex As Exception
             End Try
