@@ -78,7 +78,7 @@ Public Class QuickBooksConfigFrm
                 AccountDs = QBInfoClass.ReadAllAccountNumbers(qbSessionManager, msgSetRequest)
                 Try
                     ' A statusCode of 0 means the query succeeded. Any failure, including a
-                    ' missing table or row, is swallowed by the empty Catch and leaves the combos
+                    ' missing table or row, is reported by the Catch and leaves the combos
                     ' with at most the blank entry.
                     If AccountDs.Tables.Item("AccountQueryRs").Rows(0).Item("statusCode") = 0 Then
 
@@ -98,6 +98,8 @@ Public Class QuickBooksConfigFrm
                         Next isubs
                     End If
                 Catch ex As Exception
+                    MsgBox("Unable to read the Quick Books account list." & vbCrLf & vbCrLf & ex.Message, _
+                    MsgBoxStyle.Critical, "Error Reading Accounts")
                 End Try
 
                 If UseSalesTaxFlag = 1 Then
