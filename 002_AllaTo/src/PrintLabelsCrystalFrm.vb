@@ -101,8 +101,6 @@ Public Class PrintLabelsCrystalFrm
                 Slot = CStr((LabelCnt - 1) Mod 3 + 1)
                 If Slot = "1" Then
                     LabelRow = LabelDt.NewRow
-                    ' The table takes no null Picture2; a label without a picture gets a blank one.
-                    LabelRow("Picture2") = New Byte() {}
                     LabelDt.Rows.Add(LabelRow)
                 End If
                 LabelRow("StockNum" & Slot) = Row("StockNum")

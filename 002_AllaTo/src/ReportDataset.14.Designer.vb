@@ -367,7 +367,7 @@ Partial Public Class ReportDataset
             MyBase.Columns.Add(Me.columnBarcode3)
             Me.columnBinLocation3 = New Global.System.Data.DataColumn("BinLocation3", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBinLocation3)
-            Me.columnPicture2.AllowDBNull = false
+            Me.columnPicture2.AllowDBNull = true
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
