@@ -101,6 +101,7 @@ Partial Friend Class RequisitionFrm
         Dim DBQAccountInfoSet As DataSet
         'THERE IS A PROBLEM WITH ENDLESS LOOP WITH THE SELECTED INDEX CHANGE EVENT, SO I TURN THIS FLAG ON
         DoNotExecFlag = True
+        Try
         ' Blank or whitespace-only text skips the lookup and empties the number box.
         If Len(Trim(AccountNameDropDn.Text)) > 0 Then
             DBQAccountInfoSet = AccountInfo1.GetSingleAccountNameInfo(AccountNameDropDn.Text)
@@ -112,7 +113,9 @@ Partial Friend Class RequisitionFrm
         Else
             AccountNumCmb.Text = ""
         End If
+        Finally
         DoNotExecFlag = False
+        End Try
     End Sub
 
     ''' <summary>
@@ -128,6 +131,7 @@ Partial Friend Class RequisitionFrm
         Dim DBQAccountInfoSet As DataSet
         'THERE IS A PROBLEM WITH ENDLESS LOOP WITH THE SELECTED INDEX CHANGE EVENT, SO I TURN THIS FLAG ON
         DoNotExecFlag = True
+        Try
         ' Blank or whitespace-only text skips the lookup and empties the name box.
         If Len(Trim(AccountNumCmb.Text)) > 0 Then
             DBQAccountInfoSet = AccountInfo1.GetSingleAccountInfo(AccountNumCmb.Text)
@@ -139,7 +143,9 @@ Partial Friend Class RequisitionFrm
         Else
             AccountNameDropDn.Text = ""
         End If
+        Finally
         DoNotExecFlag = False
+        End Try
     End Sub
 
 
