@@ -397,11 +397,6 @@ Friend Class ResizeAndUploadPictureFrm
 
             If MyForm = MsgBoxResult.No Then Exit Sub
 
-            Try
-                System.IO.File.Delete(GlobalS.SystemImageDir & SelectedStockNum.Text & GlobalS.PictureType)
-            Catch e
-            End Try
-
 
         End If
 
@@ -421,7 +416,7 @@ Friend Class ResizeAndUploadPictureFrm
                 OpenFileDialog1.Filter = "Windows Meta Files (*.wmf)|*.wmf"
         End Select
 
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
 
         Filename = OpenFileDialog1.FileName
@@ -434,16 +429,25 @@ Friend Class ResizeAndUploadPictureFrm
         If ResizeChk.Checked Then
 
             FromFile(Filename)
+            If img Is Nothing Then
+                MyForm = MsgBox("Unable to Read the Selected Image", MsgBoxStyle.Critical, "Upload Failed")
+                Exit Sub
+            End If
+            If Picture1.Visible Then
+                Try
+                    System.IO.File.Delete(GlobalS.SystemImageDir & SelectedStockNum.Text & GlobalS.PictureType)
+                Catch e
+                End Try
+            End If
             Call Reduce()
             Call ToFile(GlobalS.SystemImageDir & SelectedStockNum.Text & GlobalS.PictureType)
             img.Dispose()
         Else
 
             Try
-                ' Copy without overwrite fails if the target exists, which the delete above allows
-                ' for. Any failure is swallowed, and the extension of the source file is not
-                ' checked.
-                System.IO.File.Copy(Filename, GlobalS.SystemImageDir & SelectedStockNum.Text & GlobalS.PictureType)
+                ' Copy overwrites the target if it exists. Any failure is swallowed, and the
+                ' extension of the source file is not checked.
+                System.IO.File.Copy(Filename, GlobalS.SystemImageDir & SelectedStockNum.Text & GlobalS.PictureType, True)
 
             Catch e
 
@@ -468,12 +472,13 @@ Friend Class ResizeAndUploadPictureFrm
         fstream.Close()
         ms = New System.IO.MemoryStream(imgByte)
 
-        ' If decoding fails, img and imgFormat keep whatever values they had before.
+        ' If decoding fails, img is set to Nothing and imgFormat keeps its previous value.
         Try
             img = Image.FromStream(ms)
             imgFormat = img.RawFormat
 
         Catch
+            img = Nothing
         End Try
 
     End Sub
@@ -484,6 +489,7 @@ Friend Class ResizeAndUploadPictureFrm
     ''' out 425 x 550.
     ''' </summary>
     Private Sub Reduce()
+        Dim src As Bitmap = img
         If Resize320x240Opt.Checked Then
             img = New System.Drawing.Bitmap(img, New Size(320, 240))
         End If
@@ -496,6 +502,7 @@ Friend Class ResizeAndUploadPictureFrm
         If UserDefineOpt.Checked Then
             img = New System.Drawing.Bitmap(img, New Size(CInt(WidthTxt.Text), CInt(HeightTxt.Text)))
         End If
+        If Not img Is src Then src.Dispose()
 
     End Sub
 
@@ -776,7 +783,12 @@ Friend Class ResizeAndUploadPictureFrm
 
         GlobalS.DoNotExecFlag = True
 
-        If PartNameOpt.Checked Then MyInv.RefineInfoListBox(EnterTxt.Text, SearchLst, PoNumLst)
+        If PartNameOpt.Checked Then
+            MyInv.RefineInfoListBox(EnterTxt.Text, SearchLst, PoNumLst)
+            ' The selection handler reads SearchDs by list index, so it now holds the refined rows.
+            SearchDs = New DataSet
+            SearchDs.Tables.Add(CType(SearchLst.DataSource, DataTable))
+        End If
         GlobalS.DoNotExecFlag = False
 
         Me.Cursor = Cursors.Default
