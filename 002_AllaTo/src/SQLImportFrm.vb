@@ -64,20 +64,21 @@ Public Class SQLImportFrm
             Exit Sub
         End Try
         TotalCount = Ds.Tables("sysobjects").Rows.Count
-        ' A database with no user tables ends the whole export here, so later databases are not
-        ' exported either.
-        If TotalCount = 0 Then Exit Sub
+        ' A database with no user tables is skipped here, and the later databases are still
+        ' exported.
+        If TotalCount > 0 Then
 
-        ProgressBar1.Visible = True
-        ' Maximum is set before the loop because Value may not exceed it. With 40 tables the bar
-        ' steps from 1 to 40 and is full on the last table.
-        ProgressBar1.Maximum = TotalCount
-        For i = 1 To TotalCount
-            ProgressBar1.Value = i
-            ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
+            ProgressBar1.Visible = True
+            ' Maximum is set before the loop because Value may not exceed it. With 40 tables the bar
+            ' steps from 1 to 40 and is full on the last table.
+            ProgressBar1.Maximum = TotalCount
+            For i = 1 To TotalCount
+                ProgressBar1.Value = i
+                ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-            WriteXML(ExportStr, ConnectionString1)
-        Next
+                WriteXML(ExportStr, ConnectionString1)
+            Next
+        End If
 
         'DB2s
         DB2READONLYConn = New SqlConnection(ConnectionString2)
@@ -95,16 +96,17 @@ Public Class SQLImportFrm
             Exit Sub
         End Try
         TotalCount = Ds.Tables("sysobjects").Rows.Count
-        If TotalCount = 0 Then Exit Sub
+        If TotalCount > 0 Then
 
-        ProgressBar1.Visible = True
-        ProgressBar1.Maximum = TotalCount
-        For i = 1 To TotalCount
-            ProgressBar1.Value = i
-            ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
+            ProgressBar1.Visible = True
+            ProgressBar1.Maximum = TotalCount
+            For i = 1 To TotalCount
+                ProgressBar1.Value = i
+                ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-            WriteXML(ExportStr, ConnectionString2)
-        Next
+                WriteXML(ExportStr, ConnectionString2)
+            Next
+        End If
         ProgressBar1.Visible = False
 
         'DB3s
@@ -121,16 +123,17 @@ Public Class SQLImportFrm
             Exit Sub
         End Try
         TotalCount = Ds.Tables("sysobjects").Rows.Count
-        If TotalCount = 0 Then Exit Sub
+        If TotalCount > 0 Then
 
-        ProgressBar1.Visible = True
-        ProgressBar1.Maximum = TotalCount
-        For i = 1 To TotalCount
-            ProgressBar1.Value = i
-            ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
+            ProgressBar1.Visible = True
+            ProgressBar1.Maximum = TotalCount
+            For i = 1 To TotalCount
+                ProgressBar1.Value = i
+                ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-            WriteXML(ExportStr, ConnectionString3)
-        Next
+                WriteXML(ExportStr, ConnectionString3)
+            Next
+        End If
         ProgressBar1.Visible = False
 
         'DB4s
@@ -147,16 +150,17 @@ Public Class SQLImportFrm
             Exit Sub
         End Try
         TotalCount = Ds.Tables("sysobjects").Rows.Count
-        If TotalCount = 0 Then Exit Sub
+        If TotalCount > 0 Then
 
-        ProgressBar1.Visible = True
-        ProgressBar1.Maximum = TotalCount
-        For i = 1 To TotalCount
-            ProgressBar1.Value = i
-            ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
+            ProgressBar1.Visible = True
+            ProgressBar1.Maximum = TotalCount
+            For i = 1 To TotalCount
+                ProgressBar1.Value = i
+                ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-            WriteXML(ExportStr, ConnectionString4)
-        Next
+                WriteXML(ExportStr, ConnectionString4)
+            Next
+        End If
         ProgressBar1.Visible = False
 
         'DB5s
@@ -173,16 +177,17 @@ Public Class SQLImportFrm
             Exit Sub
         End Try
         TotalCount = Ds.Tables("sysobjects").Rows.Count
-        If TotalCount = 0 Then Exit Sub
+        If TotalCount > 0 Then
 
-        ProgressBar1.Visible = True
-        ProgressBar1.Maximum = TotalCount
-        For i = 1 To TotalCount
-            ProgressBar1.Value = i
-            ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
+            ProgressBar1.Visible = True
+            ProgressBar1.Maximum = TotalCount
+            For i = 1 To TotalCount
+                ProgressBar1.Value = i
+                ExportStr = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-            WriteXML(ExportStr, ConnectionString5)
-        Next
+                WriteXML(ExportStr, ConnectionString5)
+            Next
+        End If
         ProgressBar1.Visible = False
 
     End Sub
@@ -282,20 +287,21 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                ' Each table is emptied and then reloaded before the next one is read, in
-                ' table-name order. A DELETE that fails leaves the old rows in place, and the
-                ' reload then tries to add the file's rows to them.
-                EmptySQLtable(ReInit, ConnectionString1)
-                LoadSQLFromXML(ReInit, ConnectionString1)
-            Next
+                    ' Each table is emptied and then reloaded before the next one is read, in
+                    ' table-name order. A DELETE that fails leaves the old rows in place, and the
+                    ' reload then tries to add the file's rows to them.
+                    EmptySQLtable(ReInit, ConnectionString1)
+                    LoadSQLFromXML(ReInit, ConnectionString1)
+                Next
+            End If
 
             'DB2s
             DB2READONLYConn = New SqlConnection(ConnectionString2)
@@ -311,17 +317,18 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                EmptySQLtable(ReInit, ConnectionString2)
-                LoadSQLFromXML(ReInit, ConnectionString2)
-            Next
+                    EmptySQLtable(ReInit, ConnectionString2)
+                    LoadSQLFromXML(ReInit, ConnectionString2)
+                Next
+            End If
 
             'DB3s
             DB3READONLYConn = New SqlConnection(ConnectionString3)
@@ -337,17 +344,18 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                EmptySQLtable(ReInit, ConnectionString3)
-                LoadSQLFromXML(ReInit, ConnectionString3)
-            Next
+                    EmptySQLtable(ReInit, ConnectionString3)
+                    LoadSQLFromXML(ReInit, ConnectionString3)
+                Next
+            End If
 
             'DB4s
             DB4READONLYConn = New SqlConnection(ConnectionString4)
@@ -363,17 +371,18 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                EmptySQLtable(ReInit, ConnectionString4)
-                LoadSQLFromXML(ReInit, ConnectionString4)
-            Next
+                    EmptySQLtable(ReInit, ConnectionString4)
+                    LoadSQLFromXML(ReInit, ConnectionString4)
+                Next
+            End If
 
             'DB5s
             DB5READONLYConn = New SqlConnection(ConnectionString5)
@@ -389,17 +398,18 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                EmptySQLtable(ReInit, ConnectionString5)
-                LoadSQLFromXML(ReInit, ConnectionString5)
-            Next
+                    EmptySQLtable(ReInit, ConnectionString5)
+                    LoadSQLFromXML(ReInit, ConnectionString5)
+                Next
+            End If
         End If
 
         ProgressBar1.Visible = False
@@ -485,10 +495,14 @@ Public Class SQLImportFrm
             SqlCmd2.CommandText = "select * From [" & Replace(TableName, "]", "]]") & "]"
             DbDAp2.SelectCommand = SqlCmd2
             Ds3.Clear()
-            ' This is not inside a Try, so a failure here, or a malformed file in ReadXml below,
-            ' ends the whole import run. Tables already done stay reloaded, this one stays
-            ' emptied, and later tables and databases are not touched.
-            DbDAp2.Fill(Ds3, TableName)
+            ' A failure here, or a malformed file in ReadXml below, is reported and skips only
+            ' this table, which stays emptied, and the run goes on with the next table.
+            Try
+                DbDAp2.Fill(Ds3, TableName)
+            Catch Ex As Exception
+                Answer = MsgBox("Error found in table " & TableName, MsgBoxStyle.Critical, Ex.Message)
+                Exit Sub
+            End Try
 
             'Make it ready to accept ALL the data
             Dim Readin As New DataSet
@@ -498,7 +512,12 @@ Public Class SQLImportFrm
             ' Cloning copies the destination table's columns and types with no rows, so the file
             ' is read into the live table's shape rather than one guessed from the XML.
             Readin = Ds3.Clone
-            Readin.ReadXml(ImportStr & TableName & ".xml")
+            Try
+                Readin.ReadXml(ImportStr & TableName & ".xml")
+            Catch Ex As Exception
+                Answer = MsgBox("Error found in table " & TableName, MsgBoxStyle.Critical, Ex.Message)
+                Exit Sub
+            End Try
 
             ' Applies only to the table named exactly Customer, and not when the connection string
             ' ends in PendingOrdersDownload_SQL. The check takes the last 25 characters, which is
@@ -540,10 +559,10 @@ Public Class SQLImportFrm
 
 
             ' With no column mappings, SqlBulkCopy pairs columns by position. This lines up
-            ' because Readin was cloned from SELECT * on the same table. Without the KeepIdentity
-            ' option, identity values in the file are not kept and the server assigns new ones.
-            SqlBulkCpy = New SqlBulkCopy(SqlImportCon)
-            SqlBulkCpy.DestinationTableName = TableName
+            ' because Readin was cloned from SELECT * on the same table. With the KeepIdentity
+            ' option, identity values in the file are kept rather than assigned anew by the server.
+            SqlBulkCpy = New SqlBulkCopy(SqlImportCon, SqlBulkCopyOptions.KeepIdentity, Nothing)
+            SqlBulkCpy.DestinationTableName = "[" & Replace(TableName, "]", "]]") & "]"
             SqlBulkCpy.NotifyAfter = 100000
 
             Try
@@ -610,17 +629,18 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                EmptySQLtable(ReInit, ConnectionString1)
+                    EmptySQLtable(ReInit, ConnectionString1)
 
-            Next
+                Next
+            End If
 
             'DB2s
             DB2READONLYConn = New SqlConnection(ConnectionString2)
@@ -636,17 +656,18 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                EmptySQLtable(ReInit, ConnectionString2)
+                    EmptySQLtable(ReInit, ConnectionString2)
 
-            Next
+                Next
+            End If
 
             'DB3s
             DB3READONLYConn = New SqlConnection(ConnectionString3)
@@ -662,17 +683,18 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                EmptySQLtable(ReInit, ConnectionString3)
+                    EmptySQLtable(ReInit, ConnectionString3)
 
-            Next
+                Next
+            End If
 
             'DB4s
             DB4READONLYConn = New SqlConnection(ConnectionString4)
@@ -688,17 +710,18 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                EmptySQLtable(ReInit, ConnectionString4)
+                    EmptySQLtable(ReInit, ConnectionString4)
 
-            Next
+                Next
+            End If
 
             'DB5s
             DB5READONLYConn = New SqlConnection(ConnectionString5)
@@ -714,17 +737,18 @@ Public Class SQLImportFrm
                 Exit Sub
             End Try
             TotalCount = Ds.Tables("sysobjects").Rows.Count
-            If TotalCount = 0 Then Exit Sub
+            If TotalCount > 0 Then
 
-            ProgressBar1.Visible = True
-            ProgressBar1.Maximum = TotalCount
-            For i = 1 To TotalCount
-                ProgressBar1.Value = i
-                ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
+                ProgressBar1.Visible = True
+                ProgressBar1.Maximum = TotalCount
+                For i = 1 To TotalCount
+                    ProgressBar1.Value = i
+                    ReInit = Ds.Tables("sysobjects").Rows(i - 1)("name")
 
-                EmptySQLtable(ReInit, ConnectionString5)
+                    EmptySQLtable(ReInit, ConnectionString5)
 
-            Next
+                Next
+            End If
 
         End If
 

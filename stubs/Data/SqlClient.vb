@@ -378,14 +378,21 @@ Namespace Global.System.Data.SqlClient
     End Class
 
     ''' <summary>Copies a DataTable's rows into a table, column by column in order. The destination's
-    ''' identity column takes new numbers, as without SqlBulkCopyOptions.KeepIdentity.</summary>
+    ''' identity column takes new numbers, unless SqlBulkCopyOptions.KeepIdentity keeps the table's values.</summary>
     Public NotInheritable Class SqlBulkCopy
         Implements IDisposable
 
         Private ReadOnly _connection As SqlConnection
+        Private ReadOnly _copyOptions As SqlBulkCopyOptions
 
         Public Sub New(ByVal connection As SqlConnection)
             _connection = connection
+        End Sub
+
+        ''' <summary>The stand-in's connections start no transactions, so externalTransaction is Nothing.</summary>
+        Public Sub New(ByVal connection As SqlConnection, ByVal copyOptions As SqlBulkCopyOptions, ByVal externalTransaction As SqlTransaction)
+            _connection = connection
+            _copyOptions = copyOptions
         End Sub
 
         Public Property DestinationTableName As String
@@ -400,7 +407,8 @@ Namespace Global.System.Data.SqlClient
                 c.Parameters.AddWithValue("@t", name)
                 Using r As DbDataReader = c.ExecuteReader()
                     While r.Read()
-                        If CInt(r.GetValue(1)) > 0 AndAlso String.Equals(CStr(r.GetValue(2)), "INTEGER", StringComparison.OrdinalIgnoreCase) Then identity = columns.Count
+                        If CInt(r.GetValue(1)) > 0 AndAlso String.Equals(CStr(r.GetValue(2)), "INTEGER", StringComparison.OrdinalIgnoreCase) _
+                            AndAlso (_copyOptions And SqlBulkCopyOptions.KeepIdentity) = 0 Then identity = columns.Count
                         columns.Add(CStr(r.GetValue(0)))
                     End While
                 End Using
