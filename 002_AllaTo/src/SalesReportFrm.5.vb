@@ -100,7 +100,7 @@ Partial Friend Class SalesReportFrm
     ''' detail group box is hidden instead.
     ''' </summary>
     Private Sub SetupGrid10()
-        Dim LineItemsCost As Single
+        Dim LineItemsCost As Double
 
         Dim VI As New ViewImage
         Dim ItemIssuedCheck As Boolean = False
@@ -268,9 +268,9 @@ Partial Friend Class SalesReportFrm
                 Case 1
 
 
-                    ' The total is Qty times UnitPrice summed as a Single, not the TotalPrice
-                    ' column. For example, 3 x 2.50 plus 1 x 10.00 gives 17.50. A Single holds
-                    ' about seven significant digits, so large totals can lose the cents.
+                    ' The total is Qty times UnitPrice summed as a Double, not the TotalPrice
+                    ' column. For example, 3 x 2.50 plus 1 x 10.00 gives 17.50. A Double holds
+                    ' about fifteen significant digits, so large totals keep the cents.
                     LineItemsCost = 0
                     ' Each match moves DBGrid2 to that row, so when several rows match, the last
                     ' one wins; with no match the current row stays where it was. Each move also
