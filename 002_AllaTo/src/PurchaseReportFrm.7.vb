@@ -234,7 +234,7 @@ Partial Friend Class PurchaseReportFrm
                 PasswordForm = New SystemPasswordFrm
                 PasswordForm.ShowDialog()
             End Try
-            Try : PasswordForm = Nothing : Catch ex As Exception : End Try
+            Try : PasswordForm.Dispose() : PasswordForm = Nothing : Catch ex As Exception : End Try
             Me.Cursor = Cursors.Default
             If UCase(SystemPasswordEntered) = UCase(SP) Then
                 If LanguageFlag = 0 Then AddEditInvoiceNumCmd.Text = "Done"

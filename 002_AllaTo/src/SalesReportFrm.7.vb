@@ -34,6 +34,7 @@ Partial Friend Class SalesReportFrm
                     PasswordForm.ShowDialog()
                 End Try
                 Try
+                    PasswordForm.Dispose()
                     PasswordForm = Nothing
                 Catch ex As Exception
 
