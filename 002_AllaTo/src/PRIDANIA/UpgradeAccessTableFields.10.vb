@@ -93,14 +93,15 @@ Partial Public Class UpgradeAccessTableFields
             dataadapter.Fill(dsTable, sTable)
         Catch excpt As OleDbException
             iErrorCode = excpt.ErrorCode
+            If iErrorCode <> -2147217865 Then Return excpt.Message
         Catch excpt As Exception
             CheckSupplierTable = excpt.Message
             GoTo ExitFunction
         End Try
 
 
-        ' Only this OleDbException error code leads to CREATE TABLE. A successful read, or any
-        ' other OLE DB error, goes to the field-check branch instead.
+        ' Only this OleDbException error code leads to CREATE TABLE. A successful read goes to
+        ' the field-check branch instead; any other error has returned its message above.
         If iErrorCode = -2147217865 Then
             Try
                 cnP.Open()              'open the database
@@ -269,6 +270,7 @@ ExitFunction:
             dataadapter.Fill(dsTable, sTable)
         Catch excpt As OleDbException
             iErrorCode = excpt.ErrorCode
+            If iErrorCode <> -2147217865 Then Return excpt.Message
         Catch excpt As Exception
             CheckVoiceTable = excpt.Message
             GoTo ExitFunction
@@ -431,6 +433,7 @@ ExitFunction:
             dataadapter.Fill(dsTable, sTable)
         Catch excpt As OleDbException
             iErrorCode = excpt.ErrorCode
+            If iErrorCode <> -2147217865 Then Return excpt.Message
         Catch excpt As Exception
             CheckWarehouseNamesTable = excpt.Message
             GoTo ExitFunction
@@ -582,6 +585,7 @@ ExitFunction:
             dataadapter.Fill(dsTable, sTable)
         Catch excpt As OleDbException
             iErrorCode = excpt.ErrorCode
+            If iErrorCode <> -2147217865 Then Return excpt.Message
         Catch excpt As Exception
             CheckCostCodeTable = excpt.Message
             GoTo ExitFunction

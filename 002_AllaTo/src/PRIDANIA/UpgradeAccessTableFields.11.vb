@@ -73,10 +73,11 @@ Partial Public Class UpgradeAccessTableFields
             adapter.Fill(ds, SQL)
         Catch Exp As Exception
             If TypeOf Exp Is OleDb.OleDbException Then errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
+            If errornumber <> -2147217865 Then Return Exp.Message
         End Try
 
-        ' Only this error code is taken as a missing table. Any other Fill failure falls through
-        ' to the ALTER path.
+        ' Only this error code is taken as a missing table. Any other Fill failure has returned
+        ' its message, so only a successful Fill reaches the ALTER path.
         If errornumber = -2147217865 Then
             Try
                 conn.Open()
@@ -233,6 +234,7 @@ Partial Public Class UpgradeAccessTableFields
             adapter.Fill(ds, SQL)
         Catch Exp As Exception
             If TypeOf Exp Is OleDb.OleDbException Then errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
+            If errornumber <> -2147217865 Then Return Exp.Message
         End Try
 
         If errornumber = -2147217865 Then
@@ -393,6 +395,7 @@ Partial Public Class UpgradeAccessTableFields
             adapter.Fill(ds, SQL)
         Catch Exp As Exception
             If TypeOf Exp Is OleDb.OleDbException Then errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
+            If errornumber <> -2147217865 Then Return Exp.Message
         End Try
 
         If errornumber = -2147217865 Then
@@ -543,6 +546,7 @@ Partial Public Class UpgradeAccessTableFields
             adapter.Fill(ds, SQL)
         Catch Exp As Exception
             If TypeOf Exp Is OleDb.OleDbException Then errornumber = CType(Exp, OleDb.OleDbException).ErrorCode
+            If errornumber <> -2147217865 Then Return Exp.Message
         End Try
 
         If errornumber = -2147217865 Then

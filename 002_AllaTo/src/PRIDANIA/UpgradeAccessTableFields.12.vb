@@ -73,9 +73,10 @@ Partial Public Class UpgradeAccessTableFields
             DataAdapter.Fill(DataSet, TableName) 'fire the SQL at the database
         Catch ex As System.Exception
             If TypeOf ex Is OleDb.OleDbException Then R = CType(ex, OleDb.OleDbException).ErrorCode
+            If R <> -2147217865 Then Return ex.Message
         End Try
-        ' Only this error code from the fill leads to creating the table. A successful fill, or
-        ' any other failure, goes on to column matching.
+        ' Only this error code from the fill leads to creating the table. A successful fill goes on
+        ' to column matching; any other failure has returned its message.
         If R = -2147217865 Then 'The table is missing
             Try 'Lets create it
                 MyConnection.Open()
@@ -254,9 +255,10 @@ Partial Public Class UpgradeAccessTableFields
             DataAdapter.Fill(DataSet, TableName) 'fire the SQL at the database
         Catch ex As System.Exception
             If TypeOf ex Is OleDb.OleDbException Then R = CType(ex, OleDb.OleDbException).ErrorCode
+            If R <> -2147217865 Then Return ex.Message
         End Try
-        ' Creation happens only for this fill error code. Other failures fall through to column
-        ' matching.
+        ' Creation happens only for this fill error code. Other failures have returned their
+        ' message.
         If R = -2147217865 Then 'The table is missing
             Try 'Lets create it
                 MyConnection.Open()
@@ -425,6 +427,7 @@ Partial Public Class UpgradeAccessTableFields
             DataAdapter.Fill(DataSet, TableName) 'fire the SQL at the database
         Catch ex As System.Exception
             If TypeOf ex Is OleDb.OleDbException Then R = CType(ex, OleDb.OleDbException).ErrorCode
+            If R <> -2147217865 Then Return ex.Message
         End Try
         If R = -2147217865 Then 'The table is missing
             Try 'Lets create it
@@ -578,6 +581,7 @@ Partial Public Class UpgradeAccessTableFields
             DataAdapter.Fill(DataSet, TableName) 'fire the SQL at the database
         Catch ex As System.Exception
             If TypeOf ex Is OleDb.OleDbException Then R = CType(ex, OleDb.OleDbException).ErrorCode
+            If R <> -2147217865 Then Return ex.Message
         End Try
         If R = -2147217865 Then 'The table is missing
             Try 'Lets create it

@@ -119,13 +119,13 @@ Partial Public Class UpgradeAccessTableFields
                 DaParts.Fill(DsParts, TheTable)     'TheTable Read with Select * From TheTable
             Catch ex As Exception	'Needed for when the tables have NOT been made yet.
                 ' Only an OleDbException sets the code. Any other exception, or any other OLE DB
-                ' error, leaves LngErrNum at 0, and the method goes on to the alter path as if the
-                ' table existed.
+                ' error, returns its message, so only a successful Fill reaches the alter path.
                 If TypeOf ex Is OleDbException Then
                     ' ErrorCode is a signed Integer HRESULT, which is why the value tested below
                     ' is negative.
                     LngErrNum = CType(ex, OleDbException).ErrorCode
                 End If
+                If LngErrNum <> -2147217865 Then Return ex.Message
             End Try
         End If
 
@@ -353,11 +353,11 @@ Partial Public Class UpgradeAccessTableFields
                 ' This Fill only probes for the table and reads all its rows.
                 DAPlanParts.Fill(DsPlanParts, TheTable)
             Catch ex As Exception	'Needed for when the tables have NOT been made yet.
-                ' A non-OleDb exception, or a different OLE DB error, leaves LngErrNum at 0 and
-                ' leads to the alter path.
+                ' A non-OleDb exception, or a different OLE DB error, returns its message.
                 If TypeOf ex Is OleDbException Then
                     LngErrNum = CType(ex, OleDbException).ErrorCode
                 End If
+                If LngErrNum <> -2147217865 Then Return ex.Message
             End Try
         End If
 
@@ -586,10 +586,11 @@ Partial Public Class UpgradeAccessTableFields
                 ' This Fill only probes for the table and reads all its rows.
                 DaPlanShortage.Fill(DsPlanShortage, TheTable)
             Catch ex As Exception	'Needed for when the tables have NOT been made yet.
-                ' Any error other than the OLE DB code tested below leads to the alter path.
+                ' Any error other than the OLE DB code tested below returns its message.
                 If TypeOf ex Is OleDbException Then
                     LngErrNum = CType(ex, OleDbException).ErrorCode
                 End If
+                If LngErrNum <> -2147217865 Then Return ex.Message
             End Try
         End If
 
@@ -807,10 +808,11 @@ Partial Public Class UpgradeAccessTableFields
                 ' This Fill only probes for the table and reads all its rows.
                 DaRequisitionInfo.Fill(DsRequisitionInfo, TheTable)
             Catch ex As Exception  'Needed for when the tables have NOT been made yet.
-                ' Any error other than the OLE DB code tested below leads to the alter path.
+                ' Any error other than the OLE DB code tested below returns its message.
                 If TypeOf ex Is OleDbException Then
                     LngErrNum = CType(ex, OleDbException).ErrorCode
                 End If
+                If LngErrNum <> -2147217865 Then Return ex.Message
             End Try
         End If
 

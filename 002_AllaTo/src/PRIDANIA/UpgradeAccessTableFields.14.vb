@@ -112,11 +112,12 @@ Partial Public Class UpgradeAccessTableFields
             If TypeOf exp Is OleDbException Then
                 RecCount = CType(exp, OleDbException).ErrorCode
             End If
+            If RecCount <> -2147217865 Then Return exp.Message
 
         End Try
 
-        ' Only this exact code leads to creating the table. A successful Fill, or any other
-        ' failure, falls through to the upgrade branch, which tries every ALTER regardless.
+        ' Only this exact code leads to creating the table. A successful Fill goes to
+        ' the upgrade branch, which tries every ALTER regardless; any other failure has returned.
         If RecCount = -2147217865 Then
 
             '------------------------Create the NonRequisitionInfo Table-------------------------
@@ -333,10 +334,11 @@ Partial Public Class UpgradeAccessTableFields
             If TypeOf exp Is OleDbException Then
                 RecCount = CType(exp, OleDbException).ErrorCode
             End If
+            If RecCount <> -2147217865 Then Return exp.Message
 
         End Try
 
-        ' Only this code creates the table. Every other outcome goes to the upgrade branch.
+        ' Only this code creates the table. A successful Fill goes to the upgrade branch.
         If RecCount = -2147217865 Then
 
             '------------------------Create the ShoppingCart Table-------------------------
@@ -538,10 +540,11 @@ Partial Public Class UpgradeAccessTableFields
             If TypeOf exp Is OleDbException Then
                 RecCount = CType(exp, OleDbException).ErrorCode
             End If
+            If RecCount <> -2147217865 Then Return exp.Message
 
         End Try
 
-        ' Only this code creates the table. Every other outcome goes to the upgrade branch.
+        ' Only this code creates the table. A successful Fill goes to the upgrade branch.
         If RecCount = -2147217865 Then
 
             '------------------------Create the ShoppingCartFavorites Table-------------------------
@@ -743,10 +746,11 @@ Partial Public Class UpgradeAccessTableFields
             If TypeOf exp Is OleDbException Then
                 RecCount = CType(exp, OleDbException).ErrorCode
             End If
+            If RecCount <> -2147217865 Then Return exp.Message
 
         End Try
 
-        ' Only this code creates the table. Every other outcome goes to the upgrade branch.
+        ' Only this code creates the table. A successful Fill goes to the upgrade branch.
         If RecCount = -2147217865 Then
 
             '------------------------Create the ShoppingCartOrders Table-------------------------

@@ -79,12 +79,13 @@ Partial Public Class UpgradeAccessTableFields
             adp.Fill(dsDataSet, sTable)
         Catch E As System.Data.OleDb.OleDbException
             lError = E.ErrorCode
+            If lError <> -2147217865 Then Return E.Message
         Catch E As Exception
             sWork = E.Message
             GoTo PROC_EXIT
         End Try
         ' Only this exact error code leads to creating the table. lError stays 0 when the fill
-        ' succeeds, and any other code falls through to the upgrade path below.
+        ' succeeds, which takes the upgrade path below; any other code has returned its message.
         If lError = -2147217865 Then
             'The Database did not open.  It crashed or is corrupt
             'so go ahead and create the table
@@ -254,6 +255,7 @@ PROC_EXIT:
             adp.Fill(dsDataSet, sTable)
         Catch E As Exception
             If TypeOf E Is System.Data.OleDb.OleDbException Then lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            If lError <> -2147217865 Then Return E.Message
         End Try
         If lError = -2147217865 Then
             'The Database did not open.  It crashed or is corrupt
@@ -418,6 +420,7 @@ PROC_EXIT:
             adp.Fill(dsDataSet, sTable)
         Catch E As Exception
             If TypeOf E Is System.Data.OleDb.OleDbException Then lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            If lError <> -2147217865 Then Return E.Message
         End Try
         If lError = -2147217865 Then
             'The Database did not open.  It crashed or is corrupt
@@ -579,6 +582,7 @@ PROC_EXIT:
             adp.Fill(dsDataSet, sTable)
         Catch E As Exception
             If TypeOf E Is System.Data.OleDb.OleDbException Then lError = CType(E, System.Data.OleDb.OleDbException).ErrorCode
+            If lError <> -2147217865 Then Return E.Message
         End Try
         If lError = -2147217865 Then
             'The Database did not open.  It crashed or is corrupt

@@ -112,9 +112,10 @@ Partial Public Class UpgradeAccessTableFields
             'The fields in the sql command text are: return of error code number is:  -2147217865 
             'set the errorcode to the exception type
             If TypeOf ex Is OleDbException Then lngError = CType(ex, OleDbException).ErrorCode
+            If lngError <> -2147217865 Then Return ex.Message
         End Try
         ' Only this exact ErrorCode is taken as a missing table, as the comment above notes. Any
-        ' other failure falls through to the column checks as if the table existed.
+        ' other failure has returned its message; a successful Fill goes on to the column checks.
         If lngError = -2147217865 Then
 
             'need to create a new table, plus all the fields
@@ -339,8 +340,9 @@ Partial Public Class UpgradeAccessTableFields
             'The fields in the sql command text are: return of error code number is:  -2147217865 
             'set the errorcode to the exception type
             If TypeOf ex Is OleDbException Then lngError = CType(ex, OleDbException).ErrorCode
+            If lngError <> -2147217865 Then Return ex.Message
         End Try
-        ' Any error code other than this one goes on to the column checks, not to CREATE.
+        ' Any error code other than this one has returned its message.
         If lngError = -2147217865 Then
 
             'need to create a new table, plus all the fields
@@ -542,8 +544,9 @@ Partial Public Class UpgradeAccessTableFields
             'The fields in the sql command text are: return of error code number is:  -2147217865 
             'set the errorcode to the exception type
             If TypeOf ex Is OleDbException Then lngError = CType(ex, OleDbException).ErrorCode
+            If lngError <> -2147217865 Then Return ex.Message
         End Try
-        ' Any other error code goes on to the column checks.
+        ' Any other error code has returned its message.
         If lngError = -2147217865 Then
 
             'need to create a new table, plus all the fields
@@ -753,8 +756,9 @@ Partial Public Class UpgradeAccessTableFields
             'The fields in the sql command text are: return of error code number is:  -2147217865 
             'set the errorcode to the exception type
             If TypeOf ex Is OleDbException Then lngError = CType(ex, OleDbException).ErrorCode
+            If lngError <> -2147217865 Then Return ex.Message
         End Try
-        ' Any other error code goes on to the column checks.
+        ' Any other error code has returned its message.
         If lngError = -2147217865 Then
 
             'need to create a new table, plus all the fields

@@ -81,10 +81,11 @@ Partial Public Class UpgradeAccessTableFields
             Else
                 Return adoError.Message
             End If
+            If ErrorNumber <> -2147217865 Then Return adoError.Message
         End Try
 
         ' This error code is the only one that leads to creating the table. Any other OleDb Fill
-        ' error falls through to the column pass against the existing table.
+        ' error has returned its message; a successful Fill goes to the column pass.
         If ErrorNumber = -2147217865 Then
             Try
                 adoDB.Open()
@@ -240,10 +241,11 @@ Partial Public Class UpgradeAccessTableFields
             adoDA.Fill(adoDS, TableName)
         Catch adoError As Exception
             If TypeOf adoError Is OleDb.OleDbException Then ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
+            If ErrorNumber <> -2147217865 Then Return adoError.Message
         End Try
 
-        ' Same missing-table test as in CheckECOControlTable; any other Fill error goes on to the
-        ' column pass.
+        ' Same missing-table test as in CheckECOControlTable; any other Fill error has returned its
+        ' message.
         If ErrorNumber = -2147217865 Then
             Try
                 adoDB.Open()
@@ -381,6 +383,7 @@ Partial Public Class UpgradeAccessTableFields
             adoDA.Fill(adoDS, TableName)
         Catch adoError As Exception
             If TypeOf adoError Is OleDb.OleDbException Then ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
+            If ErrorNumber <> -2147217865 Then Return adoError.Message
         End Try
 
         If ErrorNumber = -2147217865 Then
@@ -520,6 +523,7 @@ Partial Public Class UpgradeAccessTableFields
             adoDA.Fill(adoDS, TableName)
         Catch adoError As Exception
             If TypeOf adoError Is OleDb.OleDbException Then ErrorNumber = CType(adoError, OleDb.OleDbException).ErrorCode
+            If ErrorNumber <> -2147217865 Then Return adoError.Message
         End Try
 
         If ErrorNumber = -2147217865 Then

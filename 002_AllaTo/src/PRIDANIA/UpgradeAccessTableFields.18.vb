@@ -126,6 +126,7 @@ Partial Public Class UpgradeAccessTableFields
             ' An OleDbException gives the error code. Any other exception is returned as the
             ' report text.
             lngErrorNumber = ex.ErrorCode
+            If lngErrorNumber <> -2147217865 Then Return ex.Message
 
         Catch ex As Exception
 
@@ -133,8 +134,8 @@ Partial Public Class UpgradeAccessTableFields
 
         End Try
 
-        ' Only this error code from the probe SELECT leads to creating the table. Any other
-        ' failure, or no failure, goes on to the column checks.
+        ' Only this error code from the probe SELECT leads to creating the table. No failure goes
+        ' on to the column checks; any other failure has returned its message.
         If lngErrorNumber = -2147217865 Then
 
             Try
@@ -398,6 +399,7 @@ Partial Public Class UpgradeAccessTableFields
         Catch ex As Exception
 
             If TypeOf ex Is System.Data.OleDb.OleDbException Then lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If lngErrorNumber <> -2147217865 Then Return ex.Message
 
         End Try
 
@@ -661,6 +663,7 @@ Partial Public Class UpgradeAccessTableFields
         Catch ex As Exception
 
             If TypeOf ex Is System.Data.OleDb.OleDbException Then lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If lngErrorNumber <> -2147217865 Then Return ex.Message
 
         End Try
 
@@ -929,6 +932,7 @@ Partial Public Class UpgradeAccessTableFields
         Catch ex As Exception
 
             If TypeOf ex Is System.Data.OleDb.OleDbException Then lngErrorNumber = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If lngErrorNumber <> -2147217865 Then Return ex.Message
 
         End Try
 

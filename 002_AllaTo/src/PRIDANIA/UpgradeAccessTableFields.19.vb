@@ -68,11 +68,12 @@ Partial Public Class UpgradeAccessTableFields
             myAdapter.Fill(myDataSet, myTableName)
         Catch E As OleDbException
             ErrorCount = E.ErrorCode
+            If ErrorCount <> -2147217865 Then Return E.Message
         Catch E As Exception
             Return E.Message
         End Try
-        ' Only this error code leads to creating the table. A successful fill, or any other OleDb
-        ' error, goes to the upgrade branch.
+        ' Only this error code leads to creating the table. A successful fill goes to the
+        ' upgrade branch; any other OleDb error has returned its message.
         If ErrorCount = -2147217865 Then
             ' create this table
             Try
@@ -231,10 +232,11 @@ Partial Public Class UpgradeAccessTableFields
             myAdapter.Fill(myDataSet, myTableName)
         Catch E As OleDbException
             ErrorCount = E.ErrorCode
+            If ErrorCount <> -2147217865 Then Return E.Message
         Catch E As Exception
             Return E.Message
         End Try
-        ' Only this error code creates the table. Every other outcome upgrades it.
+        ' Only this error code creates the table. A successful fill upgrades it.
         If ErrorCount = -2147217865 Then
             ' create this table
             Try
@@ -384,10 +386,11 @@ Partial Public Class UpgradeAccessTableFields
             myAdapter.Fill(myDataSet, myTableName)
         Catch E As OleDbException
             ErrorCount = E.ErrorCode
+            If ErrorCount <> -2147217865 Then Return E.Message
         Catch E As Exception
             Return E.Message
         End Try
-        ' Only this error code creates the table. Every other outcome upgrades it.
+        ' Only this error code creates the table. A successful fill upgrades it.
         If ErrorCount = -2147217865 Then
             ' create this table
             Try
@@ -532,10 +535,11 @@ Partial Public Class UpgradeAccessTableFields
             myAdapter.Fill(myDataSet, myTableName)
         Catch E As OleDbException
             ErrorCount = E.ErrorCode
+            If ErrorCount <> -2147217865 Then Return E.Message
         Catch E As Exception
             Return E.Message
         End Try
-        ' Only this error code creates the table. Every other outcome upgrades it.
+        ' Only this error code creates the table. A successful fill upgrades it.
         If ErrorCount = -2147217865 Then
             ' create this table
             Try

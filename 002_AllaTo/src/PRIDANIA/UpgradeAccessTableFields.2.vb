@@ -76,9 +76,10 @@ Partial Public Class UpgradeAccessTableFields
         Catch ex As Exception
             'if we get this error, the table is not to be found or isnt proper and can be created
             If TypeOf ex Is OleDbException Then ErrNum = CType(ex, OleDbException).ErrorCode
+            If ErrNum <> -2147217865 Then Return ex.Message
         End Try
-        ' Only this error code leads to CREATE TABLE. A successful Fill leaves ErrNum at 0, and
-        ' any other error code also goes on to the column checks below.
+        ' Only this error code leads to CREATE TABLE. A successful Fill leaves ErrNum at 0 and
+        ' goes on to the column checks below; any other error has returned its message.
         If ErrNum = -2147217865 Then
 
 
@@ -290,6 +291,7 @@ Error_Out:
         Catch ex As Exception
             'if we get this error, the table is not to be found or isnt proper and can be created
             If TypeOf ex Is OleDbException Then ErrNum = CType(ex, OleDbException).ErrorCode
+            If ErrNum <> -2147217865 Then Return ex.Message
         End Try
         ' Only this code leads to creation and seeding. Otherwise the existing rows stay untouched
         ' and only columns are checked.
@@ -504,6 +506,7 @@ Error_Out:
         Catch ex As Exception
             'if we get this error, the table is not to be found or isnt proper and can be created
             If TypeOf ex Is OleDbException Then ErrNum = CType(ex, OleDbException).ErrorCode
+            If ErrNum <> -2147217865 Then Return ex.Message
         End Try
         ' Only on creation is the country list loaded. An existing empty table is not refilled
         ' here.
@@ -708,6 +711,7 @@ Error_Out:
         Catch ex As Exception
             'if we get this error, the table is not to be found or isnt proper and can be created
             If TypeOf ex Is OleDbException Then ErrNum = CType(ex, OleDbException).ErrorCode
+            If ErrNum <> -2147217865 Then Return ex.Message
         End Try
         ' Only this code creates the table. No rows are added, so a new Customer table starts
         ' empty.

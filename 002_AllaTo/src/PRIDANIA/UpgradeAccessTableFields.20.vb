@@ -155,9 +155,10 @@ Partial Public Class UpgradeAccessTableFields
                 ' the table exists, and the DataSet it fills is later handed to FixNulls.
                 myAdapter.Fill(myDataSet, UniqueTable)
             Catch ex As Exception
-                ' ErrorCode stays 0 when the select succeeds. Any failure code other than the
-                ' missing-table one also takes the existing-table path.
+                ' ErrorCode stays 0 when the select succeeds. Any failure other than the
+                ' missing-table one returns its message.
                 If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+                If ErrorCode <> -2147217865 Then Return ex.Message
             End Try
 
             'The error code is -2147217865 if the table does not exist.
@@ -399,6 +400,7 @@ NormalExit:
                 myAdapter.Fill(myDataSet, UniqueTable)
             Catch ex As Exception
                 If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+                If ErrorCode <> -2147217865 Then Return ex.Message
             End Try
 
             'The error code is -2147217865 if the table does not exist.
@@ -620,6 +622,7 @@ NormalExit:
                 myAdapter.Fill(myDataSet, UniqueTable)
             Catch ex As Exception
                 If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+                If ErrorCode <> -2147217865 Then Return ex.Message
             End Try
 
             'The error code is -2147217865 if the table does not exist.
@@ -843,6 +846,7 @@ NormalExit:
                 myAdapter.Fill(myDataSet, UniqueTable)
             Catch ex As Exception
                 If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+                If ErrorCode <> -2147217865 Then Return ex.Message
             End Try
 
             'The error code is -2147217865 if the table does not exist.

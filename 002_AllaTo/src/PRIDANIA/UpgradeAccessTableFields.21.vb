@@ -66,11 +66,12 @@ Partial Public Class UpgradeAccessTableFields
             Return Temp2
         End If
         Try
-            ' Fill only serves to test whether the table exists. Any other OleDb error code falls
-            ' through to the ALTER path.
+            ' Fill only serves to test whether the table exists. Any other error returns its
+            ' message.
             DA.Fill(DS, TableName)
         Catch Exp As Exception
             If TypeOf Exp Is OleDb.OleDbException Then ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
+            If ErrorNum <> -2147217865 Then Return Exp.Message
         End Try
         ' A newly created table already has every column, so the column checks and the null fixing
         ' are skipped.
@@ -232,11 +233,12 @@ Partial Public Class UpgradeAccessTableFields
             Next
             Return Temp2
         End If
-        ' Only the code on the next check causes creation. Other OleDb errors go on to altering.
+        ' Only the code on the next check causes creation. Other errors return their message.
         Try
             DA.Fill(DS, TableName)
         Catch Exp As Exception
             If TypeOf Exp Is OleDb.OleDbException Then ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
+            If ErrorNum <> -2147217865 Then Return Exp.Message
         End Try
         ' Creation returns at once, so no FixNulls runs for a new table.
         If ErrorNum = -2147217865 Then ' Table does not exist Result
@@ -393,6 +395,7 @@ Partial Public Class UpgradeAccessTableFields
             DA.Fill(DS, TableName)
         Catch Exp As Exception
             If TypeOf Exp Is OleDb.OleDbException Then ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
+            If ErrorNum <> -2147217865 Then Return Exp.Message
         End Try
         ' A missing table is created whole and the check ends there.
         If ErrorNum = -2147217865 Then ' Table does not exist Result
@@ -542,6 +545,7 @@ Partial Public Class UpgradeAccessTableFields
             DA.Fill(DS, TableName)
         Catch Exp As Exception
             If TypeOf Exp Is OleDb.OleDbException Then ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
+            If ErrorNum <> -2147217865 Then Return Exp.Message
         End Try
         ' Creation returns at once, without column checks.
         If ErrorNum = -2147217865 Then ' Table does not exist Result

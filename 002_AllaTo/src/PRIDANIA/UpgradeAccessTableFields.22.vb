@@ -86,11 +86,12 @@ Partial Public Class UpgradeAccessTableFields
         Try
             ' Fill opens and closes the connection itself, so the connection is still closed
             ' afterwards and must be opened before ExecuteNonQuery. Only the error code tested
-            ' below counts as a missing table; success or any other code is handled as an existing
-            ' table.
+            ' below counts as a missing table; success is handled as an existing table, and any
+            ' other error returns its message.
             TestDA.Fill(TestDS, SearchString)
         Catch exp As Exception
             If TypeOf exp Is OleDbException Then ErrorCode1 = CType(exp, OleDbException).ErrorCode
+            If ErrorCode1 <> -2147217865 Then Return exp.Message
         End Try
 
         'the values under constant 'ErrorCode' - are Ref 'My 'Magic Numbers
@@ -282,6 +283,7 @@ Partial Public Class UpgradeAccessTableFields
             TestDA.Fill(TestDS, SearchString)
         Catch exp As Exception
             If TypeOf exp Is OleDbException Then ErrorCode1 = CType(exp, OleDbException).ErrorCode
+            If ErrorCode1 <> -2147217865 Then Return exp.Message
         End Try
 
         'the values under constant 'ErrorCode' - are Ref 'My 'Magic Numbers

@@ -69,10 +69,11 @@ Partial Public Class UpgradeAccessTableFields
             w_DA.Fill(w_DS, TableName)
         Catch ex As Exception
             If TypeOf ex Is OleDb.OleDbException Then ErrorNum = CType(ex, OleDb.OleDbException).ErrorCode
+            If ErrorNum <> -2147217865 Then Return ex.Message
         End Try
 
-        ' Only this error code from the fill leads to creating the table. Any other failure falls
-        ' through to the repair steps.
+        ' Only this error code from the fill leads to creating the table. A successful fill goes
+        ' to the repair steps; any other failure has returned its message.
         If ErrorNum = -2147217865 Then
             Try
                 LocalCon.Open()
@@ -262,10 +263,11 @@ Lend:
             w_DA.Fill(w_DS, TableName)
         Catch ex As Exception
             If TypeOf ex Is OleDb.OleDbException Then ErrorNum = CType(ex, OleDb.OleDbException).ErrorCode
+            If ErrorNum <> -2147217865 Then Return ex.Message
         End Try
 
-        ' Only this error code from the fill leads to creating the table. Any other failure falls
-        ' through to the repair steps.
+        ' Only this error code from the fill leads to creating the table. A successful fill goes
+        ' to the repair steps; any other failure has returned its message.
         If ErrorNum = -2147217865 Then
             Try
                 LocalCon.Open()

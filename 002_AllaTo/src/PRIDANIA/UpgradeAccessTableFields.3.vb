@@ -86,6 +86,7 @@ Partial Public Class UpgradeAccessTableFields
         Catch dbEx As Exception
             '// No Data  Returned ??
             If TypeOf dbEx Is OleDbException Then lOleDbError = DirectCast(dbEx, OleDbException).ErrorCode '  This is used to determin if the table was created newly
+            If lOleDbError <> -2147217865 Then Return dbEx.Message
 
         End Try
         If lOleDbError = -2147217865 Then
@@ -258,6 +259,7 @@ Partial Public Class UpgradeAccessTableFields
         Catch dbEx As Exception
             '// No Data  Returned ??
             If TypeOf dbEx Is OleDbException Then lOleDbError = DirectCast(dbEx, OleDbException).ErrorCode '  This is used to determin if the table was created newly
+            If lOleDbError <> -2147217865 Then Return dbEx.Message
 
         End Try
         If lOleDbError = -2147217865 Then
@@ -504,6 +506,7 @@ Partial Public Class UpgradeAccessTableFields
         Catch dbEx As Exception
             '// No Data  Returned ??
             If TypeOf dbEx Is OleDbException Then lOleDbError = DirectCast(dbEx, OleDbException).ErrorCode '  This is used to determin if the table was created newly
+            If lOleDbError <> -2147217865 Then Return dbEx.Message
 
         End Try
         If lOleDbError = -2147217865 Then

@@ -96,10 +96,11 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch MyException As System.Exception
             If TypeOf MyException Is System.Data.OleDb.OleDbException Then LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
+            If LErr <> -2147217865 Then Return MyException.Message
         End Try
 
         ' Only this error code from Fill leads to creating the table. A successful Fill leaves
-        ' LErr at 0, and any other code also falls through to the upgrade branch.
+        ' LErr at 0 and goes to the upgrade branch; any other code has returned its message.
         If LErr = -2147217865 Then
             ' Does Not Exist
 
@@ -314,6 +315,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch MyException As System.Exception
             If TypeOf MyException Is System.Data.OleDb.OleDbException Then LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
+            If LErr <> -2147217865 Then Return MyException.Message
         End Try
 
         If LErr = -2147217865 Then
@@ -520,6 +522,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch MyException As System.Exception
             If TypeOf MyException Is System.Data.OleDb.OleDbException Then LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
+            If LErr <> -2147217865 Then Return MyException.Message
         End Try
 
         If LErr = -2147217865 Then
@@ -727,6 +730,7 @@ Partial Public Class UpgradeAccessTableFields
 
         Catch MyException As System.Exception
             If TypeOf MyException Is System.Data.OleDb.OleDbException Then LErr = CType(MyException, System.Data.OleDb.OleDbException).ErrorCode
+            If LErr <> -2147217865 Then Return MyException.Message
         End Try
 
         If LErr = -2147217865 Then

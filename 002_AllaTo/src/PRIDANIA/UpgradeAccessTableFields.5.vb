@@ -69,11 +69,12 @@ Partial Public Class UpgradeAccessTableFields
         End If
 
         Try
-            ' The fill only tests whether the table exists. Any error code other than
-            ' table-not-found falls through to the upgrade path.
+            ' The fill only tests whether the table exists. Any error other than
+            ' table-not-found returns its message.
             ACCESSda.Fill(ACCESSds, TableName)
         Catch ex As Exception
             If TypeOf ex Is System.Data.OleDb.OleDbException Then VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If VariableLenth <> -2147217865 Then Return ex.Message
         End Try
 
         '-2147217865 == Table Not Found Error
@@ -245,6 +246,7 @@ END_DEF:
             ACCESSda.Fill(ACCESSds, TableName)
         Catch ex As Exception
             If TypeOf ex Is System.Data.OleDb.OleDbException Then VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If VariableLenth <> -2147217865 Then Return ex.Message
         End Try
 
         '-2147217865 == Table Not Found Error
@@ -400,6 +402,7 @@ END_DEF:
             ACCESSda.Fill(ACCESSds, TableName)
         Catch ex As Exception
             If TypeOf ex Is System.Data.OleDb.OleDbException Then VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If VariableLenth <> -2147217865 Then Return ex.Message
         End Try
 
         '-2147217865 == Table Not Found Error
@@ -631,6 +634,7 @@ END_DEF:
             ACCESSda.Fill(ACCESSds, TableName)
         Catch ex As Exception
             If TypeOf ex Is System.Data.OleDb.OleDbException Then VariableLenth = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+            If VariableLenth <> -2147217865 Then Return ex.Message
         End Try
 
         '-2147217865 == Table Not Found Error

@@ -81,8 +81,9 @@ Partial Public Class UpgradeAccessTableFields
             AdapterSchema.Fill(DataSetSchema, TableName)
         Catch ex As Exception
             ' Fill opens and closes a closed connection by itself, so ConnectC is closed again at
-            ' this point. An exception of another type than OleDbException leaves ErrorCode at 0.
+            ' this point. Any error other than a missing table returns its message.
             If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+            If ErrorCode <> -2147217865 Then Return ex.Message
         End Try
         'table does not exist yet, create it
         If ErrorCode = -2147217865 Then
@@ -324,6 +325,7 @@ Partial Public Class UpgradeAccessTableFields
             AdapterSchema.Fill(DataSetSchema, PoTableName)
         Catch ex As Exception
             If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+            If ErrorCode <> -2147217865 Then Return ex.Message
         End Try
         'table does not exist yet, create it
         If ErrorCode = -2147217865 Then
@@ -559,6 +561,7 @@ Partial Public Class UpgradeAccessTableFields
             AdapterSchema.Fill(DataSetSchema, TableName)
         Catch ex As Exception
             If TypeOf ex Is OleDb.OleDbException Then ErrorCode = CType(ex, OleDb.OleDbException).ErrorCode
+            If ErrorCode <> -2147217865 Then Return ex.Message
         End Try
         'table does not exist yet, create it
         If ErrorCode = -2147217865 Then

@@ -98,13 +98,14 @@ Partial Public Class UpgradeAccessTableFields
         Catch Exp As Exception
 
             If TypeOf Exp Is OleDbException Then ErrorCode = CType(Exp, OleDbException).ErrorCode
+            If ErrorCode <> -2147217865 Then Return Exp.Message
 
 
         End Try
 
 
-        ' Only this error code leads to creating the table. Success, or any other code, takes the
-        ' upgrade path below.
+        ' Only this error code leads to creating the table. Success takes the upgrade
+        ' path below; any other code has returned its message.
         If ErrorCode = -2147217865 Then
 
 
@@ -344,12 +345,13 @@ Partial Public Class UpgradeAccessTableFields
         Catch Exp As Exception
 
             If TypeOf Exp Is OleDbException Then ErrorCode = CType(Exp, OleDbException).ErrorCode
+            If ErrorCode <> -2147217865 Then Return Exp.Message
 
 
         End Try
 
 
-        ' Only this error code creates the table. Every other outcome takes the upgrade path.
+        ' Only this error code creates the table. Success takes the upgrade path.
         If ErrorCode = -2147217865 Then
 
 
@@ -611,12 +613,13 @@ Partial Public Class UpgradeAccessTableFields
         Catch Exp As Exception
 
             If TypeOf Exp Is OleDbException Then ErrorCode = CType(Exp, OleDbException).ErrorCode
+            If ErrorCode <> -2147217865 Then Return Exp.Message
 
 
         End Try
 
 
-        ' Only this error code creates the table. Every other outcome takes the upgrade path.
+        ' Only this error code creates the table. Success takes the upgrade path.
         If ErrorCode = -2147217865 Then
 
 
@@ -854,12 +857,13 @@ Partial Public Class UpgradeAccessTableFields
         Catch Exp As Exception
 
             If TypeOf Exp Is OleDbException Then ErrorCode = CType(Exp, OleDbException).ErrorCode
+            If ErrorCode <> -2147217865 Then Return Exp.Message
 
 
         End Try
 
 
-        ' Only this error code creates the table. Every other outcome takes the upgrade path.
+        ' Only this error code creates the table. Success takes the upgrade path.
         If ErrorCode = -2147217865 Then
 
 

@@ -110,9 +110,10 @@ Partial Public Class UpgradeAccessTableFields
             TheSQLAdapterObject.Fill(TheDataSet, TableName)
             '  Reading File from Database
         Catch eFill As Exception
-            ' Only this error code leads to table creation. Any other caught code falls through to
-            ' the upgrade path.
+            ' Only this error code leads to table creation. Any other caught error returns its
+            ' message.
             If TypeOf eFill Is OleDbException Then ADONETError = CType(eFill, OleDbException).ErrorCode
+            If ADONETError <> -2147217865 Then Return eFill.Message
         End Try
 
 
@@ -378,6 +379,7 @@ Partial Public Class UpgradeAccessTableFields
             '  Reading File from Database
         Catch eFill As Exception
             If TypeOf eFill Is OleDbException Then ADONETError = CType(eFill, OleDbException).ErrorCode
+            If ADONETError <> -2147217865 Then Return eFill.Message
         End Try
 
 
@@ -614,6 +616,7 @@ Partial Public Class UpgradeAccessTableFields
             '  Reading File from Database
         Catch eFill As Exception
             If TypeOf eFill Is OleDbException Then ADONETError = CType(eFill, OleDbException).ErrorCode
+            If ADONETError <> -2147217865 Then Return eFill.Message
         End Try
 
 
@@ -842,6 +845,7 @@ Partial Public Class UpgradeAccessTableFields
             '  Reading File from Database
         Catch eFill As Exception
             If TypeOf eFill Is OleDbException Then ADONETError = CType(eFill, OleDbException).ErrorCode
+            If ADONETError <> -2147217865 Then Return eFill.Message
         End Try
 
 

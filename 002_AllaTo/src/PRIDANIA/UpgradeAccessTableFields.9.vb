@@ -73,9 +73,10 @@ Partial Public Class UpgradeAccessTableFields
 			DataA.Fill(DataB, myTableName)
 		Catch ex As Exception
 			If TypeOf ex Is System.Data.OleDb.OleDbException Then errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+			If errorcode <> -2147217865 Then Return ex.Message
 		End Try
-		' Only this error code is taken to mean the table is missing. Any other fill error, or a
-		' successful fill, goes on to the column checks.
+		' Only this error code is taken to mean the table is missing. Any other fill error has
+		' returned its message; a successful fill goes on to the column checks.
 		If (errorcode = -2147217865) Then
 			Try
 				Conn.Open()
@@ -227,6 +228,7 @@ Partial Public Class UpgradeAccessTableFields
 			DataA.Fill(DataB, myTableName)
 		Catch ex As Exception
 			If TypeOf ex Is System.Data.OleDb.OleDbException Then errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+			If errorcode <> -2147217865 Then Return ex.Message
 		End Try
 		If (errorcode = -2147217865) Then
 			Try
@@ -361,6 +363,7 @@ Partial Public Class UpgradeAccessTableFields
 			DataA.Fill(DataB, myTableName)
 		Catch ex As Exception
 			If TypeOf ex Is System.Data.OleDb.OleDbException Then errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+			If errorcode <> -2147217865 Then Return ex.Message
 		End Try
 		If (errorcode = -2147217865) Then
 			Try
@@ -497,6 +500,7 @@ Partial Public Class UpgradeAccessTableFields
 			DataA.Fill(DataB, myTableName)
 		Catch ex As Exception
 			If TypeOf ex Is System.Data.OleDb.OleDbException Then errorcode = CType(ex, System.Data.OleDb.OleDbException).ErrorCode
+			If errorcode <> -2147217865 Then Return ex.Message
 		End Try
 		If (errorcode = -2147217865) Then
 			Try

@@ -9,8 +9,8 @@ Partial Public Class UpgradeAccessTableFields
 	''' <summary>
 	''' Checks the BackOrder table and returns a status text. In schema mode this is the field list.
 	''' Otherwise it is "BackOrder Table = Created", or "BackOrder Table" followed by one vbCr line
-	''' per added item, or "BackOrder Table = NO Changes". If opening the connection or creating the
-	''' table fails, it is that exception's message. A failed ALTER statement is never reported.
+	''' per added item, or "BackOrder Table = NO Changes". If reading, opening the connection or creating
+	''' the table fails, it is that exception's message. A failed ALTER statement is never reported.
 	''' </summary>
 	Public Function CheckBackOrderTable() As String
 		
@@ -98,6 +98,7 @@ Partial Public Class UpgradeAccessTableFields
 			da.Fill(ds, TableName)
 		Catch ex As Exception
 			If TypeOf ex Is OleDbException Then ErrCode = CType(ex, OleDbException).ErrorCode
+			If ErrCode <> -2147217865 Then Return ex.Message
 		End Try
 		
 		
@@ -137,8 +138,7 @@ Partial Public Class UpgradeAccessTableFields
 			Return TableName & " Table = Created"
 		Else
 			
-			' This branch is reached for ErrCode 0 and also for every other error code, not only
-			' when the table is found.
+			' This branch is reached only for ErrCode 0, when the table is found.
 			Try 
 				TextDBConnection.Open()
 				
@@ -324,6 +324,7 @@ Partial Public Class UpgradeAccessTableFields
 		Catch ex As Exception
 			' A missing table leaves the code checked below, and success leaves ErrCode at 0.
 			If TypeOf ex Is OleDbException Then ErrCode = CType(ex, OleDbException).ErrorCode
+			If ErrCode <> -2147217865 Then Return ex.Message
 		End Try
 		
 		
@@ -520,6 +521,7 @@ Partial Public Class UpgradeAccessTableFields
 			da.Fill(ds, TableName)
 		Catch ex As Exception
 			If TypeOf ex Is OleDbException Then ErrCode = CType(ex, OleDbException).ErrorCode
+			If ErrCode <> -2147217865 Then Return ex.Message
 		End Try
 		
 		
@@ -718,6 +720,7 @@ Partial Public Class UpgradeAccessTableFields
 			da.Fill(ds, TableName)
 		Catch ex As Exception
 			If TypeOf ex Is OleDbException Then ErrCode = CType(ex, OleDbException).ErrorCode
+			If ErrCode <> -2147217865 Then Return ex.Message
 		End Try
 		
 		
