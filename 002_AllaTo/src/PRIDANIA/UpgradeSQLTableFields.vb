@@ -56,7 +56,7 @@ Partial Public Class UpgradeSQLTableFields
 
         ' Rejoins the CREATE header and identity column that the comma inside IDENTITY(1,1) split
         ' apart. The loops start at 2, so the identity column is never sent to ALTER.
-        TableSQLMessage(0) += TableSQLMessage(1)
+        TableSQLMessage(0) += "," & TableSQLMessage(1)
         ' Index 7 is QtyBackOrder by its position in the statement above, so inserting a column
         ' before it moves that index. The replacement names its default constraint for the ADD and
         ' ALTER runs, while the CREATE text built above keeps the unnamed default.
@@ -132,7 +132,7 @@ Partial Public Class UpgradeSQLTableFields
             ' The outcome of ALTER COLUMN adds no line to the report either way.
             If ChangesMade = True Then
                 'alter the field to confirm change.
-                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & TableSQLMessage(FieldIndex)
+                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & AlterColumnText(TableSQLMessage(FieldIndex))
                 Try
                     SqlCmd.ExecuteNonQuery()
                     ChangesMade = False
@@ -201,7 +201,7 @@ Partial Public Class UpgradeSQLTableFields
         ' and CategoryName at index 2. So UpPER = 2 and the loops handle one column.
         TableSQLMessage = Split(SqlCmd2.CommandText(), ",")
         UpPER = TableSQLMessage.GetUpperBound(0)
-        TableSQLMessage(0) += TableSQLMessage(1)
+        TableSQLMessage(0) += "," & TableSQLMessage(1)
         ' The trailing space after ")" is dropped by Trim before counting, so " CategoryName
         ' nvarchar(30) NULL ) " keeps " CategoryName nvarchar(30) NULL".
         TableSQLMessage(UpPER) = Mid(TableSQLMessage(UpPER), 1, Len(Trim(TableSQLMessage(UpPER))) - 1)
@@ -266,7 +266,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
             If ChangesMade = True Then
                 'alter the field to confirm change.
-                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & TableSQLMessage(FieldIndex)
+                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & AlterColumnText(TableSQLMessage(FieldIndex))
                 Try
                     SqlCmd.ExecuteNonQuery()
                     ChangesMade = False
@@ -332,7 +332,7 @@ Partial Public Class UpgradeSQLTableFields
         ' Three elements as in CheckCategoryTable; PackagingType is index 2 and UpPER = 2.
         TableSQLMessage = Split(SqlCmd2.CommandText(), ",")
         UpPER = TableSQLMessage.GetUpperBound(0)
-        TableSQLMessage(0) += TableSQLMessage(1)
+        TableSQLMessage(0) += "," & TableSQLMessage(1)
         TableSQLMessage(UpPER) = Mid(TableSQLMessage(UpPER), 1, Len(Trim(TableSQLMessage(UpPER))) - 1)
 
         If GlobalS.GetDatabaseSchema = True Then
@@ -395,7 +395,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
             If ChangesMade = True Then
                 'alter the field to confirm change.
-                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & TableSQLMessage(FieldIndex)
+                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & AlterColumnText(TableSQLMessage(FieldIndex))
                 Try
                     SqlCmd.ExecuteNonQuery()
                     ChangesMade = False
@@ -460,7 +460,7 @@ Partial Public Class UpgradeSQLTableFields
         ' Three elements as in CheckCategoryTable; ItemType is index 2 and UpPER = 2.
         TableSQLMessage = Split(SqlCmd2.CommandText(), ",")
         UpPER = TableSQLMessage.GetUpperBound(0)
-        TableSQLMessage(0) += TableSQLMessage(1)
+        TableSQLMessage(0) += "," & TableSQLMessage(1)
         TableSQLMessage(UpPER) = Mid(TableSQLMessage(UpPER), 1, Len(Trim(TableSQLMessage(UpPER))) - 1)
 
         If GlobalS.GetDatabaseSchema = True Then
@@ -523,7 +523,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
             If ChangesMade = True Then
                 'alter the field to confirm change.
-                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & TableSQLMessage(FieldIndex)
+                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & AlterColumnText(TableSQLMessage(FieldIndex))
                 Try
                     SqlCmd.ExecuteNonQuery()
                     ChangesMade = False
@@ -587,7 +587,7 @@ Partial Public Class UpgradeSQLTableFields
         ' Three elements as in CheckCategoryTable; Unit is index 2 and UpPER = 2.
         TableSQLMessage = Split(SqlCmd2.CommandText(), ",")
         UpPER = TableSQLMessage.GetUpperBound(0)
-        TableSQLMessage(0) += TableSQLMessage(1)
+        TableSQLMessage(0) += "," & TableSQLMessage(1)
         ' " Unit nvarchar(20) NULL ) " keeps " Unit nvarchar(20) NULL" by the same count as the
         ' other tables.
         TableSQLMessage(UpPER) = Mid(TableSQLMessage(UpPER), 1, Len(Trim(TableSQLMessage(UpPER))) - 1)
@@ -652,7 +652,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
             If ChangesMade = True Then
                 'alter the field to confirm change.
-                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & TableSQLMessage(FieldIndex)
+                SqlCmd.CommandText = "ALTER TABLE " & CheckTable & " ALTER COLUMN " & AlterColumnText(TableSQLMessage(FieldIndex))
                 Try
                     SqlCmd.ExecuteNonQuery()
                     ChangesMade = False
