@@ -82,7 +82,7 @@ Partial Public Class UpgradeSQLTableFields
         'The code below is used to make the routine work better when the
         'User Defined Fields are split up.
         '***********************************************************************************
-        myLineArray(0) = myLineArray(0) & myLineArray(1)
+        myLineArray(0) = myLineArray(0) & "," & myLineArray(1)
         '###################################################################################
         'This Step is needed because SQL does not allow the key word Integer to be used
         'in any line.   Used Interger in the First line to define the ID field type however
@@ -172,7 +172,7 @@ Partial Public Class UpgradeSQLTableFields
             ' ADD fails mainly when the column already exists. In that case the same definition is
             ' tried as ALTER COLUMN, and its outcome is neither reported nor raised.
             If mySchemaErrorFlag = True Then
-                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & myLineArray(i)
+                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & AlterColumnText(myLineArray(i))
                 Try
                     myCommand.ExecuteNonQuery()
                     mySchemaErrorFlag = False
@@ -296,7 +296,7 @@ Partial Public Class UpgradeSQLTableFields
         'The code below is used to make the routine work better when the
         'User Defined Fields are split up.
         '***********************************************************************************
-        myLineArray(0) = myLineArray(0) & myLineArray(1)
+        myLineArray(0) = myLineArray(0) & "," & myLineArray(1)
         '###################################################################################
         'This Step is needed because SQL does not allow the key word Integer to be used
         'in any line.   Used Interger in the First line to define the ID field type however
@@ -376,7 +376,7 @@ Partial Public Class UpgradeSQLTableFields
                 'No Problems added the field.
             End If
             If mySchemaErrorFlag = True Then
-                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & myLineArray(i)
+                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & AlterColumnText(myLineArray(i))
                 Try
                     myCommand.ExecuteNonQuery()
                     mySchemaErrorFlag = False
@@ -464,7 +464,7 @@ Partial Public Class UpgradeSQLTableFields
         'The code below is used to make the routine work better when the
         'User Defined Fields are split up.
         '***********************************************************************************
-        myLineArray(0) = myLineArray(0) & myLineArray(1)
+        myLineArray(0) = myLineArray(0) & "," & myLineArray(1)
         '###################################################################################
         'This Step is needed because SQL does not allow the key word Integer to be used
         'in any line.   Used Interger in the First line to define the ID field type however
@@ -538,7 +538,7 @@ Partial Public Class UpgradeSQLTableFields
                 'No Problems added the field.
             End If
             If mySchemaErrorFlag = True Then
-                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & myLineArray(i)
+                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & AlterColumnText(myLineArray(i))
                 Try
                     myCommand.ExecuteNonQuery()
                     mySchemaErrorFlag = False
@@ -617,7 +617,7 @@ Partial Public Class UpgradeSQLTableFields
         'The code below is used to make the routine work better when the
         'User Defined Fields are split up.
         '***********************************************************************************
-        myLineArray(0) = myLineArray(0) & myLineArray(1)
+        myLineArray(0) = myLineArray(0) & "," & myLineArray(1)
         '###################################################################################
         'This Step is needed because SQL does not allow the key word Integer to be used
         'in any line.   Used Interger in the First line to define the ID field type however
@@ -689,7 +689,7 @@ Partial Public Class UpgradeSQLTableFields
                 'No Problems added the field.
             End If
             If mySchemaErrorFlag = True Then
-                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & myLineArray(i)
+                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & AlterColumnText(myLineArray(i))
                 Try
                     myCommand.ExecuteNonQuery()
                     mySchemaErrorFlag = False
@@ -770,7 +770,7 @@ Partial Public Class UpgradeSQLTableFields
         'The code below is used to make the routine work better when the
         'User Defined Fields are split up.
         '***********************************************************************************
-        myLineArray(0) = myLineArray(0) & myLineArray(1)
+        myLineArray(0) = myLineArray(0) & "," & myLineArray(1)
         '###################################################################################
         'This Step is needed because SQL does not allow the key word Integer to be used
         'in any line.   Used Interger in the First line to define the ID field type however
@@ -842,7 +842,7 @@ Partial Public Class UpgradeSQLTableFields
                 'No Problems added the field.
             End If
             If mySchemaErrorFlag = True Then
-                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & myLineArray(i)
+                myCommand.CommandText = "ALTER TABLE " & myTable & " ALTER COLUMN " & AlterColumnText(myLineArray(i))
                 Try
                     myCommand.ExecuteNonQuery()
                     mySchemaErrorFlag = False
