@@ -88,10 +88,11 @@ Partial Public Class UpgradeSQLTableFields
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
+            If ErrorNum <> 208 Then Return ex.Message
         End Try
 
         ' 208 is SQL Server's invalid object name error, read here as the table not existing yet.
-        ' Any other number, or none, falls through to the ADD/ALTER path.
+        ' Any other number has returned its message; none goes on to the ADD/ALTER path.
         If ErrorNum = 208 Then
             Try
                 SqlConnect.Open()
@@ -239,6 +240,7 @@ OutOfHere:
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
+            If ErrorNum <> 208 Then Return ex.Message
         End Try
 
         If ErrorNum = 208 Then
@@ -371,6 +373,7 @@ OutOfHere:
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
+            If ErrorNum <> 208 Then Return ex.Message
         End Try
 
         If ErrorNum = 208 Then
@@ -499,6 +502,7 @@ OutOfHere:
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
+            If ErrorNum <> 208 Then Return ex.Message
         End Try
 
         If ErrorNum = 208 Then
@@ -659,6 +663,7 @@ OutOfHere:
             SqlAdap.Fill(SqlDS, TableName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrorNum = CType(ex, SqlException).Number
+            If ErrorNum <> 208 Then Return ex.Message
         End Try
 
         If ErrorNum = 208 Then

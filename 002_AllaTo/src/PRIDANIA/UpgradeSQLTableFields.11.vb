@@ -9,8 +9,9 @@ Partial Public Class UpgradeSQLTableFields
     ''' <summary>
     ''' Brings InvUpdate in line with the definition below and returns a report. The result is
     ''' "InvUpdate Table = Created", or the added columns separated by Chr(13), or "InvUpdate Table
-    ''' = NO Changes", or an exception message if opening the connection or creating the table
-    ''' fails. When GetDatabaseSchema is set, it returns the table script and runs nothing.
+    ''' = NO Changes", or an exception message if the existence check, opening the connection or
+    ''' creating the table fails. When GetDatabaseSchema is set, it returns the table script and
+    ''' runs nothing.
     ''' </summary>
     Public Function CheckInvUpdateTable() As String
 
@@ -94,11 +95,12 @@ Partial Public Class UpgradeSQLTableFields
 
         Try
             ' Fill opens and closes the connection by itself. SQL Server error 208 is an invalid
-            ' object name, taken here to mean the table is missing. Any other outcome, including a
-            ' successful read, is handled as the table already existing.
+            ' object name, taken here to mean the table is missing. Any other error returns its
+            ' message; a successful read is handled as the table already existing.
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
             If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
+            If RowErrNum <> 208 Then Return RowErr.Message
         End Try
 
         If RowErrNum = 208 Then
@@ -267,6 +269,7 @@ OpenFailureExit:
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
             If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
+            If RowErrNum <> 208 Then Return RowErr.Message
         End Try
 
         ' Same missing-table test as in CheckInvUpdateTable.
@@ -423,6 +426,7 @@ OpenFailureExit:
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
             If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
+            If RowErrNum <> 208 Then Return RowErr.Message
         End Try
 
         If RowErrNum = 208 Then
@@ -594,9 +598,10 @@ OpenFailureExit:
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
             If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
+            If RowErrNum <> 208 Then Return RowErr.Message
         End Try
 
-        ' Any result other than 208, including success, goes to the column check.
+        ' Success goes to the column check; any other error has returned its message.
         If RowErrNum = 208 Then
             'Invalid table
             Try
@@ -746,6 +751,7 @@ OpenFailureExit:
             adpPmaster1Test.Fill(Pmaster1TestDs, strTable)
         Catch RowErr As Exception
             If TypeOf RowErr Is SqlException Then RowErrNum = CType(RowErr, SqlException).Number
+            If RowErrNum <> 208 Then Return RowErr.Message
         End Try
 
         If RowErrNum = 208 Then

@@ -109,6 +109,7 @@ Partial Public Class UpgradeSQLTableFields
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
             If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
+            If cnt100 <> 208 Then Return E.Message
         End Try
 
         ' If Fill succeeds, cnt100 stays 0 and the code goes on to the column checks.
@@ -263,6 +264,7 @@ Partial Public Class UpgradeSQLTableFields
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
             If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
+            If cnt100 <> 208 Then Return E.Message
         End Try
 
         ' Error 208 from Fill means ShoppingCart is missing, so it is created instead of altered.
@@ -408,6 +410,7 @@ Partial Public Class UpgradeSQLTableFields
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
             If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
+            If cnt100 <> 208 Then Return E.Message
         End Try
 
         ' Error 208 from Fill means ShoppingCartFavorites is missing.
@@ -557,6 +560,7 @@ Partial Public Class UpgradeSQLTableFields
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
             If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
+            If cnt100 <> 208 Then Return E.Message
         End Try
 
         ' Error 208 from Fill means ShoppingCartOrders is missing.
@@ -700,6 +704,7 @@ Partial Public Class UpgradeSQLTableFields
             daOrders.Fill(dsOrders, TblName)
         Catch E As Exception
             If TypeOf E Is SqlException Then cnt100 = CType(E, SqlException).Number
+            If cnt100 <> 208 Then Return E.Message
         End Try
 
         ' Error 208 from Fill means StockLabels is missing.

@@ -90,11 +90,12 @@ Partial Public Class UpgradeSQLTableFields
 
         Catch ex As Exception
             If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
+            If number <> 208 Then Return ex.Message
 
         End Try
 
         ' SQL Server error 208 is "invalid object name", meaning the table does not exist. Any
-        ' other outcome, including success, goes on to the column pass.
+        ' other error has returned its message; success goes on to the column pass.
         If number = 208 Then
             Try
                 con.Open()
@@ -230,6 +231,7 @@ Partial Public Class UpgradeSQLTableFields
 
         Catch ex As Exception
             If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
+            If number <> 208 Then Return ex.Message
 
         End Try
 
@@ -378,6 +380,7 @@ Partial Public Class UpgradeSQLTableFields
 
         Catch ex As Exception
             If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
+            If number <> 208 Then Return ex.Message
 
         End Try
 
@@ -521,6 +524,7 @@ Partial Public Class UpgradeSQLTableFields
 
         Catch ex As Exception
             If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
+            If number <> 208 Then Return ex.Message
 
         End Try
 
@@ -667,6 +671,7 @@ Partial Public Class UpgradeSQLTableFields
 
         Catch ex As Exception
             If TypeOf ex Is SqlException Then number = CType(ex, SqlException).Number
+            If number <> 208 Then Return ex.Message
 
         End Try
 

@@ -69,10 +69,11 @@ Partial Public Class UpgradeSQLTableFields
                 da.Fill(ds, TableName)
             Catch ex As Exception
                 If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If Errnum <> 208 Then Return ex.Message
             End Try
             ' SQL Server error 208 is "invalid object name", taken here to mean the table is
-            ' missing. Any other error number, or a successful read that leaves Errnum at 0, takes
-            ' the existing-table path.
+            ' missing. Any other error number has returned its message; a successful read that
+            ' leaves Errnum at 0 takes the existing-table path.
             If Errnum = 208 Then
                 Try 'to open connection
                     sqlCon.Open()
@@ -205,6 +206,7 @@ Partial Public Class UpgradeSQLTableFields
                 da.Fill(ds, TableName)
             Catch ex As Exception
                 If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If Errnum <> 208 Then Return ex.Message
             End Try
             If Errnum = 208 Then
                 Try 'to open connection
@@ -319,6 +321,7 @@ Partial Public Class UpgradeSQLTableFields
                 da.Fill(ds, TableName)
             Catch ex As Exception
                 If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If Errnum <> 208 Then Return ex.Message
             End Try
             If Errnum = 208 Then
                 Try 'to open connection
@@ -430,6 +433,7 @@ Partial Public Class UpgradeSQLTableFields
                 da.Fill(ds, TableName)
             Catch ex As Exception
                 If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If Errnum <> 208 Then Return ex.Message
             End Try
             If Errnum = 208 Then
                 Try 'to open connection
@@ -542,6 +546,7 @@ Partial Public Class UpgradeSQLTableFields
                 da.Fill(ds, TableName)
             Catch ex As Exception
                 If TypeOf ex Is System.Data.SqlClient.SqlException Then Errnum = CType(ex, System.Data.SqlClient.SqlException).Number
+                If Errnum <> 208 Then Return ex.Message
             End Try
             If Errnum = 208 Then
                 Try 'to open connection

@@ -107,9 +107,9 @@ Partial Public Class UpgradeSQLTableFields
             DA.Fill(DS, TableName)
         Catch ex As Exception
             ' 208 is the SQL Server "invalid object name" error, meaning the table does not exist.
-            ' Any other error number leaves lErrNum non-zero but still falls through to the column
-            ' pass.
+            ' Any other error returns its message.
             If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If lErrNum <> 208 Then Return ex.Message
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then
@@ -261,9 +261,9 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DA.Fill(DS, TableName)
         Catch ex As Exception
-            ' Error 208 means the table is missing. Any other number falls through to the column
-            ' pass.
+            ' Error 208 means the table is missing. Any other error returns its message.
             If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If lErrNum <> 208 Then Return ex.Message
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then
@@ -399,9 +399,9 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DA.Fill(DS, TableName)
         Catch ex As Exception
-            ' Error 208 means the table is missing. Any other number falls through to the column
-            ' pass.
+            ' Error 208 means the table is missing. Any other error returns its message.
             If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If lErrNum <> 208 Then Return ex.Message
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then
@@ -548,9 +548,9 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DA.Fill(DS, TableName)
         Catch ex As Exception
-            ' Error 208 means the table is missing. Any other number falls through to the column
-            ' pass.
+            ' Error 208 means the table is missing. Any other error returns its message.
             If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If lErrNum <> 208 Then Return ex.Message
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then
@@ -698,9 +698,9 @@ Partial Public Class UpgradeSQLTableFields
         Try
             DA.Fill(DS, TableName)
         Catch ex As Exception
-            ' Error 208 means the table is missing. Any other number falls through to the column
-            ' pass.
+            ' Error 208 means the table is missing. Any other error returns its message.
             If TypeOf ex Is System.Data.SqlClient.SqlException Then lErrNum = CType(ex, System.Data.SqlClient.SqlException).Number
+            If lErrNum <> 208 Then Return ex.Message
         End Try
         'If we have an error then it is not created
         If lErrNum = 208 Then

@@ -14,8 +14,8 @@ Partial Public Class UpgradeSQLTableFields
     ''' Brings the WorkOrder table in line with the column list below. When GetDatabaseSchema is
     ''' set, it returns the schema text and never touches the database. Otherwise it returns one of
     ''' these: "WorkOrder Table = Created", a header followed by one vbCr-separated line per added
-    ''' field, "WorkOrder Table = NO Changes", or the message of the first connection or create
-    ''' error.
+    ''' field, "WorkOrder Table = NO Changes", or the message of the first existence check,
+    ''' connection or create error.
     ''' </summary>
     Public Function CheckWorkOrderTable() As String
 
@@ -103,10 +103,10 @@ Partial Public Class UpgradeSQLTableFields
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
             If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
+            If CheckError <> 208 Then Return sExp.Message
         End Try
 
-        ' Any other outcome takes the alter path, including a successful read or a different SQL
-        ' error.
+        ' A successful read takes the alter path; a different error has returned its message.
         If CheckError = 208 Then
             ' Make SURE the Table exists in the Database. If the table does not exist then
             ' Add the database schema and create it. 
@@ -263,6 +263,7 @@ PROC_EXIT:
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
             If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
+            If CheckError <> 208 Then Return sExp.Message
         End Try
 
         If CheckError = 208 Then
@@ -402,6 +403,7 @@ PROC_EXIT:
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
             If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
+            If CheckError <> 208 Then Return sExp.Message
         End Try
 
         If CheckError = 208 Then
@@ -543,6 +545,7 @@ PROC_EXIT:
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
             If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
+            If CheckError <> 208 Then Return sExp.Message
         End Try
 
         If CheckError = 208 Then
@@ -682,6 +685,7 @@ PROC_EXIT:
         Catch sExp As Exception
             ' 208 - Invalid object name 'tblAssemblyMaster'. 
             If TypeOf sExp Is SqlClient.SqlException Then CheckError = CType(sExp, SqlClient.SqlException).Number
+            If CheckError <> 208 Then Return sExp.Message
         End Try
 
         If CheckError = 208 Then

@@ -112,13 +112,15 @@ Partial Public Class UpgradeSQLTableFields
             ' table exists.
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
-            ' Only the error number is kept. If the table exists, lError stays 0.
+            ' Error 208 keeps only its number; any other error returns its message. If the table
+            ' exists, lError stays 0.
             If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If lError <> 208 Then Return exc.Message
         End Try
 
 
-        ' 208 is SQL Server's invalid object name error, meaning the table is missing. Any other
-        ' outcome, including a different error number, takes the ALTER path below.
+        ' 208 is SQL Server's invalid object name error, meaning the table is missing. Success
+        ' takes the ALTER path below; a different error has returned its message.
         If lError = 208 Then 'can't grab table then there are NO tables
 
             Try
@@ -299,10 +301,11 @@ ConnectionError:
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
             If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If lError <> 208 Then Return exc.Message
         End Try
 
 
-        ' 208 means the table is missing. Any other result goes to the ADD or ALTER path.
+        ' 208 means the table is missing. Success goes to the ADD or ALTER path.
         If lError = 208 Then 'can't grab table then there are NO tables
 
             Try
@@ -485,10 +488,11 @@ ConnectionError:
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
             If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If lError <> 208 Then Return exc.Message
         End Try
 
 
-        ' 208 means the table is missing. Any other result goes to the ADD or ALTER path.
+        ' 208 means the table is missing. Success goes to the ADD or ALTER path.
         If lError = 208 Then 'can't grab table then there are NO tables
 
             Try
@@ -662,10 +666,11 @@ ConnectionError:
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
             If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If lError <> 208 Then Return exc.Message
         End Try
 
 
-        ' 208 means the table is missing. Any other result goes to the ADD or ALTER path.
+        ' 208 means the table is missing. Success goes to the ADD or ALTER path.
         If lError = 208 Then 'can't grab table then there are NO tables
 
             Try
@@ -852,10 +857,11 @@ ConnectionError:
             ADOXSQLcmd.Fill(ds, sTableName)
         Catch exc As Exception
             If TypeOf exc Is SqlException Then lError = CType(exc, SqlException).Number   'Whatever problem we have it not an exist table error
+            If lError <> 208 Then Return exc.Message
         End Try
 
 
-        ' 208 means the table is missing. Any other result goes to the ADD or ALTER path.
+        ' 208 means the table is missing. Success goes to the ADD or ALTER path.
         If lError = 208 Then 'can't grab table then there are NO tables
 
             Try

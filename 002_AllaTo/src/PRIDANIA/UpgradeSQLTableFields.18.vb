@@ -86,6 +86,7 @@ Partial Public Class UpgradeSQLTableFields
             DA.Fill(DS, TableName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then Value = CType(ex, SqlException).Number
+            If Value <> 208 Then Return ex.Message
         End Try
 
         'now check if tabel exists
@@ -244,6 +245,7 @@ Partial Public Class UpgradeSQLTableFields
             DA.Fill(DS, TableName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then Value = CType(ex, SqlException).Number
+            If Value <> 208 Then Return ex.Message
         End Try
 
         'now check if tabel exists
@@ -392,6 +394,7 @@ Partial Public Class UpgradeSQLTableFields
             DA.Fill(DS, TableName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then Value = CType(ex, SqlException).Number
+            If Value <> 208 Then Return ex.Message
         End Try
 
         'now check if tabel exists
@@ -632,6 +635,7 @@ Partial Public Class UpgradeSQLTableFields
             DA.Fill(DS, TableName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then Value = CType(ex, SqlException).Number
+            If Value <> 208 Then Return ex.Message
         End Try
 
         'now check if tabel exists

@@ -104,10 +104,11 @@ Partial Public Class UpgradeSQLTableFields
 
         Try
             ' Fill opens and closes the connection itself, so the later steps open it explicitly.
-            ' Any result other than error 208, including success, leads to the alter branch.
+            ' Success leads to the alter branch; any error other than 208 returns its message.
             TempDataAdapter.Fill(TempDataSet, tempTableName)
         Catch aErr As Exception
             If TypeOf aErr Is SqlClient.SqlException Then TempNum = CType(aErr, SqlClient.SqlException).Number
+            If TempNum <> 208 Then Return aErr.Message
         End Try
 
 

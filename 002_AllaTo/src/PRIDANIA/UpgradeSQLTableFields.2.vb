@@ -100,14 +100,15 @@ Partial Public Class UpgradeSQLTableFields
         'Fill The DataSet
         Try
             ' Fill opens and closes the connection itself when it is closed. Only SQL error 208
-            ' (invalid object name) sends the method down the create path. A successful fill, or
-            ' any other SQL error number, is treated as an existing table and goes on to the ALTER
-            ' loop.
+            ' (invalid object name) sends the method down the create path. A successful fill is
+            ' treated as an existing table and goes on to the ALTER loop; any other error returns
+            ' its message.
             SqlDAP.Fill(DS, DCSDBName)
 
         Catch ex As Exception
             'Get The Sql Exception Number
             If TypeOf ex Is SqlException Then SqlExceptionErrorNumber = CType(ex, SqlException).Number
+            If SqlExceptionErrorNumber <> 208 Then Return ex.Message
         End Try
         'Check To See If Sql 208 Error ( Table Define Not Found ) = True, Meaning The Table Does Not Exist
         If SqlExceptionErrorNumber = 208 Then
@@ -116,8 +117,8 @@ Partial Public Class UpgradeSQLTableFields
                 ADOcon.Open()
             Catch ex As Exception
                 ' On every path a failure is returned as the exception message in place of a
-                ' status string, so the caller gets text rather than an exception for connection
-                ' or CREATE errors.
+                ' status string, so the caller gets text rather than an exception for existence
+                ' check, connection or CREATE errors.
                 Return ex.Message
             End Try
             'Run Create Query
@@ -302,6 +303,7 @@ Partial Public Class UpgradeSQLTableFields
             SqlDAP.Fill(DS, DCSDBName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then SqlExceptionErrorNumber = CType(ex, SqlException).Number
+            If SqlExceptionErrorNumber <> 208 Then Return ex.Message
         End Try
 
         'Check To See If Sql 208 Error ( Table Define Not Found ) = True, Meaning The Table Does Not Exist
@@ -473,6 +475,7 @@ Partial Public Class UpgradeSQLTableFields
         Catch ex As Exception
             'Get The Sql Exception Number
             If TypeOf ex Is SqlException Then SqlExceptionErrorNumber = CType(ex, SqlException).Number
+            If SqlExceptionErrorNumber <> 208 Then Return ex.Message
         End Try
 
         'Check To See If Sql 208 Error ( Table Define Not Found ) = True, Meaning The Table Does Not Exist
@@ -623,6 +626,7 @@ Partial Public Class UpgradeSQLTableFields
         Catch ex As Exception
             'Get The Sql Exception Number
             If TypeOf ex Is SqlException Then SqlExceptionErrorNumber = CType(ex, SqlException).Number
+            If SqlExceptionErrorNumber <> 208 Then Return ex.Message
         End Try
 
         'Check To See If Sql 208 Error ( Table Define Not Found ) = True, Meaning The Table Does Not Exist

@@ -143,10 +143,11 @@ Partial Public Class UpgradeSQLTableFields
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
             If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If Error_Renamed <> 208 Then Return ex.Message
         End Try
 
         ' 208 is SQL Server's invalid object name error, meaning the table does not exist. Any
-        ' other number falls through to the add and alter path.
+        ' other number has returned its message.
         If Error_Renamed = 208 Then 'This code assumes the error inspector returns error when the table does not exits.
             Try
                 SqlCn.Open()
@@ -293,6 +294,7 @@ Partial Public Class UpgradeSQLTableFields
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
             If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If Error_Renamed <> 208 Then Return ex.Message
         End Try
 
         ' 208 is the invalid object name error, so only a missing table takes the create path.
@@ -427,6 +429,7 @@ Partial Public Class UpgradeSQLTableFields
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
             If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If Error_Renamed <> 208 Then Return ex.Message
         End Try
 
         ' 208 is the invalid object name error, so only a missing table takes the create path.
@@ -561,6 +564,7 @@ Partial Public Class UpgradeSQLTableFields
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
             If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If Error_Renamed <> 208 Then Return ex.Message
         End Try
 
         ' 208 is the invalid object name error, so only a missing table takes the create path.
@@ -694,6 +698,7 @@ Partial Public Class UpgradeSQLTableFields
             da.Fill(ds, WhosCommand)
         Catch ex As Exception
             If TypeOf ex Is SqlClient.SqlException Then Error_Renamed = CType(ex, SqlClient.SqlException).Number
+            If Error_Renamed <> 208 Then Return ex.Message
         End Try
 
         ' 208 is the invalid object name error, so only a missing table takes the create path.

@@ -96,6 +96,7 @@ Partial Public Class UpgradeSQLTableFields
             da.Fill(ds, NewTable)
         Catch ex As Exception
             If TypeOf ex Is System.Data.SqlClient.SqlException Then lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
+            If lngErrNumber <> 208 Then Return ex.Message
         End Try
 
         'test ability of SQL to connect to SQL database 
@@ -104,7 +105,7 @@ Partial Public Class UpgradeSQLTableFields
         If lngErrNumber = 208 Then 'missing table set tableexists false
 
             ' 208 is SQL Server's "invalid object name". Any other Fill error, such as a failed
-            ' login, falls to the exists branch.
+            ' login, has returned its message.
             TableExists = False
 
         Else ' table exists is true
@@ -293,6 +294,7 @@ Partial Public Class UpgradeSQLTableFields
             da.Fill(ds, NewTable)
         Catch ex As Exception
             If TypeOf ex Is System.Data.SqlClient.SqlException Then lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
+            If lngErrNumber <> 208 Then Return ex.Message
         End Try
 
         'test ability of SQL to connect to SQL database 
@@ -300,7 +302,7 @@ Partial Public Class UpgradeSQLTableFields
         ' 1146 is if Access, 208 is for Sql
         If lngErrNumber = 208 Then 'missing table set tableexists false
 
-            ' Only error 208 means missing; any other Fill error counts as existing.
+            ' Only error 208 means missing; any other Fill error has returned its message.
             TableExists = False
 
         Else ' table exists is true
@@ -483,6 +485,7 @@ Partial Public Class UpgradeSQLTableFields
             da.Fill(ds, NewTable)
         Catch ex As Exception
             If TypeOf ex Is System.Data.SqlClient.SqlException Then lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
+            If lngErrNumber <> 208 Then Return ex.Message
         End Try
 
         'test ability of SQL to connect to SQL database 
@@ -490,7 +493,7 @@ Partial Public Class UpgradeSQLTableFields
         ' 1146 is if Access, 208 is for Sql
         If lngErrNumber = 208 Then 'missing table set tableexists false
 
-            ' Only error 208 means missing; any other Fill error counts as existing.
+            ' Only error 208 means missing; any other Fill error has returned its message.
             TableExists = False
 
         Else ' table exists is true
@@ -685,6 +688,7 @@ Partial Public Class UpgradeSQLTableFields
             da.Fill(ds, NewTable)
         Catch ex As Exception
             If TypeOf ex Is System.Data.SqlClient.SqlException Then lngErrNumber = CType(ex, System.Data.SqlClient.SqlException).Number
+            If lngErrNumber <> 208 Then Return ex.Message
         End Try
 
         'test ability of SQL to connect to SQL database 
@@ -692,7 +696,7 @@ Partial Public Class UpgradeSQLTableFields
         ' 1146 is if Access, 208 is for Sql
         If lngErrNumber = 208 Then 'missing table set tableexists false
 
-            ' Only error 208 means missing; any other Fill error counts as existing.
+            ' Only error 208 means missing; any other Fill error has returned its message.
             TableExists = False
 
         Else ' table exists is true

@@ -75,10 +75,11 @@ Partial Public Class UpgradeSQLTableFields
             Try
                 ' Fill serves only as an existence probe. It opens and closes the connection
                 ' itself, so the connection is closed afterwards. SQL Server error 208 is "invalid
-                ' object name". Any other failure falls through to the upgrade path.
+                ' object name". Any other failure returns its message.
                 SqlDataAdapter.Fill(DataSet, TableName)
             Catch SQLex As Exception
                 If TypeOf SQLex Is SqlClient.SqlException Then TSCode = CType(SQLex, SqlClient.SqlException).Number
+                If TSCode <> 208 Then Return SQLex.Message
             End Try
 
         End If
@@ -235,6 +236,7 @@ UpgradeResultReturn:
                 SqlDataAdapter.Fill(DataSet, TableName)
             Catch SQLex As Exception
                 If TypeOf SQLex Is SqlClient.SqlException Then TSCode = CType(SQLex, SqlClient.SqlException).Number
+                If TSCode <> 208 Then Return SQLex.Message
             End Try
 
 
@@ -391,6 +393,7 @@ UpgradeResultReturn:
                 SqlDataAdapter.Fill(DataSet, TableName)
             Catch SQLex As Exception
                 If TypeOf SQLex Is SqlClient.SqlException Then TSCode = CType(SQLex, SqlClient.SqlException).Number
+                If TSCode <> 208 Then Return SQLex.Message
             End Try
         End If
 

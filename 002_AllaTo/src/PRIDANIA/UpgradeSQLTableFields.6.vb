@@ -129,10 +129,11 @@ Partial Public Class UpgradeSQLTableFields
             SCRIPTAdapt.Fill(TABLEDS, TableName)
         Catch Exp As Exception
             If TypeOf Exp Is SqlException Then ErrNumber = CType(Exp, SqlException).Number
+            If ErrNumber <> 208 Then Return Exp.Message
         End Try
 
         ' SQL Server error 208 is "Invalid object name", taken here to mean the table is missing.
-        ' Every other outcome, including other errors, goes to the upgrade branch.
+        ' Success goes to the upgrade branch; other errors have returned their message.
         If ErrNumber = 208 Then
 
             Try
@@ -302,9 +303,10 @@ Function_Exit:
             SCRIPTAdapt.Fill(TABLEDS, TableName)
         Catch Exp As Exception
             If TypeOf Exp Is SqlException Then ErrNumber = CType(Exp, SqlException).Number
+            If ErrNumber <> 208 Then Return Exp.Message
         End Try
 
-        ' Only error 208 leads to creation; everything else goes to the upgrade branch.
+        ' Only error 208 leads to creation; success goes to the upgrade branch.
         If ErrNumber = 208 Then
 
             Try
@@ -459,9 +461,10 @@ Function_Exit:
             SCRIPTAdapt.Fill(TABLEDS, TableName)
         Catch Exp As Exception
             If TypeOf Exp Is SqlException Then ErrNumber = CType(Exp, SqlException).Number
+            If ErrNumber <> 208 Then Return Exp.Message
         End Try
 
-        ' Only error 208 leads to creation; everything else goes to the upgrade branch.
+        ' Only error 208 leads to creation; success goes to the upgrade branch.
         If ErrNumber = 208 Then
 
             Try
@@ -635,10 +638,11 @@ Function_Exit:
             SCRIPTAdapt.Fill(TABLEDS, TableName)
         Catch Exp As Exception
             If TypeOf Exp Is SqlException Then ErrNumber = CType(Exp, SqlException).Number
+            If ErrNumber <> 208 Then Return Exp.Message
         End Try
 
 
-        ' Only error 208 leads to creation; everything else goes to the upgrade branch.
+        ' Only error 208 leads to creation; success goes to the upgrade branch.
         If ErrNumber = 208 Then
             Try
                 SqlConnectionObj1.Open()

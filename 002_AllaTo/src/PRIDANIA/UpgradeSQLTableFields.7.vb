@@ -7,8 +7,8 @@ Partial Public Class UpgradeSQLTableFields
     ''' Brings the SalesLastItemNum table up to the column list below. It returns one of these
     ''' status texts: "SalesLastItemNum Table = Created", "SalesLastItemNum Table = NO Changes", the
     ''' table name followed by one vbCr-separated "Field  Added" line per new column, or the message
-    ''' of a failed open or create. When GetDatabaseSchema is True it returns the column definitions
-    ''' instead and runs no statement.
+    ''' of a failed existence check, open or create. When GetDatabaseSchema is True it returns the
+    ''' column definitions instead and runs no statement.
     ''' </summary>
     Public Function CheckSalesLastItemNumTable() As String
         'This function check to see if all of the required fields exist in
@@ -115,9 +115,9 @@ Partial Public Class UpgradeSQLTableFields
             myDataAdapter.Fill(myDataSet, myTable)
         Catch myERR As Exception
             ' SQL Server error 208 means the object name is invalid, i.e. the table is missing.
-            ' Any other error leaves myErrNum different from 208, so the ALTER pass runs as for an
-            ' existing table.
+            ' Any other error returns its message.
             If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If myErrNum <> 208 Then Return myERR.Message
         End Try
 
         ' Creation returns at once, so a new table gets neither the ALTER pass nor any
@@ -329,6 +329,7 @@ Partial Public Class UpgradeSQLTableFields
         Catch myERR As Exception
             ' Error 208 here, too, is the only result that leads to CREATE TABLE.
             If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If myErrNum <> 208 Then Return myERR.Message
         End Try
 
         If myErrNum = 208 Then
@@ -492,6 +493,7 @@ Partial Public Class UpgradeSQLTableFields
             myDataAdapter.Fill(myDataSet, myTable)
         Catch myERR As Exception
             If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If myErrNum <> 208 Then Return myERR.Message
         End Try
 
         If myErrNum = 208 Then
@@ -643,6 +645,7 @@ Partial Public Class UpgradeSQLTableFields
             myDataAdapter.Fill(myDataSet, myTable)
         Catch myERR As Exception
             If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If myErrNum <> 208 Then Return myERR.Message
         End Try
 
         If myErrNum = 208 Then
@@ -792,9 +795,9 @@ Partial Public Class UpgradeSQLTableFields
         Try
             myDataAdapter.Fill(myDataSet, myTable)
         Catch myERR As Exception
-            ' Only error 208 leads to CREATE TABLE; any other probe error goes on to the ALTER
-            ' pass.
+            ' Only error 208 leads to CREATE TABLE; any other probe error returns its message.
             If TypeOf myERR Is SqlClient.SqlException Then myErrNum = CType(myERR, SqlClient.SqlException).Number
+            If myErrNum <> 208 Then Return myERR.Message
         End Try
 
         If myErrNum = 208 Then

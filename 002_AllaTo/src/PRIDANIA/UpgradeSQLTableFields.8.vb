@@ -10,7 +10,7 @@ Partial Public Class UpgradeSQLTableFields
 
     ''' <summary>
     ''' Makes sure SerialNumbers exists with the listed columns. Returns "Created", the title with
-    ''' added fields, "NO Changes", or the message of a failed Open or CREATE.
+    ''' added fields, "NO Changes", or the message of a failed existence check, Open or CREATE.
     ''' </summary>
     Public Function CheckSerialNumbersTable() As String
         Dim cnConnectionStrings As New ConnectionStrings
@@ -72,7 +72,7 @@ Partial Public Class UpgradeSQLTableFields
         SQLSplit(Upperb) = Mid(SQLSplit(Upperb), 1, Len(Trim(SQLSplit(Upperb))) - 1)
         ' Elements 0 and 1 hold the table header and the AutoNumber key. The schema output and the
         ' column loop both start at element 2, so the key column is never added or altered.
-        SQLSplit(0) = SQLSplit(0) & (SQLSplit(1))
+        SQLSplit(0) = SQLSplit(0) & "," & (SQLSplit(1))
 
 
         ' Schema mode returns the column layout, one fragment per line, before any database
@@ -92,10 +92,11 @@ Partial Public Class UpgradeSQLTableFields
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
             If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
+            If No4 <> 208 Then Return exSQL.Message
         End Try
 
         ' SQL Server error 208 is an invalid object name, meaning the table is missing. Any other
-        ' error number falls through to the column loop as if the table existed.
+        ' error returns its message.
         If No4 = 208 Then
             'Table "SerialNumbers" does not exist
             'Create Table SerialNumbers
@@ -154,7 +155,7 @@ Partial Public Class UpgradeSQLTableFields
 
             If ErrOccurred = True Then
                 'for some reason the field is in the table already with the wrong type so try altering it to the correct type
-                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & SQLSplit(i)
+                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(SQLSplit(i))
                 Try
                     cmdSQL.ExecuteNonQuery()
                     ErrOccurred = False
@@ -225,7 +226,7 @@ Partial Public Class UpgradeSQLTableFields
         Upperb = SQLSplit.GetUpperBound(0)
         ' The same one-leading-space rule applies to the closing fragment.
         SQLSplit(Upperb) = Mid(SQLSplit(Upperb), 1, Len(Trim(SQLSplit(Upperb))) - 1)
-        SQLSplit(0) = SQLSplit(0) & (SQLSplit(1))
+        SQLSplit(0) = SQLSplit(0) & "," & (SQLSplit(1))
 
 
         If GetDatabaseSchema = True Then
@@ -241,6 +242,7 @@ Partial Public Class UpgradeSQLTableFields
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
             If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
+            If No4 <> 208 Then Return exSQL.Message
         End Try
 
         If No4 = 208 Then
@@ -293,7 +295,7 @@ Partial Public Class UpgradeSQLTableFields
 
             If ErrOccurred = True Then
                 'for some reason the field is in the table already with the wrong type so try altering it to the correct type
-                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & SQLSplit(i)
+                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(SQLSplit(i))
                 Try
                     cmdSQL.ExecuteNonQuery()
                     ErrOccurred = False
@@ -360,7 +362,7 @@ Partial Public Class UpgradeSQLTableFields
         SQLSplit = Split(cmdAddColumn.CommandText, ",")
         Upperb = SQLSplit.GetUpperBound(0)
         SQLSplit(Upperb) = Mid(SQLSplit(Upperb), 1, Len(Trim(SQLSplit(Upperb))) - 1)
-        SQLSplit(0) = SQLSplit(0) & (SQLSplit(1))
+        SQLSplit(0) = SQLSplit(0) & "," & (SQLSplit(1))
 
 
         If GetDatabaseSchema = True Then
@@ -376,6 +378,7 @@ Partial Public Class UpgradeSQLTableFields
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
             If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
+            If No4 <> 208 Then Return exSQL.Message
         End Try
 
         If No4 = 208 Then
@@ -428,7 +431,7 @@ Partial Public Class UpgradeSQLTableFields
 
             If ErrOccurred = True Then
                 'for some reason the field is in the table already with the wrong type so try altering it to the correct type
-                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & SQLSplit(i)
+                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(SQLSplit(i))
                 Try
                     cmdSQL.ExecuteNonQuery()
                     ErrOccurred = False
@@ -495,7 +498,7 @@ Partial Public Class UpgradeSQLTableFields
         SQLSplit = Split(cmdAddColumn.CommandText, ",")
         Upperb = SQLSplit.GetUpperBound(0)
         SQLSplit(Upperb) = Mid(SQLSplit(Upperb), 1, Len(Trim(SQLSplit(Upperb))) - 1)
-        SQLSplit(0) = SQLSplit(0) & (SQLSplit(1))
+        SQLSplit(0) = SQLSplit(0) & "," & (SQLSplit(1))
 
 
         If GetDatabaseSchema = True Then
@@ -511,6 +514,7 @@ Partial Public Class UpgradeSQLTableFields
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
             If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
+            If No4 <> 208 Then Return exSQL.Message
         End Try
 
         If No4 = 208 Then
@@ -563,7 +567,7 @@ Partial Public Class UpgradeSQLTableFields
 
             If ErrOccurred = True Then
                 'for some reason the field is in the table already with the wrong type so try altering it to the correct type
-                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & SQLSplit(i)
+                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(SQLSplit(i))
                 Try
                     cmdSQL.ExecuteNonQuery()
                     ErrOccurred = False
@@ -644,7 +648,7 @@ Partial Public Class UpgradeSQLTableFields
         SQLSplit = Split(cmdAddColumn.CommandText, ",")
         Upperb = SQLSplit.GetUpperBound(0)
         SQLSplit(Upperb) = Mid(SQLSplit(Upperb), 1, Len(Trim(SQLSplit(Upperb))) - 1)
-        SQLSplit(0) = SQLSplit(0) & (SQLSplit(1))
+        SQLSplit(0) = SQLSplit(0) & "," & (SQLSplit(1))
         ' Indexes 9 and 10 are Grade and SalesTaxPercent only while the column order stays as
         ' written: 0 header, 1 key, 2 SupplierName through 8 EmailAddress. A column inserted above
         ' them shifts both. Only the ADD and ALTER statements use these named forms. The CREATE
@@ -666,6 +670,7 @@ Partial Public Class UpgradeSQLTableFields
             DataAdapter.Fill(SQLTable, TableName)
         Catch exSQL As Exception
             If TypeOf exSQL Is SqlException Then No4 = CType(exSQL, SqlException).Number
+            If No4 <> 208 Then Return exSQL.Message
         End Try
 
         ' Error 208 means the table is missing; the CREATE then runs with the unnamed defaults,
@@ -720,7 +725,7 @@ Partial Public Class UpgradeSQLTableFields
 
             If ErrOccurred = True Then
                 'for some reason the field is in the table already with the wrong type so try altering it to the correct type
-                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & SQLSplit(i)
+                cmdSQL.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(SQLSplit(i))
                 Try
                     cmdSQL.ExecuteNonQuery()
                     ErrOccurred = False

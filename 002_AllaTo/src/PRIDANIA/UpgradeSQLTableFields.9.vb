@@ -100,10 +100,11 @@ Partial Public Class UpgradeSQLTableFields
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
+            If ErrNum <> 208 Then Return ex.Message
         End Try
 
         ' SQL Server error 208 is "Invalid object name", meaning the table is missing. Any other
-        ' error number falls through to the ALTER loop.
+        ' error has returned its message.
         If ErrNum = 208 Then
             Try
                 SQLDB.Open()
@@ -231,6 +232,7 @@ Partial Public Class UpgradeSQLTableFields
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
+            If ErrNum <> 208 Then Return ex.Message
         End Try
 
         ' Error 208 means the table is missing, so it is created with every column and no ALTER
@@ -353,6 +355,7 @@ Partial Public Class UpgradeSQLTableFields
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
+            If ErrNum <> 208 Then Return ex.Message
         End Try
 
         ' Error 208 means the table is missing, so it is created with every column.
@@ -473,6 +476,7 @@ Partial Public Class UpgradeSQLTableFields
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
+            If ErrNum <> 208 Then Return ex.Message
         End Try
 
         ' Error 208 means the table is missing, so it is created with every column.
@@ -610,6 +614,7 @@ Partial Public Class UpgradeSQLTableFields
             SQLAdapter.Fill(SQLData, FieldName)
         Catch ex As Exception
             If TypeOf ex Is SqlException Then ErrNum = DirectCast(ex, SqlException).Number
+            If ErrNum <> 208 Then Return ex.Message
         End Try
 
         ' Error 208 means the table is missing, so it is created with every column.

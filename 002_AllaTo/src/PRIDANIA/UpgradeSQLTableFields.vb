@@ -78,9 +78,11 @@ Partial Public Class UpgradeSQLTableFields
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
             If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
+            If CheckTableNum <> 208 Then Return myerror.Message
         End Try
         ' SQL Server error 208 is an invalid object name, taken here to mean the table does not
-        ' exist. A successful read or any other error number goes on to the column checks.
+        ' exist. A successful read goes on to the column checks; any other error has returned
+        ' its message.
         If CheckTableNum = 208 Then
             Try
                 Cn.Open()
@@ -220,6 +222,7 @@ Partial Public Class UpgradeSQLTableFields
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
             If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
+            If CheckTableNum <> 208 Then Return myerror.Message
         End Try
         ' Error 208 means the table is missing, so it is created whole.
         If CheckTableNum = 208 Then
@@ -349,6 +352,7 @@ Partial Public Class UpgradeSQLTableFields
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
             If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
+            If CheckTableNum <> 208 Then Return myerror.Message
         End Try
         ' Error 208 means the table is missing, so it is created whole.
         If CheckTableNum = 208 Then
@@ -477,6 +481,7 @@ Partial Public Class UpgradeSQLTableFields
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
             If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
+            If CheckTableNum <> 208 Then Return myerror.Message
         End Try
         ' Error 208 means the table is missing, so it is created whole.
         If CheckTableNum = 208 Then
@@ -606,6 +611,7 @@ Partial Public Class UpgradeSQLTableFields
             Sqlstatement.Fill(ds, CheckTable)
         Catch myerror As Exception
             If TypeOf myerror Is SqlException Then CheckTableNum = CType(myerror, SqlException).Number
+            If CheckTableNum <> 208 Then Return myerror.Message
         End Try
         ' Error 208 means the table is missing, so it is created whole.
         If CheckTableNum = 208 Then
