@@ -50,9 +50,9 @@ Partial Public Class UpgradeSQLTableFields
         vbstr(vbstrHi) = Mid(vbstr(vbstrHi), 1, Len(Trim(vbstr(vbstrHi))) - 1) 'remove last ')'
         ' Element 1 is folded into element 0 and then skipped, because every loop below starts at
         ' 2.
-        vbstr(0) = vbstr(0) & vbstr(1)   'Fix Create parameters
+        vbstr(0) = vbstr(0) & "," & vbstr(1)   'Fix Create parameters
         'Change SQL Create Schema string to match conversions applied in Visual Basic code
-        vbstr(2) = " BurdenCost float NOT NULL CONSTRAINT BurdenCost DEFAULT (0)"
+        vbstr(2) = " BurdenCost float NOT NULL CONSTRAINT DF_BurdenCost DEFAULT (0)"
         ' When GetDatabaseSchema is set, the database is not touched. The layout is element 0,
         ' then elements 2 upward, joined by Chr(13) only, with no line feed.
         If GlobalS.GetDatabaseSchema Then
@@ -128,7 +128,7 @@ Partial Public Class UpgradeSQLTableFields
                     ' recorded in vbCode.
                     If AddDelField = False Then vbCode = vbCode & Chr(13) & vbstr(i) & " Field  Added "
                     If AddDelField Then 'Field exist so change field
-                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + vbstr(i)
+                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + AlterColumnText(vbstr(i))
                         Try 'to modify the Table
                             SQLCmd.ExecuteNonQuery()
                             AddDelField = False
@@ -188,7 +188,7 @@ Partial Public Class UpgradeSQLTableFields
         ' " ItemReason ntext NULL )" has one leading space and no trailing one, so Trim removes
         ' one character and the cut drops " )".
         vbstr(vbstrHi) = Mid(vbstr(vbstrHi), 1, Len(Trim(vbstr(vbstrHi))) - 1) 'remove last ')'
-        vbstr(0) = vbstr(0) & vbstr(1)   'Fix Create parameters
+        vbstr(0) = vbstr(0) & "," & vbstr(1)   'Fix Create parameters
         'Change SQL Create Schema string to match conversions applied in Visual Basic code
         vbstr(3) = " ItemNum int NOT NULL CONSTRAINT ItemNum DEFAULT (0)"
         vbstr(7) = " Qty int NOT NULL CONSTRAINT Qty DEFAULT (0)"
@@ -247,7 +247,7 @@ Partial Public Class UpgradeSQLTableFields
                     End Try
                     If AddDelField = False Then vbCode = vbCode & Chr(13) & vbstr(i) & " Field  Added "
                     If AddDelField Then 'Field exist so change field
-                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + vbstr(i)
+                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + AlterColumnText(vbstr(i))
                         Try 'to modify the Table
                             SQLCmd.ExecuteNonQuery()
                             AddDelField = False
@@ -303,7 +303,7 @@ Partial Public Class UpgradeSQLTableFields
         ' The last element ends in ") " and Trim removes one leading and one trailing space, so
         ' the cut drops " ) " (three characters).
         vbstr(vbstrHi) = Mid(vbstr(vbstrHi), 1, Len(Trim(vbstr(vbstrHi))) - 1) 'remove last ')'
-        vbstr(0) = vbstr(0) & vbstr(1)   'Fix Create parameters
+        vbstr(0) = vbstr(0) & "," & vbstr(1)   'Fix Create parameters
         'Change SQL Create Schema string to match conversions applied in Visual Basic code
         vbstr(12) = " WhatToDo int NOT NULL CONSTRAINT WhatToDo DEFAULT (0)"
         vbstr(16) = " NewLastItemNum int NOT NULL CONSTRAINT NewLastItemNum DEFAULT (0)"
@@ -362,7 +362,7 @@ Partial Public Class UpgradeSQLTableFields
                     End Try
                     If AddDelField = False Then vbCode = vbCode & Chr(13) & vbstr(i) & " Field  Added "
                     If AddDelField Then 'Field exist so change field
-                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + vbstr(i)
+                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + AlterColumnText(vbstr(i))
                         Try 'to modify the Table
                             SQLCmd.ExecuteNonQuery()
                             AddDelField = False
@@ -418,9 +418,9 @@ Partial Public Class UpgradeSQLTableFields
         ' The last element is index 2, which is overwritten below, so the result of this cut is
         ' not used.
         vbstr(vbstrHi) = Mid(vbstr(vbstrHi), 1, Len(Trim(vbstr(vbstrHi))) - 1) 'remove last ')'
-        vbstr(0) = vbstr(0) & vbstr(1)   'Fix Create parameters
+        vbstr(0) = vbstr(0) & "," & vbstr(1)   'Fix Create parameters
         'Change SQL Create Schema string to match conversions applied in Visual Basic code
-        vbstr(2) = " LastECONum int NOT NULL CONSTRAINT LastECONum DEFAULT (0)"
+        vbstr(2) = " LastECONum int NOT NULL CONSTRAINT DF_LastECONum DEFAULT (0)"
         If GlobalS.GetDatabaseSchema Then
             Dim vbCode As String = vbstr(0)
             For i As Integer = 2 To vbstrHi
@@ -474,7 +474,7 @@ Partial Public Class UpgradeSQLTableFields
                     End Try
                     If AddDelField = False Then vbCode = vbCode & Chr(13) & vbstr(i) & " Field  Added "
                     If AddDelField Then 'Field exist so change field
-                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + vbstr(i)
+                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + AlterColumnText(vbstr(i))
                         Try 'to modify the Table
                             SQLCmd.ExecuteNonQuery()
                             AddDelField = False
@@ -531,7 +531,7 @@ Partial Public Class UpgradeSQLTableFields
         ' The last element is index 2, which is overwritten below, so the result of this cut is
         ' not used.
         vbstr(vbstrHi) = Mid(vbstr(vbstrHi), 1, Len(Trim(vbstr(vbstrHi))) - 1) 'remove last ')'
-        vbstr(0) = vbstr(0) & vbstr(1)   'Fix Create parameters
+        vbstr(0) = vbstr(0) & "," & vbstr(1)   'Fix Create parameters
         'Change SQL Create Schema string to match conversions applied in Visual Basic code
         vbstr(2) = " LastWONumber int NOT NULL CONSTRAINT LastWONumber DEFAULT (0)"
         If GlobalS.GetDatabaseSchema Then
@@ -587,7 +587,7 @@ Partial Public Class UpgradeSQLTableFields
                     End Try
                     If AddDelField = False Then vbCode = vbCode & Chr(13) & vbstr(i) & " Field  Added "
                     If AddDelField Then 'Field exist so change field
-                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + vbstr(i)
+                        SQLCmd.CommandText = "ALTER TABLE " + TableName + " ALTER COLUMN " + AlterColumnText(vbstr(i))
                         Try 'to modify the Table
                             SQLCmd.ExecuteNonQuery()
                             AddDelField = False
