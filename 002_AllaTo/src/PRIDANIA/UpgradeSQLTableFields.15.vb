@@ -92,7 +92,7 @@ Partial Public Class UpgradeSQLTableFields
         ColumnLine(ColMaxRows) = VB.Mid(ColumnLine(ColMaxRows), 1, VB.Len(VB.Trim(ColumnLine(ColMaxRows))) - 1)
         ' Pieces 0 and 1 are joined so the key column shows as one line in the schema listing.
         ' They are never sent as ALTER statements, which is why every loop starts at 2.
-        ColumnLine(0) = ColumnLine(0) & ColumnLine(1)
+        ColumnLine(0) = ColumnLine(0) & "," & ColumnLine(1)
         'See if we just need to get the names
         If GetDatabaseSchema = True Then
             CheckLevelMasterTable = ColumnLine(0)
@@ -163,7 +163,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
             If GoodResult = True Then
                 'If We Couldn't add the Row then Alter it (if we could not add it it probably exists)
-                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColumnLine(I)
+                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColumnLine(I))
                 Try
                     sa.ExecuteNonQuery()
                     GoodResult = False
@@ -249,7 +249,7 @@ Partial Public Class UpgradeSQLTableFields
         ColumnLine = sSQL.Split(New Char() {","c})
         ColMaxRows = ColumnLine.GetUpperBound(0)
         ColumnLine(ColMaxRows) = VB.Mid(ColumnLine(ColMaxRows), 1, VB.Len(VB.Trim(ColumnLine(ColMaxRows))) - 1)
-        ColumnLine(0) = ColumnLine(0) & ColumnLine(1)
+        ColumnLine(0) = ColumnLine(0) & "," & ColumnLine(1)
         'See if we just need to get the names
         If GetDatabaseSchema = True Then
             CheckPlanTable = ColumnLine(0)
@@ -309,7 +309,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
             If GoodResult = True Then
                 'If We Couldn't add the Row then Alter it (if we could not add it it probably exists)
-                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColumnLine(I)
+                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColumnLine(I))
                 Try
                     sa.ExecuteNonQuery()
                     GoodResult = False
@@ -385,7 +385,7 @@ Partial Public Class UpgradeSQLTableFields
         ' positional, so inserting a column before ItemQty in the CREATE text would make it
         ' overwrite a different column. The CREATE text was captured before this change, so only
         ' ADD, ALTER and the schema listing use the named form.
-        ColumnLine(0) = ColumnLine(0) & ColumnLine(1)
+        ColumnLine(0) = ColumnLine(0) & "," & ColumnLine(1)
         ' 12/10/13 Added Look Like This - ItemQty int NOT NULL CONSTRAINT ItemQty DEFAULT (0)
         ColumnLine(6) = " ItemQty int NOT NULL CONSTRAINT ItemQty DEFAULT (0)"
         'See if we just need to get the names
@@ -447,7 +447,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
             If GoodResult = True Then
                 'If We Couldn't add the Row then Alter it (if we could not add it it probably exists)
-                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColumnLine(I)
+                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColumnLine(I))
                 Try
                     sa.ExecuteNonQuery()
                     GoodResult = False
@@ -531,7 +531,7 @@ Partial Public Class UpgradeSQLTableFields
         ' ParentAssemblyNumber, 3 ChildPartNum, 4 Units, 6 RefDes, 7 PartIsAnAssembly). Reordering
         ' or inserting columns above them shifts these indexes. The CREATE statement keeps its own
         ' unnamed defaults, so the named constraints reach only ADD, ALTER and the schema listing.
-        ColumnLine(0) = ColumnLine(0) & ColumnLine(1)
+        ColumnLine(0) = ColumnLine(0) & "," & ColumnLine(1)
         ' 12/10/13 Added Look Like This - Quantity int NOT NULL CONSTRAINT Quantity DEFAULT (0)
         ColumnLine(5) = " Quantity int NOT NULL CONSTRAINT Quantity DEFAULT (0)"
         ' 03/13/19 Added Look Like This - ItemNumber int NOT NULL CONSTRAINT ItemNumber DEFAULT (0)
@@ -596,7 +596,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
             If GoodResult = True Then
                 'If We Couldn't add the Row then Alter it (if we could not add it it probably exists)
-                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColumnLine(I)
+                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColumnLine(I))
                 Try
                     sa.ExecuteNonQuery()
                     GoodResult = False
@@ -681,12 +681,12 @@ Partial Public Class UpgradeSQLTableFields
         ' OffsetDays (2 AssemblyNumber, 3 AssemblyName, 6 RevNum to 11 ReleasedDate). Inserting a
         ' column before any of them in the CREATE text makes the override land on the wrong
         ' column.
-        ColumnLine(0) = ColumnLine(0) & ColumnLine(1)
+        ColumnLine(0) = ColumnLine(0) & "," & ColumnLine(1)
         ' This and the next two overrides act only on ADD, ALTER and the schema listing. The
         ' CREATE statement keeps the text written above.
         ColumnLine(4) = " LastItemNum int NOT NULL CONSTRAINT LastItemNum DEFAULT (0)"
         ColumnLine(5) = " LaborHrs float NOT NULL CONSTRAINT LaborHrs DEFAULT (0)"
-        ColumnLine(12) = " OffsetDays float NOT NULL CONSTRAINT OffsetDays DEFAULT (0)"
+        ColumnLine(12) = " OffsetDays int NOT NULL CONSTRAINT OffsetDays DEFAULT (0)"
         'See if we just need to get the names
         If GetDatabaseSchema = True Then
             CheckReleasedAssemblyNameTable = ColumnLine(0)
@@ -746,7 +746,7 @@ Partial Public Class UpgradeSQLTableFields
             End If
             If GoodResult = True Then
                 'If We Couldn't add the Row then Alter it (if we could not add it it probably exists)
-                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & ColumnLine(I)
+                sa.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & AlterColumnText(ColumnLine(I))
                 Try
                     sa.ExecuteNonQuery()
                     GoodResult = False
