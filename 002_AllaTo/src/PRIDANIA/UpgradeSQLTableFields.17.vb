@@ -82,7 +82,7 @@ Partial Public Class UpgradeSQLTableFields
         ' Fields(1) is used only here. The hard-coded indexes below follow the column order in the
         ' CREATE text: 6 ItemQty, 13 OperationItemNum, 14 SignOffItemNum, 15 LeadDays. Adding or
         ' moving a column in the CREATE text shifts them.
-        Fields(0) = Fields(0) & Fields(1)
+        Fields(0) = Fields(0) & "," & Fields(1)
 
         'Take care of trapping and reseting default values to zero instead of null
         Fields(6) = " ItemQty int NOT NULL CONSTRAINT ItemQty DEFAULT (0)"
@@ -182,7 +182,7 @@ Partial Public Class UpgradeSQLTableFields
 
                 'Change Field
                 If sResult = True Then
-                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & Fields(I)
+                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & AlterColumnText(Fields(I))
 
                     Try
                         sqlA.ExecuteNonQuery()
@@ -279,7 +279,7 @@ ConnectionError:
         ' The last piece " SerialNumber ntext NULL ) " becomes " SerialNumber ntext NULL".
         Fields(FieldCount) = Mid(Fields(FieldCount), 1, (Len(Trim(Fields(FieldCount))) - 1))
         ' Inserting a column before QtyUsed or PartUnitCost shifts indexes 5 and 8.
-        Fields(0) = Fields(0) & Fields(1)
+        Fields(0) = Fields(0) & "," & Fields(1)
 
         'Take care of trapping and reseting default values to zero instead of null
         Fields(5) = " QtyUsed int NOT NULL CONSTRAINT QtyUsed DEFAULT (0)"
@@ -364,7 +364,7 @@ ConnectionError:
 
                 'Change Field
                 If sResult = True Then
-                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & Fields(I)
+                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & AlterColumnText(Fields(I))
 
                     Try
                         sqlA.ExecuteNonQuery()
@@ -469,7 +469,7 @@ ConnectionError:
         ' The last piece " BOClosed BIT NOT NULL default 0 ) " becomes " BOClosed BIT NOT NULL
         ' default 0".
         Fields(FieldCount) = Mid(Fields(FieldCount), 1, (Len(Trim(Fields(FieldCount))) - 1))
-        Fields(0) = Fields(0) & Fields(1)
+        Fields(0) = Fields(0) & "," & Fields(1)
 
         'Take care of trapping and reseting default values to zero instead of null
         Fields(13) = " TotalPOCost float NOT NULL CONSTRAINT TotalPOCost DEFAULT (0)"
@@ -550,7 +550,7 @@ ConnectionError:
 
                 'Change Field
                 If sResult = True Then
-                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & Fields(I)
+                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & AlterColumnText(Fields(I))
 
                     Try
                         sqlA.ExecuteNonQuery()
@@ -645,10 +645,10 @@ ConnectionError:
         ' The last piece " SubLevel BIT NOT NULL default 0 ) " becomes " SubLevel BIT NOT NULL
         ' default 0".
         Fields(FieldCount) = Mid(Fields(FieldCount), 1, (Len(Trim(Fields(FieldCount))) - 1))
-        Fields(0) = Fields(0) & Fields(1)
+        Fields(0) = Fields(0) & "," & Fields(1)
 
         'Take care of trapping and reseting default values to zero instead of null
-        Fields(6) = " ItemQty INT NOT NULL CONSTRAINT ItemQty DEFAULT (0)"
+        Fields(6) = " ItemQty INT NOT NULL CONSTRAINT BuildOrderItemQty DEFAULT (0)"
 
         'Take care of trapping and reseting default values to zero instead of null
         Fields(7) = " OffsetDays INT NOT NULL CONSTRAINT OffsetDays DEFAULT (0)"
@@ -728,7 +728,7 @@ ConnectionError:
 
                 'Change Field
                 If sResult = True Then
-                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & Fields(I)
+                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & AlterColumnText(Fields(I))
 
                     Try
                         sqlA.ExecuteNonQuery()
@@ -827,7 +827,7 @@ ConnectionError:
         ' The last piece " SalesOrderNum nvarchar(20) NULL ) " becomes " SalesOrderNum
         ' nvarchar(20) NULL".
         Fields(FieldCount) = Mid(Fields(FieldCount), 1, (Len(Trim(Fields(FieldCount))) - 1))
-        Fields(0) = Fields(0) & Fields(1)
+        Fields(0) = Fields(0) & "," & Fields(1)
 
         'Take care of trapping and reseting default values to zero instead of null
         Fields(5) = " QtyRequired int NOT NULL CONSTRAINT QtyRequired DEFAULT (0)"
@@ -842,7 +842,7 @@ ConnectionError:
         Fields(8) = " LeadTime float NOT NULL CONSTRAINT LeadTime DEFAULT (0)"
 
         'Take care of trapping and reseting default values to zero instead of null
-        Fields(9) = " PartUnitCost float NOT NULL CONSTRAINT PartUnitCost DEFAULT (0)"
+        Fields(9) = " PartUnitCost float NOT NULL CONSTRAINT BuildOrderPartUnitCost DEFAULT (0)"
 
         If GlobalS.GetDatabaseSchema = True Then
             Changes = Fields(0)
@@ -919,7 +919,7 @@ ConnectionError:
 
                 'Change Field
                 If sResult = True Then
-                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & Fields(I)
+                    sqlA.CommandText = "ALTER TABLE " & sTableName & " ALTER COLUMN " & AlterColumnText(Fields(I))
 
                     Try
                         sqlA.ExecuteNonQuery()
