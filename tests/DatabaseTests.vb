@@ -52,6 +52,26 @@ Public Class DatabaseTests
         End Using
     End Sub
 
+    ' Display Schema in SQL mode lists each key column as its CREATE writes it, IDENTITY(1,1), and OffsetDays as the int
+    ' that AssemblyName's and ReleasedAssemblyName's CREATE make.
+    <Fact>
+    Public Sub SqlSchemaListsTheKeyAndOffsetDaysAsTheCreateMakesThem()
+        Using db As New AllaToSqlDb
+            db.Use()
+            GlobalS.GetDatabaseSchema = True
+            Try
+                Dim reports = RunChecks(True)
+                Assert.True(reports.Where(Function(r) r.Contains("IDENTITY(1,1)")).Count() >= 75)
+                Assert.All(reports, Sub(r) Assert.DoesNotContain("IDENTITY(11)", r))
+                For Each t In {"AssemblyName", "ReleasedAssemblyName"}
+                    Assert.Contains(reports, Function(r) r.Contains(".dbo." & t & " (") AndAlso r.Contains(vbCr & " OffsetDays int NOT NULL"))
+                Next
+            Finally
+                GlobalS.GetDatabaseSchema = False
+            End Try
+        End Using
+    End Sub
+
     ' ECOInfo's searches write #date# literals and the word False/True for Yes/No; the closed ECO reads back typed.
     <Theory>
     <InlineData(False)>
