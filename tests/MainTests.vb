@@ -659,4 +659,23 @@ Public Class MainSqlImportTests
         ' Tables that have no file are left empty.
         Assert.Equal(0, New LastNumInfo().GetLastPONum())
     End Sub
+
+    <Fact>
+    Public Sub SqlImportKeepsTheNumbersThatTheExportWrote()
+        File.WriteAllText(GlobalS.SystemBaseDir & "Import/WarehouseNames.xml",
+                          "<NewDataSet><WarehouseNames><AutoNumber>5</AutoNumber><WareHouseNum>7</WareHouseNum><WareHouseName>Dock</WareHouseName></WarehouseNames></NewDataSet>")
+        MainTests.OnConfig("sql", AddressOf MainTests.DoubleClickImportBox,
+                           Function(f)
+                               Dim q = TryCast(f, SQLImportFrm)
+                               If q Is Nothing Then Return False
+                               AllaToDb.Later(f, Sub()
+                                                     q.ImportDataCmd.PerformClick()
+                                                     q.ImportWholesaleXMLCmd.PerformClick()
+                                                     f.Close()
+                                                 End Sub)
+                               Return True
+                           End Function)
+        Dim names = New WareHouseInfo().LoadWarehouseDataset().Tables("WarehouseNames").Rows.Cast(Of DataRow)
+        Assert.Equal({"5|7|Dock"}, names.Select(Function(r) r("AutoNumber") & "|" & r("WareHouseNum") & "|" & r("WareHouseName")))
+    End Sub
 End Class
