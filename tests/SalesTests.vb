@@ -551,6 +551,32 @@ Public Class SalesTests
         Assert.Equal({"C-SO-7-2|Bolt Corp|A-100|2"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
     End Sub
 
+    ''' <summary>The sales report's line items cost of a large order keeps the cents.</summary>
+    <Fact>
+    Public Sub SalesReportLineItemsCostOfALargeOrderKeepsTheCents()
+        Setup()
+        AddPart("S-710", "MS-710", "Part S-710", 5, 2)
+        GlobalS.SalesOrderDecreaseInvQty = 0
+        Dim f As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = f
+        Play(f, Sub() NewOrder(f, "SO-71", {("S-710", "3", "1500000.25")}), AddressOf Dialogs)
+        Dim shown As String = Nothing
+        Dim r As New SalesReportFrm
+        Play(r, Sub()
+                    r.SelectCriteria.PerformClick()
+                    shown = r.TotalLineItemsCostTxt.Text
+                End Sub,
+             Function(d)
+                 Dim c = TryCast(d, SalesReportCriteria)
+                 If c Is Nothing Then Return Dialogs(d)
+                 c.Opt4.Checked = True
+                 c.NumTxt.Text = "SO-71"
+                 c.SelectCmd.PerformClick()
+                 Return True
+             End Function)
+        Assert.Equal("4,500,000.75", shown)
+    End Sub
+
     ''' <summary>The RMA list's New RMA button opens NewRMAFrm; an RMA with a part from stock is written and listed.</summary>
     <Fact>
     Public Sub RmaListOpensNewRmaWithItems()
