@@ -739,7 +739,38 @@ Public Class BarcodeTests
         End Using
     End Sub
 
-    ''' <summary>Answers the file dialog the screen opens next (its window is not among Application.OpenForms) with a path.</summary>
+    <Fact>
+    Public Sub APartsPictureIsKeptWhenTheUploadIsCancelledOrUnreadable()
+        StockAndPeople()
+        Dim stored = GlobalS.SystemImageDir & "R-100" & GlobalS.PictureType
+        Using bmp As New Drawing.Bitmap(64, 48)
+            bmp.Save(stored, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim broken = db.Root & "/broken.jpg"
+        File.WriteAllText(broken, "not a picture")
+        Dim msgs = Through("ResizeAndUploadImageMnu", Function(f)
+                                                          Dim r = TryCast(f, ResizeAndUploadPictureFrm)
+                                                          If r Is Nothing Then Return False
+                                                          Later(f, Sub()
+                                                                       r.StockNumOpt.Checked = True
+                                                                       Type(r.EnterTxt, "R-100" & vbCr)
+                                                                       r.SearchLst.SelectedIndex = 0
+                                                                       Raise(r.SearchLst, "OnDoubleClick")
+                                                                       ' Overwrite is answered yes, then the file dialog is cancelled; then a file that is no picture is chosen.
+                                                                       ChooseFile(r, r.OpenFileDialog1, Nothing)
+                                                                       r.UploadCmd.PerformClick()
+                                                                       r.ResizeChk.Checked = True
+                                                                       ChooseFile(r, r.OpenFileDialog1, broken)
+                                                                       r.UploadCmd.PerformClick()
+                                                                       r.Close()
+                                                                   End Sub)
+                                                          Return True
+                                                      End Function)
+        Assert.Equal({"Do You Want to Overwrite ?", "Do You Want to Overwrite ?", "Unable to Read the Selected Image"}, msgs)
+        Assert.True(File.Exists(stored))
+    End Sub
+
+    ''' <summary>Answers the file dialog the screen opens next (its window is not among Application.OpenForms) with a path, or cancels it (Nothing).</summary>
     Private Shared Sub ChooseFile(ByVal owner As Form, ByVal dialog As FileDialog, ByVal fileName As String)
         Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim answer As New Timer With {.Interval = 300}
@@ -748,8 +779,12 @@ Public Class BarcodeTests
                 If owner.IsDisposed Then answer.Stop()
                 Dim form = CType(GetType(FileDialog).GetField("form", flags).GetValue(dialog), Form)
                 If form Is Nothing OrElse Not form.Visible Then Return
-                CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), Control).Text = fileName
-                CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                If fileName Is Nothing Then
+                    CType(GetType(FileDialog).GetField("cancelButton", flags).GetValue(dialog), Button).PerformClick()
+                Else
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), Control).Text = fileName
+                    CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                End If
                 answer.Stop()
             End Sub
         answer.Start()
