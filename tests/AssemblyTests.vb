@@ -253,6 +253,32 @@ Public Class AssemblyTests
         Assert.StartsWith("A file named BomImport.CSV", ui.Messages(4))
     End Sub
 
+    ''' <summary>
+    ''' B.O.M. import formats #2 (Stock #,Designator) and #3 (Stock #,Designators,Qty): a part without a designator takes
+    ''' none from the part before it, and a line without a quantity is left out.
+    ''' </summary>
+    <Fact>
+    Public Sub ImportedPartsWithoutDesignatorsTakeNoneFromThePartBefore()
+        AddParts()
+        Dim format = GlobalS.BomImportFormat
+        Try
+            OnMenu(Of PartsListFrm)(Function(m) m.AssyVewMnu,
+                Sub(p)
+                    Directory.CreateDirectory("C:")
+                    GlobalS.BomImportFormat = 1
+                    File.WriteAllLines("C:\BomImport.CSV", {"Stock #,Designator", "C-2,C1", "R-1,"})
+                    p.ImportBomCmd.PerformClick()
+                    GlobalS.BomImportFormat = 2
+                    File.WriteAllLines("C:\BomImport.CSV", {"Stock #,Designators,Qty", "C-2,C1;C2,2", "R-1,,1", "U-3,U1,"})
+                    p.ImportBomCmd.PerformClick()
+                End Sub, NewAssembly("IMP1/One", "IMP2/Two"))
+        Finally
+            GlobalS.BomImportFormat = format
+        End Try
+        Assert.Equal("IMP1/C-2/1/C1,IMP1/R-1/1/,IMP2/C-2/2/C1,C2,IMP2/R-1/1/",
+                     Rows("Assembly.mdb", "SELECT ParentAssemblyNumber, ChildPartNum, Quantity, RefDes FROM AssemblyMaster ORDER BY ParentAssemblyNumber, ChildPartNum"))
+    End Sub
+
     <Fact>
     Public Sub MultiLevelListExplodesSubAssemblies()
         AddParts()
