@@ -708,6 +708,71 @@ Public Class SalesTests
         Assert.True(File.Exists(GlobalS.SystemBarcodeImageDir & "CONC-SO-P.jpg"))
         Assert.Empty(Rows("SELECT * FROM PackingList"))
     End Sub
+    ''' <summary>Packing an item: the part window closed without a choice leaves the item without a part.</summary>
+    <Fact>
+    Public Sub PackingListPartWindowClosedWithoutAChoicePicksNoPart()
+        Setup()
+        AddPart("S-950", "MS-950", "Part S-950", 20, 2)
+        Exec("DELETE FROM PackingList", "DELETE FROM PackingListPackagingType", "DELETE FROM PackingListItemType",
+             "INSERT INTO PackingListPackagingType (PackagingType) VALUES ('Carton')", "INSERT INTO PackingListItemType (ItemType) VALUES ('Part')")
+        Dim so As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = so
+        Play(so, Sub() NewOrder(so, "SO-Q", {("S-950", "3", "5.00")}), AddressOf Dialogs)
+        Dim choose = True
+        Dim shown As New List(Of String)
+        OnMenu(Of PackingListFrm)(
+            Function(m) m.PackingListMnu,
+            Sub(p)
+                If GlobalS.SmartCMBFlag Then
+                    p.EnterTxt.Text = "SO-"
+                    Raise(p.EnterTxt, "OnKeyPress", New KeyPressEventArgs("Q"c))
+                Else
+                    p.EnterTxt.Text = "SO-Q"
+                    Raise(p.EnterTxt, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                End If
+                p.SearchLst.SelectedIndex = 0
+                p.CreateNewCmd.PerformClick()
+                p.BoxWeightTxt.Text = "4.5"
+                Dim pack = Sub()
+                               p.PackagingTypeCmb.SelectedIndex = 0
+                               p.ItemTypeCmb.SelectedIndex = 0
+                               p.QtyOfPkgTxt.Text = "1"
+                               p.QtyEachPkgTxt.Text = "1"
+                               Leave(p.QtyEachPkgTxt)
+                               p.AddItemCmd.PerformClick()
+                           End Sub
+                p.AddItemCmd.PerformClick()
+                p.DisplayAndSelectPartNumCmd.PerformClick()
+                pack()
+                p.AddItemCmd.PerformClick()
+                choose = False
+                p.DisplayAndSelectPartNumCmd.PerformClick()
+                shown.Add(p.InternalStockNumLbl.Text)
+                choose = True
+                p.DisplayAndSelectPartNumCmd.PerformClick()
+                shown.Add(p.InternalStockNumLbl.Text)
+                pack()
+                p.CreateNewCmd.PerformClick()
+            End Sub,
+            Function(d)
+                Dim s = TryCast(d, PackingListStockSelectFrm)
+                If s IsNot Nothing Then
+                    If choose Then
+                        s.SearchList.SelectedIndex = 0
+                        Raise(s.SearchList, "OnDoubleClick", EventArgs.Empty)
+                        s.SubmitAndCloseCmd.PerformClick()
+                    Else
+                        ' Closed as with the window's close box: no item picked, no Cancel pressed.
+                        s.Close()
+                    End If
+                    Return True
+                End If
+                If InputAnswer(d, "1") Then Return True
+                Return Dialogs(d)
+            End Function)
+        Assert.Equal({"", "S-950"}, shown)
+        Assert.Equal({"1|1|S-950|1", "1|2|S-950|1"}, Rows("SELECT BoxNum, ItemNum, StockNum, TotalNumPiecesInBox FROM PackingList ORDER BY ItemNum"))
+    End Sub
     ''' <summary>A sales order template is made from the menu, then applied to a new order: its lines, prices and totals.</summary>
     <Fact>
     Public Sub SalesOrderTemplateIsMadeAndApplied()
