@@ -692,14 +692,14 @@ ByVal WorkStatus As String)
 
         myCommand1.Connection = myConnection1
 
-        ' Operation rows added by an earlier call also have no ProcessSignoffName, so they match
-        ' this filter as well.
+        ' Rows that already carry an OperationName from an earlier call are left out, so only
+        ' plain item rows are used.
         If AllItems = False Then
-            myCommand1.CommandText = "SELECT * FROM WorkOrderTravelerItems WHERE WorkOrderTravelerNum LIKE ? AND AssemblyNum LIKE ? AND ProcessSignoffName IS NULL ORDER BY AutoNumber ;"
+            myCommand1.CommandText = "SELECT * FROM WorkOrderTravelerItems WHERE WorkOrderTravelerNum LIKE ? AND AssemblyNum LIKE ? AND ProcessSignoffName IS NULL AND OperationName IS NULL ORDER BY AutoNumber ;"
             myCommand1.Parameters.AddWithValue("@WorkOrderTravelerNum", If(WorkOrderTravelerNum, ""))
             myCommand1.Parameters.AddWithValue("@AssemblyNum", If(AssemblyNum, ""))
         Else
-            myCommand1.CommandText = "SELECT * FROM WorkOrderTravelerItems WHERE WorkOrderTravelerNum LIKE ? AND ProcessSignoffName IS NULL ORDER BY AutoNumber ;"
+            myCommand1.CommandText = "SELECT * FROM WorkOrderTravelerItems WHERE WorkOrderTravelerNum LIKE ? AND ProcessSignoffName IS NULL AND OperationName IS NULL ORDER BY AutoNumber ;"
             myCommand1.Parameters.AddWithValue("@WorkOrderTravelerNum", If(WorkOrderTravelerNum, ""))
         End If
 
