@@ -188,6 +188,51 @@ Public Class WorkOrderTests
         Assert.Equal(4, Stock("ASSY1"))
     End Sub
     <Fact>
+    Public Sub ShortageIssuedFromTooLittleStockTellsWhatWasIssued()
+        AddAssembly()
+        Dim left = -1
+        Dim ui = OnWorkOrderMenu(Sub(w)
+                                     CreateWithBoard(w, 10)
+                                     w.IssueItemCmd.PerformClick()
+                                     ' 7 C-2 are short; 4 come in, all of them go to WIP.
+                                     Exec("Wholesale.mdb", "UPDATE Inventory SET QtyInStock = 4 WHERE StockNum = 'C-2'")
+                                     w.PartShortageLst.SelectedIndex = w.PartShortageLst.FindString("C-2")
+                                     w.IssueShortageCmd.PerformClick()
+                                     left = Stock("C-2")
+                                     w.DeleteCmd.PerformClick()
+                                 End Sub, NewWorkOrder("wo17", "Short"))
+        Assert.Equal({"Issue the Parts of ASSY1 From Stock to WIP ?", "4 of C-2 Issued to WIP", "Are you Sure you Want to Delete Work Order # WO17"}, ui.Messages)
+        Assert.Equal(0, left)
+    End Sub
+
+    <Fact>
+    Public Sub TemplateWithAnUnderscoreIsDeletedAlone()
+        Exec("Assembly.mdb", "DELETE FROM WorkOrderTemplate",
+             "INSERT INTO WorkOrderTemplate (TemplateName, AssemblyNumber, AssemblyName, Qty, OffsetDays, IsPiecePart) VALUES ('T_1', 'ASSY1', 'Board', 2, 0, 0)",
+             "INSERT INTO WorkOrderTemplate (TemplateName, AssemblyNumber, AssemblyName, Qty, OffsetDays, IsPiecePart) VALUES ('TX1', 'ASSY1', 'Board', 1, 0, 0)")
+        OnMenu(Of WorkOrderTemplateFrm)(Function(m) m.CreateEditAyyemblyTemplateMnu,
+                                        Sub(f)
+                                            f.TemplateLst.SelectedIndex = f.TemplateLst.FindStringExact("T_1")
+                                            f.DelCmd.PerformClick()
+                                        End Sub)
+        Assert.Equal("TX1/1", Scalar("Assembly.mdb", "SELECT group_concat(TemplateName || '/' || Qty) FROM WorkOrderTemplate"))
+    End Sub
+
+    <Fact>
+    Public Sub OperationTemplateForAllItemsKeepsTheOperationsAnItemHas()
+        Exec("Wholesale.mdb", "DELETE FROM OperationTemplate",
+             "INSERT INTO OperationTemplate (TemplateName, OperationName, ItemNum) VALUES ('OPA', 'Solder', 1)",
+             "INSERT INTO OperationTemplate (TemplateName, OperationName, ItemNum) VALUES ('OPA', 'Wash', 2)",
+             "INSERT INTO OperationTemplate (TemplateName, OperationName, ItemNum) VALUES ('OPB', 'Bake', 1)")
+        Exec("Assembly.mdb", "INSERT INTO WorkOrderTravelerItems (WorkOrderTravelerNum, AssemblyNum, ItemQty) VALUES ('WO18', 'A1', 1)",
+             "INSERT INTO WorkOrderTravelerItems (WorkOrderTravelerNum, AssemblyNum, ItemQty) VALUES ('WO18', 'A2', 1)")
+        ' As the traveler's Add Operation Template adds them: OPA to item A1, then OPB to all items.
+        Call New WorkOrderTravelerInfo().ADDWorkOrderTravelerOperations("WO18", False, "A1", "OPA")
+        Call New WorkOrderTravelerInfo().ADDWorkOrderTravelerOperations("WO18", True, "", "OPB")
+        Assert.Equal("A1/Solder,A1/Wash,A2/Bake", Scalar("Assembly.mdb", "SELECT group_concat(AssemblyNum || '/' || OperationName) FROM (SELECT * FROM WorkOrderTravelerItems WHERE WorkOrderTravelerNum = 'WO18' ORDER BY AssemblyNum, OperationItemNum)"))
+    End Sub
+
+    <Fact>
     Public Sub WorkOrderFromATemplateIsRenamedAndDeleted()
         AddAssembly()
         Exec("Assembly.mdb", "DELETE FROM WorkOrderTemplate", "INSERT INTO WorkOrderTemplate (TemplateName, AssemblyNumber, AssemblyName, Qty, OffsetDays, IsPiecePart) VALUES ('T1', 'ASSY1', 'Board', 2, 0, 0)")
