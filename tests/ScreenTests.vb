@@ -145,6 +145,26 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub SupplierWithAnUnderscoreIsAddedAndDeletedAlone()
+        Exec("Wholesale.mdb", "DELETE FROM Supplier")
+        Dim shown As New List(Of String)
+        Dim ui = OnMenu(Of SupplierFrm)(Function(m) m.ScanSupplierMnu,
+                                        Sub(f)
+                                            For Each name In {"ABC", "A_C"}
+                                                f.AddCmd.PerformClick()
+                                                f.FieldTxt1.Text = name
+                                                f.AddCmd.PerformClick()
+                                            Next
+                                            shown.Add(Items(f.SupplierLst))
+                                            f.SupplierLst.SelectedIndex = f.SupplierLst.FindStringExact("A_C")
+                                            f.DelCmd.PerformClick()
+                                            shown.Add(Items(f.SupplierLst))
+                                        End Sub)
+        Assert.Equal({"A_C,ABC", "ABC"}, shown)
+        Assert.Equal({"Delete Supplier A_C ?"}, ui.Messages)
+    End Sub
+
+    <Fact>
     Public Sub SystemPasswordOpensChangePasswordOnlyWhenRight()
         Dim opened = 0
         Dim change = Answer(Of ChangePasswordFrm)(Sub(c)
