@@ -370,6 +370,36 @@ Public Class AssemblyTests
     End Sub
 
     <Fact>
+    Public Sub APlanItemQuantityThatIsNotANumberIsNotSaved()
+        AddBoard()
+        OnMenu(Of PlanningFrm)(Function(m) m.PlanMnu,
+            Sub(p)
+                p.CreateNewCmd.PerformClick()
+                p.AssyNumOpt.Checked = True
+                Type(p.EnterAsyTxt, "AS")
+                p.AddItemCmd.PerformClick()
+                p.PlanItemQtyTxt.Text = "5 pcs"
+                p.AddItemCmd.PerformClick()
+                p.PlanItemQtyTxt.Text = "5"
+                p.AddItemCmd.PerformClick()
+                p.EditItemCmd.PerformClick()
+                p.PlanItemQtyTxt.Text = "seven"
+                p.EditItemCmd.PerformClick()
+                p.PlanItemQtyTxt.Text = "7"
+                p.EditItemCmd.PerformClick()
+                p.CreateNewCmd.PerformClick()
+            End Sub, Answer(Of NewPlanFrm)(Sub(n)
+                                               n.PlanOrderTxt.Text = "pl1"
+                                               n.PlanDescriptionTxt.Text = "Spring"
+                                               n.CreateCmd.PerformClick()
+                                           End Sub))
+        Dim saved = Rows("Assembly.mdb", "SELECT PlanOrderNum, AssemblyNum, ItemQty FROM PlanItems")
+        Exec("Assembly.mdb", "DELETE FROM PlanItems", "DELETE FROM Plan")
+        Exec("WholesaleRequisitions.mdb", "DELETE FROM PlanParts", "DELETE FROM PlanShortage")
+        Assert.Equal("pl1/ASSY1/7", saved)
+    End Sub
+
+    <Fact>
     Public Sub PlanShortageCountsOpenPurchaseOrders()
         AddBoard()
         Exec("Wholesale.mdb", "INSERT INTO Purchase (PONum, SupplierName, PoDate, StockNum, Qty, UnitCost, LeadTime, DateShip) VALUES ('P1', 'Parts Co', '2026-02-01 00:00:00', 'C-2', 1, 0.25, 14, '2026-03-01 00:00:00')")
