@@ -295,4 +295,41 @@ Public Class ReportTests
                                                                End Function, "Report Inventory4.rpt NOT Found in " & db.Root & "/noreports/")
         Assert.Equal({"Inventory4.rpt"}, shown)
     End Sub
+
+    <Fact>
+    Public Sub AMarginTypedInTheViewerOfAMissingReportIsTakenQuietly()
+        GlobalS.SystemReportDir = db.Root & "/noreports/"
+        Call New PRIDANIA.ConnectionStrings().SaveSetup()
+        Exec("Wholesale.mdb", "INSERT INTO Inventory (StockNum, ManfName, PartDescription, ManfPartNum, QtyInStock, BinLocation, NeedToReorder, Serialized, NonInventory) VALUES ('M-600', 'Acme', 'Magnet', 'MG6', 1, 'C3', 0, 0, 0)")
+        Dim faults As New List(Of String)
+        Dim typed = False
+        OnMenu(Function(m) m.InventoryReoprtMenu, Function(f)
+                                                      If TypeOf f Is PrintInventory Then
+                                                          AllaToDb.Later(f, Sub() CType(f, PrintInventory).PrintItCmd.PerformClick())
+                                                          Return True
+                                                      End If
+                                                      If Not TypeOf f Is PrintPortrait Then Return False
+                                                      If Application.OpenForms.Cast(Of Form).Any(Function(o) UiDriver.MessageText(o) IsNot Nothing) Then Return False
+                                                      AllaToDb.Later(f, Sub()
+                                                                            ' The user types a top margin and leaves the box.
+                                                                            Dim box = f.Controls.Find("TopMarginTxt", True).Single()
+                                                                            box.Text = "0.5"
+                                                                            Try
+                                                                                GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+                                                                            Catch ex As Exception
+                                                                                faults.Add(ex.InnerException.Message)
+                                                                            End Try
+                                                                            typed = True
+                                                                            Dim forms = Application.OpenForms.Cast(Of Form).ToList()
+                                                                            For Each o In forms
+                                                                                If Not TypeOf o Is MainForm AndAlso o.IsHandleCreated Then o.Close()
+                                                                            Next
+                                                                            Dim main = forms.OfType(Of MainForm).First()
+                                                                            AllaToDb.Later(main, Sub() main.Close())
+                                                                        End Sub)
+                                                      Return True
+                                                  End Function, Function() typed, {"Report Inventory4.rpt NOT Found in " & db.Root & "/noreports/"})
+        Assert.True(typed)
+        Assert.Empty(faults)
+    End Sub
 End Class
