@@ -515,14 +515,10 @@ NextRecord:
         '4. Create the DataSet.
         MyDataSet.Clear()
         MyOleDbDataAdapter.Fill(MyDataSet, "WorkOrderParts")
-        Try
-            ' The path and the number are joined directly, so SystemClosedWOPath must end with a
-            ' directory separator. Any exception from the write is passed on to the caller, so the
-            ' closing routine stops before the parts are deleted.
-            MyDataSet.WriteXml(tmpClosedPath & WorkOrderNum & ".xml")
-        Catch ex As Exception
-            Throw
-        End Try
+        ' The path and the number are joined directly, so SystemClosedWOPath must end with a
+        ' directory separator. Any exception from the write is passed on to the caller, so the
+        ' closing routine stops before the parts are deleted.
+        MyDataSet.WriteXml(tmpClosedPath & WorkOrderNum & ".xml")
 
     End Sub
 
