@@ -393,6 +393,18 @@ End Sub
         Return Box.Text.Substring(0, Box.SelectionStart) & Key & Box.Text.Substring(Box.SelectionStart + Box.SelectionLength)
     End Function
     ''' <summary>
+    ''' Shows a report in a viewer and closes the report that the viewer showed before, so that a
+    ''' preview rebuilt after each margin change holds one report at a time.
+    ''' </summary>
+    Public Sub ReplaceReportSource(ByVal Viewer As CrystalDecisions.Windows.Forms.CrystalReportViewer, ByVal NewDoc As CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim OldDoc As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Viewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Viewer.ReportSource = NewDoc
+        If OldDoc IsNot Nothing AndAlso OldDoc IsNot NewDoc Then
+            OldDoc.Close()
+            OldDoc.Dispose()
+        End If
+    End Sub
+    ''' <summary>
     ''' Only the first character is tested, and Asc throws on an empty string. If the first
     ''' character matches, the whole string is returned as a single space. Unlike
     ''' CheckAndFixSQLChar1, this version also replaces commas.

@@ -180,7 +180,7 @@ Public Class PrintLandscape
 
         RepDoc.PrintOptions.ApplyPageMargins(RepMargins)
         RepDoc.SetDataSource(PrintDt)
-        ReplaceReportSource(RepDoc)
+        ReplaceReportSource(CrystalReportViewer1, RepDoc)
         ' Stored only after the preview is rebuilt, so a later LostFocus with the same text skips
         ' the reload.
         OldTopMargin = TopMarginTxt.Text
@@ -222,7 +222,7 @@ Public Class PrintLandscape
         RepDoc.PrintOptions.ApplyPageMargins(RepMargins)
 
         RepDoc.SetDataSource(PrintDt)
-        ReplaceReportSource(RepDoc)
+        ReplaceReportSource(CrystalReportViewer1, RepDoc)
         OldBottomMargin = BottomMarginTxt.Text
     End Sub
 
@@ -261,7 +261,7 @@ Public Class PrintLandscape
         RepDoc.PrintOptions.ApplyPageMargins(RepMargins)
 
         RepDoc.SetDataSource(PrintDt)
-        ReplaceReportSource(RepDoc)
+        ReplaceReportSource(CrystalReportViewer1, RepDoc)
         OldLeftMargin = LeftmarginTxt.Text
 
     End Sub
@@ -301,7 +301,7 @@ Public Class PrintLandscape
         RepDoc.PrintOptions.ApplyPageMargins(RepMargins)
 
         RepDoc.SetDataSource(PrintDt)
-        ReplaceReportSource(RepDoc)
+        ReplaceReportSource(CrystalReportViewer1, RepDoc)
         OldRightMargin = RightMarginTxt.Text
 
     End Sub
@@ -325,15 +325,6 @@ Public Class PrintLandscape
     Private Sub RightMarginTxt_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) _
             Handles RightMarginTxt.GotFocus
         OldRightMargin = RightMarginTxt.Text
-    End Sub
-
-    Private Sub ReplaceReportSource(ByVal NewDoc As ReportDocument)
-        Dim OldDoc As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-        CrystalReportViewer1.ReportSource = NewDoc
-        If OldDoc IsNot Nothing AndAlso OldDoc IsNot NewDoc Then
-            OldDoc.Close()
-            OldDoc.Dispose()
-        End If
     End Sub
 
 

@@ -152,12 +152,7 @@ Public Class PrintPortrait
         ' before the data source and viewer are set.
         myReportDocument.PrintOptions.ApplyPageMargins(boMargins)
         myReportDocument.SetDataSource(GlobalS.PrintDt)
-        Dim previousDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        Me.CrystalReportViewer1.ReportSource = myReportDocument
-        If previousDocument IsNot Nothing Then
-            previousDocument.Close()
-            previousDocument.Dispose()
-        End If
+        ReplaceReportSource(Me.CrystalReportViewer1, myReportDocument)
         ' Recorded only after a refresh, so the next comparison is made against the text the
         ' preview now shows.
         OldTopMargin = TopMarginTxt.Text
@@ -198,12 +193,7 @@ Public Class PrintPortrait
 
         myReportDocument.PrintOptions.ApplyPageMargins(boMargins)
         myReportDocument.SetDataSource(GlobalS.PrintDt)
-        Dim previousDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        Me.CrystalReportViewer1.ReportSource = myReportDocument
-        If previousDocument IsNot Nothing Then
-            previousDocument.Close()
-            previousDocument.Dispose()
-        End If
+        ReplaceReportSource(Me.CrystalReportViewer1, myReportDocument)
         OldBottomMargin = BottomMarginTxt.Text
 
     End Sub
@@ -242,12 +232,7 @@ Public Class PrintPortrait
 
         myReportDocument.PrintOptions.ApplyPageMargins(boMargins)
         myReportDocument.SetDataSource(GlobalS.PrintDt)
-        Dim previousDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        Me.CrystalReportViewer1.ReportSource = myReportDocument
-        If previousDocument IsNot Nothing Then
-            previousDocument.Close()
-            previousDocument.Dispose()
-        End If
+        ReplaceReportSource(Me.CrystalReportViewer1, myReportDocument)
         OldLeftMargin = LeftmarginTxt.Text
 
     End Sub
@@ -286,12 +271,7 @@ Public Class PrintPortrait
 
         myReportDocument.PrintOptions.ApplyPageMargins(boMargins)
         myReportDocument.SetDataSource(GlobalS.PrintDt)
-        Dim previousDocument As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        Me.CrystalReportViewer1.ReportSource = myReportDocument
-        If previousDocument IsNot Nothing Then
-            previousDocument.Close()
-            previousDocument.Dispose()
-        End If
+        ReplaceReportSource(Me.CrystalReportViewer1, myReportDocument)
         OldRightMargin = RightMarginTxt.Text
 
     End Sub

@@ -166,7 +166,7 @@ Public Class PrintPortrait1
         End Try
         oRpt.PrintOptions.ApplyPageMargins(margins)
         GetData(oRpt)
-        ShowReport(oRpt)
+        ReplaceReportSource(CrystalReportViewer1, oRpt)
         ' Recorded only after a successful redraw, so leaving the box again with this text does
         ' nothing.
         OldTopMargin = TopMarginTxt.Text
@@ -199,7 +199,7 @@ Public Class PrintPortrait1
         End Try
         oRpt.PrintOptions.ApplyPageMargins(margins)
         GetData(oRpt)
-        ShowReport(oRpt)
+        ReplaceReportSource(CrystalReportViewer1, oRpt)
         OldBottomMargin = BottomMarginTxt.Text
     End Sub
 
@@ -230,7 +230,7 @@ Public Class PrintPortrait1
         End Try
         oRpt.PrintOptions.ApplyPageMargins(margins)
         GetData(oRpt)
-        ShowReport(oRpt)
+        ReplaceReportSource(CrystalReportViewer1, oRpt)
         OldLeftMargin = LeftmarginTxt.Text
     End Sub
 
@@ -261,17 +261,8 @@ Public Class PrintPortrait1
         End Try
         oRpt.PrintOptions.ApplyPageMargins(margins)
         GetData(oRpt)
-        ShowReport(oRpt)
+        ReplaceReportSource(CrystalReportViewer1, oRpt)
         OldRightMargin = RightMarginTxt.Text
-    End Sub
-
-    Private Sub ShowReport(ByVal Rpt As ReportDocument)
-        Dim OldRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-        CrystalReportViewer1.ReportSource = Rpt
-        If OldRpt IsNot Nothing AndAlso OldRpt IsNot Rpt Then
-            OldRpt.Close()
-            OldRpt.Dispose()
-        End If
     End Sub
 
     Private Sub TopMarginTxt_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TopMarginTxt.GotFocus
