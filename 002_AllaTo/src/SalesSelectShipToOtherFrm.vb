@@ -19,8 +19,10 @@ Public Class SalesSelectShipToOtherFrm
 		Next CustomerIndex
 		If CustomerNameCmb.Items.Count > 0 Then CustomerNameCmb.SelectedIndex = 0 'this should never be zero his would only occur if we had no customers whatsoever
 
-		If CheckNull(CustomerDs.Tables("Customer").Rows(0)("ShippingAddressMemo")) = False Then
-			ShipToRTxt.Text = CustomerDs.Tables("Customer").Rows(0)("ShippingAddressMemo")
+		If CustomerNameCmb.SelectedIndex = -1 Then
+			ShipToRTxt.Text = ""
+		ElseIf CheckNull(SelectedCustomerRow()("ShippingAddressMemo")) = False Then
+			ShipToRTxt.Text = SelectedCustomerRow()("ShippingAddressMemo")
 		Else
 			ShipToRTxt.Text = ""
 		End If
@@ -29,8 +31,8 @@ Public Class SalesSelectShipToOtherFrm
 	Private Sub CustomerNameCmb_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomerNameCmb.SelectedIndexChanged
 		' SelectedIndex is -1 when nothing is chosen, and that has no row to read.
 		If CustomerNameCmb.SelectedIndex = -1 Then Exit Sub
-		If CheckNull(CustomerDs.Tables("Customer").Rows(CustomerNameCmb.SelectedIndex)("ShippingAddressMemo")) = False Then
-			ShipToRTxt.Text = CustomerDs.Tables("Customer").Rows(CustomerNameCmb.SelectedIndex)("ShippingAddressMemo")
+		If CheckNull(SelectedCustomerRow()("ShippingAddressMemo")) = False Then
+			ShipToRTxt.Text = SelectedCustomerRow()("ShippingAddressMemo")
 		Else
 			ShipToRTxt.Text = ""
 		End If
@@ -49,6 +51,17 @@ Public Class SalesSelectShipToOtherFrm
 		' The form is released once closed, so showing it again needs a new instance.
 		Me.Dispose()
 	End Sub
+
+	''' <summary>
+	''' Returns the customer row whose name matches the item chosen in the combo box.
+	''' </summary>
+	Private Function SelectedCustomerRow() As DataRow
+		Dim SelectedName As String = CustomerNameCmb.SelectedItem.ToString()
+		For Each Row As DataRow In CustomerDs.Tables("Customer").Rows
+			If Row("CustomerName").ToString() = SelectedName Then Return Row
+		Next
+		Return CustomerDs.Tables("Customer").Rows(CustomerNameCmb.SelectedIndex)
+	End Function
 
 	Private Sub CancelCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelCmd.Click
 		DoneFlag = False
