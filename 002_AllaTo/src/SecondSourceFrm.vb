@@ -114,11 +114,13 @@ Friend Class SecondSourceFrm
 		index = 1
 		tempForEndVar = SecondSourceDs.Tables("SecondSource").Rows.Count
 		' SearchLst.SelectedIndex is later used directly as a row index into SecondSource, so list
-		' position must match row position. A row with a null SupplierName gets no list entry.
+		' position must match row position. A row with a null SupplierName gets an empty list entry.
 		Do While index <= tempForEndVar
 			
 			If CheckNull(SecondSourceDs.Tables("SecondSource").Rows(index - 1)("SupplierName")) = False Then
 				SearchLst.Items.Add(SecondSourceDs.Tables("SecondSource").Rows(index - 1)("SupplierName"))
+			Else
+				SearchLst.Items.Add("")
 			End If
 			
 			index = index + 1
@@ -267,8 +269,9 @@ Friend Class SecondSourceFrm
 	Private Sub DelCmd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DelCmd.Click
 		Dim MsgResponse As MsgBoxResult
 		Dim vc2 As New VIC.SecondSourceInfo
+		If SearchLst.SelectedIndex < 0 Then Exit Sub
 		' An entry whose supplier equals CompanyName is refused before any confirmation is asked.
-		If SecondSourceDs.Tables("SecondSource").Rows(SearchLst.SelectedIndex)("SupplierName") = CompanyName Then
+		If SecondSourceDs.Tables("SecondSource").Rows(SearchLst.SelectedIndex)("SupplierName") & "" = CompanyName Then
 			If DonationModeFlag = 1 Then
 				MsgResponse = MsgBox("Cannot Delete This Donor", MsgBoxStyle.Critical, "Needed for Reference")
 			Else
@@ -277,7 +280,7 @@ Friend Class SecondSourceFrm
 			Exit Sub
 		End If
 		
-		MsgResponse = MsgBox("OK To Delete this Second Source Name", MsgBoxStyle.OKCancel, SecondSourceDs.Tables("SecondSource").Rows(SearchLst.SelectedIndex)("SupplierName"))
+		MsgResponse = MsgBox("OK To Delete this Second Source Name", MsgBoxStyle.OKCancel, SecondSourceDs.Tables("SecondSource").Rows(SearchLst.SelectedIndex)("SupplierName") & "")
 		If MsgResponse = MsgBoxResult.OK Then
 			' The record is deleted by its AutoNumber key, not by its supplier name.
 			vc2.DeleteSource((SecondSourceDs.Tables("SecondSource").Rows(SearchLst.SelectedIndex)("AutoNumber")))
@@ -288,6 +291,7 @@ Friend Class SecondSourceFrm
 	Private Sub EditCmd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EditCmd.Click
 		Dim vc2 As New VIC.SecondSourceInfo
 		If EditCmd.Text = "Edit" Then
+			If SearchLst.SelectedIndex < 0 Then Exit Sub
 			EditCmd.Text = "Done"
 			AddCmd.Enabled = False
 			DelCmd.Enabled = False
