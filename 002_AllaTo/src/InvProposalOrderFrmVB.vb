@@ -235,10 +235,10 @@ Partial Friend Class InvProposalOrderFrm
                         GlobalS.DoneFlag = False
                         Me.Cursor = Cursors.WaitCursor
                         Try
-                            SerFrm.ShowDialog()
+                            SerFrm.ShowDialog(Me)
                         Catch ex2 As Exception
                             SerFrm = New SerialNumberSalesFrm
-                            SerFrm.ShowDialog()
+                            SerFrm.ShowDialog(Me)
                         End Try
 
                         Try

@@ -543,7 +543,7 @@ Partial Friend Class PackingListFrm
                     GlobalTotalQtyToRecieve = Qty
                     DoneFlag = False
                     SerialForm = New SerialNumberSalesFrm
-                    SerialForm.ShowDialog()
+                    SerialForm.ShowDialog(Me)
                     SerialForm = Nothing
                     If DoneFlag = False Then Continue For
                 End If

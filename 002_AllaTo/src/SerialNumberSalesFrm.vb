@@ -111,7 +111,7 @@ Friend Class SerialNumberSalesFrm
         End If
 		
 		
-		If GlobalS.FindIfWindowOpen(WindowName) = True Then
+		If IsTargetWindow(WindowName) = True Then
 			
 			For I = 1 To SerialNumberLst.Items.Count
 				If SerialNumberLst.GetSelected(I - 1) = True Then
@@ -123,9 +123,10 @@ Friend Class SerialNumberSalesFrm
 			GlobalS.DoneFlag = True
 			
 			Me.Close()
+			Exit Sub
 		End If 
 		
-		If GlobalS.FindIfWindowOpen("Proposal Order Scan Menu") = True Then
+		If IsTargetWindow("Proposal Order Scan Menu") = True Then
 			
 			For I = 1 To SerialNumberLst.Items.Count
 				If SerialNumberLst.GetSelected(I - 1) = True Then
@@ -136,9 +137,10 @@ Friend Class SerialNumberSalesFrm
 			GlobalS.DoneFlag = True
 			
 			Me.Close()
+			Exit Sub
 		End If 
 		
-		If GlobalS.FindIfWindowOpen("Propuesta Orden Scan menú") = True Then
+		If IsTargetWindow("Propuesta Orden Scan menú") = True Then
 			
 			For I = 1 To SerialNumberLst.Items.Count
 				If SerialNumberLst.GetSelected(I - 1) = True Then
@@ -149,9 +151,10 @@ Friend Class SerialNumberSalesFrm
 			GlobalS.DoneFlag = True
 			
 			Me.Close()
+			Exit Sub
 		End If 
 		
-		If GlobalS.FindIfWindowOpen("Packing List Menu") = True Then
+		If IsTargetWindow("Packing List Menu") = True Then
 			
 			For I = 1 To SerialNumberLst.Items.Count
 				If SerialNumberLst.GetSelected(I - 1) = True Then
@@ -162,9 +165,10 @@ Friend Class SerialNumberSalesFrm
 			GlobalS.DoneFlag = True
 			
 			Me.Close()
+			Exit Sub
 		End If 
 		
-		If GlobalS.FindIfWindowOpen("Embalaje Lista Menú") = True Then
+		If IsTargetWindow("Embalaje Lista Menú") = True Then
 			
 			For I = 1 To SerialNumberLst.Items.Count
 				If SerialNumberLst.GetSelected(I - 1) = True Then
@@ -178,6 +182,15 @@ Friend Class SerialNumberSalesFrm
 		End If 
 		
 	End Sub
+	
+	''' <summary>
+	''' True when the window titled Name takes the selected serials: the window that opened this
+	''' dialog (its owner), or, when no owner was given, any open window of that title.
+	''' </summary>
+	Private Function IsTargetWindow(ByVal Name As String) As Boolean
+		If Not Owner Is Nothing Then Return Owner.Text = Name
+		Return GlobalS.FindIfWindowOpen(Name)
+	End Function
 	
 	Private Sub SerialNumberSalesFrm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
