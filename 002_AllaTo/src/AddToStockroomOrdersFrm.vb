@@ -511,6 +511,7 @@ Friend Class AddToStockroomOrdersFrm
                 SearchLst.DataSource = SearchDs.Tables("Inventory")
                 GlobalS.DoNotExecFlag = False
                 If GlobalS.CheckNull((SearchDs.Tables("Inventory").Rows(0).Item("PartDescription"))) = False Then
+                    NameLbl.Visible = True
                     NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("PartDescription")
                 End If
             End If
@@ -544,6 +545,7 @@ Friend Class AddToStockroomOrdersFrm
                 SearchLst.DisplayMember = "StockNum"
                 GlobalS.DoNotExecFlag = False
                 If GlobalS.CheckNull((SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum"))) = False Then
+                    NameLbl.Visible = True
                     NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum")
                 End If
             End If

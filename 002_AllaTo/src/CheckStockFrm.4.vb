@@ -85,6 +85,7 @@ Partial Friend Class CheckStockFrm
 				GlobalS.DoNotExecFlag = False
 				'Name textbox
 				If GlobalS.CheckNull(SearchDs.Tables("Inventory").Rows(0).Item("PartDescription")) = False Then
+					NameLbl.Visible = True
 					NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("PartDescription")
 				End If
 			End If
@@ -119,6 +120,7 @@ Partial Friend Class CheckStockFrm
 				GlobalS.DoNotExecFlag = False
 				'Name textbox
 				If GlobalS.CheckNull(SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum")) = False Then
+					NameLbl.Visible = True
 					NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum")
 				End If
 			End If

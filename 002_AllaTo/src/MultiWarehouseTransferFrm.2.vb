@@ -99,6 +99,7 @@ Partial Friend Class MultiWarehouseTransferFrm
                     ' The first match drives the label and picture until the user picks another
                     ' row.
                     If GlobalS.CheckNull(SearchDs.Tables("Inventory").Rows(0).Item("PartDescription")) = False Then
+                        NameLbl.Visible = True
                         NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("PartDescription")
                     End If
                 End If
@@ -132,6 +133,7 @@ Partial Friend Class MultiWarehouseTransferFrm
                     SearchLst.DisplayMember = "StockNum"
                     GlobalS.DoNotExecFlag = False
                     If GlobalS.CheckNull(SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum")) = False Then
+                        NameLbl.Visible = True
                         NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum")
                     End If
                 End If

@@ -456,6 +456,7 @@ Partial Friend Class RequisitionFrm
                 SearchLst.DataSource = SearchDs.Tables("Inventory")
                 GlobalS.DoNotExecFlag = False
                 If GlobalS.CheckNull((SearchDs.Tables("Inventory").Rows(0).Item("PartDescription"))) = False Then
+                    NameLbl.Visible = True
                     NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("PartDescription")
                 End If
             End If
@@ -489,6 +490,7 @@ Partial Friend Class RequisitionFrm
                 SearchLst.DisplayMember = "StockNum"
                 GlobalS.DoNotExecFlag = False
                 If GlobalS.CheckNull((SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum"))) = False Then
+                    NameLbl.Visible = True
                     NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum")
                 End If
             End If

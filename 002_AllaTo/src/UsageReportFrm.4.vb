@@ -294,6 +294,7 @@ Partial Friend Class UsageReportFrm
                 DoNotExecFlag = False
 
                 If Not CheckNull(SearchDs.Tables("Inventory").Rows(0).Item("PartDescription")) Then
+                    NameLbl.Visible = True
                     NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("PartDescription")
                 End If
             End If
@@ -327,6 +328,7 @@ Partial Friend Class UsageReportFrm
                 SearchLst.DisplayMember = "StockNum"
                 DoNotExecFlag = False
                 If Not CheckNull(SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum")) Then
+                    NameLbl.Visible = True
                     NameLbl.Text = SearchDs.Tables("Inventory").Rows(0).Item("ManfPartNum")
                 End If
             End If
