@@ -100,6 +100,10 @@ Public Class ViewPricesFrm
             Me.PercentDiscountTxt.Focus()
             Exit Sub
         End If
+        If Not IsNumeric(SellPriceTxt.Text) Then
+            Ans = MsgBox("No Retail Sell Price Is Shown For This Item", MsgBoxStyle.Critical, "Information Required")
+            Exit Sub
+        End If
 
         Dim Title As String
         If DonationModeFlag = 1 Then
