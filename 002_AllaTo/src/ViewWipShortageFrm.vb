@@ -14,6 +14,7 @@ Public Class ViewWipShortageFrm
     Dim GridTableStyle3 As New DataGridTableStyle
     Dim GridTableStyle4 As New DataGridTableStyle
     Dim WarehouseDs As DataSet 'Warehouse Info
+    Dim ViewedSearchTxt As String 'Search text used for the loaded result
 
     Private Sub ViewWipShortageFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -430,6 +431,7 @@ Public Class ViewWipShortageFrm
                 SearchTxt.Focus()
                 Exit Sub
             End If
+            ViewedSearchTxt = SearchTxt.Text
             WorkOrderShortPartsDs = WorkOrderInfoObject.GetSingleStockNumWipShortage(SearchTxt.Text, CurrentWarehouse, ProgressBar1, "StockNum", DetailedOpt.Checked)
             SetupGridSingleStockStockNumber()
             ProgressBar1.Visible = False
@@ -451,6 +453,7 @@ Public Class ViewWipShortageFrm
                 SearchTxt.Focus()
                 Exit Sub
             End If
+            ViewedSearchTxt = SearchTxt.Text
             WorkOrderShortPartsDs = WorkOrderInfoObject.GetSingleStockNumWipShortage(SearchTxt.Text, CurrentWarehouse, ProgressBar1, "WorkOrderNum", DetailedOpt.Checked)
             SetupGridSingleStockStockNumber()
             ProgressBar1.Visible = False
@@ -515,13 +518,16 @@ Public Class ViewWipShortageFrm
             ReportType = "All Stock Numbers With Shortage Qty Added Together"
         End If
         If StockNumOpt.Checked Then
-            ReportType = "Stock # " & SearchTxt.Text & " W.I.P. Shortage"
+            ReportType = "Stock # " & ViewedSearchTxt & " W.I.P. Shortage"
         End If
         If AllStockNumsOpt1.Checked Then
             ReportType = "All Stock Numbers in W.I.P. Shortage Listed Separately"
         End If
         If SingleWorkOrderNumOpt.Checked Then
-            ReportType = "All Items for Work Order # " & SearchTxt.Text & " That have W.I.P. Shortage"
+            ReportType = "All Items for Work Order # " & ViewedSearchTxt & " That have W.I.P. Shortage"
+        End If
+        If AllAssembliesOnlyOpt.Checked Then
+            ReportType = "All Assemblies in W.I.P. Shortage"
         End If
 
         If MultiWareHouseFlag = 1 Then
@@ -637,8 +643,10 @@ Public Class ViewWipShortageFrm
         If eventSender.Checked Then
             DBGrid1.Visible = False
             Picture1.Visible = False
-            InfoLbl.Text = ""
-            SearchTxt.Visible = False
+            If Not (StockNumOpt.Checked Or SingleWorkOrderNumOpt.Checked) Then
+                InfoLbl.Text = ""
+                SearchTxt.Visible = False
+            End If
             SearchTxt.Text = ""
             PrintCmd.Enabled = False
             Try
