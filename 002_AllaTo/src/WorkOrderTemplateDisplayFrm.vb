@@ -22,6 +22,7 @@ Public Class WorkOrderTemplateDisplayFrm
             ' first template before the lines below fetch it again and add the table style.
             SearchLst.SelectedIndex = 0
             WorkOrderTemplateDT = WorkOrderTemplate.GetWorkOrderTemplateInfo(SearchLst.Text).Tables("WorkOrderTemplate")
+            WorkOrderTemplateDT.DefaultView.Sort = "AssemblyNumber"
             SetupWorkOrderTemplateGrid()
             CurrentTemplateDataGrid.Visible = True
             GlobalTemplateName = SearchLst.Text
@@ -167,7 +168,7 @@ Public Class WorkOrderTemplateDisplayFrm
 
     Private Sub SelectAndClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAndClose.Click
         ' The caller reads its result from GlobalS: DoneFlag True plus the shown template name.
-        GlobalS.DoneFlag = True
+        GlobalS.DoneFlag = GlobalTemplateName IsNot Nothing
         GlobalS.GlobalMessage = GlobalTemplateName
         Me.Close()
     End Sub
