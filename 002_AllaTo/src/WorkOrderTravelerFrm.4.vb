@@ -368,7 +368,7 @@ Partial Public Class WorkOrderTravelerFrm
                     xRows.Add(TravelerOpTempRow)
                 Next
                 TravelerStartStopDT1.AcceptChanges()
-                TravelerStartStopDT.DefaultView.Sort = "TimeDate"
+                TravelerStartStopDT1.DefaultView.Sort = "TimeDate"
             End If
 
         End If
