@@ -143,6 +143,8 @@ Partial Public Class WorkOrderTravelerFrm
             'Get Part and Manf from Inventory
 
             ItemInfoDs = InvItemClass.GetInfo(TravelerOpsDS.Tables("WorkOrderTravelerItems").Rows(0)("AssemblyNum"))
+            TempPart = ""
+            DateCodeService = 0
 
             If ItemInfoDs.Tables("Inventory").Rows.Count > 0 Then
                 Try
@@ -267,6 +269,7 @@ Partial Public Class WorkOrderTravelerFrm
 
             ' Every operation row gets the same info box, memo, logo, company details and footer.
             ' Only the technician fields and stamps differ per row.
+            HasSignOffs = False
             For x As Integer = 1 To TravelerOpsDS.Tables("WorkOrderTravelerItems").Rows.Count
                 TempName = ""
                 TempTypeCode = ""
@@ -374,8 +377,6 @@ Partial Public Class WorkOrderTravelerFrm
                     TravelerOpsDS.Tables("WorkOrderTravelerItems").Rows(x - 1)("WorkOrderTravelerNum") = TravelerOpsDS.Tables("WorkOrderTravelerItems").Rows(x - 1)("WorkOrderTravelerNum") + "-" + CStr(i)
                 End If
 
-                HasSignOffs = False
-
                 ' EndEdit commits the values set above, so ImportRow below copies the filled-in
                 ' row and not its state before editing.
                 TravelerOpsDS.Tables("WorkOrderTravelerItems").Rows(x - 1).EndEdit()
@@ -428,8 +429,10 @@ Partial Public Class WorkOrderTravelerFrm
             If CreatePDF = True Then
                 If HasSignOffs = True Then
                     ' The PDF goes to
-                    ' SystemBaseDir\WorkOrderTravelers\<customer>\<traveler>\Traveler.pdf.
+                    ' SystemBaseDir\WorkOrderTravelers\<customer>\<traveler>\Traveler.pdf, or
+                    ' Traveler-<assembly position>.pdf when the traveler has several assemblies.
                     BaseDir = SystemBaseDir + "WorkOrderTravelers\" + SqlCustomerNameLbl.Text + "\" + TravelerNumLbl.Text + "\Traveler.pdf"
+                    If TravelerItemsDS.Tables("WorkOrderTravelerItems").Rows.Count > 1 Then BaseDir = SystemBaseDir + "WorkOrderTravelers\" + SqlCustomerNameLbl.Text + "\" + TravelerNumLbl.Text + "\Traveler-" + CStr(i) + ".pdf"
                     stampfilexist = System.IO.File.Exists(BaseDir)
                     If stampfilexist Then
                         ' Answering No skips this assembly's export and moves to the next
@@ -475,9 +478,10 @@ Partial Public Class WorkOrderTravelerFrm
                         crReportDocument.Export()
 
                         ' DoEvents lets the form repaint after a long export. Any load or export
-                        ' error is caught and the loop continues with no message.
+                        ' error is shown to the user and the loop continues.
                         System.Windows.Forms.Application.DoEvents()
                     Catch ex As Exception
+                        MsgBox("PDF could not be created: " & BaseDir & Chr(13) & ex.Message)
                     End Try
                 End If
                 ' The flag is not changed inside the first block, so exactly one of these two
@@ -485,6 +489,7 @@ Partial Public Class WorkOrderTravelerFrm
                 If Not HasSignOffs Then
 
                     BaseDir = SystemBaseDir + "WorkOrderTravelers\" + SqlCustomerNameLbl.Text + "\" + TravelerNumLbl.Text + "\Traveler.pdf"
+                    If TravelerItemsDS.Tables("WorkOrderTravelerItems").Rows.Count > 1 Then BaseDir = SystemBaseDir + "WorkOrderTravelers\" + SqlCustomerNameLbl.Text + "\" + TravelerNumLbl.Text + "\Traveler-" + CStr(i) + ".pdf"
                     stampfilexist = System.IO.File.Exists(BaseDir)
                     If stampfilexist Then
                         Response = MsgBox("File Alerady Exists OverWrite ?", MsgBoxStyle.YesNo, BaseDir & " Exists")
@@ -527,6 +532,7 @@ Partial Public Class WorkOrderTravelerFrm
 
                         System.Windows.Forms.Application.DoEvents()
                     Catch ex As Exception
+                        MsgBox("PDF could not be created: " & BaseDir & Chr(13) & ex.Message)
                     End Try
                 End If
 
