@@ -34,9 +34,10 @@ Partial Public Class WorkOrderTravelerFrm
             PrintDt = tempDS.Tables("FAA8130")
 
             If CreatePDF = True Then
-                ' The PDF name does not include the item, so with several items each export finds
-                ' the previous file and asks again.
+                ' With several items the PDF name carries the item position, so each item keeps
+                ' its own file.
                 FilePathString = SystemBaseDir & "WorkOrderTravelers\" & SqlCustomerNameLbl.Text & "\" & TravelerNumLbl.Text & "\" & "FAA8130.pdf"
+                If TravelerItemsDS.Tables("WorkOrderTravelerItems").Rows.Count > 1 Then FilePathString = SystemBaseDir & "WorkOrderTravelers\" & SqlCustomerNameLbl.Text & "\" & TravelerNumLbl.Text & "\" & "FAA8130-" & CStr(Counter) & ".pdf"
                 ThereIsADir = System.IO.File.Exists(FilePathString)
                 If ThereIsADir = True Then
                     Msg1 = MsgBox("File Alerady Exists OverWrite ?", MsgBoxStyle.YesNo, FilePathString & " Exists")
@@ -50,7 +51,7 @@ Partial Public Class WorkOrderTravelerFrm
                     Dim DiskFileName As String
                     DiskFileName = FilePathString
                     ' The same ReportDocument is reloaded for each item. Any export error is
-                    ' swallowed and the loop goes on.
+                    ' shown and the loop goes on.
                     crReportDocument.Load(SystemReportDir & PrintReportName)
                     crReportDocument.SetDataSource(PrintDt)
                     crDiskFileDestinationOptions = New CrystalDecisions.Shared.DiskFileDestinationOptions()
@@ -64,7 +65,7 @@ Partial Public Class WorkOrderTravelerFrm
                     crReportDocument.Export()
                     Application.DoEvents()
                 Catch ex As Exception
-
+                    Msg1 = MsgBox(ex.Message, MsgBoxStyle.Critical, FilePathString)
                 End Try
             Else
                 PrintForm.Show()
@@ -159,11 +160,13 @@ Partial Public Class WorkOrderTravelerFrm
                 ' Start and odd positions as Stop. An odd count leaves the last Start unpaired and
                 ' uncounted. Log rows whose User matches no employee Name are never counted.
                 If tempRowsArray.GetUpperBound(0) <= -1 Then Continue For
-                ' 01/01/1900 marks "not yet seen". It is reset for each employee, not for each
+                ' 01/01/1900 marks "not yet seen". It is reset for each employee and for each
                 ' pair.
                 StartingTime = "01/01/1900"
                 StoppingTime = "01/01/1900"
                 For Counter2 = 0 To tempRowsArray.GetUpperBound(0) Step 2
+                    StartingTime = "01/01/1900"
+                    StoppingTime = "01/01/1900"
                     If tempRowsArray(Counter2).Item("Function") = "Start" Then StartingTime = tempRowsArray(Counter2).Item("TimeDate")
                     If Counter2 + 1 > tempRowsArray.GetUpperBound(0) Then Exit For
                     If tempRowsArray(Counter2 + 1).Item("Function") = "Stop" Then StoppingTime = tempRowsArray(Counter2 + 1).Item("TimeDate")
