@@ -126,6 +126,7 @@ Public Class WorkOrderTravelerItemInfoFrm
             ' The link is stored as the item's display text, so it matches only if an item with
             ' exactly that text is in the list. For example, a stored title whose
             ' GlobalUseTextField flag is no longer 1 selects nothing.
+            If WOTravelerItemInfoBoxDs.Tables("WOTravelerItemInfoBox").Rows.Count > 0 Then
             If Not GlobalS.CheckNull(WOTravelerItemInfoBoxDs.Tables("WOTravelerItemInfoBox").Rows(0).Item("UserDef1LinkTo")) Then
                 Field1LinktoCmb.Text = WOTravelerItemInfoBoxDs.Tables("WOTravelerItemInfoBox").Rows(0).Item("UserDef1LinkTo")
             End If
@@ -140,6 +141,7 @@ Public Class WorkOrderTravelerItemInfoFrm
 
             If Not GlobalS.CheckNull(WOTravelerItemInfoBoxDs.Tables("WOTravelerItemInfoBox").Rows(0).Item("UserDef4LinkTo")) Then
                 Field4LinktoCmb.Text = WOTravelerItemInfoBoxDs.Tables("WOTravelerItemInfoBox").Rows(0).Item("UserDef4LinkTo")
+            End If
             End If
 
             ' When no item matched or nothing was stored, the combo text is empty, and it falls
