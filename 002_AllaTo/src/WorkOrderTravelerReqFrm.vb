@@ -149,11 +149,11 @@ Public Class WorkOrderTravelerReqFrm
         WOReqDt.DefaultView.AllowNew = False ' read-only list: no new row (Mono's DataGrid throws on focus when empty)
         With DBGrid1
             .DataSource = WOReqDt
+            ' PartInfoLbl is cleared first, so an empty table or a null Reason leaves no old text.
+            PartInfoLbl.Text = ""
             If WOReqDt.Rows.Count > 0 Then
                 ExpandAllRows(DBGrid1)
                 .NavigateTo(0, "WorkOrderTravelerItems")
-                ' PartInfoLbl is not cleared first, so an empty table or a null Reason leaves the
-                ' old text.
                 If CheckNull(WOReqDt.Rows(0).Item("Reason")) = False Then
                     PartInfoLbl.Text = CStr(WOReqDt.Rows(0).Item("Reason"))
                 End If
@@ -261,6 +261,8 @@ Public Class WorkOrderTravelerReqFrm
         End If
         If CheckNull(DBGrid1.Item(DBGrid1.CurrentRowIndex, 5)) = False Then
             PartInfoLbl.Text = CStr(DBGrid1.Item(DBGrid1.CurrentRowIndex, 5))
+        Else
+            PartInfoLbl.Text = ""
         End If
 
     End Sub
@@ -415,7 +417,7 @@ Public Class WorkOrderTravelerReqFrm
             ReqFrame.Enabled = False
             QtyLbl.Visible = True
             QtyTxt.Visible = True
-            QtyTxt.Text = CStr(DBGrid1.Item(DBGrid1.CurrentRowIndex, 3))
+            QtyTxt.Text = Convert.ToString(DBGrid1.Item(DBGrid1.CurrentRowIndex, 3))
             Try
                 ' A null or non-numeric Qty cell starts the edit from 0.
                 OldQty = CInt(QtyTxt.Text)
@@ -433,8 +435,7 @@ Public Class WorkOrderTravelerReqFrm
                 End If
                 Me.Cursor = Cursors.WaitCursor
                 ' This label text, set from the selected row's Reason, is what decides whether
-                ' stock is adjusted. A row with a null Reason leaves the previous row's text in
-                ' place.
+                ' stock is adjusted. A row with a null Reason leaves the label empty.
                 If PartInfoLbl.Text = "Requisitioned From Inventory" Then
                     ' edit stock information
                     If CInt(QtyTxt.Text) < OldQty Then
