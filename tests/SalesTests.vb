@@ -1121,4 +1121,16 @@ Public Class SalesTests
         Assert.Equal({"Enter Another Line Item", "Total Number Of Pieces Exceed Qty In the Sales Order " & vbCrLf & "                           Is this Ok", "This Box is Empty Please Fill or Remove", "Are You Sure"}, Msgs)
         Assert.Equal({"1|1|S-990|2|1"}, Rows("SELECT BoxNum, ItemNum, StockNum, TotalNumPiecesInBox, TotalNumOfBoxes FROM PackingList"))
     End Sub
+    ''' <summary>The ship-to window opens with no customers on file: nothing is offered, and Cancel closes it.</summary>
+    <Fact>
+    Public Sub ShipToOtherCustomerOpensWithNoCustomers()
+        Dim shown As New List(Of String)
+        Dim s As New SalesSelectShipToOtherFrm
+        Play(s, Sub()
+                    shown.Add(s.CustomerNameCmb.Items.Count & "|" & s.ShipToRTxt.Text)
+                    s.CancelCmd.PerformClick()
+                End Sub)
+        Assert.Equal({"0|"}, shown)
+        Assert.False(GlobalS.DoneFlag)
+    End Sub
 End Class
