@@ -455,6 +455,8 @@ Friend Class SignOffEcoFrm
                     If tempDataSet.Tables("AssemblyName").Rows.Count > 0 Then
                         If Not CheckNull(tempDataSet.Tables("AssemblyName").Rows(0).Item("RevNum")) Then
                             UpperRevNum = tempDataSet.Tables("AssemblyName").Rows(0).Item("RevNum")
+                        Else
+                            UpperRevNum = ""
                         End If
                         Laborhrs = tempDataSet.Tables("AssemblyName").Rows(0).Item("LaborHrs")
                         OffsetDays = tempDataSet.Tables("AssemblyName").Rows(0).Item("OffsetDays")
