@@ -503,6 +503,46 @@ Public Class AssemblyTests
     End Sub
 
     <Fact>
+    Public Sub EcoSignOffRaisesOnlyTheNumericRevisionsOfUpperAssemblies()
+        AddBoard()
+        Call New AssemblyInfo().ReleaseAssemblytoProducton("ASSY1", "A")
+        Call New EmployeeInfo().AddEmployee("ann", "ANN", "")
+        ' TOP1 (rev 3) and TOP2 (no rev) both use ASSY1.
+        Call New AssemblyInfo().AddAssemblyName("TOP1", "Rack", "1", "3", "", "ann", 0, False)
+        Call New AssemblyInfo().AddAssemblyName("TOP2", "Case", "1", "", "", "ann", 0, False)
+        Exec("Assembly.mdb", "UPDATE AssemblyName SET RevNum = NULL WHERE AssemblyNumber = 'TOP2'",
+             "INSERT INTO AssemblyMaster (ParentAssemblyNumber, ChildPartNum, ItemNumber, Quantity, Units) VALUES ('TOP1', 'ASSY1', 1, 1, 'EA')",
+             "INSERT INTO AssemblyMaster (ParentAssemblyNumber, ChildPartNum, ItemNumber, Quantity, Units) VALUES ('TOP2', 'ASSY1', 1, 1, 'EA')",
+             "DELETE FROM ECOControl", "DELETE FROM ECOChangeItems")
+        Dim eco As New ECOInfo
+        eco.CreateNewECOControlItem("ECO1", "ASSY1", "A", "B", "ann", 3, 1, "In House", 0, False)
+        eco.AddECOChangeItems("ECO1", 3, "U-3", "Add", "", 2, "EA", "Chip", "ASSY1", 1, "In House", 0, False, "", "")
+        GlobalS.EcoControlFlag = 1
+        GlobalS.EcoControlRevUpperLevelsFlag = 1
+        Call New ConnectionStrings().SaveConfig()
+        Try
+            OnMenu(Of EcoFrm)(Function(m) m.EcoViewEnterMnu,
+                Sub(e)
+                    Type(e.SearchTxtBox, "ECO1")
+                    DoubleClick(e.SearchList)
+                    e.SignOffCmd.PerformClick()
+                End Sub, Answer(Of SignOffEcoFrm)(Sub(n)
+                                                      n.ProjectMgrCmb.SelectedIndex = n.ProjectMgrCmb.FindStringExact("ann")
+                                                      n.PasswordTxt.Text = GlobalS.SP
+                                                      n.ProcessCmd.PerformClick()
+                                                      n.Close()
+                                                  End Sub))
+        Finally
+            GlobalS.EcoControlFlag = 0
+            GlobalS.EcoControlRevUpperLevelsFlag = 0
+            Call New ConnectionStrings().SaveConfig()
+            Exec("Assembly.mdb", "DELETE FROM ECOControl", "DELETE FROM ECOChangeItems")
+        End Try
+        ' TOP2 had no revision: it is listed to the user, and keeps none.
+        Assert.Equal("TOP1/4,TOP2/", Rows("Assembly.mdb", "SELECT AssemblyNumber, RevNum FROM AssemblyName WHERE AssemblyNumber LIKE 'TOP%' ORDER BY AssemblyNumber"))
+    End Sub
+
+    <Fact>
     Public Sub EcoReportShowsTheEcosFound()
         AddBoard()
         Exec("Assembly.mdb", "DELETE FROM ECOControl", "DELETE FROM ECOChangeItems")
