@@ -649,6 +649,23 @@ Public Class AssemblyTests
     End Sub
 
     <Fact>
+    Public Sub WipShortageOfOneStockNumberIsShownDetailed()
+        AddBoard()
+        Exec("Assembly.mdb", "DELETE FROM WorkOrderShortParts", "INSERT INTO WorkOrderShortParts (WorkOrderNum, AssemblyNumber, ChildPartNum, QtyShort, ItemNumber) VALUES ('WO1', 'ASSY1', 'C-2', 4, 2)")
+        Dim shown As New List(Of String)
+        OnMenu(Of ViewWipShortageFrm)(Function(m) m.ViewWipShortageMnu,
+            Sub(w)
+                w.StockNumOpt.Checked = True
+                w.DetailedOpt.Checked = True
+                shown.Add(w.InfoLbl.Text & "|" & w.SearchTxt.Visible)
+                w.SearchTxt.Text = "C-2"
+                w.ViewCmd.PerformClick()
+                shown.Add(CType(w.DBGrid1.DataSource, DataTable).Rows.Count & "|" & Print(w.PrintCmd, "ChildPartNum", "QtyShort", "ReportType"))
+            End Sub)
+        Assert.Equal({"Enter Stock #|True", "1|wipShortagerpt2.rpt:C-2/4/Stock # C-2 W.I.P. Shortage"}, shown)
+    End Sub
+
+    <Fact>
     Public Sub AssemblyBurdenRefreshShowsNoRowsOnceNoAssemblyIsLeft()
         AddBoard()
         Dim shown As New List(Of String)
