@@ -540,6 +540,26 @@ Public Class WorkOrderTests
     End Sub
 
     <Fact>
+    Public Sub TravelerWhoseSignOffCameBeforeAnOperationPrintsItsSignOffs()
+        AddAssembly()
+        AddTemplates()
+        Exec("Wholesale.mdb", "INSERT INTO OperationTemplate (TemplateName, OperationName, ItemNum) VALUES ('OP2', 'Bake', 2)")
+        Dim prints As New List(Of String)
+        OnTraveler("wo19", Sub(t)
+                               ' Sign-off SO1 reaches the board as Add Sign Off Template's "all items" adds it, before the board
+                               ' has operations; its two operations come after, so Bake follows Inspect. The traveler is opened again.
+                               t.Close()
+                               Call New WorkOrderTravelerInfo().ADDWorkOrderTravelerSignoff("WO19", True, "", "SO1")
+                               Call New WorkOrderTravelerInfo().ADDWorkOrderTravelerOperations("WO19", False, "ASSY1", "OP2")
+                               Dim w = Application.OpenForms.OfType(Of WorkOrderFrm).Single()
+                               w.CreateTravelerCmd.PerformClick()
+                               t = Application.OpenForms.OfType(Of WorkOrderTravelerFrm).Single()
+                               prints.Add(t.ProcessSignOffFrame.Visible & "|" & Print(t.PrintTravelerCmd, "OperationName"))
+                           End Sub)
+        Assert.Equal({"True|WorkOrderTraveler1.rpt:Wash,Bake"}, prints)
+    End Sub
+
+    <Fact>
     Public Sub TravelerRequiredPartsAreAddedEditedAndRemoved()
         AddAssembly()
         Call New EmployeeInfo().AddEmployee("cy", "CY", "")
