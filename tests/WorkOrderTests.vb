@@ -493,6 +493,28 @@ Public Class WorkOrderTests
     End Sub
 
     <Fact>
+    Public Sub TravelerHoursLeaveOutAPairOfTwoStarts()
+        AddAssembly()
+        Call New EmployeeInfo().AddEmployee("dee", "DEE", "")
+        AddTemplates()
+        Dim shown As New List(Of String)
+        Dim day = Today.AddDays(-1)
+        Dim ui = OnTraveler("wo17", Sub(t)
+                                        t.AddOperationTemplateCmd.PerformClick()
+                                        ' Yesterday dee worked from 8:00 to 8:20, started at 8:40, missed the stop and started again at 8:50 (the memo as Start and Stop write it).
+                                        Exec("Assembly.mdb", "UPDATE WorkOrderTravelerItems SET OperationEmployeeMemo = 'dee,Start," & Format(day.AddMinutes(480), "G") & "' || char(13) || 'dee,Stop," & Format(day.AddMinutes(500), "G") &
+                                             "' || char(13) || 'dee,Start," & Format(day.AddMinutes(520), "G") & "' || char(13) || 'dee,Start," & Format(day.AddMinutes(530), "G") & "' WHERE WorkOrderTravelerNum = 'WO17' AND OperationName = 'Wash'")
+                                        ' The user clicks the item again.
+                                        t.DBGrid1.CurrentCell = New DataGridCell(0, 1)
+                                        t.LoginUserNameDrop.Text = "dee"
+                                        t.StopOperationCmd.PerformClick()
+                                        shown.Add(t.WOTotalHours.Text)
+                                    End Sub, PickOperations("OP2"))
+        Assert.Equal({"0.33"}, shown)
+        Assert.Empty(ui.Messages)
+    End Sub
+
+    <Fact>
     Public Sub SalesOrderIsCreatedFromAClosedTravelerWithItsShipping()
         AddAssembly()
         ' The cost that the parts list records for the board when it goes into inventory.
