@@ -366,6 +366,26 @@ Partial Friend Class PlanningFrm
 
             QtyReqd = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("QtyRequired")
 
+            If CheckNull(PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RevNum")) = False Then
+
+                RevNum = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RevNum")
+
+            Else
+
+                RevNum = ""
+
+            End If
+
+            If CheckNull(PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RefDes")) = False Then
+
+                RefDes = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RefDes")
+
+            Else
+
+                RefDes = ""
+
+            End If
+
             If ShortPartsDs.Tables("PlanShortage").Rows.Count < 1 Then
 
                 If PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("ChildPartNum") = "127" Then
@@ -385,26 +405,6 @@ Partial Friend Class PlanningFrm
 
                 End If
 
-                If CheckNull(PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RevNum")) = False Then
-
-                    RevNum = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RevNum")
-
-                Else
-
-                    RevNum = ""
-
-                End If
-
-                If CheckNull(PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RefDes")) = False Then
-
-                    RefDes = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RefDes")
-
-                Else
-
-                    RefDes = ""
-
-                End If
-
                 Call DeletePlanShortageInfo.AddPlanShortageInfo(PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("PlanOrderNum"), PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("ChildPartNum"), Dummy, PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("PartIsAssembly"), PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("AssemblyNumber"), _
      QtyShortOfAssembly, RevNum, PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("ItemNumber"), RefDes, PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("Units"), PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("IncludeSublevel"), TmpAssemblyNum, TmpAssemblyName, TmpItemQty, TmpIncludeLevels)
 
@@ -421,18 +421,6 @@ Partial Friend Class PlanningFrm
 
                 End If
 
-
-                If CheckNull(PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RevNum")) = False Then
-                    RevNum = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RevNum")
-                Else
-                    RevNum = ""
-                End If
-
-                If CheckNull(PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RefDes")) = False Then
-                    RefDes = PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("RefDes")
-                Else
-                    RefDes = ""
-                End If
 
                 Call DeletePlanShortageInfo.EditPlanShortageInfo(GlobalS.GlobalPlanOrderNum, PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("ChildPartNum"), PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("AssemblyNumber"), _
           QtyShortOfAssembly, RevNum, PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("ItemNumber"), RefDes, PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("Units"), PlanPartsDs.Tables("PlanParts").Rows(X - 1).Item("IncludeSublevel"))
