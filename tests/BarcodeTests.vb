@@ -2,7 +2,7 @@ Imports AllaTo
 Imports AllaTo.PRIDANIA
 Imports System.Runtime.InteropServices
 
-''' <summary>Barcode jobs (issue 8), each from MainForm's menu through the program's own screens.</summary>
+''' <summary>Barcode jobs, each from MainForm's menu through the program's own screens.</summary>
 <Collection("ui")>
 Public Class BarcodeTests
     Implements IClassFixture(Of AllaToDb)

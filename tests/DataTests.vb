@@ -2,7 +2,7 @@ Imports AllaTo
 Imports AllaTo.PRIDANIA
 
 ''' <summary>
-''' Issue 6: the data classes' jobs on the stand-in's SQLite files, with data entered as the screens enter it. The
+''' The data classes' jobs on the stand-in's SQLite files, with data entered as the screens enter it. The
 ''' database is shared by the class's tests, so each test works on stock and order numbers of its own.
 ''' </summary>
 <Collection("ui")>

@@ -2,7 +2,7 @@ Imports AllaTo
 Imports AllaTo.PRIDANIA
 
 ''' <summary>
-''' Issue 3: the database stand-in as the program uses it. Tables come from the program's own "check for tables and
+''' The database stand-in as the program uses it. Tables come from the program's own "check for tables and
 ''' fields" (through the fixture), in Access mode and in SQL mode; the translation rules are seen through the data
 ''' classes whose SQL uses them.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports AllaTo
 Imports AllaTo.PRIDANIA
 
 ''' <summary>
-''' Issue 11: the inventory jobs, each through the screen that MainForm's menu opens, driven as a user drives it
+''' The inventory jobs, each through the screen that MainForm's menu opens, driven as a user drives it
 ''' (options chosen, text typed and Enter pressed, lists double-clicked, buttons pressed). Parts are added through
 ''' Item Master first, as a new user does; the database is shared by the class, so each test adds parts of its own.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports AllaTo
 
 ''' <summary>
-''' Issue 10: purchasing jobs (purchase orders, quotations, purchase and receiving reports, speed purchase, second
+''' Purchasing jobs (purchase orders, quotations, purchase and receiving reports, speed purchase, second
 ''' sources, back orders, price history), each through the screen that MainForm's menu opens (the first tests through
 ''' InvPurchaseFrm itself), played as the user plays them (buttons clicked, boxes typed into, quantity prompts and
 ''' questions answered). Each test works on a P.O. and stock number of its own in the class's database.
