@@ -1,3 +1,0 @@
-Partial Class InvSalesOrderFrm
-	Inherits System.Windows.Forms.Form
-End Class
