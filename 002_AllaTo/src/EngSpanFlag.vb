@@ -1,5 +1,5 @@
 ''' <summary>
-''' The two values of GlobalS.LanguageFlag (0 English, 1 Spanish), as Barcoderfrm.3.vb names them;
+''' The two values of GlobalS.LanguageFlag (0 English, 1 Spanish), as BarcoderFrm.ConfirmSerialNumbers.vb names them;
 ''' it compares other 0/1 settings against them too.
 ''' </summary>
 Public Enum EngSpanFlag As Byte
