@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
 ' MakeChangeCmd's handler, which no piece of the first commit holds: it applies the edit that
-' EditCmd opened through the Change...Table methods of ChangeInventoryInformation.2.vb.
+' EditCmd opened through the Change...Table methods of ChangeInventoryInformation.TableChangesAndDisplay.vb.
 Partial Friend Class ChangeInventoryInformation
     Inherits System.Windows.Forms.Form
 

@@ -4,7 +4,7 @@ Imports VB = Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.Compatibility
 ' Handlers and members of CheckStockFrm that no piece of the first commit holds. The list
 ' handlers and Refine are the ones AddToStockroomOrdersFrm holds (this form runs the same search
-' in CheckStockFrm.4.vb); DisplayStockScreen shows every field that EditQtyCmd_Click edits and
+' in CheckStockFrm.PartSearchAndClear.vb); DisplayStockScreen shows every field that EditQtyCmd_Click edits and
 ' saves, and the purchase lines of the part.
 Partial Friend Class CheckStockFrm
     Inherits System.Windows.Forms.Form
