@@ -54,6 +54,19 @@ Public Class LauncherTests
     End Sub
 
     <Fact>
+    Public Sub RegistryPathInOtherLetterCaseReadsTheSetupBesideIt()
+        SetRegKey(Path.Combine(root, "app", "allato.exe"))
+        SystemBaseDir = Nothing
+        Dim ui As New UiDriver
+        ui.Run(New MainFrm, Function(f)
+                                If TypeOf f IsNot MainFrm Then Return False
+                                f.Close()
+                                Return True
+                            End Function)
+        Assert.Equal(dbDir, SystemBaseDir)
+    End Sub
+
+    <Fact>
     Public Sub NewerCopyIsBackedUpOnceAndCopiedOver()
         SetRegKey(appExe)
         File.WriteAllText(dbDir & "Update/AllaTo.exe", "new version")

@@ -61,10 +61,10 @@ Module Globals
         Dim CurrentFile As String
         Dim pos As Integer
 
-        ' SystemFilePath must contain "AllaTo.exe" in exactly this case. The config sits
+        ' SystemFilePath must contain "AllaTo.exe", in any letter case. The config sits
         ' beside the executable, so "C:\App\Bin\AllaTo.exe" gives
         ' "C:\App\Bin\Client_AllaTo.config".
-        pos = InStr(SystemFilePath, "AllaTo.exe")
+        pos = InStr(1, SystemFilePath, "AllaTo.exe", CompareMethod.Text)
         CurrentFile = Mid(SystemFilePath, 1, pos - 1)
         CurrentFile = CurrentFile & "Client_" & "AllaTo" & ".config"
 
