@@ -40,7 +40,7 @@ Partial Friend Class EcoFrm
 			SearchText = GlobalS.TextWithKey(SearchTxtBox, Chr(KeyAscii))
 		End If
 		Cursor = System.Windows.Forms.Cursors.WaitCursor
-		ECOSearchDs = EcoInfoObj.GetSearchInfo("'" & Replace(SearchText, "'", "''") & "%'", "EcoNum", "", "", "EcoNum")
+		ECOSearchDs = EcoInfoObj.GetSearchInfo(SearchText & "%", "EcoNum", "", "", "EcoNum")
 		GlobalS.DoNotExecFlag = True
 		SearchList.DataSource = Nothing
 		SearchList.Items.Clear()

@@ -87,14 +87,14 @@ Partial Friend Class EcoReportFrm
 				SearchTxt.Focus()
 				Return Nothing
 			End If
-			KeySearch = "'" & Replace(Trim(SearchTxt.Text), "'", "''") & "%'"
+			KeySearch = Trim(SearchTxt.Text) & "%"
 		End If
 		If EmployeeCmb.Visible Then
 			If Len(Trim(EmployeeCmb.Text)) = 0 Then
 				EmployeeCmb.Focus()
 				Return Nothing
 			End If
-			KeySearch = "'" & Replace(EmployeeCmb.Text, "'", "''") & "'"
+			KeySearch = EmployeeCmb.Text
 		End If
 		EcoDs = EcoInfoObj.GetSearchInfo(KeySearch, What, VB.Format(StartDateTxt.Value, "MM/dd/yyyy"), VB.Format(EndDateTxt.Value, "MM/dd/yyyy"), "EcoNum")
 		ReportDT = EcoInfoObj.CreateBlankDT

@@ -308,21 +308,26 @@ Namespace PRIDANIA
             Select Case SearchWhat
                 Case "EcoNum"
                     'ECONum
-                    MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE EcoNum  LIKE " & KeySearch & " ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE EcoNum  LIKE ? ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.Parameters.AddWithValue("@KeySearch", KeySearch)
                 Case "AssyNum"
                     'AssemblyNum
-                    MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE AssemblyNum  LIKE " & KeySearch & " ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE AssemblyNum  LIKE ? ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.Parameters.AddWithValue("@KeySearch", KeySearch)
                 Case "AssyNumDates"
                     'AssemblyNum and dates
-                    MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE AssemblyNum  LIKE " & KeySearch & " AND DateCreated  Between #" _
+                    MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE AssemblyNum  LIKE ? AND DateCreated  Between #" _
                                    & StartDate & "# And  #" & EndDate & "# ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.Parameters.AddWithValue("@KeySearch", KeySearch)
                 Case "StockNum"
                     'StockNum only
-                    MyFullCmd.CommandText = "SELECT ECOChangeItems.EcoNum ,  ECOChangeItems.StockNum  , ECOControl.*  FROM ECOChangeItems INNER JOIN ECOControl ON ECOControl.EcoNum =  ECOChangeItems.EcoNum WHERE StockNum  LIKE " & KeySearch & " ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.CommandText = "SELECT ECOChangeItems.EcoNum ,  ECOChangeItems.StockNum  , ECOControl.*  FROM ECOChangeItems INNER JOIN ECOControl ON ECOControl.EcoNum =  ECOChangeItems.EcoNum WHERE StockNum  LIKE ? ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.Parameters.AddWithValue("@KeySearch", KeySearch)
                 Case "StockNumDates"
                     'StockNum and dates
-                    MyFullCmd.CommandText = "SELECT ECOChangeItems.EcoNum ,  ECOChangeItems.StockNum  , ECOControl.*  FROM ECOChangeItems INNER JOIN ECOControl ON ECOControl.EcoNum =  ECOChangeItems.EcoNum WHERE StockNum  LIKE " & KeySearch & " AND ECOControl.DateCreated  Between #" _
+                    MyFullCmd.CommandText = "SELECT ECOChangeItems.EcoNum ,  ECOChangeItems.StockNum  , ECOControl.*  FROM ECOChangeItems INNER JOIN ECOControl ON ECOControl.EcoNum =  ECOChangeItems.EcoNum WHERE StockNum  LIKE ? AND ECOControl.DateCreated  Between #" _
                                   & StartDate & "# And  #" & EndDate & "# ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.Parameters.AddWithValue("@KeySearch", KeySearch)
                 Case "EcoDates"
                     'dates only
                     MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE  DateCreated  Between #" & StartDate & "# And  #" & EndDate & "# ORDER BY " & OrderByStr & " ; "
@@ -337,7 +342,8 @@ Namespace PRIDANIA
                     MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE EcoClosed  = " & boolState & " ORDER BY " & OrderByStr & " ; "
                 Case "SignedBy"
                     'Signed by
-                    MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE ProjectMgr  LIKE " & KeySearch & " ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE ProjectMgr  LIKE ? ORDER BY " & OrderByStr & " ; "
+                    MyFullCmd.Parameters.AddWithValue("@KeySearch", KeySearch)
                 Case "EffectitvityDate"
                     'EffectitvityDate 
                     MyFullCmd.CommandText = "SELECT * FROM ECOControl WHERE EffectitvityDate  Between #" & StartDate & "# And  #" & EndDate & "# ORDER BY " & OrderByStr & " ; "
