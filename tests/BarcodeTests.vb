@@ -491,6 +491,45 @@ Public Class BarcodeTests
         Assert.Equal("R-100|100|Bob Jones|3", Requisitions())
     End Sub
 
+    ''' <summary>Opens the scan screen with a WIFI scanner on the TCP port playing steps (as Scanner) to the prompts in use; returns what it heard.</summary>
+    Private Function WifiSession(ByVal steps As String()()) As List(Of String)
+        GlobalS.BarcoderType = "WIFI"
+        Call New ConnectionStrings().SaveSetup()
+        Dim heard As New List(Of String)
+        Dim device As Threading.Thread = Nothing
+        Assert.Empty(Through("StkRoomReqMnu", Function(f)
+                                                 If TypeOf f IsNot BarcoderFrm Then Return False
+                                                 If device Is Nothing Then
+                                                     device = Scanner(GlobalS.TcpipPortNum, heard, steps)
+                                                     device.Start()
+                                                 End If
+                                                 If device.IsAlive Then Return False
+                                                 Later(f, Sub() f.Close())
+                                                 Return True
+                                             End Function))
+        Return heard
+    End Function
+
+    ' Web cart, order-number mode: an order whose account is not in the account table is refused, and the account asked again.
+    <Fact>
+    Public Sub AWirelessScanOfACartOrderWithAnUnknownAccountAsksForTheAccountAgain()
+        StockAndPeople()
+        Exec("Wholesale.mdb", "DELETE FROM Sales WHERE CustomerOrderNum = 'W-77'",
+             "INSERT INTO Sales (SalesOrderNum, CustomerName, CustomerOrderNum, AccountNumber) VALUES ('SO-77', 'Web Buyer', 'W-77', '999')")
+        GlobalS.WebShoppingCartFlag = 1
+        GlobalS.CartBarcodeReqMode = 0
+        Call New ConnectionStrings().SaveConfig()
+        Dim heard As List(Of String)
+        Try
+            heard = WifiSession({({"Pmt~", "NABOB"}), ({"Pmt~", "ACW-77"}), ({"Pmt~"})})
+        Finally
+            GlobalS.WebShoppingCartFlag = 0
+            Call New ConnectionStrings().SaveConfig()
+        End Try
+        Assert.DoesNotContain(heard, Function(m) m.Contains("Exception"))
+        Assert.Equal(GlobalS.BarcoderPrompt.AccountNumPrompt & "", heard.Last(Function(m) m.StartsWith("Pmt~")).Split("~"c)(3))
+    End Sub
+
     <DllImport("libc")> Private Shared Function posix_openpt(ByVal flags As Integer) As Integer
     End Function
     <DllImport("libc")> Private Shared Function grantpt(ByVal fd As Integer) As Integer

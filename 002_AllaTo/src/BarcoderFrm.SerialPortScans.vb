@@ -409,6 +409,12 @@ Partial Friend Class BarcoderFrm
 
                             AccntDS = Accounts.GetSingleAccountInfo(TmpAccntNum)
 
+                            If AccntDS.Tables("ReqAccount").Rows.Count = 0 Then
+                                RetValue = 0
+                                AccountOKFlag = False
+                                GoTo skip1
+                            End If
+
                             If Not GlobalS.CheckNull(AccntDS.Tables("ReqAccount").Rows(0).Item("AccountName")) Then
                                 TmpAccntName = AccntDS.Tables("ReqAccount").Rows(0).Item("AccountName")
                             Else

@@ -678,6 +678,12 @@ UpdateInv:
                         End If
 
                         BarAccountInfo = AccountInfo.GetSingleAccountInfo(TmpAccntNum)
+                        If BarAccountInfo.Tables("ReqAccount").Rows.Count = 0 Then
+
+                            Flag = 0
+                            GlobalS.AccountOKFlag = False
+                            GoTo SkipNext
+                        End If
                         If Not GlobalS.CheckNull(BarAccountInfo.Tables("ReqAccount").Rows(0).Item("AccountName")) Then
                             TmpAccntName = BarAccountInfo.Tables("ReqAccount").Rows(0).Item("AccountName")
                         Else
