@@ -510,6 +510,25 @@ Public Class BarcodeTests
         Return heard
     End Function
 
+    ' A part whose picture file does not decode: the scanner is sent the blank picture and the part is still taken out.
+    <Fact>
+    Public Sub AWirelessScanOfAPartWhosePictureDoesNotDecodeSendsTheBlankPicture()
+        StockAndPeople()
+        Dim picture = GlobalS.SystemImageDir & "R-100" & GlobalS.PictureType
+        File.WriteAllText(picture, "not a picture")
+        Dim heard As List(Of String)
+        Try
+            heard = WifiSession({({"Pmt~", "NABOB"}), ({"Pmt~", "AC100"}), ({"Pmt~", "R-100"}), ({"Pmt~", "3"}), ({"Last # R-100"})})
+        Finally
+            File.Delete(picture)
+        End Try
+        Using blank As New Drawing.Bitmap(GlobalS.SystemImageDir & "SCRATCH1" & GlobalS.PictureType), sent As New Drawing.Bitmap(blank, New Drawing.Size(320, 240)), ms As New MemoryStream
+            sent.Save(ms, Drawing.Imaging.ImageFormat.Jpeg)
+            Assert.Contains("Image~" & ms.Length, heard)
+        End Using
+        Assert.Equal("R-100|100|Bob Jones|3", Requisitions())
+    End Sub
+
     ' Web cart, order-number mode: an order whose account is not in the account table is refused, and the account asked again.
     <Fact>
     Public Sub AWirelessScanOfACartOrderWithAnUnknownAccountAsksForTheAccountAgain()

@@ -17,7 +17,7 @@ Partial Friend Class BarcoderFrm
     End Sub
 
 
-    Private Sub GetImageFromFile(ByVal filename As String)
+    Private Function GetImageFromFile(ByVal filename As String) As Boolean
         Dim fs As New IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
         Dim imgbytes As Byte()
         ReDim imgbytes(fs.Length - 1)
@@ -25,13 +25,14 @@ Partial Friend Class BarcoderFrm
         fs.Close()
         Try
             ' DECODING FROM A COPY IN MEMORY LEAVES THE FILE CLOSED WHILE THE IMAGE IS IN USE. IF
-            ' DECODING FAILS, IMG AND IMGFORMAT KEEP THEIR EARLIER VALUES.
+            ' DECODING FAILS, IMG AND IMGFORMAT KEEP THEIR EARLIER VALUES AND FALSE COMES BACK.
             img = Image.FromStream(New IO.MemoryStream(imgbytes))
             imgFormat = img.RawFormat
+            Return True
         Catch
-
+            Return False
         End Try
-    End Sub
+    End Function
 
     Private Function WriteImageToByteAry() As Byte()
         Dim ms As New IO.MemoryStream

@@ -383,7 +383,7 @@ UpdateInv:
 
                 ' The path is plain concatenation, so SystemImageDir must end with a separator and
                 ' PictureType must hold the extension with its dot: "Images\" & "A100" & ".jpg".
-                ' Items without a picture show SCRATCH1.
+                ' Items without a picture, or whose picture does not decode, show SCRATCH1.
                 FileExists = File.Exists(SystemImageDir & TmpStockNum & PictureType)
                 If FileExists Then
                     TmpItemPath = SystemImageDir & TmpStockNum & PictureType
@@ -395,7 +395,7 @@ UpdateInv:
                 '****************************************************************
                 ' Get picture of item from file and display
                 '****************************************************************
-                Call GetImageFromFile((TmpItemPath))
+                If Not GetImageFromFile(TmpItemPath) Then Call GetImageFromFile(SystemImageDir & "SCRATCH1" & PictureType)
                 Call ReduceImage(1)
 
                 Dim ImageToSend(0) As Byte
