@@ -547,10 +547,10 @@ Partial Friend Class BarcoderFrm
                 CheckIfOrderedFlag = False
 
                 If LanguageFlag = 0 Then
-                    ActionLbl.Text = "Update Inventory"
+                    SetActionLblText("Update Inventory")
                 End If
                 If LanguageFlag = 1 Then
-                    ActionLbl.Text = "Actualización del Inventario"
+                    SetActionLblText("Actualización del Inventario")
                 End If
 
                 SetQtyEnteredLblText("")
@@ -591,10 +591,10 @@ Partial Friend Class BarcoderFrm
                 CheckIfOrderedFlag = True
 
                 If LanguageFlag = 0 Then
-                    ActionLbl.Text = "Check if on Order"
+                    SetActionLblText("Check if on Order")
                 End If
                 If LanguageFlag = 1 Then
-                    ActionLbl.Text = "Compruebe si en la Orden"
+                    SetActionLblText("Compruebe si en la Orden")
                 End If
 
                 SetQtyEnteredLblText("")
