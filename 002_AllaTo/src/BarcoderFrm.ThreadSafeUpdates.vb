@@ -5,9 +5,9 @@ Partial Class BarcoderFrm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' SetTextCallback carries string setters, SetTextCallback1 Boolean visibility setters,
-    ''' SetTextCallback2 colour setters. The delegate must match the setter's parameter type, or
-    ''' Invoke fails when it binds the argument.
+    ''' SetTextCallback carries string setters and the image lookups, SetTextCallback1 Boolean
+    ''' visibility setters, SetTextCallback2 colour setters. The delegate must match the setter's
+    ''' parameter type, or Invoke fails when it binds the argument.
     ''' </summary>
     Private Delegate Sub SetTextCallback(ByVal [text] As String)
     Private Delegate Sub SetTextCallback1(ByVal v As Boolean)
@@ -280,6 +280,13 @@ Partial Class BarcoderFrm
     ''' </summary>
     Sub FindNameImageThreadSafe(ByVal Number As String)
 
+        ' Off the UI thread the lookup re-enters itself through Invoke, as the Set* methods do.
+        If Image1.InvokeRequired Then
+            Dim d As New SetTextCallback(AddressOf FindNameImageThreadSafe)
+            Me.Invoke(d, New Object() {Number})
+            Exit Sub
+        End If
+
         ' Plain concatenation adds no separator, so SystemImageDir must end with one and
         ' PictureType must include any dot. For example "C:\Img\" & "4711" & ".jpg" gives
         ' "C:\Img\4711.jpg".
@@ -318,6 +325,12 @@ Partial Class BarcoderFrm
     ''' Same lookup as FindNameImageThreadSafe, but for Picture1.
     ''' </summary>
     Sub FindPartImageThreadSafe(ByVal Number As String)
+
+        If Picture1.InvokeRequired Then
+            Dim d As New SetTextCallback(AddressOf FindPartImageThreadSafe)
+            Me.Invoke(d, New Object() {Number})
+            Exit Sub
+        End If
 
         Dim PicName As String = GlobalS.SystemImageDir & Number & GlobalS.PictureType
         Dim FExists As Boolean = File.Exists(GlobalS.SystemImageDir & Number & GlobalS.PictureType)
