@@ -307,13 +307,14 @@ Partial Class BarcoderFrm
             ' its stream for the image's lifetime, and the MemoryStream keeps that requirement off
             ' the file.
             fs.Close()
-            ' Bytes that do not decode leave the previous image in place, and the box is still
-            ' made visible below.
+            ' Bytes that do not decode clear the image, and the box is hidden as for a missing
+            ' file.
             Try
                 Image1.Image = Image.FromStream(New MemoryStream(Picary))
             Catch
+                Image1.Image = Nothing
             End Try
-            SetImage1Visible(True)
+            SetImage1Visible(Image1.Image IsNot Nothing)
 
         Else
             SetImage1Visible(False)
@@ -345,8 +346,9 @@ Partial Class BarcoderFrm
             Try
                 Picture1.Image = Image.FromStream(New MemoryStream(Picary))
             Catch
+                Picture1.Image = Nothing
             End Try
-            SetPicture1Visible(True)
+            SetPicture1Visible(Picture1.Image IsNot Nothing)
 
         Else
             SetPicture1Visible(False)
