@@ -1133,4 +1133,39 @@ Public Class SalesTests
         Assert.Equal({"0|"}, shown)
         Assert.False(GlobalS.DoneFlag)
     End Sub
+
+    ''' <summary>A proposal line (customer Bolt Corp, salesperson Ann, C-1) dated day of March 2024, due that day of April.</summary>
+    Private Sub AddProposalLine(ByVal pr As String, ByVal item As Integer, ByVal stock As String, ByVal day As Integer)
+        Exec(String.Format("INSERT INTO Proposal (SalesOrderNum, ItemNum, StockNum, ManfPartNum, PartDescription, CustomerName, CustomerOrderNum, SalesPerson, SODate, DateDue, Qty, UnitPrice, TotalPrice, " &
+             "SalesOrderCanceled, DropShipItem, ShipOnDifferentAccount, WePayShipping, Taxable, ItemIssued) VALUES ('{0}', {1}, '{2}', 'M{2}', 'Part {2}', 'Bolt Corp', 'C-1', 'Ann', " &
+             "'2024-03-0{3} 00:00:00', '2024-04-0{3} 00:00:00', 1, 2, 2, 0, 0, 0, 0, 0, 0)", pr, item, stock, day))
+    End Sub
+
+    ''' <summary>Searches the proposal screen with option opt checked for text, and double-clicks the first result.</summary>
+    Private Shared Sub FindProposal(ByVal f As InvProposalOrderFrm, ByVal opt As RadioButton, ByVal text As String)
+        opt.Checked = True
+        f.EnterTxt.Text = If(GlobalS.SmartCMBFlag, text.Substring(0, text.Length - 1), text)
+        Raise(f.EnterTxt, "OnKeyPress", New KeyPressEventArgs(If(GlobalS.SmartCMBFlag, text.Last(), ChrW(13))))
+        f.SearchLst.SelectedIndex = 0
+        Raise(f.SearchLst, "OnDoubleClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Proposal screen: found by a stock #, a salesperson and its order #, the proposal shows its lines.</summary>
+    <Fact>
+    Public Sub ProposalIsFoundByStockNumSalespersonAndOrderNum()
+        Setup()
+        AddProposalLine("PR-A", 1, "S-1", 1)
+        AddProposalLine("PR-A", 2, "S-3", 2)
+        AddProposalLine("PR-B", 1, "S-3", 5)
+        Dim shown As New List(Of String)
+        Dim f As New InvProposalOrderFrm
+        GlobalS.InvProposalOrderForm = f
+        Play(f, Sub()
+                    For Each o In {(f.StockNumOpt, "S-3"), (f.SalesPersonOpt, "Ann"), (f.SalesOrderOpt, "PR-A")}
+                        FindProposal(f, o.Item1, o.Item2)
+                        shown.Add(f.SalesOrderTxt.Text & " " & String.Join(",", f.StockNumLst.Items.Cast(Of Object)) & " " & f.StockNumTxt.Text)
+                    Next
+                End Sub, AddressOf Dialogs)
+        Assert.Equal({"PR-B S-3 S-3", "PR-B S-3 S-3", "PR-A S-1,S-3 S-1"}, shown)
+    End Sub
 End Class

@@ -1028,6 +1028,8 @@ Public Class ProposalInfo
     Private Function SearchPattern(ByVal KeySearch As String) As String
         'Takes the quoted search text and returns the LIKE pattern it holds
         Dim Pattern As String = Trim(KeySearch)
+        ' Callers written for SQL text pass a trailing " ORDER BY ...;"; the pattern is what precedes it.
+        If InStr(UCase(Pattern), " ORDER BY") > 0 Then Pattern = Trim(Left(Pattern, InStr(UCase(Pattern), " ORDER BY") - 1))
         If Len(Pattern) >= 2 Then
             Dim Quote As String = Left(Pattern, 1)
             If (Quote = "'" Or Quote = """") And Right(Pattern, 1) = Quote Then
