@@ -343,7 +343,7 @@ Partial Friend Class InvProposalOrderFrm
 
             If CheckNull(ds.Tables("Proposal").Rows(x - 1).Item("DateDue")) = False Then
 
-                NewRow.Item("DateShip") = ds.Tables("Proposal").Rows(x - 1).Item("DateDue")
+                NewRow.Item("DateDue") = ds.Tables("Proposal").Rows(x - 1).Item("DateDue")
             End If
 
             If CheckNull(ds.Tables("Proposal").Rows(x - 1).Item("TrackingNum")) = False Then
