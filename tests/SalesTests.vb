@@ -1171,4 +1171,36 @@ Public Class SalesTests
         Assert.Equal({"PR-B S-3 S-3", "PR-B S-3 S-3", "PR-A S-1,S-3 S-1"}, shown)
         Assert.Equal({"2024-04-01|", "2024-04-02|"}, GlobalS.PrintDt.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0:yyyy-MM-dd}|{1:yyyy-MM-dd}", r("DateDue"), r("DateShip"))))
     End Sub
+
+    ''' <summary>Proposal to sales order, serialized stock: the second line's serial numbers cancelled, no order is made and the first line's serial numbers are free again.</summary>
+    <Fact>
+    Public Sub ProposalToOrderCancelledAtSerialsFreesTheSerialsChosen()
+        Setup()
+        For Each p In {("S-700", 1), ("S-800", 2)}
+            AddPart(p.Item1, "M" & p.Item1, "Part " & p.Item1, 5, 1)
+            Exec("UPDATE Inventory SET Serialized = 1", "INSERT INTO SerialNumbers (StockNum, ManfPartNum, SerialNumber, LotNumber, PoNum, Issued) VALUES ('" & p.Item1 & "', 'M" & p.Item1 & "', 'N" & p.Item1 & "', 'L1', 'P-1', 0)")
+            AddProposalLine("PR-S", p.Item2, p.Item1, p.Item2)
+        Next
+        GlobalS.SalesOrderDecreaseInvQty = 1
+        GlobalS.AutoSoNum = 1
+        GlobalS.SerializedInvFlag = 1
+        Try
+            Dim f As New InvProposalOrderFrm
+            GlobalS.InvProposalOrderForm = f
+            Play(f, Sub()
+                        FindProposal(f, f.SalesOrderOpt, "PR-S")
+                        f.CreateSalesOrderCmd.PerformClick()
+                    End Sub,
+                 Function(d)
+                     If TypeOf d IsNot SerialNumberSalesFrm OrElse GlobalS.GlobalStockNum <> "S-800" Then Return Dialogs(d)
+                     CType(d, SerialNumberSalesFrm).CancelCmd.PerformClick()
+                     Return True
+                 End Function)
+        Finally
+            GlobalS.SerializedInvFlag = 0
+        End Try
+        Assert.Contains(Msgs, Function(m) m.StartsWith("This Item is serialized and you Cancelled"))
+        Assert.Empty(Rows("SELECT * FROM Sales"))
+        Assert.Equal({"NS-700|False", "NS-800|False"}, Rows("SELECT SerialNumber, Issued FROM SerialNumbers ORDER BY SerialNumber"))
+    End Sub
 End Class

@@ -38,6 +38,8 @@ Partial Friend Class InvProposalOrderFrm
         Dim SerialNumInfo As New PRIDANIA.SerialNumberInfo
         Dim dx, dy, w, h As Integer
         Dim SNumber, n As Object
+        ' Stock # and serial of each serial marked issued below, released again if no order is made.
+        Dim IssuedSerials As New List(Of String())
 
         SelSONum = ""
         ' If neither input is shown, there is no proposal to convert.
@@ -226,6 +228,9 @@ Partial Friend Class InvProposalOrderFrm
                         If GlobalS.LanguageFlag = 1 Then
                             Response = MsgBox("Este Tema es Serializada Y Usted no puede vender más de lo que es en el Inventario" & vbCr & "Número del Inventario " & ProposalRS.Tables("Proposal").Rows(z - 1).Item("StockNum"), MsgBoxStyle.Critical, "Inventario Cantidad = " & Format((AvailableInStock), "##########0"))
                         End If
+                        For Each SNumber In IssuedSerials
+                            SerialNumInfo.MarkAsNOTIssued(SNumber(0), SNumber(1))
+                        Next
                         ProgressBar1.Visible = False
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -248,7 +253,7 @@ Partial Friend Class InvProposalOrderFrm
                         Me.Cursor = Cursors.Default
 
                         ' False means the dialog did not report completion. The whole conversion
-                        ' stops, and serials already marked for earlier items remain.
+                        ' stops, and serials already marked for earlier items are released.
                         If GlobalS.DoneFlag = False Then
                             'added multilanguage support
                             If GlobalS.LanguageFlag = 0 Then
@@ -257,6 +262,9 @@ Partial Friend Class InvProposalOrderFrm
                             If GlobalS.LanguageFlag = 1 Then
                                 Response = MsgBox("Este Tema es Serializada Y Usted Cancelada la selección" & vbCr & "Por favor, selecciona un tema diferente", MsgBoxStyle.Critical, "Este proceso no puede Tema")
                             End If
+                            For Each SNumber In IssuedSerials
+                                SerialNumInfo.MarkAsNOTIssued(SNumber(0), SNumber(1))
+                            Next
                             ProgressBar1.Visible = False
                             Exit Sub
                         Else
@@ -272,10 +280,11 @@ Partial Friend Class InvProposalOrderFrm
                                     Else
                                         ProposalRS.Tables("Proposal").Rows(z - 1).Item("SerialNumber") = Trim(SerialNumberLst.Items(Serial - 1))
                                     End If
-                                    ' Each serial is marked issued here, before the order exists.
-                                    ' If a later item in this loop fails, the method exits and
-                                    ' these marks stay in place.
+                                    ' Each serial is marked issued here, before the order exists,
+                                    ' so a later item's dialog no longer offers it. If a later item
+                                    ' fails, the method releases these marks before it exits.
                                     SerialNumInfo.MarkAsIssued(ProposalRS.Tables("Proposal").Rows(z - 1).Item("StockNum"), SerialNumberLst.Items(Serial - 1))
+                                    IssuedSerials.Add(New String() {ProposalRS.Tables("Proposal").Rows(z - 1).Item("StockNum"), SerialNumberLst.Items(Serial - 1)})
                                 Next
 
                             End If
