@@ -1150,9 +1150,9 @@ Public Class SalesTests
         Raise(f.SearchLst, "OnDoubleClick", EventArgs.Empty)
     End Sub
 
-    ''' <summary>Proposal screen: found by a stock #, a salesperson and its order #, the proposal shows its lines; printed, each line's due date is the report's due date (no ship date).</summary>
+    ''' <summary>Proposal screen: found by a stock #, a salesperson, a part description and its order #, the proposal shows its lines; printed, each line's due date is the report's due date (no ship date).</summary>
     <Fact>
-    Public Sub ProposalIsFoundByStockNumSalespersonAndOrderNumAndPrintsDueDates()
+    Public Sub ProposalIsFoundBySearchesAndPrintsItsDueDates()
         Setup()
         AddProposalLine("PR-A", 1, "S-1", 1)
         AddProposalLine("PR-A", 2, "S-3", 2)
@@ -1161,14 +1161,14 @@ Public Class SalesTests
         Dim f As New InvProposalOrderFrm
         GlobalS.InvProposalOrderForm = f
         Play(f, Sub()
-                    For Each o In {(f.StockNumOpt, "S-3"), (f.SalesPersonOpt, "Ann"), (f.SalesOrderOpt, "PR-A")}
+                    For Each o In {(f.StockNumOpt, "S-3"), (f.SalesPersonOpt, "Ann"), (f.PartNameOpt, "S-3"), (f.SalesOrderOpt, "PR-A")}
                         FindProposal(f, o.Item1, o.Item2)
                         shown.Add(f.SalesOrderTxt.Text & " " & String.Join(",", f.StockNumLst.Items.Cast(Of Object)) & " " & f.StockNumTxt.Text)
                     Next
                     f.PrintSOCmd.PerformClick()
                     WaitFor(Function() Printed.Count > 0)
                 End Sub, AddressOf Dialogs)
-        Assert.Equal({"PR-B S-3 S-3", "PR-B S-3 S-3", "PR-A S-1,S-3 S-1"}, shown)
+        Assert.Equal({"PR-B S-3 S-3", "PR-B S-3 S-3", "PR-B S-3 S-3", "PR-A S-1,S-3 S-1"}, shown)
         Assert.Equal({"2024-04-01|", "2024-04-02|"}, GlobalS.PrintDt.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0:yyyy-MM-dd}|{1:yyyy-MM-dd}", r("DateDue"), r("DateShip"))))
     End Sub
 

@@ -80,9 +80,8 @@ Public Class ProposalInfo
             Case "Part Description2"
                 SqlString1 = "'" & Replace(Num, "'", "''") & "'"
                 SqlString2 = "'" & Replace(Snum, "'", "''") & "'"
-                ' This case reads the Sales table, not Proposal; Num is the description and Snum
-                ' the sales order number.
-                loanCommand1.CommandText = "SELECT * FROM Sales WHERE PartDescription LIKE " _
+                ' Num is the description and Snum the proposal number.
+                loanCommand1.CommandText = "SELECT * FROM Proposal WHERE PartDescription LIKE " _
                     & SqlString1 & " AND SalesOrderNum LIKE " & SqlString2 & " ORDER BY SODate DESC;"
             Case "SalesPerson"
                 SqlString1 = "'" & Replace(Num, "'", "''") & "'"
