@@ -237,6 +237,31 @@ Public Class BarcodeTests
     End Sub
 
     <Fact>
+    Public Sub RenamingASubcategoryRenamesOnlyTheItemsOfItsCategory()
+        Dim cats As New CategoryInfo
+        For Each c In {"Bolts", "Nuts"}
+            cats.AddNewCategory(c)
+            cats.AddNewSubCategory(c, "Steel")
+            Exec("Wholesale.mdb", "INSERT INTO Inventory (StockNum, Category, SubCategory) VALUES ('SC-" & c & "', '" & c & "', 'Steel')")
+        Next
+        Through("CategoryMnu", Function(f)
+                                   Dim c = TryCast(f, CategoryFrm)
+                                   If c Is Nothing Then Return False
+                                   Later(f, Sub()
+                                                Dim rows = CType(c.DBGrid1.DataSource, DataTable).Rows
+                                                c.DBGrid1.CurrentRowIndex = rows.IndexOf(rows.Cast(Of DataRow).First(Function(r) r("CategoryName") = "Bolts"))
+                                                c.EditSubCmd.PerformClick()
+                                                c.SubcategoryNameTxt.Text = "Stainless"
+                                                c.EditSubCmd.PerformClick()
+                                                c.Close()
+                                            End Sub)
+                                   Return True
+                               End Function)
+        Dim stock = Query("Wholesale.mdb", "SELECT StockNum, SubCategory FROM Inventory WHERE StockNum LIKE 'SC-%' ORDER BY StockNum")
+        Assert.Equal({"SC-Bolts|Stainless", "SC-Nuts|Steel"}, stock.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1)))
+    End Sub
+
+    <Fact>
     Public Sub ItemAndPackagingTypesAreAddedOfferedToPackingListsAndDeleted()
         RunForm(New ItemTypeFrm, Sub(f)
                                      Dim t = CType(f, ItemTypeFrm)

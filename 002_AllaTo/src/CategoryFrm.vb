@@ -762,8 +762,8 @@ Friend Class CategoryFrm
             ' If the CATEGORY name has been edited in the Inventory Table update them
             '------------------------------------------------------------------------------------------
             If OldCategoryName <> SubcategoryNameTxt.Text Then
-                ' Stock items are renamed from the old subcategory name to the new one.
-                InvInfo.UpdateInventorySubCategoryInfo(OldCategoryName, SubcategoryNameTxt.Text)
+                ' Stock items of this category are renamed from the old subcategory name to the new one.
+                InvInfo.UpdateInventorySubCategoryInfo(DBGrid1.Item(DBGrid1.CurrentRowIndex, 0), OldCategoryName, SubcategoryNameTxt.Text)
             End If
 
             '------------------------------------------------------------------------------------------ 

@@ -237,9 +237,10 @@ Partial Public Class InventoryInfo
     End Sub
 
     ''' <summary>
-    ''' Renames every item whose SubCategory matches OldSubCategoryName, all in one adapter Update.
+    ''' Renames every item of CategoryName whose SubCategory matches OldSubCategoryName, all in one
+    ''' adapter Update. Items of other categories keep their subcategory of the same name.
     ''' </summary>
-    Public Sub UpdateInventorySubCategoryInfo(ByVal OldSubCategoryName As String, ByVal NewSubCategoryName As String)
+    Public Sub UpdateInventorySubCategoryInfo(ByVal CategoryName As String, ByVal OldSubCategoryName As String, ByVal NewSubCategoryName As String)
         Dim InventoryAdp As New OleDb.OleDbDataAdapter
         Dim InventorySet As New DataSet
         Dim SearchString As String
@@ -250,7 +251,8 @@ Partial Public Class InventoryInfo
         '/ Create the DataAdapter and add the associated commands.
         SearchString = OldSubCategoryName
         InventoryCmd.Connection = OleDbConnection
-        InventoryCmd.CommandText = "SELECT * FROM Inventory WHERE SubCategory LIKE ? ORDER BY StockNum ;"
+        InventoryCmd.CommandText = "SELECT * FROM Inventory WHERE Category LIKE ? AND SubCategory LIKE ? ORDER BY StockNum ;"
+        InventoryCmd.Parameters.AddWithValue("Category", If(CategoryName, ""))
         InventoryCmd.Parameters.AddWithValue("SubCategory", If(SearchString, ""))
         InventoryAdp.SelectCommand = InventoryCmd
         '/ Clear the dataset.
