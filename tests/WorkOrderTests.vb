@@ -369,6 +369,37 @@ Public Class WorkOrderTests
         Assert.Equal({"WO10,WO7,WO8", "True|True|WO10"}, shown)
     End Sub
 
+    ''' <summary>The work order report within dates, on a machine whose locale writes the day first.</summary>
+    <Fact>
+    Public Sub WorkOrderReportWithinDatesUnderADayFirstLocale()
+        AddAssembly()
+        Exec("Assembly.mdb", "DELETE FROM WorkOrder", "DELETE FROM WorkOrderItems")
+        For Each o In {("WO21", "2024-03-05"), ("WO22", "2024-06-20")}
+            Exec("Assembly.mdb", "INSERT INTO WorkOrder (WorkOrderNum, WorkOrderName, WOClosed, WODateCreated) VALUES ('" & o.Item1 & "', 'Spring', 0, '" & o.Item2 & " 09:00:00')",
+                 "INSERT INTO WorkOrderItems (WorkOrderNum, AssemblyNum, AssemblyName, ItemQty) VALUES ('" & o.Item1 & "', 'ASSY1', 'Board', 1)")
+        Next
+        Dim shown As String = Nothing
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Dim dateFormat = GlobalS.ComputerDateFormat ' MainForm reads it from the locale
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            OnMenu(Of WorkOrderReportFrm)(Function(m) m.WorkOrderReportMnu,
+                                          Sub(f)
+                                              f.OpenOpt.Checked = True
+                                              f.WithInDateRangeOpt.Checked = True
+                                              f.StartDateTxt.Value = New Date(2024, 3, 1)
+                                              f.EndDateTxt.Value = New Date(2024, 3, 10)
+                                              f.SearchCmd.PerformClick()
+                                              shown = String.Join(",", CType(f.DBGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("WorkOrderNum")))
+                                          End Sub)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            GlobalS.ComputerDateFormat = dateFormat
+            Exec("Assembly.mdb", "DELETE FROM WorkOrder", "DELETE FROM WorkOrderItems")
+        End Try
+        Assert.Equal("WO21", shown)
+    End Sub
+
     <Fact>
     Public Sub TravelerIsMadeFromAWorkOrderOperatedClosedAndReopened()
         AddAssembly()

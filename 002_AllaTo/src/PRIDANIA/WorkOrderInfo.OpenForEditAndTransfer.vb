@@ -26,6 +26,10 @@ Partial Public Class WorkOrderInfo
         'get closed WO's from system closed WO dir
         '****************************************
         Dim IsValid As Boolean
+        ' A # literal is read month first, so the dates are written month first whatever the
+        ' machine's culture.
+        Dim StartDateStr As String = PurchaseReportStartDate.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+        Dim EndDateStr As String = PurchaseReportEndDate.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
         TempWorkOrderDs = New DataSet
         WorkOrderDS = New DataSet
@@ -39,22 +43,22 @@ Partial Public Class WorkOrderInfo
                 ' WOClosed column is compared against.
                 WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " ORDER BY WorkOrderNum   "
             Case 1      'less than date 
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateCreated <= #" & PurchaseReportStartDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateCreated <= #" & StartDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 2      'greater than date
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateCreated >= #" & PurchaseReportStartDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateCreated >= #" & StartDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 3      'date range
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & "  AND WODateCreated BETWEEN #" & PurchaseReportStartDate & "# AND #" & PurchaseReportEndDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & "  AND WODateCreated BETWEEN #" & StartDateStr & "# AND #" & EndDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 4      'less than date is closing date 
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateClosed <= #" & PurchaseReportStartDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateClosed <= #" & StartDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 5      'greater than date is closing date 
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateClosed >= #" & PurchaseReportStartDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateClosed >= #" & StartDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 6      'date range is closing date 
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & "  AND WODateClosed BETWEEN #" & PurchaseReportStartDate & "# AND #" & PurchaseReportEndDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & "  AND WODateClosed BETWEEN #" & StartDateStr & "# AND #" & EndDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
         End Select
         WorkOrderDA.SelectCommand = WorkOrderCMD
@@ -136,22 +140,22 @@ Partial Public Class WorkOrderInfo
             Case 0      'All
                 WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " ORDER BY WorkOrderNum   "
             Case 1      'less than date 
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateCreated <= #" & PurchaseReportStartDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateCreated <= #" & StartDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 2      'greater than date
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateCreated >= #" & PurchaseReportStartDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateCreated >= #" & StartDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 3      'date range
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & "  AND WODateCreated BETWEEN #" & PurchaseReportStartDate & "# AND #" & PurchaseReportEndDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & "  AND WODateCreated BETWEEN #" & StartDateStr & "# AND #" & EndDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 4      'less than date is closing date
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateClosed <= #" & PurchaseReportStartDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateClosed <= #" & StartDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 5      'greater than date is closing date
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateClosed >= #" & PurchaseReportStartDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & " AND WODateClosed >= #" & StartDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
             Case 6      'date range is closing date
-                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & "  AND WODateClosed BETWEEN #" & PurchaseReportStartDate & "# AND #" & PurchaseReportEndDate & "# " & _
+                WorkOrderCMD.CommandText = "SELECT *  FROM WorkOrder WHERE WOClosed = " & IsValid & "  AND WODateClosed BETWEEN #" & StartDateStr & "# AND #" & EndDateStr & "# " & _
                 "ORDER BY WorkOrderNum ASC ;"
         End Select
         WorkOrderDA.SelectCommand = WorkOrderCMD
