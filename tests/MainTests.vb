@@ -199,6 +199,31 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub QuickBooksAccountsChosenAreSavedWithTheirOwnNumbers()
+        Dim company = Path.Combine(db.Root, "numbered.xml")
+        File.WriteAllText(company, "<QBCompany><AccountRet><Name>Cost of Goods Sold</Name><AccountType>CostOfGoodsSold</AccountType><AccountNumber>5000</AccountNumber></AccountRet>" &
+                          "<AccountRet><Name>Sales</Name><AccountType>Income</AccountType><AccountNumber>4000</AccountNumber></AccountRet>" &
+                          "<AccountRet><Name>Inventory Asset</Name><AccountType>OtherCurrentAsset</AccountType><AccountNumber>1200</AccountNumber></AccountRet></QBCompany>")
+        Environment.SetEnvironmentVariable("ALLATO_QBFILE", company)
+        RunForm(New QuickBooksConfigFrm, Sub(f)
+                                             Dim q = CType(f, QuickBooksConfigFrm)
+                                             q.ReadQBAccountNumsCmd.PerformClick()
+                                             q.CogsAccountCmb.SelectedItem = "Cost of Goods Sold"
+                                             q.IncomeAccountCmb.SelectedItem = "Sales"
+                                             q.AssetAccountCmb.SelectedItem = "Inventory Asset"
+                                             q.InventoryAccountCmb.SelectedItem = "Inventory Asset"
+                                             q.ItemNum_StockNumOpt.Checked = True
+                                             q.ReadQBAccountNumsCmd.PerformClick()
+                                         End Sub)
+        Dim shown As String = Nothing
+        RunForm(New QuickBooksConfigFrm, Sub(f)
+                                             Dim q = CType(f, QuickBooksConfigFrm)
+                                             shown = String.Join("|", q.COGSAccountNumLbl.Text, q.IncomeAccountNumLbl.Text, q.AssetAccountNumlbl.Text, q.InventoryAccountNumLbl.Text)
+                                         End Sub)
+        Assert.Equal("5000|4000|1200|1200", shown)
+    End Sub
+
+    <Fact>
     Public Sub ImportFromConfigurationAddsTheSuppliers()
         Dim import = GlobalS.SystemBaseDir & "Import/"
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & import & "Import2.mdb")

@@ -126,8 +126,8 @@ Public Class QuickBooksConfigFrm
                 Call EndSessionCloseConnection()
 
                 ' Setting Text raises SelectedIndexChanged, which looks up AccountDs. So AccountDs
-                ' must already be loaded here, and this is what refreshes the account-type labels
-                ' from the saved names.
+                ' must already be loaded here, and this is what refreshes the account-type and
+                ' account-number labels from the saved names.
                 CogsAccountCmb.Text = CogsAccountNameLbl.Text
                 IncomeAccountCmb.Text = IncomeAccountNameLbl.Text
                 AssetAccountCmb.Text = AssetAccountNameLbl.Text
@@ -416,8 +416,9 @@ ErrorHandler:
     End Sub
 
     ''' <summary>
-    ''' This keeps the type label in step with the chosen account. It also runs when Text is set in
-    ''' code. When no row matches, the previous type is left in place.
+    ''' This keeps the type and number labels in step with the chosen account. It also runs when
+    ''' Text is set in code. When no row matches, the previous type and number are left in place.
+    ''' QuickBooks sends AccountNumber only for numbered accounts; one without shows no number.
     ''' </summary>
     Private Sub CogsAccountCmb_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CogsAccountCmb.SelectedIndexChanged
         Dim SortString As String
@@ -431,6 +432,7 @@ ErrorHandler:
             Exit Sub
         Else
             PurchaseCOGSAccountTypeLbl.Text = dstAcctRows(0).Item("AccountType")
+            COGSAccountNumLbl.Text = If(dstAcctRows(0).Table.Columns.Contains("AccountNumber"), dstAcctRows(0).Item("AccountNumber") & "", "")
         End If
     End Sub
 
@@ -446,6 +448,7 @@ ErrorHandler:
             Exit Sub
         Else
             SalesIncomeAccountTypeLbl.Text = dstAcctRows(0).Item("AccountType")
+            IncomeAccountNumLbl.Text = If(dstAcctRows(0).Table.Columns.Contains("AccountNumber"), dstAcctRows(0).Item("AccountNumber") & "", "")
         End If
     End Sub
 
@@ -461,6 +464,7 @@ ErrorHandler:
             Exit Sub
         Else
             InventoryAssetAccountTypeLbl.Text = dstAcctRows(0).Item("AccountType")
+            AssetAccountNumlbl.Text = If(dstAcctRows(0).Table.Columns.Contains("AccountNumber"), dstAcctRows(0).Item("AccountNumber") & "", "")
         End If
     End Sub
 
@@ -476,6 +480,7 @@ ErrorHandler:
             Exit Sub
         Else
             InventoryAccountTypeLbl.Text = dstAcctRows(0).Item("AccountType")
+            InventoryAccountNumLbl.Text = If(dstAcctRows(0).Table.Columns.Contains("AccountNumber"), dstAcctRows(0).Item("AccountNumber") & "", "")
         End If
     End Sub
 
