@@ -400,6 +400,37 @@ Public Class AssemblyTests
     End Sub
 
     <Fact>
+    Public Sub PlanWithSubLevelsCountsASubAssemblyOnEachPathItIsUsed()
+        ' TOP takes 2 A and 1 B; A and B each take one S, which takes one D, which takes one R-1.
+        AddParts()
+        For Each l In {"TOP/A/2/1", "TOP/B/1/1", "A/S/1/1", "B/S/1/1", "S/D/1/1", "D/R-1/1/0"}
+            Dim a = l.Split("/"c)
+            Exec("Assembly.mdb", "INSERT INTO AssemblyMaster (ParentAssemblyNumber, ChildPartNum, ItemNumber, Quantity, PartIsAnAssembly) VALUES ('" & a(0) & "', '" & a(1) & "', 1, " & a(2) & ", " & a(3) & ")")
+        Next
+        Exec("Assembly.mdb", "INSERT INTO LevelMaster (L0, L1, L2, L3) VALUES ('TOP', 'A', 'S', 'D')", "INSERT INTO LevelMaster (L0, L1, L2, L3) VALUES ('TOP', 'B', 'S', 'D')")
+        Call New AssemblyInfo().AddAssemblyName("TOP", "Top board", "1", "A", "", "ann", 0, False)
+        OnMenu(Of PlanningFrm)(Function(m) m.PlanMnu,
+            Sub(p)
+                p.CreateNewCmd.PerformClick()
+                p.AssyNumOpt.Checked = True
+                Type(p.EnterAsyTxt, "TO")
+                p.AddItemCmd.PerformClick()
+                p.PlanItemQtyTxt.Text = "1"
+                p.IncludeLevelsChk.Checked = True
+                p.AddItemCmd.PerformClick()
+                p.CreateNewCmd.PerformClick()
+            End Sub, Answer(Of NewPlanFrm)(Sub(n)
+                                               n.PlanOrderTxt.Text = "pl2"
+                                               n.PlanDescriptionTxt.Text = "Levels"
+                                               n.CreateCmd.PerformClick()
+                                           End Sub))
+        Dim parts = Rows("WholesaleRequisitions.mdb", "SELECT AssemblyNumber, ChildPartNum, AssyQty FROM PlanParts")
+        Exec("Assembly.mdb", "DELETE FROM PlanItems", "DELETE FROM Plan")
+        Exec("WholesaleRequisitions.mdb", "DELETE FROM PlanParts", "DELETE FROM PlanShortage")
+        Assert.Equal("D/R-1/3", parts) ' 2 by A and 1 by B
+    End Sub
+
+    <Fact>
     Public Sub PlanShortageCountsOpenPurchaseOrders()
         AddBoard()
         Exec("Wholesale.mdb", "INSERT INTO Purchase (PONum, SupplierName, PoDate, StockNum, Qty, UnitCost, LeadTime, DateShip) VALUES ('P1', 'Parts Co', '2026-02-01 00:00:00', 'C-2', 1, 0.25, 14, '2026-03-01 00:00:00')")

@@ -12,6 +12,7 @@ Partial Public Class AssemblyInfo
 
         Dim i As Integer
         Dim StrArg As String
+        Dim ParentPath As String
 
         Dim L4Qty As Integer
         Dim L5Qty As Integer
@@ -71,136 +72,154 @@ Partial Public Class AssemblyInfo
             L13Qty = 1
             L4Qty = 1
             L15Qty = 1
+            ' The parts above the current level on this row, nearest first: "L1~L0" below L1.
+            ParentPath = CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L0"))
 
             ' A null column means the row holds no part at that level.
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1")) Then
                 ' GetLevelQty returns 0 when the parent or child is not found, so this level and
                 ' every product below it on the row become 0.
                 L1Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L0")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1")))
-                ' The key is "child~parent". Rows repeat their ancestors, so the same pair shows
-                ' up once per path below it and is listed only once. The same child under a
-                ' different parent gets its own entry, to be summed later.
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L0")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L0"))
+                ' The key is the child and its whole path up to L0, "child~parent~...~L0". Rows
+                ' repeat their ancestors, so the same path shows up once per row below it and is
+                ' listed only once. The same child on another path, even under a parent of the
+                ' same number, gets its own entry, to be summed later.
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2")) Then
                 L2Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L1"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2") & "~" & ParentPath)
                     ' Each level's total is its own quantity times every quantity above it. For
                     ' example, L1 at 2 per top level and L2 at 3 per L1 gives 6.
                     SubLevelQtyLst.Items.Add(CStr(L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3")) Then
                 L3Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L2"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4")) Then
                 L4Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L3"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5")) Then
                 L5Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L4"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6")) Then
                 L6Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6") & "~" & ParentPath)
                     L6Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L5")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6")))
                     SubLevelQtyLst.Items.Add(CStr(L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7")) Then
                 L7Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L6"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L7Qty * L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8")) Then
                 L8Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L7"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L8Qty * L7Qty * L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9")) Then
                 L9Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L8"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L9Qty * L8Qty * L7Qty * L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10")) Then
                 L10Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L9"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L10Qty * L9Qty * L8Qty * L7Qty * L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11")) Then
                 L11Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L10"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L11Qty * L10Qty * L9Qty * L8Qty * L7Qty * L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12")) Then
                 L12Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L11"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L12Qty * L11Qty * L10Qty * L9Qty * L8Qty * L7Qty * L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13")) Then
                 L13Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L12"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L13Qty * L12Qty * L11Qty * L10Qty * L9Qty * L8Qty * L7Qty * L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14")) Then
                 L14Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L13"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14") & "~" & ParentPath)
                     SubLevelQtyLst.Items.Add(CStr(L14Qty * L13Qty * L12Qty * L11Qty * L10Qty * L9Qty * L8Qty * L7Qty * L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14") & "~" & ParentPath
             End If
 
             If Not IsDBNull(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L15")) Then
                 L15Qty = GetLevelQty(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L15")))
-                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L15")), CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14")), SubLevelLst) Then
-                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L15") & "~" & AccDs.Tables("LevelMaster").Rows(i - 1).Item("L14"))
+                If Not CheckSublevelDup(CStr(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L15")), ParentPath, SubLevelLst) Then
+                    SubLevelLst.Items.Add(AccDs.Tables("LevelMaster").Rows(i - 1).Item("L15") & "~" & ParentPath)
                     ' With Visual Basic's default overflow checking, a product above
                     ' Integer.MaxValue raises OverflowException rather than wrapping.
                     SubLevelQtyLst.Items.Add(CStr(L15Qty * L14Qty * L13Qty * L12Qty * L11Qty * L10Qty * L9Qty * L8Qty * L7Qty * L6Qty * L5Qty * L4Qty * L3Qty * L2Qty * L1Qty))
                 End If
+                ParentPath = AccDs.Tables("LevelMaster").Rows(i - 1).Item("L15") & "~" & ParentPath
             End If
         Next i
         ' Merge the entries by child number alone, so a part used under several parents shows one
@@ -266,8 +285,8 @@ Partial Public Class AssemblyInfo
 
     End Sub
     ''' <summary>
-    ''' The match must be exact on "child~parent". The scan is linear, so filling a long list costs
-    ''' one full pass per level per row.
+    ''' The match must be exact on "child~" followed by Level, the parent or the path above it. The
+    ''' scan is linear, so filling a long list costs one full pass per level per row.
     ''' </summary>
     Public Function CheckSublevelDup(ByVal AssyNum As String, ByVal Level As String, ByRef SubLevelLst As Windows.Forms.ListBox) As Boolean
         'THIS FUNCTION CHECKS FOR DUPLICATE SUBLEVEL PARTS
