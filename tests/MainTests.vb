@@ -645,7 +645,7 @@ Public Class MainSqlTests
                                         Return True
                                     End Function)
         Assert.Empty(ui.Messages)
-        Assert.Contains("<LastPoNum>42</LastPoNum>", File.ReadAllText(db.DbDir & "Import/LastPo.xml"))
+        Assert.Contains("<LastPoNum>42</LastPoNum>", File.ReadAllText(db.DbDir & "Import/Wholesale_Sql.LastPo.xml"))
     End Sub
 End Class
 
@@ -654,7 +654,10 @@ End Class
 Public Class MainSqlImportTests
     Implements IClassFixture(Of AllaToSqlDb)
 
+    Private ReadOnly db As AllaToSqlDb
+
     Public Sub New(ByVal db As AllaToSqlDb)
+        Me.db = db
         db.Use()
     End Sub
 
@@ -702,5 +705,41 @@ Public Class MainSqlImportTests
                            End Function)
         Dim names = New WareHouseInfo().LoadWarehouseDataset().Tables("WarehouseNames").Rows.Cast(Of DataRow)
         Assert.Equal({"5|7|Dock"}, names.Select(Function(r) r("AutoNumber") & "|" & r("WareHouseNum") & "|" & r("WareHouseName")))
+    End Sub
+
+    ''' <summary>Customer is a table of Wholesale and of PendingOrdersDownload: an export and import keeps each one's rows.</summary>
+    <Fact>
+    Public Sub SqlExportAndImportKeepEachDatabasesOwnRowsOfASharedTableName()
+        Dim sql = Function(file As String, text As String)
+                      Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & db.Root & "/sql/" & file)
+                          c.Open()
+                          Using cmd = c.CreateCommand()
+                              cmd.CommandText = text
+                              Return Convert.ToString(cmd.ExecuteScalar())
+                          End Using
+                      End Using
+                  End Function
+        sql("wholesale_sql.db", "INSERT INTO Customer (CustomerName) VALUES ('Shop Buyer')")
+        sql("pendingordersdownload_sql.db", "INSERT INTO Customer (CustomerName) VALUES ('Web Buyer')")
+        Try
+            MainTests.OnConfig("sql", AddressOf MainTests.DoubleClickImportBox,
+                               Function(f)
+                                   Dim q = TryCast(f, SQLImportFrm)
+                                   If q Is Nothing Then Return False
+                                   AllaToDb.Later(f, Sub()
+                                                         q.ExportWholesaleXMlCmd.PerformClick()
+                                                         q.ImportDataCmd.PerformClick()
+                                                         q.ImportWholesaleXMLCmd.PerformClick()
+                                                         f.Close()
+                                                     End Sub)
+                                   Return True
+                               End Function)
+        Finally
+            For Each x In Directory.GetFiles(GlobalS.SystemBaseDir & "Import/", "*.xml")
+                File.Delete(x)
+            Next
+        End Try
+        Assert.Equal("Shop Buyer|Web Buyer", sql("wholesale_sql.db", "SELECT group_concat(CustomerName) FROM Customer") & "|" &
+                     sql("pendingordersdownload_sql.db", "SELECT group_concat(CustomerName) FROM Customer"))
     End Sub
 End Class

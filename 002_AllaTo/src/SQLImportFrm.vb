@@ -227,10 +227,9 @@ Public Class SQLImportFrm
         Ds.Clear()
         Try
             SqlDap.Fill(Ds, TableName)
-            ' The file is named after the table alone, with nothing for the database. A table name
-            ' found in more than one database ends up in one file: the later database's export
-            ' overwrites it, and an import loads that one file into each of them.
-            Ds.WriteXml(ExportStr & TableName & ".xml")
+            ' The file is named after the database and the table, "Wholesale_Sql.Customer.xml",
+            ' because two databases hold tables of the same name (Customer, ShoppingCartOrders).
+            Ds.WriteXml(ExportStr & Conn.Database & "." & TableName & ".xml")
         Catch Ex As Exception
             ' An error skips only this table, and the export loop goes on with the next one.
             ' MsgBox takes its third argument as the title, so the exception text shows there.
@@ -470,6 +469,10 @@ Public Class SQLImportFrm
         ImportStr = ""
         TableNameGet = ""
         ImportStr = SystemBaseDir & "Import/"
+        ' The export's file for this database's table; without one, a file named after the table
+        ' alone (as saved from Access) is read.
+        Dim XmlFile As String = ImportStr & Conn.Database & "." & TableName & ".xml"
+        If Not File.Exists(XmlFile) Then XmlFile = ImportStr & TableName & ".xml"
 
         SqlCmd = New SqlCommand("BackOrder", Conn)
 
@@ -487,7 +490,7 @@ Public Class SQLImportFrm
 
         ' With no file for this table nothing is loaded, so a table the caller has emptied stays
         ' empty.
-        If File.Exists(ImportStr & TableName & ".xml") Then
+        If File.Exists(XmlFile) Then
             SqlCmd2 = New SqlCommand("BackOrder", SqlImportCon)
 
             'Get the Empty Table
@@ -513,7 +516,7 @@ Public Class SQLImportFrm
             ' is read into the live table's shape rather than one guessed from the XML.
             Readin = Ds3.Clone
             Try
-                Readin.ReadXml(ImportStr & TableName & ".xml")
+                Readin.ReadXml(XmlFile)
             Catch Ex As Exception
                 Answer = MsgBox("Error found in table " & TableName, MsgBoxStyle.Critical, Ex.Message)
                 Exit Sub
