@@ -534,6 +534,43 @@ Public Class AssemblyTests
     End Sub
 
     <Fact>
+    Public Sub NewEcoFormOpensAgainAndTakesThePickedAssemblysOffsetAndDropShip()
+        AddBoard()
+        Call New AssemblyInfo().AddAssemblyName("ASSY2", "Case", "1", "A", "", "ann", 5, True)
+        Call New AssemblyInfo().ReleaseAssemblytoProducton("ASSY1", "A")
+        Call New AssemblyInfo().ReleaseAssemblytoProducton("ASSY2", "A")
+        Call New EmployeeInfo().AddEmployee("ann", "ANN", "")
+        Exec("Assembly.mdb", "DELETE FROM ECOControl", "DELETE FROM ECOChangeItems")
+        GlobalS.EcoControlFlag = 1
+        Call New ConnectionStrings().SaveConfig()
+        Dim opened = 0, shown = ""
+        Try
+            ' The first new E.C.O. is cancelled; the second click builds the form afresh and picks ASSY2, not the first row.
+            OnMenu(Of EcoFrm)(Function(m) m.EcoViewEnterMnu,
+                Sub(e)
+                    e.CreateNewEcoCmd.PerformClick()
+                    e.CreateNewEcoCmd.PerformClick()
+                End Sub, Answer(Of NewECOFrm)(Sub(n)
+                                                  opened += 1
+                                                  If opened = 1 Then n.CancelCmd.PerformClick() : Return
+                                                  n.EcoTxt.Text = "ECO2"
+                                                  Type(n.EnterAsyTxt, "AS")
+                                                  n.SearchAsyLst.SelectedIndex = n.SearchAsyLst.FindStringExact("ASSY2")
+                                                  DoubleClick(n.SearchAsyLst)
+                                                  shown = n.OffsetDaysLbl.Text & "/" & n.DropShipChk.Checked
+                                                  n.OriginatorCmb.SelectedIndex = n.OriginatorCmb.FindStringExact("ann")
+                                                  n.CreateCmd.PerformClick()
+                                              End Sub))
+        Finally
+            GlobalS.EcoControlFlag = 0
+            Call New ConnectionStrings().SaveConfig()
+        End Try
+        Assert.Equal("2 5/True", opened & " " & shown)
+        Assert.Equal("ECO2/ASSY2/5/True", Rows("Assembly.mdb", "SELECT EcoNum, AssemblyNum, OffsetDays, DropShip FROM ECOControl"))
+        Exec("Assembly.mdb", "DELETE FROM ECOControl", "DELETE FROM ECOChangeItems")
+    End Sub
+
+    <Fact>
     Public Sub EcoSignOffRaisesOnlyTheNumericRevisionsOfUpperAssemblies()
         AddBoard()
         Call New AssemblyInfo().ReleaseAssemblytoProducton("ASSY1", "A")

@@ -10,8 +10,8 @@ Friend Class NewECOFrm
 	Public Sub New()
 		MyBase.New()
 		' The default instance is set only when DefInstance creates the form, or when this form is
-		' the application's start-up type.
-		If m_vb6FormDefInstance Is Nothing Then
+		' the application's start-up type. A closed form is disposed, so it is replaced like a missing one.
+		If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
 			If m_InitializingDefInstance Then
 				m_vb6FormDefInstance = Me
 			Else
@@ -473,6 +473,8 @@ Friend Class NewECOFrm
             GlobalS.GlobalAssemblyName = SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("AssemblyName")
             GlobalS.GlobalRevLevel = SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("RevNum")
             GlobalS.GlobalLaborHrs = SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("LaborHrs")
+            GlobalS.GlobalOffsetDays = SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("OffsetDays")
+            GlobalS.GlobalDropShip = SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("DropShip")
             If CheckNull(SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("AssemblyType")) = False Then
                 GlobalS.GlobalAssyType = SearchAssyDS.Tables("AssemblyName").Rows(SearchAsyLst.SelectedIndex).Item("AssemblyType")
             End If
@@ -496,8 +498,7 @@ Friend Class NewECOFrm
         Me.TypeOfAssyLbl.Text = GlobalS.GlobalAssyType
         Me.AssyRevLevelLbl.Text = GlobalS.GlobalRevLevel
         Me.AssyHrsLbl.Text = GlobalS.GlobalLaborHrs
-        ' Offset days and drop ship are not read from the selected row. They show the values left
-        ' by the last search.
+        ' Offset days and drop ship are those of the selected row, as read above.
         Me.OffsetDaysLbl.Text = Format(GlobalS.GlobalOffsetDays, "############0")
         Me.DropShipChk.Checked = GlobalS.GlobalDropShip
         GlobalS.PictureFilename = Trim(GlobalS.GlobalAssemblyStockNum)
