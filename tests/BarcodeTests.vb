@@ -766,6 +766,21 @@ Public Class BarcodeTests
     End Sub
 
     <Fact>
+    Public Sub EmployeeLabelsAreThoseOfTheNamesSelectedWhateverTheTableOrder()
+        StockAndPeople()
+        ' The database orders "Frank Li" before "Émile Roy"; each label must still carry the selected employee.
+        Call New EmployeeInfo().AddEmployee("Émile Roy", "EMILE", "")
+        Call New EmployeeInfo().AddEmployee("Frank Li", "FRANK", "")
+        Try
+            Assert.Contains("Frank Li" & vbTab & "FRANK", PrintLabelsThroughReport("EmployeeBarcodeCrystalReports", "Frank Li"))
+            Assert.Contains("^FD>:NAFRANK^FS", ZebraLabels("EmployeeBarcode_Labelright_ZebraMnu", "Frank Li"))
+        Finally
+            Call New EmployeeInfo().DeleteEmployee("Émile Roy")
+            Call New EmployeeInfo().DeleteEmployee("Frank Li")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AccountLabelIsPrintedThroughTheReport()
         StockAndPeople()
         Dim printed = PrintLabelsThroughReport("AccountLabelsCrystal", "Machine Shop")

@@ -47,7 +47,7 @@ Partial Class EmployeeBarcode
         Me.List1.ForeColor = System.Drawing.SystemColors.WindowText
         Me.List1.Name = "List1"
         Me.List1.SelectionMode = System.Windows.Forms.SelectionMode.MultiExtended
-        Me.List1.Sorted = True
+        Me.List1.Sorted = False
         Me.ToolTip1.SetToolTip(Me.List1, resources.GetString("List1.ToolTip"))
         '
         'Label1

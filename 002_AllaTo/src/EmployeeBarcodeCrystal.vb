@@ -82,7 +82,7 @@ Friend Class EmployeeBarcodeCrystal
 
         If List1.SelectedIndex = -1 Then Exit Sub
         If EmployeeDS.Tables("Employee").Rows.Count > 0 Then
-            ' The list position is used directly as the table row index.
+            ' The list keeps the table's name order (it is not sorted again), so its position is the row index.
             barcodeName = EmployeeDS.Tables("Employee").Rows(List1.SelectedIndex).Item("BarcodeName")
         Else
             barcodeName = " "
