@@ -42,7 +42,7 @@ Public Class SalesTests
         Dim seen As New HashSet(Of Form)
         Dim started = DateTime.Now
         Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
+        AddHandler timer.Tick, UiDriver.Guarded(
             Sub()
                 If (DateTime.Now - started).TotalSeconds > 90 Then
                     timer.Stop()
@@ -83,7 +83,8 @@ Public Class SalesTests
                                           End Sub)
                     End If
                 Next
-            End Sub
+            End Sub,
+            Sub(ex) If err Is Nothing Then err = ex)
         Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) If err Is Nothing Then err = e.Exception
         AddHandler Application.ThreadException, h
         timer.Start()
@@ -130,9 +131,12 @@ Public Class SalesTests
         Assert.True(shown, GetType(T).Name & " did not show")
     End Sub
 
-    ''' <summary>Runs step once f is the topmost form (a dialog that f opens itself is played first).</summary>
+    ''' <summary>
+    ''' Runs step once f is the topmost form (a dialog that f opens itself is played first): no window but MainForm
+    ''' shows beside it. Mono orders Application.OpenForms by activation, which can come late.
+    ''' </summary>
     Private Shared Sub OnTop(ByVal f As Form, ByVal [step] As Action)
-        If Application.OpenForms.Cast(Of Form).Last() Is f Then
+        If Application.OpenForms.Cast(Of Form).All(Function(o) o Is f OrElse Not o.Visible OrElse TypeOf o Is MainForm) Then
             [step]()
             Return
         End If

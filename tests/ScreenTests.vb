@@ -64,10 +64,13 @@ Public Class ScreenTests
         Return ui
     End Function
 
-    ''' <summary>Runs step once f is the topmost form (a dialog that f opens itself is dealt with first).</summary>
+    ''' <summary>
+    ''' Runs step once f is the topmost form (a dialog that f opens itself is dealt with first): no window but MainForm
+    ''' shows beside it. Mono orders Application.OpenForms by activation, which can come late.
+    ''' </summary>
     Private Shared Sub OnTop(ByVal f As Form, ByVal [step] As Action)
         AllaToDb.Later(f, Sub()
-                              If Application.OpenForms.Cast(Of Form).Last() Is f Then
+                              If Application.OpenForms.Cast(Of Form).All(Function(o) o Is f OrElse Not o.Visible OrElse TypeOf o Is MainForm) Then
                                   [step]()
                                   Return
                               End If

@@ -22,7 +22,8 @@ Public Class UiDriver
     Public Sub Run(ByVal main As Form, ByVal answer As Func(Of Form, Boolean), Optional ByVal timeoutSeconds As Integer = 30)
         Dim started = DateTime.Now
         Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick,
+        Dim fault As Exception = Nothing
+        AddHandler timer.Tick, Guarded(
             Sub()
                 If (DateTime.Now - started).TotalSeconds > timeoutSeconds Then
                     timer.Stop()
@@ -44,7 +45,13 @@ Public Class UiDriver
                         If Not answer(f) Then busy.Remove(f)
                     End If
                 Next
-            End Sub
+            End Sub,
+            Sub(ex)
+                If fault Is Nothing Then fault = ex
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    f.Close()
+                Next
+            End Sub)
         timer.Start()
         Application.Run(main)
         timer.Stop()
@@ -53,6 +60,22 @@ Public Class UiDriver
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Close()
         Next
+        If fault IsNot Nothing Then Throw New Exception("answering " & main.GetType().Name & "'s windows failed", fault)
         Assert.True((DateTime.Now - started).TotalSeconds <= timeoutSeconds, "the form did not close in time")
     End Sub
+
+    ''' <summary>
+    ''' A timer's Tick handler that keeps what step throws in the tick and hands it to fault. Under Mono an exception that
+    ''' leaves a tick ends the modal loop it ticked in without restoring the loop before it, and then closing the main form
+    ''' no longer ends Application.Run.
+    ''' </summary>
+    Public Shared Function Guarded(ByVal [step] As Action, ByVal fault As Action(Of Exception)) As EventHandler
+        Return Sub(s, e)
+                   Try
+                       [step]()
+                   Catch ex As Exception
+                       fault(ex)
+                   End Try
+               End Sub
+    End Function
 End Class
