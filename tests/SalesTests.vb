@@ -131,12 +131,9 @@ Public Class SalesTests
         Assert.True(shown, GetType(T).Name & " did not show")
     End Sub
 
-    ''' <summary>
-    ''' Runs step once f is the topmost form (a dialog that f opens itself is played first): no window but MainForm
-    ''' shows beside it. Mono orders Application.OpenForms by activation, which can come late.
-    ''' </summary>
+    ''' <summary>Runs step once f is the topmost form (a dialog that f opens itself is played first).</summary>
     Private Shared Sub OnTop(ByVal f As Form, ByVal [step] As Action)
-        If Application.OpenForms.Cast(Of Form).All(Function(o) o Is f OrElse Not o.Visible OrElse TypeOf o Is MainForm) Then
+        If UiDriver.OnTop(f) Then
             [step]()
             Return
         End If

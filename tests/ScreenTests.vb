@@ -64,13 +64,10 @@ Public Class ScreenTests
         Return ui
     End Function
 
-    ''' <summary>
-    ''' Runs step once f is the topmost form (a dialog that f opens itself is dealt with first): no window but MainForm
-    ''' shows beside it. Mono orders Application.OpenForms by activation, which can come late.
-    ''' </summary>
+    ''' <summary>Runs step once f is the topmost form (a dialog that f opens itself is dealt with first).</summary>
     Private Shared Sub OnTop(ByVal f As Form, ByVal [step] As Action)
         AllaToDb.Later(f, Sub()
-                              If Application.OpenForms.Cast(Of Form).All(Function(o) o Is f OrElse Not o.Visible OrElse TypeOf o Is MainForm) Then
+                              If UiDriver.OnTop(f) Then
                                   [step]()
                                   Return
                               End If

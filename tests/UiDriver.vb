@@ -27,9 +27,7 @@ Public Class UiDriver
             Sub()
                 If (DateTime.Now - started).TotalSeconds > timeoutSeconds Then
                     timer.Stop()
-                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                        f.Close()
-                    Next
+                    CloseAll()
                     Return
                 End If
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -48,21 +46,31 @@ Public Class UiDriver
             End Sub,
             Sub(ex)
                 If fault Is Nothing Then fault = ex
-                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    f.Close()
-                Next
+                CloseAll()
             End Sub)
         timer.Start()
         Application.Run(main)
         timer.Stop()
         timer.Dispose()
         ' A window left open by a failed step would stand in the way of the next run.
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            f.Close()
-        Next
+        CloseAll()
         If fault IsNot Nothing Then Throw New Exception("answering " & main.GetType().Name & "'s windows failed", fault)
         Assert.True((DateTime.Now - started).TotalSeconds <= timeoutSeconds, "the form did not close in time")
     End Sub
+
+    Private Shared Sub CloseAll()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Close()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Whether f is the topmost form: no window but MainForm shows beside it. Mono orders Application.OpenForms by
+    ''' activation, which can come late, so its last form need not be the one on top.
+    ''' </summary>
+    Public Shared Function OnTop(ByVal f As Form) As Boolean
+        Return Application.OpenForms.Cast(Of Form).All(Function(o) o Is f OrElse Not o.Visible OrElse TypeOf o Is AllaTo.MainForm)
+    End Function
 
     ''' <summary>
     ''' A timer's Tick handler that keeps what step throws in the tick and hands it to fault. Under Mono an exception that
