@@ -433,7 +433,8 @@ Public Class ScreenTests
                                                                                     End Sub)
         ' A later export of the same salesperson's order finds them in Quick Books: one employee and one sales rep.
         Exec("Wholesale.mdb", "INSERT INTO Sales (SalesOrderNum, CustomerName, SODate, StockNum, PartDescription, ManfPartNum, Qty, UnitPrice, TotalPrice, Terms, ShipVia, SalesPerson) SELECT 'SO2', CustomerName, SODate, StockNum, PartDescription, ManfPartNum, Qty, UnitPrice, TotalPrice, Terms, ShipVia, SalesPerson FROM Sales",
-             "INSERT INTO SalesLastItemNum (SalesOrderNum, LastItemNum, SalesOrderTotalCost) VALUES ('SO2', 1, 10)")
+             "INSERT INTO SalesLastItemNum (SalesOrderNum, LastItemNum, SalesOrderTotalCost) VALUES ('SO2', 1, 10)",
+             "UPDATE Sales SET DropShipItem = 1, DropShipAddress = 'Ann Lee" & vbCrLf & "Dock 2" & vbCrLf & "12 Pier Rd" & vbCrLf & "Unit 5" & vbCrLf & "Springfield" & vbCrLf & "USA' WHERE SalesOrderNum = 'SO2'")
         exportSales()
         Assert.Equal({"PO1", "P.O. # PO1 Exported|0 Purchase Order(s) to Export", "SO1", "S.O. # SO1 Exported|0 Sales Order(s) to Export", "P.O. # PO1 Synchronized", "S.O. # SO1 Synchronized",
                       "SO2", "S.O. # SO2 Exported|0 Sales Order(s) to Export"}, shown)
@@ -447,6 +448,8 @@ Public Class ScreenTests
         Assert.Matches("<COGSAccountRef>\s*<FullName>Cost of Goods Sold</FullName>", requests)
         Assert.Matches("<PurchaseOrderLineAdd>\s*<ItemRef>\s*<FullName>R-1</FullName>", requests)
         Assert.Matches("<SalesOrderLineAdd>\s*<ItemRef>\s*<FullName>R-1</FullName>", requests)
+        ' SO2's drop-ship address has six lines: the first five are its ship address.
+        Assert.Matches("<ShipAddress>\s*<Addr1>Ann Lee</Addr1>\s*<Addr2>Dock 2</Addr2>\s*<Addr3>12 Pier Rd</Addr3>\s*<Addr4>Unit 5</Addr4>\s*<Addr5>Springfield</Addr5>\s*</ShipAddress>", requests)
         Assert.Equal(1L, Scalar("Wholesale.mdb", "SELECT QBImportFlag1 FROM PoLastItemNum"))
         Assert.Equal(10L, Scalar("Wholesale.mdb", "SELECT QBImportFlag FROM Purchase"))
     End Sub

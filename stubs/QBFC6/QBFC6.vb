@@ -107,6 +107,9 @@ Namespace Global.Interop.QBFC6
         Public Function Addr4() As QBNode
             Return Child("Addr4")
         End Function
+        Public Function Addr5() As QBNode
+            Return Child("Addr5")
+        End Function
         Public Function Amount() As QBNode
             Return Child("Amount")
         End Function

@@ -147,8 +147,8 @@ Partial Public Class QuickBooksInfo
                         End If
                     Next
                     arr = ServerData.Split(ControlChars.Cr)
-                    ' This is the line count minus one. With more than five lines no branch
-                    ' matches and no ship address is set.
+                    ' This is the line count minus one. With more than five lines the first five
+                    ' are sent.
                     ReturnNode = arr.GetUpperBound(0)
                     If ReturnNode = 0 Then
                         ShipAddress1 = Microsoft.VisualBasic.Left(arr(0), 41)
@@ -168,7 +168,7 @@ Partial Public Class QuickBooksInfo
                         ShipAddress3 = Microsoft.VisualBasic.Left(arr(2), 41)
                         ShipAddress4 = Microsoft.VisualBasic.Left(arr(3), 41)
                     End If
-                    If ReturnNode = 4 Then
+                    If ReturnNode >= 4 Then
                         ShipAddress1 = Microsoft.VisualBasic.Left(arr(0), 41)
                         ShipAddress2 = Microsoft.VisualBasic.Left(arr(1), 41)
                         ShipAddress3 = Microsoft.VisualBasic.Left(arr(2), 41)
@@ -187,6 +187,9 @@ Partial Public Class QuickBooksInfo
                     End If
                     If Len(Trim(ShipAddress4)) > 0 Then
                         invAdd.ShipAddress.Addr4.SetValue(ShipAddress4)
+                    End If
+                    If Len(Trim(ShipAddress5)) > 0 Then
+                        invAdd.ShipAddress.Addr5.SetValue(ShipAddress5)
                     End If
                 End If
             Else

@@ -366,8 +366,7 @@ Partial Public Class QuickBooksInfo
                     Next i
                     AddrArr = NewAddr.Split(Chr(13))
                     UpperBound = AddrArr.GetUpperBound(0)
-                    ' Only upper bounds 0 to 4 are handled. An address of more than five lines
-                    ' leaves every address line empty.
+                    ' An address of more than five lines sends its first five.
                     If UpperBound = 0 Then
                         Address1 = Left(AddrArr(0), 41)
                     End If
@@ -386,7 +385,7 @@ Partial Public Class QuickBooksInfo
                         Address3 = Left(AddrArr(2), 41)
                         Address4 = Left(AddrArr(3), 41)
                     End If
-                    If UpperBound = 4 Then
+                    If UpperBound >= 4 Then
                         Address1 = Left(AddrArr(0), 41)
                         Address2 = Left(AddrArr(1), 41)
                         Address3 = Left(AddrArr(2), 41)
@@ -406,6 +405,9 @@ Partial Public Class QuickBooksInfo
                     End If
                     If Len(Trim(Address4)) > 0 Then
                         itemPOAdd.ShipAddress.Addr4.SetValue(Address4)
+                    End If
+                    If Len(Trim(Address5)) > 0 Then
+                        itemPOAdd.ShipAddress.Addr5.SetValue(Address5)
                     End If
                 End If
             Else

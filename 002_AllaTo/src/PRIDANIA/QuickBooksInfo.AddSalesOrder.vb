@@ -199,7 +199,7 @@ Partial Public Class QuickBooksInfo
                         addr3 = Left(strArr(2), 41)
                         addr4 = Left(strArr(3), 41)
                     End If
-                    If j = 4 Then
+                    If j >= 4 Then
                         addr1 = Left(strArr(0), 41)
                         addr2 = Left(strArr(1), 41)
                         addr3 = Left(strArr(2), 41)
@@ -221,6 +221,10 @@ Partial Public Class QuickBooksInfo
 
                     If Len(Trim(addr4)) > 0 Then
                         SalesOrderAddRq.ShipAddress.Addr4.SetValue(addr4)
+                    End If
+
+                    If Len(Trim(addr5)) > 0 Then
+                        SalesOrderAddRq.ShipAddress.Addr5.SetValue(addr5)
                     End If
                 End If
             Else

@@ -129,7 +129,7 @@ Partial Public Class QuickBooksInfo
                     Invdetails = parts
                     addr = Invdetails.Split(vbCr)
                     ' NumList is the upper bound, so 0 means one address line. With six or more
-                    ' lines no branch matches and every ShipAddr stays empty.
+                    ' lines the first five are sent.
                     NumList = addr.GetUpperBound(0)  'zero based so add one to get count
                     If NumList = 0 Then
                         ' Each address line is cut to 41 characters.
@@ -150,7 +150,7 @@ Partial Public Class QuickBooksInfo
                         ShipAddr3 = Left(addr(2), 41)
                         ShipAddr4 = Left(addr(3), 41)
                     End If
-                    If NumList = 4 Then
+                    If NumList >= 4 Then
                         ShipAddr1 = Left(addr(0), 41)
                         ShipAddr2 = Left(addr(1), 41)
                         ShipAddr3 = Left(addr(2), 41)
@@ -161,6 +161,7 @@ Partial Public Class QuickBooksInfo
                     If Len(Trim(ShipAddr2)) > 0 Then SalesRq.ShipAddress.Addr2.SetValue(ShipAddr2)
                     If Len(Trim(ShipAddr3)) > 0 Then SalesRq.ShipAddress.Addr3.SetValue(ShipAddr3)
                     If Len(Trim(ShipAddr4)) > 0 Then SalesRq.ShipAddress.Addr4.SetValue(ShipAddr4)
+                    If Len(Trim(ShipAddr5)) > 0 Then SalesRq.ShipAddress.Addr5.SetValue(ShipAddr5)
                 End If
             Else
                 ' Orders that are not drop-shipped are shipped to the company's own address.

@@ -173,8 +173,8 @@ Partial Public Class QuickBooksInfo
 
                     Addresstemp = AddressString
                     Dim split() As String = Addresstemp.Split(vbCr)
-                    ' Six or more lines give an upper bound of 5 or more. None of the cases match,
-                    ' so every addr stays empty and no ship address line is set.
+                    ' Six or more lines give an upper bound of 5 or more, and the first five lines
+                    ' are sent.
                     DsRowCount = split.GetUpperBound(0)
                     If DsRowCount = 0 Then
                         addr1 = Microsoft.VisualBasic.Left(split(0), 41)
@@ -198,7 +198,7 @@ Partial Public Class QuickBooksInfo
                         addr4 = Microsoft.VisualBasic.Left(split(3), 41)
                     End If
 
-                    If DsRowCount = 4 Then
+                    If DsRowCount >= 4 Then
                         addr1 = Microsoft.VisualBasic.Left(split(0), 41)
                         addr2 = Microsoft.VisualBasic.Left(split(1), 41)
                         addr3 = Microsoft.VisualBasic.Left(split(2), 41)
@@ -222,6 +222,10 @@ Partial Public Class QuickBooksInfo
 
                     If Len(Trim(addr4)) > 0 Then
                         InvModToAppend.ShipAddress.Addr4.SetValue(addr4)
+                    End If
+
+                    If Len(Trim(addr5)) > 0 Then
+                        InvModToAppend.ShipAddress.Addr5.SetValue(addr5)
                     End If
 
                 End If
@@ -492,7 +496,7 @@ Partial Public Class QuickBooksInfo
                         addr4 = Microsoft.VisualBasic.Left(split(3), 41)
                     End If
 
-                    If DsRowCount = 4 Then
+                    If DsRowCount >= 4 Then
                         addr1 = Microsoft.VisualBasic.Left(split(0), 41)
                         addr2 = Microsoft.VisualBasic.Left(split(1), 41)
                         addr3 = Microsoft.VisualBasic.Left(split(2), 41)
@@ -514,6 +518,10 @@ Partial Public Class QuickBooksInfo
 
                     If Len(Trim(addr4)) > 0 Then
                         InvModToAppend.ShipAddress.Addr4.SetValue(addr4)
+                    End If
+
+                    If Len(Trim(addr5)) > 0 Then
+                        InvModToAppend.ShipAddress.Addr5.SetValue(addr5)
                     End If
 
                 End If

@@ -165,7 +165,7 @@ Partial Public Class QuickBooksInfo
                     inputChars = New Char() {vbCr}
                     resultLst = TempStr.Split(inputChars)
                     ' This is the upper bound, so 0 means one line, 4 means five lines. With six
-                    ' or more lines no branch below matches and no drop-ship address line is set.
+                    ' or more lines the first five are set.
                     PoNumLen = resultLst.GetUpperBound(0)
                     If PoNumLen = 0 Then
                         ' Each address line is cut to 41 characters.
@@ -187,7 +187,7 @@ Partial Public Class QuickBooksInfo
                         Addr4 = Left(resultLst(3), 41)
 
                     End If
-                    If PoNumLen = 4 Then
+                    If PoNumLen >= 4 Then
                         Addr1 = Left(resultLst(0), 41)
                         Addr2 = Left(resultLst(1), 41)
                         Addr3 = Left(resultLst(2), 41)
@@ -206,6 +206,9 @@ Partial Public Class QuickBooksInfo
                     End If
                     If Len(Trim(Addr4)) > 0 Then
                         POModRq.ShipAddress.Addr4.SetValue(Addr4)
+                    End If
+                    If Len(Trim(Addr5)) > 0 Then
+                        POModRq.ShipAddress.Addr5.SetValue(Addr5)
                     End If
                 End If
             Else

@@ -482,8 +482,7 @@ Partial Public Class QuickBooksInfo
                     SplitText = NewADList.Split(Chr(13))
                     MaxindexVal = SplitText.GetUpperBound(0)
 
-                    ' Only one to five lines are handled. With six or more, none of these blocks
-                    ' match, all parts stay blank and no drop-ship address is set.
+                    ' One to five lines are sent. With six or more, the first five are sent.
                     If MaxindexVal = 0 Then
                         ' Each line is cut to 41 characters, the most an address line accepts.
                         SOne = Left(SplitText(0), 41)
@@ -507,7 +506,7 @@ Partial Public Class QuickBooksInfo
                         SFour = Left(SplitText(3), 41)
                     End If
 
-                    If MaxindexVal = 4 Then
+                    If MaxindexVal >= 4 Then
                         SOne = Left(SplitText(0), 41)
                         STwo = Left(SplitText(1), 41)
                         SThree = Left(SplitText(2), 41)
@@ -531,6 +530,10 @@ Partial Public Class QuickBooksInfo
 
                     If Len(Trim(SFour)) > 0 Then
                         AddNewRecRq.ShipAddress.Addr4.SetValue(SFour)
+                    End If
+
+                    If Len(Trim(SFive)) > 0 Then
+                        AddNewRecRq.ShipAddress.Addr5.SetValue(SFive)
                     End If
 
                 End If
