@@ -1151,17 +1151,22 @@ Public Class SalesTests
         Raise(f.SearchLst, "OnDoubleClick", EventArgs.Empty)
     End Sub
 
-    ''' <summary>Proposal screen: found by a stock #, a salesperson, a part description and its order #, the proposal shows its lines; printed, each line's due date is the report's due date (no ship date).</summary>
+    ''' <summary>Proposal screen: found by a customer, its orders are listed, each one once; found by a stock #, a salesperson, a part description and its order #, the proposal shows its lines; printed, each line's due date is the report's due date (no ship date).</summary>
     <Fact>
     Public Sub ProposalIsFoundBySearchesAndPrintsItsDueDates()
         Setup()
         AddProposalLine("PR-A", 1, "S-1", 1)
         AddProposalLine("PR-A", 2, "S-3", 2)
         AddProposalLine("PR-B", 1, "S-3", 5)
+        ' PR-C1, the newer, is listed before PR-C, whose number begins it.
+        AddProposalLine("PR-C1", 1, "S-9", 4)
+        AddProposalLine("PR-C", 1, "S-9", 3)
         Dim shown As New List(Of String)
         Dim f As New InvProposalOrderFrm
         GlobalS.InvProposalOrderForm = f
         Play(f, Sub()
+                    FindProposal(f, f.CustomerNameOpt, "Bolt Corp")
+                    shown.Add(String.Join(",", f.SalesOrderLst.Items.Cast(Of Object)))
                     For Each o In {(f.StockNumOpt, "S-3"), (f.SalesPersonOpt, "Ann"), (f.PartNameOpt, "S-3"), (f.SalesOrderOpt, "PR-A")}
                         FindProposal(f, o.Item1, o.Item2)
                         shown.Add(f.SalesOrderTxt.Text & " " & String.Join(",", f.StockNumLst.Items.Cast(Of Object)) & " " & f.StockNumTxt.Text)
@@ -1169,7 +1174,7 @@ Public Class SalesTests
                     f.PrintSOCmd.PerformClick()
                     WaitFor(Function() Printed.Count > 0)
                 End Sub, AddressOf Dialogs)
-        Assert.Equal({"PR-B S-3 S-3", "PR-B S-3 S-3", "PR-B S-3 S-3", "PR-A S-1,S-3 S-1"}, shown)
+        Assert.Equal({"PR-B,PR-C1,PR-C,PR-A", "PR-B S-3 S-3", "PR-B S-3 S-3", "PR-B S-3 S-3", "PR-A S-1,S-3 S-1"}, shown)
         Assert.Equal({"2024-04-01|", "2024-04-02|"}, GlobalS.PrintDt.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0:yyyy-MM-dd}|{1:yyyy-MM-dd}", r("DateDue"), r("DateShip"))))
     End Sub
 

@@ -83,7 +83,7 @@ Partial Friend Class InvProposalOrderFrm
             SalesOrderLst.Items.Clear()
             For i = 1 To SOs.Tables("Proposal").Rows.Count
                 ' Several line rows share one order number, so each number is added only once.
-                If SalesOrderLst.FindString(SOs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SOs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SOs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
@@ -118,7 +118,7 @@ Partial Friend Class InvProposalOrderFrm
             GlobalS.DoNotExecFlag = True
             SalesOrderLst.Items.Clear()
             For i = 1 To SODs.Tables("Proposal").Rows.Count
-                If SalesOrderLst.FindString(SODs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SODs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SODs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
@@ -142,7 +142,7 @@ Partial Friend Class InvProposalOrderFrm
             GlobalS.DoNotExecFlag = True
             SalesOrderLst.Items.Clear()
             For i = 1 To SODs.Tables("Proposal").Rows.Count
-                If SalesOrderLst.FindString(SODs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SODs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SODs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
@@ -166,7 +166,7 @@ Partial Friend Class InvProposalOrderFrm
             GlobalS.DoNotExecFlag = True
             SalesOrderLst.Items.Clear()
             For i = 1 To SODs.Tables("Proposal").Rows.Count
-                If SalesOrderLst.FindString(SODs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SODs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SODs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
@@ -189,7 +189,7 @@ Partial Friend Class InvProposalOrderFrm
             GlobalS.DoNotExecFlag = True
             SalesOrderLst.Items.Clear()
             For i = 1 To SOs.Tables("Proposal").Rows.Count
-                If SalesOrderLst.FindString(SOs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SOs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SOs.Tables("Proposal").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
