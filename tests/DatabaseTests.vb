@@ -52,6 +52,26 @@ Public Class DatabaseTests
         End Using
     End Sub
 
+    ' A missing column that can't be added (here another user holds the file's write lock) is reported with the
+    ' engine's reason, not as "NO Changes".
+    <Fact>
+    Public Sub TableCheckReportsAMissingColumnItCouldNotAdd()
+        Using db As New AllaToDb
+            db.Use()
+            Dim file = db.DbDir & "Assembly.mdb"
+            Exec(file, "ALTER TABLE BuildOrderItems DROP COLUMN RevNum")
+            Using other As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file)
+                other.Open()
+                Using cmd = other.CreateCommand()
+                    cmd.CommandText = "BEGIN IMMEDIATE"
+                    cmd.ExecuteNonQuery()
+                End Using
+                Dim report = New UpgradeAccessTableFields().CheckBuildOrderItemsTable()
+                Assert.StartsWith("BuildOrderItems Table" & vbCr & " RevNum TEXT(15)  Field NOT Added: ", report)
+            End Using
+        End Using
+    End Sub
+
     ' Display Schema in SQL mode lists each key column as its CREATE writes it, IDENTITY(1,1), and OffsetDays as the int
     ' that AssemblyName's and ReleasedAssemblyName's CREATE make.
     <Fact>

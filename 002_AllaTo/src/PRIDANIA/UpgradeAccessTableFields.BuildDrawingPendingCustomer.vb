@@ -66,8 +66,8 @@ Partial Public Class UpgradeAccessTableFields
             Return Temp2
         End If
         Try
-            ' Fill only serves to test whether the table exists. Any other error returns its
-            ' message.
+            ' Fill tests whether the table exists and gives DS its columns. Any other error
+            ' returns its message.
             DA.Fill(DS, TableName)
         Catch Exp As Exception
             If TypeOf Exp Is OleDb.OleDbException Then ErrorNum = CType(Exp, OleDb.OleDbException).ErrorCode
@@ -148,12 +148,13 @@ Partial Public Class UpgradeAccessTableFields
                 NoTable = False
             Catch Exp As Exception
                 NoTable = True
+                If Not DS.Tables(TableName).Columns.Contains(Split(Trim(NewFields(i)))(0)) Then Temp2 = Temp2 & vbCr & NewFields(i) & " Field NOT Added: " & Exp.Message
             End Try
             If Not NoTable Then
                 Temp2 = Temp2 & vbCr & NewFields(i) & " Field  Added "
             End If
-            ' LONGTEXT columns never get ALTER COLUMN, and failures of either statement are not
-            ' reported.
+            ' LONGTEXT columns never get ALTER COLUMN. A failed ADD is reported, with its
+            ' reason, when DS shows the column missing; a failed ALTER COLUMN is not reported.
             If InStr(NewFields(i), "LONGTEXT") = 0 Then ' Got an Invalid Field Type
                 If NoTable Then
                     ComA.CommandText = "ALTER TABLE " & TableName & " ALTER COLUMN " & NewFields(i)
@@ -309,6 +310,7 @@ Partial Public Class UpgradeAccessTableFields
                 NoTable = False
             Catch Exp As Exception
                 NoTable = True
+                If Not DS.Tables(TableName).Columns.Contains(Split(Trim(NewFields(i)))(0)) Then Temp2 = Temp2 & vbCr & NewFields(i) & " Field NOT Added: " & Exp.Message
             End Try
             If Not NoTable Then
                 Temp2 = Temp2 & vbCr & NewFields(i) & " Field  Added "
@@ -454,7 +456,8 @@ Partial Public Class UpgradeAccessTableFields
             End If
         End If
 
-        ' Existing columns are re-altered to these sizes. Failures are silent.
+        ' Existing columns are re-altered to these sizes. A failed ADD of a missing column is
+        ' reported; a failed ALTER COLUMN is silent.
         For i = 1 To Indx
 
             ComA.CommandText = "ALTER TABLE " & TableName & " ADD " & NewFields(i)
@@ -464,6 +467,7 @@ Partial Public Class UpgradeAccessTableFields
                 NoTable = False
             Catch Exp As Exception
                 NoTable = True
+                If Not DS.Tables(TableName).Columns.Contains(Split(Trim(NewFields(i)))(0)) Then Temp2 = Temp2 & vbCr & NewFields(i) & " Field NOT Added: " & Exp.Message
             End Try
             If Not NoTable Then
                 Temp2 = Temp2 & vbCr & NewFields(i) & " Field  Added "
@@ -614,6 +618,7 @@ Partial Public Class UpgradeAccessTableFields
                 NoTable = False
             Catch Exp As Exception
                 NoTable = True
+                If Not DS.Tables(TableName).Columns.Contains(Split(Trim(NewFields(i)))(0)) Then Temp2 = Temp2 & vbCr & NewFields(i) & " Field NOT Added: " & Exp.Message
             End Try
             If Not NoTable Then
                 Temp2 = Temp2 & vbCr & NewFields(i) & " Field  Added "
