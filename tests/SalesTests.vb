@@ -1142,13 +1142,31 @@ Public Class SalesTests
              "'2024-03-0{3} 00:00:00', '2024-04-0{3} 00:00:00', 1, 2, 2, 0, 0, 0, 0, 0, 0)", pr, item, stock, day))
     End Sub
 
-    ''' <summary>Searches the proposal screen with option opt checked for text, and double-clicks the first result.</summary>
-    Private Shared Sub FindProposal(ByVal f As InvProposalOrderFrm, ByVal opt As RadioButton, ByVal text As String)
+    ''' <summary>Searches the proposal or sales order screen f with option opt checked for text, and double-clicks the first result.</summary>
+    Private Shared Sub FindOrder(ByVal f As Object, ByVal opt As RadioButton, ByVal text As String)
         opt.Checked = True
         f.EnterTxt.Text = If(GlobalS.SmartCMBFlag, text.Substring(0, text.Length - 1), text)
         Raise(f.EnterTxt, "OnKeyPress", New KeyPressEventArgs(If(GlobalS.SmartCMBFlag, text.Last(), ChrW(13))))
         f.SearchLst.SelectedIndex = 0
         Raise(f.SearchLst, "OnDoubleClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Sales Order screen: found by a customer, its orders are listed, each one once, the newer SO-10 before SO-1, whose number begins it.</summary>
+    <Fact>
+    Public Sub SalesOrdersOfACustomerAreListedEachOnce()
+        Setup()
+        For Each o In {("SO-1", 1), ("SO-1", 2), ("SO-10", 3)}
+            Exec(String.Format("INSERT INTO Sales (SalesOrderNum, ItemNum, StockNum, ManfPartNum, PartDescription, CustomerName, SalesPerson, SODate, Qty, UnitPrice, TotalPrice) " &
+                 "VALUES ('{0}', {1}, 'S-1', 'MS-1', 'Part S-1', 'Bolt Corp', 'Ann', '2024-03-0{1} 00:00:00', 1, 2, 2)", o.Item1, o.Item2))
+        Next
+        Dim shown As New List(Of String)
+        Dim f As New InvSalesOrderFrm
+        GlobalS.InvSalesOrderForm = f
+        Play(f, Sub()
+                    FindOrder(f, f.CustomerNameOpt, "Bolt Corp")
+                    shown.Add(String.Join(",", f.SalesOrderLst.Items.Cast(Of Object)))
+                End Sub, AddressOf Dialogs)
+        Assert.Equal({"SO-10,SO-1"}, shown)
     End Sub
 
     ''' <summary>Proposal screen: found by a customer, its orders are listed, each one once; found by a stock #, a salesperson, a part description and its order #, the proposal shows its lines; printed, each line's due date is the report's due date (no ship date).</summary>
@@ -1165,10 +1183,10 @@ Public Class SalesTests
         Dim f As New InvProposalOrderFrm
         GlobalS.InvProposalOrderForm = f
         Play(f, Sub()
-                    FindProposal(f, f.CustomerNameOpt, "Bolt Corp")
+                    FindOrder(f, f.CustomerNameOpt, "Bolt Corp")
                     shown.Add(String.Join(",", f.SalesOrderLst.Items.Cast(Of Object)))
                     For Each o In {(f.StockNumOpt, "S-3"), (f.SalesPersonOpt, "Ann"), (f.PartNameOpt, "S-3"), (f.SalesOrderOpt, "PR-A")}
-                        FindProposal(f, o.Item1, o.Item2)
+                        FindOrder(f, o.Item1, o.Item2)
                         shown.Add(f.SalesOrderTxt.Text & " " & String.Join(",", f.StockNumLst.Items.Cast(Of Object)) & " " & f.StockNumTxt.Text)
                     Next
                     f.PrintSOCmd.PerformClick()
@@ -1194,7 +1212,7 @@ Public Class SalesTests
             Dim f As New InvProposalOrderFrm
             GlobalS.InvProposalOrderForm = f
             Play(f, Sub()
-                        FindProposal(f, f.SalesOrderOpt, "PR-S")
+                        FindOrder(f, f.SalesOrderOpt, "PR-S")
                         f.CreateSalesOrderCmd.PerformClick()
                     End Sub,
                  Function(d)

@@ -281,7 +281,7 @@ Partial Friend Class InvSalesOrderFrm
             SalesOrderLst.Items.Clear()
             For i = 1 To SOs.Tables("Sales").Rows.Count
                 ' Several line rows share one order number, so each number is added only once.
-                If SalesOrderLst.FindString(SOs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SOs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SOs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
@@ -316,7 +316,7 @@ Partial Friend Class InvSalesOrderFrm
             GlobalS.DoNotExecFlag = True
             SalesOrderLst.Items.Clear()
             For i = 1 To SODs.Tables("Sales").Rows.Count
-                If SalesOrderLst.FindString(SODs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SODs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SODs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
@@ -340,7 +340,7 @@ Partial Friend Class InvSalesOrderFrm
             GlobalS.DoNotExecFlag = True
             SalesOrderLst.Items.Clear()
             For i = 1 To SODs.Tables("Sales").Rows.Count
-                If SalesOrderLst.FindString(SODs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SODs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SODs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
@@ -364,7 +364,7 @@ Partial Friend Class InvSalesOrderFrm
             GlobalS.DoNotExecFlag = True
             SalesOrderLst.Items.Clear()
             For i = 1 To SODs.Tables("Sales").Rows.Count
-                If SalesOrderLst.FindString(SODs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SODs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SODs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
@@ -387,7 +387,7 @@ Partial Friend Class InvSalesOrderFrm
             GlobalS.DoNotExecFlag = True
             SalesOrderLst.Items.Clear()
             For i = 1 To SOs.Tables("Sales").Rows.Count
-                If SalesOrderLst.FindString(SOs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
+                If SalesOrderLst.FindStringExact(SOs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum")) = -1 Then
                     SalesOrderLst.Items.Add(SOs.Tables("Sales").Rows(i - 1).Item("SalesOrderNum"))
                 End If
             Next
