@@ -42,10 +42,11 @@ Public Class SalesTests
         Dim seen As New HashSet(Of Form)
         Dim started = DateTime.Now
         Dim timer As New Timer With {.Interval = 50}
+        Dim closedAt As DateTime? = Nothing
         AddHandler timer.Tick, UiDriver.Guarded(
             Sub()
+                If UiDriver.Closed(form, closedAt) Then Return
                 If (DateTime.Now - started).TotalSeconds > 90 Then
-                    timer.Stop()
                     If err Is Nothing Then err = New TimeoutException("the screen did not close in time")
                     For Each x As Form In Application.OpenForms.Cast(Of Form).ToList() : x.Close() : Next
                     Return

@@ -23,10 +23,11 @@ Public Class UiDriver
         Dim started = DateTime.Now
         Dim timer As New Timer With {.Interval = 100}
         Dim fault As Exception = Nothing
+        Dim closedAt As DateTime? = Nothing
         AddHandler timer.Tick, Guarded(
             Sub()
+                If Closed(main, closedAt) Then Return
                 If (DateTime.Now - started).TotalSeconds > timeoutSeconds Then
-                    timer.Stop()
                     CloseAll()
                     Return
                 End If
@@ -57,6 +58,24 @@ Public Class UiDriver
         If fault IsNot Nothing Then Throw New Exception("answering " & main.GetType().Name & "'s windows failed", fault)
         Assert.True((DateTime.Now - started).TotalSeconds <= timeoutSeconds, "the form did not close in time")
     End Sub
+
+    ''' <summary>
+    ''' Whether main is closed, though Application.Run still runs. That happens when a dialog's loop that an exception
+    ''' left kept Mono's current context, so the quit went to the dialog's closed window. After 2 s the context is
+    ''' cleared here and the quit posted again, once.
+    ''' </summary>
+    Public Shared Function Closed(ByVal main As Form, ByRef closedAt As DateTime?) As Boolean
+        If Not main.IsDisposed Then Return False
+        If closedAt Is Nothing Then closedAt = DateTime.Now
+        If (DateTime.Now - closedAt.Value).TotalSeconds < 2 Then Return True
+        closedAt = DateTime.MaxValue
+        Console.WriteLine("UiDriver: Application.Run did not end when " & main.GetType().Name & " closed; ended here")
+        Dim flags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+        Dim thread = GetType(Application).GetNestedType("MWFThread", flags)
+        thread.GetProperty("Context", flags Or Reflection.BindingFlags.Instance).SetValue(thread.GetProperty("Current", flags Or Reflection.BindingFlags.Static).GetValue(Nothing), Nothing)
+        Application.ExitThread()
+        Return True
+    End Function
 
     Private Shared Sub CloseAll()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
